@@ -1,0 +1,3 @@
+Public Class ClsCommonDialog
+
+End Class

@@ -1,0 +1,66 @@
+Partial Friend Class f76TransfColab
+    Inherits VBLibrary.VB6Form
+#Region "Windows Form Designer generated code "
+    Public WithEvents Picture1 As VBLibrary.VB6PictureBox
+    Public WithEvents Label29 As VBLibrary.VB6Label
+    Public WithEvents Label28 As VBLibrary.VB6Label
+    Public WithEvents Frame2 As VBLibrary.VB6Frame
+    Public WithEvents opOrdem_001 As VBLibrary.VB6OptionButton
+    Public WithEvents opOrdem_000 As VBLibrary.VB6OptionButton
+    Public WithEvents Frame1 As VBLibrary.VB6Frame
+    Public WithEvents opTipoTransf_001 As VBLibrary.VB6OptionButton
+    Public WithEvents opTipoTransf_000 As VBLibrary.VB6OptionButton
+    Public WithEvents SSTab2 As VBLibrary.VB6SSTab
+    Public WithEvents SSTab2_TabPage0 As System.Windows.Forms.TabPage
+    Public WithEvents chkDesligados As VBLibrary.VB6CheckBox
+    Public WithEvents txCodGPS As VBLibrary.VB6TextBox
+    Public WithEvents cmdPList_015 As VBLibrary.VB6CommandButton
+    Public WithEvents cbCond As VBLibrary.VB6ComboBox
+    Public WithEvents txTpContr As VBLibrary.VB6TextBox
+    Public WithEvents cmdPList_000 As VBLibrary.VB6CommandButton
+    Public WithEvents cbTpPes As VBLibrary.VB6ComboBox
+    Public WithEvents cbFilial As VBLibrary.VB6ComboBox
+    Public WithEvents cbCondRS As VBLibrary.VB6ComboBox
+    Public WithEvents txeDataAdmissao As VBLibrary.VB6MaskEdBox
+    Public WithEvents txeDataRescisao As VBLibrary.VB6MaskEdBox
+    Public WithEvents Label4 As VBLibrary.VB6Label
+    Public WithEvents lblGPS As VBLibrary.VB6Label
+    Public WithEvents Label13 As VBLibrary.VB6Label
+    Public WithEvents Label11 As VBLibrary.VB6Label
+    Public WithEvents Label6 As VBLibrary.VB6Label
+    Public WithEvents Label1 As VBLibrary.VB6Label
+    Public WithEvents Label27 As VBLibrary.VB6Label
+    Public WithEvents SSTab2_TabPage1 As System.Windows.Forms.TabPage
+    Public WithEvents cmdDesmLotacTodos As VBLibrary.VB6CommandButton
+    Public WithEvents cmdSelLotacTodos As VBLibrary.VB6CommandButton
+    Public WithEvents lstLotac As VBLibrary.VB6CheckedListBox
+    Public WithEvents SSTab2_TabPage2 As System.Windows.Forms.TabPage
+    Public WithEvents cmdDesmCrgTodos As VBLibrary.VB6CommandButton
+    Public WithEvents cmdSelCrgTodos As VBLibrary.VB6CommandButton
+    Public WithEvents lstCargo As VBLibrary.VB6CheckedListBox
+    Public WithEvents SSTab2_TabPage3 As System.Windows.Forms.TabPage
+    Public WithEvents CRMATR1 As CRSelMat80.CRMATR
+    Public WithEvents Label3 As VBLibrary.VB6Label
+    Public WithEvents Label12 As VBLibrary.VB6Label
+    Public WithEvents List1 As VBLibrary.VB6CheckedListBox
+    Public WithEvents cmdDesmarcaTodos As VBLibrary.VB6CommandButton
+    Public WithEvents cmdSelTodos As VBLibrary.VB6CommandButton
+    Public WithEvents cmdInicialFiltros As VBLibrary.VB6CommandButton
+    Public WithEvents cmdPrograma As VBLibrary.VB6CommandButton
+    Public WithEvents cmdExecSelec As VBLibrary.VB6CommandButton
+    Public WithEvents SSTab1 As VBLibrary.VB6SSTab
+    Public WithEvents SSTab1_TabPage0 As System.Windows.Forms.TabPage
+    Public WithEvents frLocEfet As VBLibrary.VB6Frame
+    Public WithEvents opOpc_001 As VBLibrary.VB6OptionButton
+    Public WithEvents opOpc_000 As VBLibrary.VB6OptionButton
+    Public WithEvents txeCampo As VBLibrary.VB6MaskEdBox
+    Public WithEvents Label26 As VBLibrary.VB6Label
+    Public WithEvents cmdPList_011 As VBLibrary.VB6CommandButton
+    Public WithEvents txCodLotacao As VBLibrary.VB6TextBox
+    Public WithEvents txEmpresa As VBLibrary.VB6TextBox
+    Public WithEvents txFilial As VBLibrary.VB6TextBox
+    Public WithEvents cmdPList_001 As VBLibrary.VB6CommandButton
+    Public WithEvents cmdPList_002 As VBLibrary.VB6CommandButton
+    Public WithEvents lblLotacao As VBLibrary.VB6Label
+#End Region 
+End Class
