@@ -1,0 +1,1 @@
+-- RegPes tables and columns that the code's SQL names (MariaDB; plainest types). Tables in alphabetical order.

@@ -1,0 +1,1 @@
+-- The least data a start needs (no licence key of any kind).

@@ -1,0 +1,24 @@
+#!/bin/bash
+# Builds everything and runs all tests under Mono; ends with a line "N passed, N failed".
+set -e
+root=$(cd "$(dirname "$0")" && pwd); cd "$root"
+export MONO_IOMAP=all MONO_REGISTRY_PATH="$root/.out/registry"
+dotnet build tests/RegPes.Tests/RegPes.Tests.vbproj -nologo -v q
+dotnet build tests/DranoBex.Tests/DranoBex.Tests.vbproj -nologo -v q
+001_RegPes/db/db.sh start
+trap '001_RegPes/db/db.sh stop' EXIT
+runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
+mkdir -p .out; rc=0
+for p in RegPes DranoBex; do
+  dll=tests/$p.Tests/bin/Debug/net48/$p.Tests.dll
+  xvfb-run -a mono "$runner" "$dll" -parallel none -noshadow -xml ".out/$p.xml" || rc=1
+done
+python3 - <<'PY'
+import glob, xml.etree.ElementTree as ET
+p = f = 0
+for x in glob.glob('.out/*.xml'):
+    for a in ET.parse(x).getroot().iter('assembly'):
+        p += int(a.get('passed', 0)); f += int(a.get('failed', 0)) + int(a.get('errors', 0))
+print(f"{p} passed, {f} failed")
+PY
+exit $rc
