@@ -2,7 +2,8 @@
 # Builds everything and runs all tests under Mono; ends with a line "N passed, N failed".
 set -e
 root=$(cd "$(dirname "$0")" && pwd); cd "$root"
-export MONO_IOMAP=all MONO_REGISTRY_PATH="$root/.out/registry"
+# The program is written for a Brazilian Portuguese locale (dd/mm/yyyy dates, comma decimals).
+export LANG=pt_BR.UTF-8 MONO_IOMAP=all MONO_REGISTRY_PATH="$root/.out/registry"
 dotnet build tests/RegPes.Tests/RegPes.Tests.vbproj -nologo -v q
 dotnet build tests/DranoBex.Tests/DranoBex.Tests.vbproj -nologo -v q
 001_RegPes/db/db.sh start

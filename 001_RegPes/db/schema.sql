@@ -990,6 +990,11 @@ CREATE TABLE PESSOA_FIS_FUNC (
   pffCAGEDGerado SMALLINT,
   PRIMARY KEY (pffCodPessoa)
 );
+CREATE TABLE PESSOA_FOTO1 (
+  ftoCodPessoa INT NOT NULL,
+  ftoFoto LONGBLOB,
+  PRIMARY KEY (ftoCodPessoa)
+);
 CREATE TABLE PESSOA_FUNC (
   pfuCodPessoa INT NOT NULL,
   pfuCategTrab VARCHAR(255),
@@ -1502,6 +1507,8 @@ CREATE TABLE TIPO_PESSOA (
   tppDenominacao VARCHAR(255),
   tppTipoVinculo SMALLINT,
   tppPesFisCad SMALLINT,
+  tppTipoFisJur SMALLINT,
+  tppHabilitado SMALLINT,
   PRIMARY KEY (tppCodTipoPessoa)
 );
 CREATE TABLE TPDPESOC (

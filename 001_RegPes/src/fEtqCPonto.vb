@@ -153,8 +153,8 @@ LbErro:
         'Inicializa CRMatrícula
         With CRLibMatric.MATRIC
             .Cadastro = crCHAPA
-            .Pessoa = crFUNCIONARIO
-            .Situacao = crTODOS
+            .Pessoa = crEnumTipoPessoa.crFUNCIONARIO
+            .Situacao = crEnumUltimaSituacao.crTODOS
             .PermiteSelecao = True
         End With
         ' The form cannot work without the matrícula control, so it closes if the control fails to
@@ -293,7 +293,7 @@ LbErro:
             ' The set is read until Retorno stops being crOK, and LeProximo moves to the next row.
             While .Retorno = crOK
                 ' Only physical persons registered as funcionário are listed.
-                If ((.TipoFisJur = crFISICA) And (.PesFisCadastro = crFUNCIONARIO)) Then
+                If ((.TipoFisJur = crFISICA) And (.PesFisCadastro = crEnumTipoCadastro.crFUNCIONARIO)) Then
                     Call pLstTpPess.AddItem(.CodTipoPessoa & "-" & .Denominacao, -1)
                 End If
                 Call .LeProximo()

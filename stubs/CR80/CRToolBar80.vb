@@ -1,0 +1,121 @@
+' Stand-in for the maker's toolbar control CRToolBar80 (ActiveX, can't be had): a row of buttons that raises Clicado with the button pressed.
+Namespace CRToolBar80
+
+    ''' <summary>
+    ''' The buttons, by their position in CR_SetBarra's string: 1 INCLUI, 2 EDITA, 3 EXCLUI, 4 SALVA, 5 CANCELA,
+    ''' 6 SELECT, 7 IMPRIME; SAI (8) is not in the string and always shown. Each form names them its own way.
+    ''' </summary>
+    Public Enum crEnumTBBotoes
+        crTBIncluir = 1 : crTBInclui = 1 : tbIncluir = 1 : tbInclui = 1 : tbbInclui = 1 : tbrInclui = 1 : botao_Inclui = 1
+        crTBIncluiBtn = 1 : crToolBarBotaoNew = 1 : tbBotaoNovo = 1 : CR_TBinclui = 1 : csIncluir = 1
+        crTBEdita = 2 : crTBModificar = 2 : crBotModifica = 2 : crBotEDITA = 2 : tbAlterar = 2 : TBBotaoAlterar = 2 : tbEdita = 2
+        tbbAltera = 2 : tbrEdita = 2 : botao_Edita = 2 : crTBEditaBtn = 2 : crToolBarBotaoEdit = 2 : tbBotaoEdita = 2
+        crtbrEditar = 2 : csEditar = 2 : CR77_Edita = 2 : crTBAltera = 2 : crEditar = 2 : crTBTeclaEdita = 2
+        crTBExclui = 3 : tbExclui = 3 : tbExcluir = 3 : tbbExclui = 3 : tbrExclui = 3 : botao_Exclui = 3 : crTBExcluiBtn = 3
+        crToolBarBotaoDelete = 3 : cr_tbExcluir = 3 : CR77_Exclui = 3
+        crTBSalva = 4 : crTBGravar = 4 : crTBBotaoGravar = 4 : tbGravar = 4 : csSalvar = 4 : tbSalva = 4 : tbBotaoSalva = 4
+        Salva = 4 : crBotSALVA = 4 : tbbSalva = 4 : cr_tbGravar = 4 : CR_TBsalva = 4 : crTBGravaSair = 4 : TBB6 = 4 : crSalvar = 4
+        crTBCancela = 5 : crTBBotaoDesfazer = 5 : tbrCancela = 5 : csCancelar = 5 : TBBotaoCancelar = 5 : tbDesfaz = 5
+        tbCancela = 5 : crToolBarBotaoCancel = 5 : botao_Cancelar = 5 : tbCancelar = 5 : crTBEsvaziaBtn = 5 : tbLimpar = 5
+        crTBLimpa = 5 : crBotPrxReg = 5 : toBTRegAnt = 5 : crTBTeclaF8 = 5 : crtbrConsultar = 5 : crTBConsulta = 5
+        tbbFechar = 5 : crCancelar = 5
+        TBBotaoAtualizar = 6 : tbrRefresh = 6 : cr_tbListar = 6 : CR_TB_EXIBIR = 6
+        botao_Imprime = 7 : crTBImprimeBtn = 7 : crToolBarBotaoPrint = 7 : CR_TBimprime = 7 : tbImprimir = 7 : CR77_Imprime = 7
+        crTBImprime = 7 : tbExecuta = 7 : crTBConsultar = 7 : crTBProcuraCandidato = 7
+        Sair = 8 : tbFechar = 8 : tbSair = 8
+    End Enum
+
+    ''' <summary>A button's state, as the digits of CR_SetBarra: 0 hidden, 1 enabled, 2 shown but disabled.</summary>
+    Public Enum crEnumTBBotaoStatus
+        cr_Invisible = 0 : CRTB_HIDDEN = 0 : tbsInvisivel = 0
+        crTBBotaoHabilitado = 1 : crHabilitado = 1 : TBBotaoStatusDisponivel = 1 : CR_TB_HABILITA = 1 : botao_Habilitado = 1
+        crTBBotaoEnabled = 1 : tbrAtivo = 1 : crTBStatusHabilitado = 1 : tbsHabilitado = 1 : tbBtnHabilitado = 1
+        tbBotaoPermitido = 1 : cr_Normal = 1 : CR_TBenabled = 1 : Ativa = 1 : crTBHabilitado = 1 : CRTB_VISIBLE = 1
+        tbBotaoOK = 1 : crTBBotaoAtivado = 1 : crTBEstBotão_Normal = 1 : CR_TB_HABILITADO = 1
+        tbrInativo = 2 : tbsDesabilitado = 2 : botao_Desabilitado = 2 : crTBBotaoDisabled = 2 : TBBotaoStatusIndisponivel = 2
+        tbBtnDesabilitado = 2 : crTBStatusDesabilitado = 2 : CR_TB_BLOQ = 2 : CR_TBdisabled = 2 : crDesabilitado = 2
+        crTBBloqueado = 2 : tbBotaoDesativado = 2 : Inativa = 2 : crTBdesabilitado = 2 : crTBBotaoDesativado = 2
+        CR_TB_DESABILITADO = 2
+    End Enum
+
+    Public Class CRTBAR
+        Inherits CRComum80.CRControle
+
+        ''' <summary>A button was pressed (or CR_ClicaBotao pressed it); Button.Key tells which.</summary>
+        Public Event Clicado(ByVal Button As VBLibrary.VB6Button)
+
+        Private Shared ReadOnly sChaves() As String = {"INCLUI", "EDITA", "EXCLUI", "SALVA", "CANCELA", "SELECT", "IMPRIME", "SAI"}
+        Private Shared ReadOnly sTitulos() As String = {"Incluir", "Editar", "Excluir", "Salvar", "Cancelar", "Selecionar", "Imprimir", "Sair"}
+        Private mBotoes(7) As VBLibrary.VB6Button
+        Private mStatus(7) As crEnumTBBotaoStatus
+        Private mPermiteSelecao As Boolean = True
+
+        Public Sub New()
+            Dim barra As New ToolStrip With {.Dock = DockStyle.Fill, .GripStyle = ToolStripGripStyle.Hidden}
+            For i As Integer = 0 To 7
+                Dim b As New VBLibrary.VB6Button With {.Key = sChaves(i), .ToolTipText = sTitulos(i)}
+                AddHandler b.Click, Sub() RaiseEvent Clicado(b)
+                mBotoes(i) = b
+                barra.Items.Add(b)
+            Next
+            Controls.Add(barra)
+            Height = 32
+            CR_SetBarra("")
+            CR_MostraTitulo(True)
+        End Sub
+
+        ''' <summary>Sets every button from a string of digits, one a position (see crEnumTBBotoes); missing positions are hidden.</summary>
+        Public Sub CR_SetBarra(ByVal pBarra As String)
+            For i As Integer = 0 To 6
+                Select Case Mid(pBarra, i + 1, 1)
+                    Case "", "0" : mStatus(i) = crEnumTBBotaoStatus.cr_Invisible
+                    Case "2" : mStatus(i) = crEnumTBBotaoStatus.crTBBotaoDisabled
+                    Case Else : mStatus(i) = crEnumTBBotaoStatus.crTBBotaoEnabled
+                End Select
+            Next
+            mStatus(7) = crEnumTBBotaoStatus.crTBBotaoEnabled
+            Aplica()
+        End Sub
+
+        Public Sub CR_SetBotao(ByVal pBotao As crEnumTBBotoes, ByVal pStatus As crEnumTBBotaoStatus)
+            mStatus(pBotao - 1) = pStatus
+            Aplica()
+        End Sub
+
+        ''' <summary>True when the button is shown and enabled.</summary>
+        Public Function CR_BotaoAtivo(ByVal pBotao As crEnumTBBotoes) As Boolean
+            Return mStatus(pBotao - 1) = crEnumTBBotaoStatus.crTBBotaoEnabled
+        End Function
+
+        ''' <summary>Raises Clicado for the button, whatever its state (the forms use it to run an action from code).</summary>
+        Public Sub CR_ClicaBotao(ByVal pBotao As crEnumTBBotoes)
+            RaiseEvent Clicado(mBotoes(pBotao - 1))
+        End Sub
+
+        ''' <summary>Shows the buttons' captions, or only their initials.</summary>
+        Public Sub CR_MostraTitulo(ByVal pMostra As Boolean)
+            For i As Integer = 0 To 7
+                mBotoes(i).Text = If(pMostra, sTitulos(i), Strings.Left(sTitulos(i), 1))
+            Next
+        End Sub
+
+        ''' <summary>Whether the SELECT button (choose the record and return) may be offered.</summary>
+        Public Property CR_PermiteSelecao() As Boolean
+            Get
+                Return mPermiteSelecao
+            End Get
+            Set(ByVal value As Boolean)
+                mPermiteSelecao = value
+                Aplica()
+            End Set
+        End Property
+
+        Private Sub Aplica()
+            For i As Integer = 0 To 7
+                mBotoes(i).Visible = mStatus(i) <> crEnumTBBotaoStatus.cr_Invisible AndAlso (i <> 5 OrElse mPermiteSelecao)
+                mBotoes(i).Enabled = mStatus(i) = crEnumTBBotaoStatus.crTBBotaoEnabled
+            Next
+        End Sub
+    End Class
+
+End Namespace
