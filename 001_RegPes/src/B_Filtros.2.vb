@@ -10,7 +10,7 @@ Partial Module B_Filtros
 	''' pIdxDad. vFiltros(9).Visivel chooses throughout whether fields come from the payroll header
 	''' table or from the registration tables.
 	''' </summary>
-	Public Function fMontaFiltroCrystal(ByRef pFrm As VB6Form, ByRef pFiltros() As TEstruturaFiltros, ByRef pIdxDad As Short) As String
+	Public Function fMontaFiltroCrystal(ByRef pFrm As Object, ByRef pFiltros() As TEstruturaFiltros, ByRef pIdxDad As Short) As String
 		Dim vlEstr() As String
 		Dim vlCmpEsq As String
 		Dim vlCmpDir As String
@@ -114,9 +114,9 @@ Partial Module B_Filtros
 									vlFiltro = vlFiltro & " AND {PESSOA_FUNC.pfuDtInicioContrato} IN "
 									' The date is passed as year, month and day numbers, so the
 									' formula does not depend on how the form displays dates.
-									vlFiltro = vlFiltro & "Date(" & CStr(Year(CDate(pFrm.mskDataIni(0).FormattedText))) & "," & CStr(Month(CDate(pFrm.mskDataIni(0).FormattedText))) & "," & CStr(Day(CDate(pFrm.mskDataIni(0).FormattedText))) & ")"
+									vlFiltro = vlFiltro & "Date(" & CStr(Year(CDate(pFrm.mskDataIni(0).FormattedText))) & "," & CStr(Month(CDate(pFrm.mskDataIni(0).FormattedText))) & "," & CStr(VB.Day(CDate(pFrm.mskDataIni(0).FormattedText))) & ")"
 									vlFiltro = vlFiltro & " To "
-									vlFiltro = vlFiltro & "Date(" & CStr(Year(CDate(pFrm.mskDataFim(0).FormattedText))) & "," & CStr(Month(CDate(pFrm.mskDataFim(0).FormattedText))) & "," & CStr(Day(CDate(pFrm.mskDataFim(0).FormattedText))) & ")"
+									vlFiltro = vlFiltro & "Date(" & CStr(Year(CDate(pFrm.mskDataFim(0).FormattedText))) & "," & CStr(Month(CDate(pFrm.mskDataFim(0).FormattedText))) & "," & CStr(VB.Day(CDate(pFrm.mskDataFim(0).FormattedText))) & ")"
 								End If
 							End If
 						End If
@@ -127,9 +127,9 @@ Partial Module B_Filtros
 								' termination-date clause.
 								If Format6(pFrm.mskDataIni(1).FormattedText, "yyyymmdd", 0, 0) < Format6(pFrm.mskDataFim(1).FormattedText, "yyyymmdd", 0, 0) Then
 									vlFiltro = vlFiltro & " AND {PESSOA_FIS_FUNC.pffDtRescisao} IN "
-									vlFiltro = vlFiltro & "Date(" & CStr(Year(CDate(pFrm.mskDataIni(1).FormattedText))) & "," & CStr(Month(CDate(pFrm.mskDataIni(1).FormattedText))) & "," & CStr(Day(CDate(pFrm.mskDataIni(1).FormattedText))) & ")"
+									vlFiltro = vlFiltro & "Date(" & CStr(Year(CDate(pFrm.mskDataIni(1).FormattedText))) & "," & CStr(Month(CDate(pFrm.mskDataIni(1).FormattedText))) & "," & CStr(VB.Day(CDate(pFrm.mskDataIni(1).FormattedText))) & ")"
 									vlFiltro = vlFiltro & " To "
-									vlFiltro = vlFiltro & "Date(" & CStr(Year(CDate(pFrm.mskDataFim(1).FormattedText))) & "," & CStr(Month(CDate(pFrm.mskDataFim(1).FormattedText))) & "," & CStr(Day(CDate(pFrm.mskDataFim(1).FormattedText))) & ")"
+									vlFiltro = vlFiltro & "Date(" & CStr(Year(CDate(pFrm.mskDataFim(1).FormattedText))) & "," & CStr(Month(CDate(pFrm.mskDataFim(1).FormattedText))) & "," & CStr(VB.Day(CDate(pFrm.mskDataFim(1).FormattedText))) & ")"
 								End If
 							End If
 						End If
@@ -190,9 +190,9 @@ Partial Module B_Filtros
 													End Select
 													
 													vlFiltro = vlFiltro & " AND " & vlCmpEsq & " IN "
-													vlFiltro = vlFiltro & "Date(" & CStr(Year(CDate(pFrm.mskDataIni.FormattedText))) & "," & CStr(Month(CDate(pFrm.mskDataIni.FormattedText))) & "," & CStr(Day(CDate(pFrm.mskDataIni.FormattedText))) & ")"
+													vlFiltro = vlFiltro & "Date(" & CStr(Year(CDate(pFrm.mskDataIni.FormattedText))) & "," & CStr(Month(CDate(pFrm.mskDataIni.FormattedText))) & "," & CStr(VB.Day(CDate(pFrm.mskDataIni.FormattedText))) & ")"
 													vlFiltro = vlFiltro & " To "
-													vlFiltro = vlFiltro & "Date(" & CStr(Year(CDate(pFrm.mskDataFim.FormattedText))) & "," & CStr(Month(CDate(pFrm.mskDataFim.FormattedText))) & "," & CStr(Day(CDate(pFrm.mskDataFim.FormattedText))) & ")"
+													vlFiltro = vlFiltro & "Date(" & CStr(Year(CDate(pFrm.mskDataFim.FormattedText))) & "," & CStr(Month(CDate(pFrm.mskDataFim.FormattedText))) & "," & CStr(VB.Day(CDate(pFrm.mskDataFim.FormattedText))) & ")"
 												End If
 											End If
 										End If
@@ -201,7 +201,7 @@ Partial Module B_Filtros
 									Case 4 'Retrorno
 										
 										If CR77Lib.oModObj.GetTextBoxValue(pFrm.mskDataIni) <> "" And IsDate6(pFrm.mskDataIni.FormattedText) Then
-											vlFiltro = vlFiltro & " AND {BXD_BAIXADA_DET.InicDireito} >= CDate(" & CStr(Year(CDate(pFrm.mskDataIni(0).FormattedText))) & "," & CStr(Month(CDate(pFrm.mskDataIni(0).FormattedText))) & "," & CStr(Day(CDate(pFrm.mskDataIni(0).FormattedText))) & ")"
+											vlFiltro = vlFiltro & " AND {BXD_BAIXADA_DET.InicDireito} >= CDate(" & CStr(Year(CDate(pFrm.mskDataIni(0).FormattedText))) & "," & CStr(Month(CDate(pFrm.mskDataIni(0).FormattedText))) & "," & CStr(VB.Day(CDate(pFrm.mskDataIni(0).FormattedText))) & ")"
 										End If
 								End Select
 						End Select
@@ -216,9 +216,9 @@ Partial Module B_Filtros
 							If IsDate6(pFrm.mskDataIni(0).FormattedText) And IsDate6(pFrm.mskDataFim(0).FormattedText) Then
 								If Format6(pFrm.mskDataIni(0).FormattedText, "yyyymmdd", 0, 0) <= Format6(pFrm.mskDataFim(0).FormattedText, "yyyymmdd", 0, 0) Then
 									vlFiltro = vlFiltro & " AND {HIST_AFASTAMENTO.hafDataInicioAfast} IN "
-									vlFiltro = vlFiltro & "Date(" & CStr(Year(CDate(pFrm.mskDataIni(0).FormattedText))) & "," & CStr(Month(CDate(pFrm.mskDataIni(0).FormattedText))) & "," & CStr(Day(CDate(pFrm.mskDataIni(0).FormattedText))) & ")"
+									vlFiltro = vlFiltro & "Date(" & CStr(Year(CDate(pFrm.mskDataIni(0).FormattedText))) & "," & CStr(Month(CDate(pFrm.mskDataIni(0).FormattedText))) & "," & CStr(VB.Day(CDate(pFrm.mskDataIni(0).FormattedText))) & ")"
 									vlFiltro = vlFiltro & " To "
-									vlFiltro = vlFiltro & "Date(" & CStr(Year(CDate(pFrm.mskDataFim(0).FormattedText))) & "," & CStr(Month(CDate(pFrm.mskDataFim(0).FormattedText))) & "," & CStr(Day(CDate(pFrm.mskDataFim(0).FormattedText))) & ")"
+									vlFiltro = vlFiltro & "Date(" & CStr(Year(CDate(pFrm.mskDataFim(0).FormattedText))) & "," & CStr(Month(CDate(pFrm.mskDataFim(0).FormattedText))) & "," & CStr(VB.Day(CDate(pFrm.mskDataFim(0).FormattedText))) & ")"
 								End If
 							End If
 						End If

@@ -7,7 +7,7 @@ Partial Module B_Filtros
     ''' after a handled error, and Nothing when pFiltros has no entry for pIdxDad. Case 2 can also
     ''' change the selection shown on the form.
     ''' </summary>
-    Public Function fMontaFiltroVB(ByRef pFrm As VBLibrary.VB6Form, _
+    Public Function fMontaFiltroVB(ByRef pFrm As Object, _
                                    ByRef pFiltros() As TEstruturaFiltros, _
                                    ByRef pIdxDad As Short) As String
 

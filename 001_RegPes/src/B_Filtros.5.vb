@@ -8,7 +8,7 @@ Partial Module B_Filtros
 	''' Returned indexes point into pFiltros, not to tab positions, and stay -1 when no visible
 	''' filter of that kind exists.
 	''' </summary>
-	Public Sub sAjustaControles(ByRef pFrm As VBLibrary.VB6Form, ByRef pFiltros() As TEstruturaFiltros, ByRef rIdxFolha As Short, ByRef rIdxBanco As Short, ByRef rIdxRubri As Short)
+	Public Sub sAjustaControles(ByRef pFrm As Object, ByRef pFiltros() As TEstruturaFiltros, ByRef rIdxFolha As Short, ByRef rIdxBanco As Short, ByRef rIdxRubri As Short)
 		
 		Dim i As Short
 		Dim nIndice As Short

@@ -12,7 +12,7 @@ Partial Module B_Filtros
 	''' Rubrica and Filtro_Funcionario are skipped. Every path, including errors, leaves through
 	''' sCarregaDados_Exit, which closes the recordset and restores the mouse pointer.
 	''' </summary>
-	Public Sub sCarregaDados(ByRef pFrm As VB6Form, ByRef pFiltros() As TEstruturaFiltros, ByRef pIdxDad As Short, Optional ByRef pLoad As Boolean = False)
+	Public Sub sCarregaDados(ByRef pFrm As Object, ByRef pFiltros() As TEstruturaFiltros, ByRef pIdxDad As Short, Optional ByRef pLoad As Boolean = False)
 		
 10000: 		On Error GoTo sCarregaDados_Error
 		

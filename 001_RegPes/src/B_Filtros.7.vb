@@ -4,7 +4,7 @@ Partial Module B_Filtros
     ''' Collects the grid rows whose column 6 shows picOk's picture into vFolha, starting at index
     ''' 1. Index 0 is never filled, so with no row selected vFolha has only element 0.
     ''' </summary>
-    Public Sub sCarregaVetorFolha(ByRef pFrm As VBLibrary.VB6Form)
+    Public Sub sCarregaVetorFolha(ByRef pFrm As Object)
         On Error GoTo L1
         Dim i As Short
         Dim k As Short
@@ -32,7 +32,7 @@ Partial Module B_Filtros
                 ' TipoFolha must be set before the next line, which needs it to convert the column
                 ' 5 text.
                 vFolha(k).TipoFolha = oModObj.CR_fGetTipoFolha(P_EmpTpFolha, Trim(vFolha(k).TipoFolhaSecund))
-                vFolha(k).CaracFolha = CR_fCaracFolhaNum(pFrm.msfFolha.Text, vFolha(k).TipoFolha)
+                vFolha(k).CaracFolha = F_fCaracFolhaNum(pFrm.msfFolha.Text, vFolha(k).TipoFolha)
             End If
         Next i
 L0:
@@ -45,7 +45,7 @@ L1:
         Resume L0
     End Sub
 
-    Function sMontaFROM(ByRef pFrm As VBLibrary.VB6Form) As String
+    Function sMontaFROM(ByRef pFrm As Object) As String
         On Error GoTo L7
         Dim SqlParcial As String
         Dim Sql As String

@@ -17,7 +17,7 @@ Partial Module B_Filtros 'Pessoal
     End Function
 
 '----------------------------------------------------------------------------
-    Public Function fMontaEstruturaGuias(ByRef pFrm As VB6Form, ByRef pCadastro As Boolean) As TEstruturaFiltros()
+    Public Function fMontaEstruturaGuias(ByRef pFrm As Object, ByRef pCadastro As Boolean) As TEstruturaFiltros()
 
         On Error GoTo TrataErro
         Dim vRet() As TEstruturaFiltros, vRet_Aux() As TEstruturaFiltros

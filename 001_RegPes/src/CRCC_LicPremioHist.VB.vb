@@ -388,7 +388,7 @@ Trata_Erro:
 
     Private Sub Form_Unload(ByRef Cancel As Short) Handles MyBase.Unload
         'Descarrega objeto da memória
-        My.Forms.f77RequisVagaImp = Nothing
+        My.Forms.f77LicPremioHistImp = Nothing
     End Sub
 
     Private Sub lstEmpresa_Click() Handles lstEmpresa.Click
@@ -636,4 +636,21 @@ Trata_Erro:
 
 
     End Function
+
+    ''' <summary>
+    ''' The lotação list is reloaded when its "Visualiza Lotações Desabilitadas" box changed since it
+    ''' was loaded; Seleciona/Desmarca Todos work on the list tabs only (1 to 3). Joined by the
+    ''' AddHandler in the designer.
+    ''' </summary>
+    Private Sub SSTab1_Click(ByRef PreviousTab As Short)
+        If iHabCarregado <> ChkHabilitado(0).Value Then
+            iHabCarregado = ChkHabilitado(0).Value
+            sListaLotacao(iHabCarregado)
+        End If
+        cmdSelTodos.Enabled = SSTab1.Tab >= 1 And SSTab1.Tab <= 3
+        cmdDesmTodos.Enabled = cmdSelTodos.Enabled
+    End Sub
+
+    ''' <summary>The box value the lotação list was last loaded with (Form_Load loads it with 0).</summary>
+    Private iHabCarregado As Short
 End Class

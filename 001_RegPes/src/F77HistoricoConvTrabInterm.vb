@@ -184,7 +184,7 @@ Partial Friend Class f77HistoricoConvTrabInterm
 
     End Sub
 
-    Private Sub CRMATR1_Erro(ByVal CodErro As Integer, ByVal Descricao As String, ByVal Onde As String, ByVal Tipo As Short)
+    Private Sub CRMATR1_Erro(ByVal CodErro As Integer, ByVal Descricao As String, ByVal Onde As String, ByVal Tipo As Short) Handles CRMATR1.Erro
         Dim iRetorno As Short
 
         iRetorno = CR77Lib.oErr.CR_ExibeErros(CodErro, Descricao, 16, Onde, Tipo)
@@ -847,4 +847,174 @@ Trata_Erro:
 
     End Sub
 
+
+    ''' <summary>
+    ''' The call-ups of the chosen worker (RGL_HIST_CONV_INTERM through o77HistConvInterm): INCLUI
+    ''' opens the edit frame for a new one, EDITA loads the one chosen in the grid, SALVA writes it
+    ''' (iModoEdicao 1 inserts, 0 updates), EXCLUI deletes it, CANCELA closes the frame. Joined by
+    ''' the AddHandler in the designer.
+    ''' </summary>
+    Private Sub CRTBAR1_Clicado(ByVal Button As VB6Button)
+        Dim i As Short
+        Dim sJornada As String
+        On Error GoTo Trata_Erro
+
+        Select Case Button.Key
+            Case "SAI"
+                VB6Methods.Unload6(Me)
+                Exit Sub
+
+            Case "INCLUI"
+                If lhciCodPessoa <= 0 Then Exit Sub
+                If Not CR77Lib.CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.crPrivModifica, 0) Then Exit Sub
+                fLoading = True
+                sLimpaTela()
+                txCodEmpresa.Text = CR77LibLogin.HSIS.CodEmpresa
+                txNroFilial.Text = CStr(ihciNroFilial)
+                txNroMatric.Text = CStr(lhciNroMatrExterno)
+                fLoading = False
+                txCodConv.Enabled = True
+                iModoEdicao = 1
+                frEdicao.Text = "Inclusão"
+                frEdicao.Visible = True
+                CRMATR1.CR_iBloqueado = True
+                CRTBAR1.CR_SetBarra("2222102")
+
+            Case "EDITA"
+                If Trim(txCodConv.Text) = "" Then Exit Sub
+                If Not CR77Lib.CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.crPrivModifica, 0) Then Exit Sub
+                With oHstCvTI
+                    .CodPessoa = lhciCodPessoa
+                    .CodConv = Trim(txCodConv.Text)
+                    .TotalSet = False
+                    .MontaSet()
+                    If .Retorno <> 0 Then Exit Sub
+                    fLoading = True
+                    sLimpaTela()
+                    txCodConv.Text = .CodConv
+                    txeDataInicio.Text = VB6Methods.Format6(.DataInicio, "dd/mm/yyyy", 0, 0)
+                    txeDataFim.Text = VB6Methods.Format6(.DataFinal, "dd/mm/yyyy", 0, 0)
+                    txeDtPrevPgto.Text = VB6Methods.Format6(.DtPrevPgto, "dd/mm/yyyy", 0, 0)
+                    txCodHorContrat.Text = .CodHorContrat
+                    txDscJornada.Text = .DscJornada1 & .DscJornada2 & .DscJornada3 & .DscJornada4
+                    opIndLocTrab(.LocTrabIndLocal).Value = True
+                    txESCodTpLograd.Text = .LocTrabTpLograd
+                    txESDenTpLograd.Text = CR77Lib.oModObj.CR_fGetDescrCarac("TPLOGRAD", .LocTrabTpLograd)
+                    txEndRua.Text = .LocTrabDscLograd
+                    txEndNumero.Text = .LocTrabNrLograd
+                    txEndComplem.Text = .LocTrabComplem
+                    txEndBairro.Text = .LocTrabBairro
+                    txEndCidade.Text = .LocTrabCidade
+                    txEndEstado.Text = .LocTrabUF
+                    txeEndCep.Text = .LocTrabCEP
+                    txeCodMunIBGE.Text = .LocTrabCodMunic
+                    chkHabilitado.Value = If(.Habilitado = 0, 0, 1)
+                    txCodEmpresa.Text = .CodEmpresa
+                    txNroFilial.Text = CStr(.NroFilial)
+                    txNroMatric.Text = CStr(.NroMatrExterno)
+                    txNroRegistro.Text = CStr(.NroRegistro)
+                    fLoading = False
+                End With
+                txCodConv.Enabled = False
+                iModoEdicao = 0
+                frEdicao.Text = "Edição"
+                frEdicao.Visible = True
+                CRTBAR1.CR_SetBarra("2222102")
+
+            Case "EXCLUI"
+                If Trim(txCodConv.Text) = "" Then Exit Sub
+                If Not CR77Lib.CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.crPrivExclui, 0) Then Exit Sub
+                If CR77Lib.oErr.CR_ExibeErros(12, "", vbQuestion + vbYesNo + vbDefaultButton2, "Confirmação", 1) = vbNo Then Exit Sub
+                With oHstCvTI
+                    .CodPessoa = lhciCodPessoa
+                    .CodConv = Trim(txCodConv.Text)
+                    .Exclui()
+                    If .Retorno = 0 Then
+                        CR77Lib.oAudit.CR_Registra("Hist. Conv. Trab. Intermitente/Exclui/Matr: " & lhciNroMatrExterno & " - " & txCodConv.Text)
+                        CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
+                        sMostraGrid()
+                    End If
+                End With
+
+            Case "SALVA"
+                If Not CR77Lib.CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.crPrivModifica, 0) Then Exit Sub
+                If Trim(txCodConv.Text) = "" Then
+                    CR77Lib.oErr.CR_Msg(13, 64, "Crítica")
+                    txCodConv.SetFocus()
+                    Exit Sub
+                End If
+                ' The period is required and may not end before it starts; the payment forecast is optional.
+                If Not VB6Methods.IsDate6(txeDataInicio.FormattedText) Or Not VB6Methods.IsDate6(txeDataFim.FormattedText) Then
+                    CR77Lib.oErr.CR_Msg(22, 64, "Crítica")
+                    txeDataInicio.SetFocus()
+                    Exit Sub
+                End If
+                If CDate(txeDataFim.FormattedText) < CDate(txeDataInicio.FormattedText) Then
+                    CR77Lib.oErr.CR_Msg(238, 16, "Crítica")
+                    txeDataFim.SetFocus()
+                    Exit Sub
+                End If
+                If IdExCampoDtPrevPgto And CRLib80.CRBiblioteca.GetTextBoxValue(txeDtPrevPgto) <> "" And Not VB6Methods.IsDate6(txeDtPrevPgto.FormattedText) Then
+                    CR77Lib.oErr.CR_Msg(22, 64, "Crítica")
+                    txeDtPrevPgto.SetFocus()
+                    Exit Sub
+                End If
+                Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
+                sJornada = txDscJornada.Text
+                With oHstCvTI
+                    .CodPessoa = lhciCodPessoa
+                    .CodConv = Trim(txCodConv.Text)
+                    .DataInicio = CDate(txeDataInicio.FormattedText)
+                    .DataFinal = CDate(txeDataFim.FormattedText)
+                    .DtPrevPgto = If(VB6Methods.IsDate6(txeDtPrevPgto.FormattedText), CObj(CDate(txeDtPrevPgto.FormattedText)), DBNull.Value)
+                    .CodHorContrat = txCodHorContrat.Text
+                    ' The description is kept in four parts of 250 characters.
+                    .DscJornada1 = Mid(sJornada, 1, 250)
+                    .DscJornada2 = Mid(sJornada, 251, 250)
+                    .DscJornada3 = Mid(sJornada, 501, 250)
+                    .DscJornada4 = Mid(sJornada, 751, 250)
+                    For i = 0 To 2
+                        If opIndLocTrab(i).Value Then .LocTrabIndLocal = i
+                    Next i
+                    .LocTrabTpLograd = txESCodTpLograd.Text
+                    .LocTrabDscLograd = txEndRua.Text
+                    .LocTrabNrLograd = txEndNumero.Text
+                    .LocTrabComplem = txEndComplem.Text
+                    .LocTrabBairro = txEndBairro.Text
+                    .LocTrabCidade = txEndCidade.Text
+                    .LocTrabUF = txEndEstado.Text
+                    .LocTrabCEP = CRLib80.CRBiblioteca.GetTextBoxValue(txeEndCep)
+                    .LocTrabCodMunic = CRLib80.CRBiblioteca.GetTextBoxValue(txeCodMunIBGE)
+                    .Habilitado = chkHabilitado.Value
+                    .CodEmpresa = txCodEmpresa.Text
+                    .NroFilial = Val(txNroFilial.Text)
+                    .NroMatrExterno = Val(txNroMatric.Text)
+                    .NroRegistro = Val(txNroRegistro.Text)
+                    .Salva(iModoEdicao)
+                    If .Retorno > 2 Then
+                        CR77Lib.oErr.CR_Msg(.Retorno, 16, "Salva")
+                    ElseIf .Retorno = 0 Then
+                        CR77Lib.oAudit.CR_Registra("Hist. Conv. Trab. Intermitente/" & IIf(iModoEdicao = 1, "Inclui", "Edita") & "/Matr: " & lhciNroMatrExterno & " - " & .CodConv)
+                        CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
+                        sMostraGrid()
+                    End If
+                End With
+
+            Case "CANCELA"
+                fLoading = True
+                sLimpaTela()
+                fLoading = False
+                txCodConv.Enabled = False
+                iModoEdicao = 0
+                frEdicao.Visible = False
+                CRMATR1.CR_iBloqueado = False
+                CRTBAR1.CR_SetBarra(If(lhciCodPessoa > 0, "1222201", "2222201"))
+        End Select
+Final:
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
+        Exit Sub
+Trata_Erro:
+        CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Operação", 0)
+        Resume Final
+    End Sub
 End Class

@@ -2,7 +2,6 @@ Option Strict Off
 Option Explicit On
 
 Imports VB = Microsoft.VisualBasic
-Imports VBLibrary = VBLibrary
 Imports VBLibrary.ExtensionMethods
 Imports VBLibrary.AppUtil
 Imports VBLibrary.Compatibility.VB6

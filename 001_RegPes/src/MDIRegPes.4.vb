@@ -13,7 +13,7 @@ Partial Class MDIRegPes
         MyBase.ObjectIsInitializing = True
         InitializeComponent()
         mnuArqOpc = New VB6ControlArray(Of VB6Menu)(New VB6Menu() {mnuArqOpc_000, mnuArqOpc_002, mnuArqOpc_003, mnuArqOpc_004, mnuArqOpc_006})
-        mnuCadOpc = New VB6ControlArray(Of VB6Menu)(New VB6Menu() {mnuCadOpc_000, mnuCadOpc_001, mnuCadOpc_003, mnuCadOpc_004, mnuCadOpc_006, mnuCadOpc_007, mnuCadOpc_008, mnuCadOpc_009, mnuCadOpc_010, mnuCadOpc_012, mnuCadOpc_014, mnuCadOpc_016, mnuCadOpc_018})
+        mnuCadOpc = New VB6ControlArray(Of VB6Menu)(New VB6Menu() {mnuCadOpc_000, mnuCadOpc_001, mnuCadOpc_003, mnuCadOpc_004, mnuCadOpc_006, mnuCadOpc_007, mnuCadOpc_008, mnuCadOpc_009, mnuCadOpc_010, mnuCadOpc_012, mnuCadOpc_014, mnuCadOpc_016, mnuCadOpc_018, mnuCadOpc_020})
         mnuCadOpcBxd = New VB6ControlArray(Of VB6Menu)(New VB6Menu() {mnuCadOpcBxd_000, mnuCadOpcBxd_001, mnuCadOpcBxd_002, mnuCadOpcBxd_003, mnuCadOpcBxd_004})
         mnuRLegOpc = New VB6ControlArray(Of VB6Menu)(New VB6Menu() {mnuRLegOpc_000, mnuRLegOpc_001, mnuRLegOpc_002, mnuRLegOpc_004, mnuRLegOpc_006, mnuRLegOpc_007, mnuRLegOpc_008, mnuRLegOpc_009})
         mnuRLegHst = New VB6ControlArray(Of VB6Menu)(New VB6Menu() {mnuRLegHst_000, mnuRLegHst_001, mnuRLegHst_002, mnuRLegHst_003, mnuRLegHst_004, mnuRLegHst_005, mnuRLegHst_006, mnuRLegHst_007, mnuRLegHst_008, mnuRLegHst_009, mnuRLegHst_010, mnuRLegHst_011, mnuRLegHst_012})

@@ -602,4 +602,63 @@ Trata_erro:
 	Private Sub txRemMinPretend_LostFocus() Handles txRemMinPretend.LostFocus
 		txRemMinPretend.Text = VBLibrary.VB6Methods.Format6(txRemMinPretend.Text, "#,##0.00")
 	End Sub
+
+	''' <summary>
+	''' SALVA writes the candidate data of the person through oPessCandidato (lfModoEdicao 1 inserts,
+	''' 0 updates); CANCELA reloads what is stored; SAI closes (QueryUnload asks about unsaved
+	''' edits). Joined by the AddHandler in the designer.
+	''' </summary>
+	Private Sub CRTBAR1_Clicado(ByVal Button As VBLibrary.VB6Button)
+		On Error GoTo Trata_erro
+		Select Case Button.Key
+			Case "SAI"
+				VBLibrary.VB6Methods.Unload6(Me)
+			Case "CANCELA"
+				sLimpaTela()
+				sMostraTela()
+				Call CRTBAR1.CR_SetBarra("0002200")
+			Case "SALVA"
+				If txeDtRegistro.Text <> "" AndAlso Not VBLibrary.VB6Methods.IsDate6(txeDtRegistro.Text) Then
+					Call oErr.CR_Msg(22, 64, "Crítica")
+					txeDtRegistro.SetFocus()
+					Exit Sub
+				End If
+				Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
+				With oCandidato
+					.CodPessoa = mCodPessoa
+					.CodCargoPretend = txCodCargoPretend.Text
+					.CodCargoAltern = txCodCargoAltern.Text
+					.RemMinPretend = Val(Replace(Replace(txRemMinPretend.Text, ".", ""), ",", "."))
+					.RemMaxPretend = Val(Replace(Replace(txRemMaxPretend.Text, ".", ""), ",", "."))
+					.DispViagem = If(chkDispViagem.Value = VBLibrary.VBRUN.CheckBoxConstants.vbChecked, 1, 0)
+					' Each flag is the index of the option chosen (1 Sim / Empregado), as sMostraTela reads it.
+					.TransfCidade = If(opTransfCidade(1).Value, 1, 0)
+					.TransfEstado = If(opTransfEstado(1).Value, 1, 0)
+					.TransfPais = If(opTransfPais(1).Value, 1, 0)
+					.Empregado = If(opSitAtual(1).Value, 1, 0)
+					.DtRegistro = txeDtRegistro.Text
+					.RecomendPor = txRecomend.Text
+					.NroVaga = txNroVaga.Text
+					.Observacao = txObservacao.Text
+					.ManterNoCadastro = chkManter.Value
+					.FonteRecrutamento = txFonteRecrutamento.Text
+					.NotaConcurso = Val(Replace(Replace(txNotaConcurso.Text, ".", ""), ",", "."))
+					.Salva(lfModoEdicao)
+					If .Retorno = 0 Then
+						Call oAudit.CR_Registra("Cadastro de Candidatos/" & IIf(lfModoEdicao = 1, "Inclui", "Edita") & "/Matr: " & mMatricula)
+						lfModoEdicao = 0
+						stBar.Panels.Item(1).Text = "Edição"
+						Call CRTBAR1.CR_SetBarra("0002200")
+					Else
+						Call oErr.CR_Msg(.Retorno, 16, "Salva")
+					End If
+				End With
+		End Select
+Trata_Saida:
+		Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
+		Exit Sub
+Trata_erro:
+		Call oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical, "Operação", Nothing)
+		Resume Trata_Saida
+	End Sub
 End Class

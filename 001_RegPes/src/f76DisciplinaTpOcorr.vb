@@ -224,7 +224,8 @@ TrataErro:
     ''' <summary>
     ''' Dispatches toolbar buttons. Any error is shown as an alert.
     ''' </summary>
-    Private Sub CRTBAR1_Clicado(ByVal Botao As CRToolBar80.CRTBAR, ByVal vCodBotao As Integer) Handles CRTBAR1.Clicado
+    Private Sub CRTBAR1_Clicado(ByVal Button As VB6Button) Handles CRTBAR1.Clicado
+        Dim vCodBotao As Integer = Array.IndexOf(New String() {"INCLUI", "EDITA", "EXCLUI", "SALVA", "CANCELA", "SELECT", "IMPRIME", "SAI"}, Button.Key) + 1
         On Error GoTo TrataErro
 
         Select Case CType(vCodBotao, Short)
@@ -288,6 +289,7 @@ TrataErro:
 
                 With oTpDesp
                     .CodTpOcor = sCodTipo
+                    .BD = oTpOcor.BD
 
                     If CR77Lib.oErr.CR_ExibeErros(1, "", 37, "Confirmação", 1) = MsgBoxResult.No Then Exit Sub
 
@@ -404,7 +406,7 @@ TrataErro:
 
             Case CRToolBar80.crEnumTBBotoes.tbSair
 
-                Unload(Me)
+                Unload6(Me)
 
         End Select
 

@@ -454,4 +454,70 @@ Friend Class f76EstrutExtCadEdita
 
 
     End Sub
+
+    ''' <summary>
+    ''' SALVA writes the field's structure through o76EstrutExtCadastro (iModoEdicao 1 inserts, 0
+    ''' updates) and tells f76EstrutExtCadastro through RH_RetornoOK; a changed type of a field in use
+    ''' goes first through f76ExtCadConversao, which converts or clears the stored values.
+    ''' CANCELA and SAI close without saving. Joined by the AddHandler in New.
+    ''' </summary>
+    Private Sub CRTBAR1_Clicado(ByVal Button As VBLibrary.VB6Button)
+        On Error GoTo Trata_Erro
+        Select Case Button.Key
+            Case "SAI", "CANCELA"
+                RH_RetornoOK = False
+                CRTBAR1.CR_SetBarra("00022")
+                VB6Methods.Unload6(Me)
+            Case "SALVA"
+                If Not CR77Lib.CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.Edicao, 0) Then Exit Sub
+                If Val(txNroParam.Text) <= 0 Then
+                    oErr.CR_Msg(13, vbCritical, "Crítica")
+                    txNroParam.SetFocus()
+                    Exit Sub
+                End If
+                If Trim(txDenom.Text) = "" Then
+                    oErr.CR_Msg(14, vbCritical, "Crítica")
+                    txDenom.SetFocus()
+                    Exit Sub
+                End If
+                ' Text holds 1 to 100 positions; decimals 1 to 6 places.
+                If (iTpCmpAtual = 1 And (Val(txQtdePos.Text) < 1 Or Val(txQtdePos.Text) > 100)) Or (iTpCmpAtual = 3 And (Val(txDecimais.Text) < 1 Or Val(txDecimais.Text) > 6)) Then
+                    oErr.CR_Msg(24, vbCritical, "Crítica")
+                    Exit Sub
+                End If
+                If iModoEdicao = 0 And iTpCmpAnt <> iTpCmpAtual Then
+                    P_ecuNomeParam = txDenom.Text
+                    P_ecuTpCmpAnt = iTpCmpAnt
+                    P_ecuTpCmpAtual = iTpCmpAtual
+                    f76ExtCadConversao.Show(1, Nothing)
+                    If Not P_ecuRedefine Then Exit Sub
+                End If
+                Me.MousePointer = VBRUN.MousePointerConstants.vbHourglass
+                With oEstEC
+                    .UsuNroSeql = Val(txNroParam.Text)
+                    .UsuNomeCampo = Trim(txDenom.Text)
+                    ' Stored types: 1 text, 2 number (whole or with decimals), 3 date.
+                    .UsuTipoCampo = If(iTpCmpAtual = 0, 3, If(iTpCmpAtual = 1, 1, 2))
+                    .UsuTamanhoCampo = If(iTpCmpAtual = 0, 10, Val(txQtdePos.Text))
+                    .UsuDecimais = If(iTpCmpAtual = 3, Val(txDecimais.Text), 0)
+                    .UsuEnumerado = chkEnumeracao.Value
+                    .UsuObservacao = txtDescUtil.Text
+                    .Salva(iModoEdicao)
+                    If .Retorno > 2 Then
+                        oErr.CR_Msg(.Retorno, vbCritical, "Salva")
+                    ElseIf .Retorno = 0 Then
+                        oAudit.CR_Registra("Estrutura Campos de Usuário/" & IIf(iModoEdicao = 1, "Inclui", "Edita") & "/Nro:" & .UsuNroSeql)
+                        RH_RetornoOK = True
+                        CRTBAR1.CR_SetBarra("00022")
+                        VB6Methods.Unload6(Me)
+                    End If
+                End With
+        End Select
+Fim:
+        Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
+        Exit Sub
+Trata_Erro:
+        oErr.CR_ExibeErros(Err.Number, Err.Description, vbCritical, "Operação", 0)
+        Resume Fim
+    End Sub
 End Class

@@ -380,6 +380,49 @@ ErrorHandler:
 
   End Sub
 
+  ''' <summary>
+  ''' Makes the company manager and the branch reader that sMostraTela reads, takes the edit masks
+  ''' the GotFocus handlers apply (the same kinds fFichaGeralImp prints with), and starts the
+  ''' employee selector. Print is offered once an employee is chosen; without a selector the form
+  ''' closes.
+  ''' </summary>
+  Private Sub Form_Load() Handles MyBase.Load
+    setaHelpContextID(Me)
+    Me.Icon = FMDI.Icon
+    Me.Top = 45
+    Me.Left = 45
+
+    oEmp = New CREmpMgr80.CRGerenciadorEmpresas
+    oEmp.CR_Conexao = HSIS.BDConexao
+    oFil = New o76Filial
+
+    Call oModObj.CR_fGetMascEdicao(4, "global", CgcMask, CgcFormat)
+    Call oModObj.CR_fGetMascEdicao(5, "global", CeiMask, CEIFormat)
+    Call oModObj.CR_fGetMascEdicao(6, "global", CpfMask, CPFFormat)
+    Call oModObj.CR_fGetMascEdicao(13, "global", DocIdentmask, DocIdentFormat)
+    Call oModObj.CR_fGetMascEdicao(14, "global", NroPismask, NroPisFormat)
+    Call oModObj.CR_fGetMascEdicao(12, "global", CodMnIBGEmask, CodMnIBGEformat)
+
+    CRTBAR1.CR_MostraTitulo(HSIS.MostraTituloTBar)
+    CRTBAR1.CR_SetBarra("0000002")
+
+    Call sLimpaCampos()
+    Call sAjustaTela(0)
+    SSTab1.Tab = 0
+    SSTab1.Enabled = False
+
+    With MATRIC
+      .Cadastro = crTFAtivos
+      .Pessoa = crTPColaborador
+      .Situacao = crSitNaoDefinido
+      .Candidato = 0
+      .PermiteSelecao = True
+    End With
+    If CR_fStartMATRIC(CRMATR1) = False Then
+      VB6Methods.Unload6(Me)
+    End If
+  End Sub
+
   Private Sub Form_Unload(ByRef Cancel As Short) Handles MyBase.Unload
     ' Errors are ignored so that releasing the objects never blocks the unload. The screen pointer
     ' is reset in case an hourglass was left set.

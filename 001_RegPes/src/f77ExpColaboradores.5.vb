@@ -398,4 +398,21 @@ TrataErro:
         End Try
     End Sub
 
+
+    ''' <summary>
+    ''' Rebuilds the available fields in the alternative order (fMontaEstruturaCampos with pOrdem 1)
+    ''' or, unticked, in build order; fields already chosen stay only in lstCampos(1).
+    ''' </summary>
+    Private Sub chkOrdemAlternativa_Click() Handles chkOrdemAlternativa.Click
+        Dim i, j As Short
+        If bLoad Then Exit Sub
+        MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
+        vEstruturaCampos = B_Funcoes.fMontaEstruturaCampos(Me, IIf(chkOrdemAlternativa.Value = VBLibrary.VBRUN.CheckBoxConstants.vbChecked, 1, 0))
+        sCarregaCampos(lstCampos(0))
+        For j = 0 To lstCampos(1).ListCount - 1
+            For i = lstCampos(0).ListCount - 1 To 0 Step -1
+                If lstCampos(0).ItemData(i) = lstCampos(1).ItemData(j) Then lstCampos(0).RemoveItem(i)
+            Next i
+        Next j
+    End Sub
 End Class

@@ -206,7 +206,7 @@ Friend Class f77FichaAnotacaoCTPS
                     ' the column 5 text into a number.
                     wTpFolhaTmp = oModObj.CR_fGetTipoFolha(P_EmpTpFolha, Trim(vtCodFolha(wQtdFolhas)))
                     vtTpFol(wQtdFolhas) = wTpFolhaTmp
-                    vtCaracFolha(wQtdFolhas) = CR_fCaracFolhaNum(grCot.Text, wTpFolhaTmp)
+                    vtCaracFolha(wQtdFolhas) = F_fCaracFolhaNum(grCot.Text, wTpFolhaTmp)
                 End If
             Next w
 
@@ -876,5 +876,54 @@ Erro_Click:
         optBaseRelat = New VBLibrary.VB6ControlArray(Of VBLibrary.VB6OptionButton)(New VBLibrary.VB6OptionButton() {optBaseRelat_001, optBaseRelat_000})
         optOpc = New VBLibrary.VB6ControlArray(Of VBLibrary.VB6OptionButton)(New VBLibrary.VB6OptionButton() {optOpc_002, optOpc_001, optOpc_000, optOpc_003, optOpc_004})
         Me.ObjectIsInitializing = False
+    End Sub
+    ''' <summary>
+    ''' Lists the payrolls of the competência in txeCompet (through oParamCalculo, the way B_Filtros
+    ''' fills its payroll grid) in the columns sImprime reads back; grCot_Click ticks the one to print.
+    ''' Joined by the AddHandler in New.
+    ''' </summary>
+    Private Sub cmdBuscaFolhas_Click()
+        Dim oParam As New oParamCalculo
+        Dim iLin As Short
+        On Error GoTo Erro_Busca
+
+        If CRLib80.CRBiblioteca.GetTextBoxValue(txeCompet) = "" Then
+            oErr.CR_Msg(22, 64, "Crítica")
+            txeCompet.SetFocus()
+            Exit Sub
+        End If
+        MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
+        grCot.Rows = 1
+        grCot.Rows = CInt(grCot.Height / 235)
+        iLin = 1
+        With oParam
+            SetaConexao(.BD)
+            .CodEmpresa = HSIS.CodEmpresa
+            .DataCompetencia = Val(CRLib80.CRBiblioteca.GetTextBoxValue(txeCompet))
+            .ValidFolha = 0
+            .MontaSet()
+            Do While .Retorno = 0
+                grCot.Row = iLin
+                grCot.Col = 0
+                grCot.Text = VBLibrary.VB6Methods.Format6(.CodFolha, "0#\.0#", 0, 0)
+                grCot.Col = 1
+                grCot.Text = oModObj.CR_fGetNomeFolha(P_EmpTpFolha, .CodFolha)
+                grCot.Col = 3
+                grCot.Text = VBLibrary.VB6Methods.Format6(.DtInicVigencia, "dd/mm/yyyy", 0, 0)
+                grCot.Col = 4
+                grCot.Text = VBLibrary.VB6Methods.Format6(.DtFimVigencia, "dd/mm/yyyy", 0, 0)
+                grCot.Col = 5
+                grCot.Text = F_fCaracFolhaLit(.CaracFolha, oModObj.CR_fGetTipoFolha(P_EmpTpFolha, .CodFolha))
+                iLin = iLin + 1
+                If iLin > grCot.Rows - 1 Then grCot.Rows = iLin + 1
+                .LeProximo()
+            Loop
+        End With
+Fim_Busca:
+        MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
+        Exit Sub
+Erro_Busca:
+        oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Busca Folhas", 0)
+        Resume Fim_Busca
     End Sub
 End Class

@@ -819,4 +819,144 @@ L1:
   Private Sub opQbrLT_001_Click() Handles opQbrLT_001.Click
         chkQbrLot.Text = "Quebra por Time"
   End Sub
+
+    ''' <summary>
+    ''' The branch, lotação, cargo and GPS lists follow the ticked companies and the "Visualiza ...
+    ''' Desabilitadas" boxes: leaving the company tab after a click on it reloads them all, and a
+    ''' list whose box changed since it was loaded is reloaded when another tab comes to the front.
+    ''' Joined by the AddHandler in the designer.
+    ''' </summary>
+    Private Sub SSTab1_Click(ByRef PreviousTab As Short)
+        Dim n As Short
+        If PreviousTab = 0 And iSelEmpresa = 1 Then
+            iSelEmpresa = 0
+            sListaFilial()
+            For n = 0 To 2
+                iHabCarregado(n) = -1
+            Next n
+        End If
+        For n = 0 To 2
+            If iHabCarregado(n) <> ChkHabilitado(n).Value Then
+                iHabCarregado(n) = ChkHabilitado(n).Value
+                Select Case n
+                    Case 0 : sListaLotacao(iHabCarregado(n))
+                    Case 1 : sListaCargo(iHabCarregado(n))
+                    Case 2 : sListaGPS(iHabCarregado(n))
+                End Select
+            End If
+        Next n
+    End Sub
+
+    ''' <summary>The box values the lotação, cargo and GPS lists were last loaded with (Form_Load loads them with 0).</summary>
+    Private iHabCarregado(2) As Short
+
+    ''' <summary>
+    ''' Prints the chosen list (opRel 0 employees, 1 minor apprentices, 2 people with disabilities,
+    ''' each with an analytic version where offered) for the ticked companies, branches, lotações,
+    ''' cargos, GPS, person types and teams, selected the way f77RelacaoEnderecos.sImprime selects
+    ''' its addresses; the competência of the chosen list and the options go as formulas.
+    ''' </summary>
+    Private Sub sImprime()
+        Dim Sele As String
+        Dim sExpr As String
+        Dim sCompet As String
+        Dim sRel As String
+        Dim sEmp As String
+        Dim bRestr As Boolean
+        Dim i As Short
+        On Error GoTo L1
+
+        If opRel(0).Value Then
+            sRel = "rarlcl"
+            sCompet = CRLib80.CRBiblioteca.GetTextBoxValue(TxeCompetFunc)
+        ElseIf opRel(1).Value Then
+            sRel = If(chkAnaliticoMA.Value = 1, "rarlmaan", "rarlma")
+            sCompet = CRLib80.CRBiblioteca.GetTextBoxValue(txeCompet)
+        Else
+            sRel = If(chkAnaliticoDF.Value = 1, "rarldfan", "rarldf")
+            sCompet = CRLib80.CRBiblioteca.GetTextBoxValue(TxeCompetDef)
+        End If
+        ' The competência (yyyymm) of the chosen list is required.
+        If Len(sCompet) <> 6 OrElse Val(Right(sCompet, 2)) < 1 OrElse Val(Right(sCompet, 2)) > 12 Then
+            CR77Lib.oErr.CR_Msg(22, 16, "Crítica")
+            Exit Sub
+        End If
+
+        Sele = fSelecao(lstEmpresa, "{MATRICULA_EXTERNA.mteCodEmpresa}", False)
+        If Sele = "" Then
+            CR77Lib.oErr.CR_Msg(816, 16, "Crítica")
+            SSTab1.Tab = 0
+            Exit Sub
+        End If
+        Sele = "{MATRICULA_EXTERNA.mteCandidato} = 0" & Sele
+        ' From restriction level 2 up, no branch ticked means every listed branch.
+        Sele = Sele & fSelecao(lstFilial, "{MATRICULA_EXTERNA.mteNroFilial}", True, True, lstFilial.SelCount = 0 And CR77Lib.oModObj.CR_TipoRestricao >= 2)
+        Sele = Sele & fSelecao(lstLotac, "{PESSOA_FUNC.pfuCodLotacao}", CR77Lib.P_EmpLotac <> "000")
+        Sele = Sele & fSelecao(lstCargo, "{PESSOA_FIS_FUNC.pffCodCargo}", CR77Lib.P_EmpCargo <> "000")
+        Sele = Sele & fSelecao(lstGPS, "{PESSOA_FUNC.pfuCodGRPS}", True, True)
+        Sele = Sele & fSelecao(lstTpPess, "{PESSOA_PESS.pesTipoPessoa}", False)
+        If SSTab1.TabVisible(6) Then Sele = Sele & fSelecao(lstTime, "{PESSOA_FUNC.pfuCodTime}", False)
+
+        ' Each ticked company's own access restriction, ORed into one group.
+        bRestr = False
+        For i = 0 To lstEmpresa.ListCount - 1
+            If lstEmpresa.Selected(i) Then
+                sEmp = Trim(Split(lstEmpresa.List(i), "-")(0))
+                sExpr = CR77Lib.CR_GetSqlRelRestricao(sEmp, "{MATRICULA_EXTERNA.mteNroFilial}", "{PESSOA_FUNC.pfuCodLotacao}", CR77Lib.oSegMgr.CR_TipoRestricao(sEmp))
+                If Trim(sExpr) <> "" Then
+                    Sele = Sele & If(bRestr, " OR ", " AND (") & "({MATRICULA_EXTERNA.mteCodEmpresa} = '" & sEmp & "'" & sExpr & ")"
+                    bRestr = True
+                End If
+            End If
+        Next i
+        If bRestr Then Sele = Sele & ")"
+
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
+        Report1.LogOnServer(CR77Lib.CR_oRegConexao.FonteDados, CR77Lib.CR_oRegConexao.UserID, CR77Lib.CR_oRegConexao.UserPWD)
+        Report1.WindowTitle = Me.Caption
+        Report1.SelectionFormula = Sele
+        Report1.SetFormula("Competencia= " & sCompet, 0)
+        Report1.SetFormula("QbrLot= " & chkQbrLot.Value, 1)
+        Report1.SetFormula("QbrFilial= " & chkQbrFilial.Value, 2)
+        Report1.SetFormula("PagNova= " & chkPagNova.Value, 3)
+        Report1.SetFormula("QbrTime= " & If(frQbrLT.Visible And opQbrLT_001.Checked, 1, 0), 4)
+        Report1.SetFormula("ImpSalario= " & chkImpSalario.Value, 5)
+        Report1.SetFormula("ExcluiSefip04= " & chkCatSefip.Value, 6)
+        Report1.ReportFileName = CR77Lib.CR_f76MontaNomeExterno(sRel, False, 0)
+        If Not Report1.Action(1) Then
+            CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
+        End If
+L0:
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
+        Exit Sub
+L1:
+        CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Impressão", 0)
+        Resume L0
+    End Sub
+
+    ''' <summary>
+    ''' The selection for the ticked items of a list: items "code - name" give " AND field in
+    ''' ['a', 'b']"; items "company - code - name" (pComEmpresa) pair each code with its company.
+    ''' pTodos takes every item; nothing ticked adds nothing.
+    ''' </summary>
+    Private Function fSelecao(ByVal pLista As Object, ByVal pCampo As String, ByVal pComEmpresa As Boolean, Optional ByVal pNumerico As Boolean = False, Optional ByVal pTodos As Boolean = False) As String
+        Dim i As Short
+        Dim vPartes() As String
+        Dim sCod As String
+        Dim sSel As String = ""
+        For i = 0 To pLista.ListCount - 1
+            If pLista.Selected(i) Or pTodos Then
+                vPartes = Split(pLista.List(i), "-")
+                sCod = Trim(vPartes(If(pComEmpresa, 1, 0)))
+                sCod = If(pNumerico, CStr(Val(sCod)), "'" & sCod & "'")
+                If pComEmpresa Then
+                    sSel = sSel & If(sSel = "", "", " OR ") & "({MATRICULA_EXTERNA.mteCodEmpresa} = '" & Trim(vPartes(0)) & "' AND " & pCampo & " = " & sCod & ")"
+                Else
+                    sSel = sSel & If(sSel = "", "", ", ") & sCod
+                End If
+            End If
+        Next i
+        If sSel = "" Then Return ""
+        Return If(pComEmpresa, " AND (" & sSel & ")", " AND " & pCampo & " in [" & sSel & "]")
+    End Function
 End Class

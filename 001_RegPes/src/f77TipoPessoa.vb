@@ -695,4 +695,125 @@ L0:
         End If
     End Sub
 
+
+    ''' <summary>
+    ''' The list (tab 0) and the edit tab (1) of TIPO_PESSOA through o77TipoPessoa, as
+    ''' f76DisciplinaMotPunicao does with its grid and frame. INCLUI clears the edit tab for a new
+    ''' type (opening it, with the privilege check, when it was closed; SSTab1_Click and a blank
+    ''' grid row also call it),
+    ''' EDITA loads the type chosen in the grid, SALVA writes it (liModoEdicao 1 inserts, 0 updates),
+    ''' EXCLUI deletes it unless a person uses it, CANCELA goes back to the list. Joined by the
+    ''' AddHandler in New.
+    ''' </summary>
+    Private Sub CRTBAR1_Clicado(ByVal Button As VBLibrary.VB6Button)
+        Dim iRetorno As Short
+        On Error GoTo Trata_Erro
+
+        Select Case Button.Key
+            Case "SAI"
+                VBLibrary.VB6Methods.Unload6(Me)
+                Exit Sub
+
+            Case "INCLUI"
+                If Not SSTab1.TabEnabled(1) Then
+                    If Not CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.Edicao, 0) Then Exit Sub
+                    SSTab1.TabEnabled(1) = True
+                    SSTab1.Tab = 1
+                End If
+                sLimpaTela()
+                txTipoPessoa.Enabled = True
+                liModoEdicao = 1
+                CRTBAR1.CR_SetBarra("1222101")
+
+            Case "EDITA"
+                If Trim(txTipoPessoa.Text) = "" Then Exit Sub
+                If Not CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.Edicao, 0) Then Exit Sub
+                sBuscaTipoPessoa()
+                txTipoPessoa.Enabled = False
+                liModoEdicao = 0
+                SSTab1.TabEnabled(1) = True
+                SSTab1.Tab = 1
+                CRTBAR1.CR_SetBarra("2222101")
+
+            Case "EXCLUI"
+                If Trim(txTipoPessoa.Text) = "" Then Exit Sub
+                If Not CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.Exclusao, 0) Then Exit Sub
+                ' A type still given to a person is kept.
+                If oModObj.CR_fNaoPodeExcluir("SELECT pesCodPessoa FROM PESSOA_PESS WHERE pesTipoPessoa='" & Replace(txTipoPessoa.Text, "'", "''") & "'", "Cadastro de Pessoal") = -1 Then Exit Sub
+                iRetorno = oErr.CR_ExibeErros(12, "", vbQuestion + vbYesNo + vbDefaultButton2, "Confirmação", 1)
+                If iRetorno = vbNo Then Exit Sub
+                With oTpPess
+                    .CodTipoPessoa = txTipoPessoa.Text
+                    .Exclui()
+                    If .Retorno = 0 Then
+                        CR77Lib.oAudit.CR_Registra("Tipos de Pessoa/Exclui/Tipo: " & txTipoPessoa.Text)
+                        CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
+                        sMostraGrid()
+                    End If
+                End With
+
+            Case "SALVA"
+                If Not CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.Edicao, 0) Then Exit Sub
+                If Trim(txTipoPessoa.Text) = "" Then
+                    oErr.CR_ExibeErros(13, "", vbCritical, "Crítica", 1)
+                    txTipoPessoa.SetFocus()
+                    Exit Sub
+                ElseIf Trim(txDenominacao.Text) = "" Then
+                    oErr.CR_ExibeErros(14, "", vbCritical, "Crítica", 1)
+                    txDenominacao.SetFocus()
+                    Exit Sub
+                End If
+                MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
+                With oTpPess
+                    .CodTipoPessoa = Trim(txTipoPessoa.Text)
+                    .Denominacao = txDenominacao.Text
+                    ' 1 natural and 2 legal person; 1 full and 2 reduced register (sBuscaTipoPessoa reads 1 as the first option).
+                    .TipoFisJur = If(opNatureza(0).Value, 1, 2)
+                    .PesFisCadastro = If(opCadastro(0).Value, 1, 2)
+                    .CodAgrupMatr = txCodAgrupMatr.Text
+                    .CodRetencao = txCdRetIR.Text
+                    .ESTipoCategoria = cbESTipoCategoria.ItemData(cbESTipoCategoria.ListIndex)
+                    .ESTipoVinculo = cbESTipoVinculo.ItemData(cbESTipoVinculo.ListIndex)
+                    .ESTpRegimeTrab = cbESTpRegimeTrab.ItemData(cbESTpRegimeTrab.ListIndex)
+                    .ESTpRegimePrev = cbESTpRegimePrev.ItemData(cbESTpRegimePrev.ListIndex)
+                    .ESNatAtividade = cbESNatAtividade.ItemData(cbESNatAtividade.ListIndex)
+                    .ESParticipaESocial = chkESParticipaESocial.Value
+                    .DVAtivo = chkDV.Value
+                    .ImpCurriculo = chkIC.Value
+                    .Salva(liModoEdicao)
+                    If .Retorno > 2 Then
+                        oErr.CR_ExibeErros(.Retorno, "", vbCritical, "Salva", 1)
+                    ElseIf .Retorno = 0 Then
+                        CR77Lib.oAudit.CR_Registra("Tipos de Pessoa/" & IIf(liModoEdicao = 1, "Inclui", "Edita") & "/Tipo: " & .CodTipoPessoa)
+                        CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
+                        sMostraGrid()
+                    End If
+                End With
+
+            Case "CANCELA"
+                ' The list tab is shown first: its SSTab1_Click clears the edit tab through INCLUI.
+                SSTab1.Tab = 0
+                SSTab1.TabEnabled(1) = False
+                sLimpaTela()
+                liModoEdicao = 0
+                CRTBAR1.CR_SetBarra("1222201")
+
+            Case "IMPRIME"
+                If Not CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.Impressao, 0) Then Exit Sub
+                MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
+                Report1.LogOnServer(CR_oRegConexao.FonteDados, CR_oRegConexao.UserID, CR_oRegConexao.UserPWD)
+                Report1.SelectionFormula = ""
+                Report1.SetFormula("NomEmpr= '" & HSIS.NomeEmpresa & "'", 1)
+                Report1.ReportFileName = CR_f76MontaNomeExterno("raTppe", False, 0)
+                If Not Report1.Action(1) Then
+                    oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, vbCritical, "Impressão", 0)
+                End If
+        End Select
+Fim:
+        MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
+        Exit Sub
+Trata_Erro:
+        oErr.CR_ExibeErros(Err.Number, Err.Description, vbCritical, "Operação", 0)
+        Resume Fim
+    End Sub
 End Class

@@ -113,4 +113,60 @@ Partial Friend Class f77VincProjPessoaImp
     Private Sub Form_Unload(ByRef Cancel As Short) Handles MyBase.Unload
 
     End Sub
+
+    ''' <summary>
+    ''' Prints the chosen view of the project links in force in the reference competência: 0
+    ''' projects by worker, 1 workers by project, 2 shares that don't add up, 3 workers without a
+    ''' main project, 4 vacation situation (with the days limit); for the company or the current
+    ''' branch and the ticked person types (none ticked: all), as the other print dialogs hand
+    ''' their report and selection to the report manager.
+    ''' </summary>
+    Private Sub sImprime()
+        Dim vRelat() As String = {"rapjcl", "rapjpr", "rapjpi", "rapjsp", "rapjsf"}
+        Dim sTabela As String
+        Dim sSele As String
+        Dim sTipos As String = ""
+        Dim sCompet As String
+        Dim i As Short
+        On Error GoTo Erro_Imprime
+
+        sCompet = CRLib80.CRBiblioteca.GetTextBoxValue(txeCompetReferencia)
+        If Len(sCompet) <> 6 OrElse Val(Right(sCompet, 2)) < 1 OrElse Val(Right(sCompet, 2)) > 12 Then
+            CR77Lib.oErr.CR_Msg(22, 16, "Crítica")
+            txeCompetReferencia.SetFocus()
+            Exit Sub
+        End If
+        ' The links live in the table of the apportionment type the module uses.
+        sTabela = If(A_ADM.A_TipoRateioProjeto = 0, "PROJETO_PESSOA", If(A_ADM.A_TipoRateioProjeto = 1, "PROJETO_PESSOA_ATIV", "PROJETO_PESSOA_ATIV_LOTAC"))
+
+        sSele = "{MATRICULA_EXTERNA.mteCodEmpresa} = '" & CR77LibLogin.HSIS.CodEmpresa & "' AND {MATRICULA_EXTERNA.mteCandidato} = 0"
+        If optOpc(1).Value Then sSele = sSele & " AND {MATRICULA_EXTERNA.mteNroFilial} = " & A_ADM.P_pjpNroFilial
+        sSele = sSele & " AND {" & sTabela & ".pjpCompetInicial} <= " & sCompet
+        sSele = sSele & " AND ({" & sTabela & ".pjpCompetFinal} = 0 OR {" & sTabela & ".pjpCompetFinal} >= " & sCompet & ")"
+        For i = 0 To lstTpPes.ListCount - 1
+            If lstTpPes.Selected(i) Then sTipos = sTipos & If(sTipos = "", "'", ", '") & Trim(Split(lstTpPes.List(i), "-")(0)) & "'"
+        Next i
+        If sTipos <> "" Then sSele = sSele & " AND {PESSOA_PESS.pesTipoPessoa} in [" & sTipos & "]"
+        sSele = sSele & CR77Lib.CR_GetSqlRelRestricao(CR77LibLogin.HSIS.CodEmpresa, "{MATRICULA_EXTERNA.mteNroFilial}", "{PESSOA_FUNC.pfuCodLotacao}", CType(CR77Lib.oModObj.CR_TipoRestricao, CRSegMgr80.cr_Base.crEnumTipoRestricao))
+
+        MousePointer = VBRUN.MousePointerConstants.vbHourglass
+        Report1.LogOnServer(CR77Lib.CR_oRegConexao.FonteDados, CR77Lib.CR_oRegConexao.UserID, CR77Lib.CR_oRegConexao.UserPWD)
+        Report1.SelectionFormula = sSele
+        Report1.SetFormula("Competencia= " & sCompet, 0)
+        Report1.SetFormula("LotVinculadas= " & chkLotVinc.Value, 1)
+        Report1.SetFormula("TipoRateio= " & A_ADM.A_TipoRateioProjeto, 2)
+        Report1.SetFormula("DiasLimite= " & Val(txDiasLimite.Text), 3)
+        For i = 0 To 4
+            If opAfast(i).Visible And opAfast(i).Value Then Report1.ReportFileName = CR77Lib.CR_f76MontaNomeExterno(vRelat(i), False, 0)
+        Next i
+        If Not Report1.Action(1) Then
+            CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
+        End If
+Fim_Imprime:
+        MousePointer = VBRUN.MousePointerConstants.vbDefault
+        Exit Sub
+Erro_Imprime:
+        CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Impressão", 0)
+        Resume Fim_Imprime
+    End Sub
 End Class

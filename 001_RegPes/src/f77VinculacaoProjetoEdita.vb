@@ -251,4 +251,81 @@ Partial Friend Class f77VinculacaoProjetoEdita
 		txParticipacao.Text = VBLibrary.VB6Methods.Format6(txParticipacao.Text, "##0.00", 0, 0)
 	End Sub
 	
+
+	''' <summary>
+	''' SALVA checks the link and closes the form, Form_Unload then hands it back through A_ADM;
+	''' CANCELA and SAI close it without a return. Joined by the AddHandler in the designer.
+	''' </summary>
+	Private Sub CRTBAR1_Clicado(ByVal Button As VBLibrary.VB6Button)
+		On Error GoTo Trata_Erro
+		Select Case Button.Key
+			Case "SAI", "CANCELA"
+				lfCancela = True
+				VBLibrary.VB6Methods.Unload6(Me)
+			Case "SALVA"
+				If Trim(txCodProjeto.Text) = "" Then
+					CR77Lib.oErr.CR_Msg(13, 64, "Crítica")
+					Exit Sub
+				End If
+				If A_TipoRateioProjeto <> 0 And Trim(sCodAtividade) = "" Then
+					CR77Lib.oErr.CR_Msg(13, 64, "Crítica")
+					Exit Sub
+				End If
+				If A_TipoRateioProjeto = 2 And Trim(txCodLotacao.Text) = "" Then
+					CR77Lib.oErr.CR_Msg(13, 64, "Crítica")
+					Exit Sub
+				End If
+				' Competências are yyyymm; the final one is optional but not before the initial one.
+				If Not fCompetValida(CRLib80.CRBiblioteca.GetTextBoxValue(txeCompetInicial)) Then
+					CR77Lib.oErr.CR_Msg(22, 64, "Crítica")
+					txeCompetInicial.SetFocus()
+					Exit Sub
+				End If
+				If CRLib80.CRBiblioteca.GetTextBoxValue(txeCompetFinal) <> "" Then
+					If Not fCompetValida(CRLib80.CRBiblioteca.GetTextBoxValue(txeCompetFinal)) Or Val(CRLib80.CRBiblioteca.GetTextBoxValue(txeCompetFinal)) < Val(CRLib80.CRBiblioteca.GetTextBoxValue(txeCompetInicial)) Then
+						CR77Lib.oErr.CR_Msg(22, 64, "Crítica")
+						txeCompetFinal.SetFocus()
+						Exit Sub
+					End If
+				End If
+				If Not VBLibrary.VB6Methods.IsNumeric6(txParticipacao.Text) OrElse CDbl(txParticipacao.Text) <= 0 OrElse CDbl(txParticipacao.Text) > 100 Then
+					CR77Lib.oErr.CR_Msg(24, 64, "Crítica")
+					txParticipacao.SetFocus()
+					Exit Sub
+				End If
+				VBLibrary.VB6Methods.Unload6(Me)
+		End Select
+		Exit Sub
+Trata_Erro:
+		CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Operação", 0)
+	End Sub
+
+	Private Function fCompetValida(ByVal pCompet As String) As Boolean
+		Return Len(pCompet) = 6 AndAlso VBLibrary.VB6Methods.IsNumeric6(pCompet) AndAlso Val(Right(pCompet, 2)) >= 1 AndAlso Val(Right(pCompet, 2)) <= 12
+	End Function
+
+	''' <summary>
+	''' Hands the link back to f77VinculacaoProjetos through A_ADM, which saves it; P_CodRetorno is
+	''' set only when the form closes through SALVA. Joined by the AddHandler in the designer.
+	''' </summary>
+	Private Sub Form_Unload(ByRef Cancel As Short)
+		If lfCancela Then
+			P_CodRetorno = False
+			Exit Sub
+		End If
+		P_pjpCodProjeto = Trim(txCodProjeto.Text)
+		P_pjpDenomProjeto = lblProj.Caption
+		' Without activities the project code stands for the activity, as the grid reads it.
+		P_pjpCodAtividade = If(A_TipoRateioProjeto = 0, P_pjpCodProjeto, sCodAtividade)
+		P_pjpDenomAtividade = lblAtividade.Caption
+		If A_TipoRateioProjeto = 2 Then
+			P_pjpCodLotacao = Trim(txCodLotacao.Text)
+			P_pjpDenomLotacao = lblLotac.Caption
+		End If
+		P_pjpCompetInicial = CInt(Val(CRLib80.CRBiblioteca.GetTextBoxValue(txeCompetInicial)))
+		P_pjpCompetFinal = CInt(Val(CRLib80.CRBiblioteca.GetTextBoxValue(txeCompetFinal)))
+		P_pjpParticipacao = CSng(txParticipacao.Text)
+		P_pjpPreponderante = chkProjetoPreponderante.Value
+		P_CodRetorno = True
+	End Sub
 End Class

@@ -246,4 +246,28 @@ TrataErro:
         Call oErr.CR_TrataErros(CodErro, Descricao, 16, "Picklist")
         MousePointer = VBRUN.MousePointerConstants.vbDefault
     End Sub
+
+    ''' <summary>
+    ''' Hands the edited type back to fTpAfast through A_ADM, as f77EdTipoAfastamento does: P_CodRetorno
+    ''' is set only when the form closes through SALVA. Joined by the AddHandler in New.
+    ''' </summary>
+    Private Sub Form_Unload(ByRef Cancel As Short)
+        If lfCancela Then
+            A_ADM.P_CodRetorno = False
+        Else
+            A_ADM.P_tafTipAfast = txTipMovim.Text
+            A_ADM.P_tafDenominacao = txDenominacao.Text
+            ' Vacation adds 1 and the 13th salary adds 2, the packing Form_Load decodes.
+            A_ADM.P_tafAfetaFerias = If(chkAfetaFerias.Value = VBRUN.CheckBoxConstants.vbChecked, 1, 0) + If(chkAfeta13Sal.Value = VBRUN.CheckBoxConstants.vbChecked, 2, 0)
+            A_ADM.P_tafAfetaRais = If(chkAfetaRais.Value = VBRUN.CheckBoxConstants.vbChecked, 1, 0)
+            A_ADM.P_tafCodFGTS = txCodFGTS.Text
+            A_ADM.P_tafCodRAIS = txCodRsRAIS.Text
+            A_ADM.P_tafRetCodFGTS = txRetCodFGTS.Text
+            A_ADM.P_tafCodESocial = txCodESocial.Text
+            A_ADM.P_tafIntegraESocial = chkIntegraESocial.Value
+            A_ADM.P_tafContemplaCAT = chkContemplaCAT.Value
+            A_ADM.P_tafSuspContrFerias = chkSuspContrFerias.Value
+            A_ADM.P_CodRetorno = True
+        End If
+    End Sub
 End Class

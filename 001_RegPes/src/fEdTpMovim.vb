@@ -254,4 +254,22 @@ TrataErro:
 
     End Sub
 
+    ''' <summary>
+    ''' Hands the edited type back to fTpMovim through A_ADM, as fEdTpDepen does: P_CodRetorno is True
+    ''' only when the form closes through SALVA. Joined by the AddHandler in the designer.
+    ''' </summary>
+    Private Sub Form_Unload(ByRef Cancel As Short)
+        If lfCancela Then
+            P_CodRetorno = False
+        Else
+            P_tpmTipMovim = txTipMovim.Text
+            P_tpmDenominacao = txDenominacao.Text
+            P_tpmFichaRegistro = If(chkFichaReg.Value = VBLibrary.VBRUN.CheckBoxConstants.vbChecked, 1, 0)
+            P_tpmCodFGTS = txCodFGTS.Text
+            P_tpmCodRAIS = txCodRsRAIS.Text
+            P_tpmCodCAGED = txCodCAGED.Text
+            P_tpmCodESocial = txCodESocial.Text
+            P_CodRetorno = True
+        End If
+    End Sub
 End Class

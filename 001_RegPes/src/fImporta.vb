@@ -17,6 +17,12 @@ Partial Friend Class fImporta
 	''' NullReferenceException.
 	''' </summary>
 	Dim oResumo As CRResMgr80.CRGerenciadorResumos
+	' Me.B_Importa.X and With B_Importa reach the module B_Importa's fields late-bound through this object.
+	Private ReadOnly Property B_Importa() As Object
+		Get
+			Return Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(RegPes.B_Importa))
+		End Get
+	End Property
 
 #Region "Windows Form Designer generated code "
 	Private components As System.ComponentModel.IContainer

@@ -44,6 +44,16 @@ Friend Class o76TipoOcorDisciplinar
         End Set
     End Property
 
+    ''' <summary>The name f76DisciplinaTpOcorr gives CodTipo.</summary>
+    Public Property CodTpOcor() As String
+        Get
+            CodTpOcor = mtodCodTipo
+        End Get
+        Set(ByVal Value As String)
+            mtodCodTipo = Value
+        End Set
+    End Property
+
     Public Property Descricao() As String
         Get
             Descricao = mtodDescricao
@@ -360,6 +370,25 @@ Trata_Erro:
         End If
     End Sub
 
+
+    ''' <summary>Reads the row of pCodTipo into the properties; Retorno 1 when there is none.</summary>
+    Public Sub MontaRegistro(ByVal pCodTipo As String)
+        mtodCodTipo = pCodTipo
+        mvarTotalSet = False
+        MontaSet()
+    End Sub
+
+    ''' <summary>Inserts the current values; Retorno 15 when the code already exists.</summary>
+    Public Sub Inclui()
+        BuscaChave()
+        Salva(1)
+    End Sub
+
+    ''' <summary>Updates the row of the current code; Retorno 45 when it does not exist.</summary>
+    Public Sub Grava()
+        BuscaChave()
+        Salva(0)
+    End Sub
 
     Private Sub Class_Initialize_VB6()
     End Sub

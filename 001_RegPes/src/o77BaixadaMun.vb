@@ -412,7 +412,7 @@ Public Sub New()
 
 End Sub
 
-Public Sub Dispose() Implements IDisposable.Dispose
+Public Overloads Sub Dispose() Implements IDisposable.Dispose
     Dispose(True)
     GC.SuppressFinalize(Me)
 End Sub

@@ -1,0 +1,78 @@
+Imports VBLibrary
+
+''' <summary>
+''' Relatórios > Perfil Estatístico: the profile of the staff active at a reference date, in the
+''' company or one branch, with the distributions chosen (sex, age band, education, marital status,
+''' time in the company, position), optionally broken by lotação; IMPRIME hands the report manager
+''' report rapfes with the selection and one formula a distribution, as the other report dialogs do.
+''' </summary>
+Partial Friend Class f76RelPerfilEstatistico
+    Inherits VB6Form
+
+    Private Report1 As New CRRelMgr80.CRGerenciadorRelatorios
+
+    Private Sub Form_Load() Handles MyBase.Load
+        Dim i As Short
+        CR77Lib.setaHelpContextID(Me)
+        Me.Icon = CR77LibView.FMDI.Icon
+        Me.Top = 45
+        Me.Left = 45
+        Call CRTBAR1.CR_MostraTitulo(CR77LibLogin.HSIS.MostraTituloTBar)
+        Call CRTBAR1.CR_SetBarra("0000001")
+        Report1 = New CRRelMgr80.CRGerenciadorRelatorios
+        Call CR77LibRelats.CR_s77SetRPreviewDim(Report1, Me.Caption)
+        ' "TODAS" first: the whole company.
+        CR77Lib.oModObj.CR_sCarregaFiliais(cbFilial, 1)
+        cbFilial.ListIndex = 0
+        txeDataRef.Text = Format(Today, "ddMMyyyy")
+        For i = 0 To 5
+            chkDist(i).Value = 1
+        Next i
+    End Sub
+
+    Private Sub CRTBAR1_Clicado(ByVal Button As VB6Button) Handles CRTBAR1.Clicado
+        Select Case Button.Key
+            Case "SAI" : VB6Methods.Unload6(Me)
+            Case "IMPRIME" : sImprime()
+        End Select
+    End Sub
+
+    Private Sub sImprime()
+        Dim sSele As String
+        Dim dRef As Date
+        Dim i As Short
+        Dim vNomes() As String = {"PorSexo", "PorFaixaEtaria", "PorGrauInstrucao", "PorEstadoCivil", "PorTempoCasa", "PorCargo"}
+        On Error GoTo Erro_Imprime
+        If Not VB6Methods.IsDate6(txeDataRef.FormattedText) Then
+            Call CR77Lib.oErr.CR_Msg(22, vbInformation, "Crítica")
+            txeDataRef.SetFocus()
+            Exit Sub
+        End If
+        dRef = CDate(txeDataRef.FormattedText)
+        MousePointer = VBRUN.MousePointerConstants.vbHourglass
+        ' Admitted by the reference date and not dismissed before it.
+        sSele = "{MATRICULA_EXTERNA.mteCodEmpresa} = '" & CR77LibLogin.HSIS.CodEmpresa & "' AND {MATRICULA_EXTERNA.mteCandidato} = 0"
+        sSele = sSele & " AND {PESSOA_FUNC.pfuDtInicioContrato} <= Date(" & dRef.Year & "," & dRef.Month & "," & dRef.Day & ")"
+        sSele = sSele & " AND (IsNull({PESSOA_FIS_FUNC.pffDtRescisao}) OR {PESSOA_FIS_FUNC.pffDtRescisao} > Date(" & dRef.Year & "," & dRef.Month & "," & dRef.Day & "))"
+        If cbFilial.ListIndex > 0 Then sSele = sSele & " AND {MATRICULA_EXTERNA.mteNroFilial} = " & Val(cbFilial.Text)
+        sSele = sSele & CR77Lib.CR_GetSqlRelRestricao(CR77LibLogin.HSIS.CodEmpresa, "{MATRICULA_EXTERNA.mteNroFilial}", "{PESSOA_FUNC.pfuCodLotacao}", CType(CR77Lib.oModObj.CR_TipoRestricao, crEnumTipoRestricao))
+        Report1.LogOnServer(CR77Lib.CR_oRegConexao.FonteDados, CR77Lib.CR_oRegConexao.UserID, CR77Lib.CR_oRegConexao.UserPWD)
+        Report1.SelectionFormula = sSele
+        Report1.SetFormula("NomEmpr = '" & CR77LibLogin.HSIS.NomeEmpresa & "'", 0)
+        Report1.SetFormula("DataReferencia = Date(" & dRef.Year & "," & dRef.Month & "," & dRef.Day & ")", 1)
+        Report1.SetFormula("QbrLot = " & chkQbrLot.Value, 2)
+        For i = 0 To 5
+            Report1.SetFormula(vNomes(i) & " = " & chkDist(i).Value, 3 + i)
+        Next i
+        Report1.ReportFileName = CR77Lib.CR_f76MontaNomeExterno("rapfes", False, 0)
+        If Not Report1.Action(1) Then
+            Call CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
+        End If
+Fim_Imprime:
+        MousePointer = VBRUN.MousePointerConstants.vbDefault
+        Exit Sub
+Erro_Imprime:
+        Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Impressão", 0)
+        Resume Fim_Imprime
+    End Sub
+End Class

@@ -1,0 +1,97 @@
+Imports VBLibrary
+
+''' <summary>
+''' The print dialog the history screens open (fHstMovImp, f76HistoricoLotacaoImp,
+''' f77HistoricoMultAmbTrabImp, f77HistPerDescPJurImp), after fHstSubImp: the company, the current
+''' branch or the current worker, an optional date range on the history's date and whether dismissed
+''' workers count; IMPRIME hands the report manager the history's report and selection. Each
+''' dialog gives its report, title and date field, and the worker its screen has chosen.
+''' </summary>
+Partial Friend Class fImpHistorico
+    Inherits VB6Form
+
+    Private Report1 As New CRRelMgr80.CRGerenciadorRelatorios
+    ''' <summary>The history's report file, title and the report field its dates are on.</summary>
+    Protected mRelatorio As String = ""
+    Protected mTitulo As String = ""
+    Protected mCampoData As String = ""
+    ''' <summary>The branch, grouping and registration of the history screen's worker; registration 0: none chosen.</summary>
+    Protected mNroFilial As Integer
+    Protected mCodAgrupMatr As String = ""
+    Protected mNroMatr As Integer
+    ''' <summary>Candidates (1) or staff (0), and what the dialog adds to the selection.</summary>
+    Protected mCandidato As Short
+    Protected mSeleExtra As String = ""
+
+    ''' <summary>Copies the worker chosen on the history screen into mNroMatr etc. before the options are set.</summary>
+    Protected Overridable Sub sLeColaborador()
+    End Sub
+
+    Private Sub Form_Load() Handles MyBase.Load
+        CR77Lib.setaHelpContextID(Me)
+        Me.Icon = CR77LibView.FMDI.Icon
+        Call CR77LibView.CR_s76CenterForm(Me)
+        Call CRTBAR1.CR_MostraTitulo(CR77LibLogin.HSIS.MostraTituloTBar)
+        Call CRTBAR1.CR_SetBarra("0000001")
+        Report1 = New CRRelMgr80.CRGerenciadorRelatorios
+        Call CR77LibRelats.CR_s77SetRPreviewDim(Report1, mTitulo)
+        sLeColaborador()
+        sAjustaOpcoes()
+    End Sub
+
+    ''' <summary>Title, and the branch and worker options offered only when the screen has them.</summary>
+    Protected Sub sAjustaOpcoes()
+        Me.Caption = mTitulo
+        Label96.Caption = "Emissão: " & mTitulo
+        optOpc(1).Enabled = mNroFilial > 0
+        optOpc(2).Enabled = mNroMatr > 0
+        If mNroMatr > 0 Then optOpc(2).Value = True Else optOpc(0).Value = True
+    End Sub
+
+    Private Sub CRTBAR1_Clicado(ByVal Button As VB6Button) Handles CRTBAR1.Clicado
+        Select Case Button.Key
+            Case "SAI" : VB6Methods.Unload6(Me)
+            Case "IMPRIME" : sImprime()
+        End Select
+    End Sub
+
+    Private Sub sImprime()
+        Dim sSele As String
+        On Error GoTo Erro_Imprime
+        ' Both dates or neither, and not backwards.
+        If VB6Methods.IsDate6(txeDataInicio.FormattedText) <> VB6Methods.IsDate6(txeDataFinal.FormattedText) Then
+            Call CR77Lib.oErr.CR_Msg(22, vbInformation, "Crítica")
+            Exit Sub
+        End If
+        If VB6Methods.IsDate6(txeDataInicio.FormattedText) AndAlso CDate(txeDataFinal.FormattedText) < CDate(txeDataInicio.FormattedText) Then
+            Call CR77Lib.oErr.CR_Msg(238, vbCritical, "Crítica")
+            Exit Sub
+        End If
+        MousePointer = VBRUN.MousePointerConstants.vbHourglass
+        sSele = "{MATRICULA_EXTERNA.mteCodEmpresa} = '" & CR77LibLogin.HSIS.CodEmpresa & "' AND {MATRICULA_EXTERNA.mteCandidato} = " & mCandidato & mSeleExtra
+        If optOpc(1).Value Or optOpc(2).Value Then
+            sSele = sSele & " AND {MATRICULA_EXTERNA.mteNroFilial} = " & mNroFilial & " AND {MATRICULA_EXTERNA.mteCodAgrupMatr} = '" & mCodAgrupMatr & "'"
+        End If
+        If optOpc(2).Value Then sSele = sSele & " AND {MATRICULA_EXTERNA.mteNroMatrExterno} = " & mNroMatr
+        If Not optOpc(2).Value And chkInclRes.Value = 0 Then sSele = sSele & " AND {MATRICULA_EXTERNA.mteUltSituacao} <> '3'"
+        If VB6Methods.IsDate6(txeDataInicio.FormattedText) Then
+            Dim dIni As Date = CDate(txeDataInicio.FormattedText), dFim As Date = CDate(txeDataFinal.FormattedText)
+            sSele = sSele & " AND " & mCampoData & " In Date(" & dIni.Year & "," & dIni.Month & "," & dIni.Day & ") To Date(" & dFim.Year & "," & dFim.Month & "," & dFim.Day & ")"
+        End If
+        sSele = sSele & CR77Lib.CR_GetSqlRelRestricao(CR77LibLogin.HSIS.CodEmpresa, "{MATRICULA_EXTERNA.mteNroFilial}", "{PESSOA_FUNC.pfuCodLotacao}", CType(CR77Lib.oModObj.CR_TipoRestricao, crEnumTipoRestricao))
+        Report1.LogOnServer(CR77Lib.CR_oRegConexao.FonteDados, CR77Lib.CR_oRegConexao.UserID, CR77Lib.CR_oRegConexao.UserPWD)
+        Report1.SelectionFormula = sSele
+        Report1.SetFormula("Titulo = '" & mTitulo & "'", 0)
+        Report1.SetFormula("NomEmpr = '" & CR77LibLogin.HSIS.NomeEmpresa & "'", 1)
+        Report1.ReportFileName = CR77Lib.CR_f76MontaNomeExterno(mRelatorio, False, 0)
+        If Not Report1.Action(1) Then
+            Call CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
+        End If
+Fim_Imprime:
+        MousePointer = VBRUN.MousePointerConstants.vbDefault
+        Exit Sub
+Erro_Imprime:
+        Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Impressão", 0)
+        Resume Fim_Imprime
+    End Sub
+End Class
