@@ -12,7 +12,7 @@ runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.cons
 mkdir -p .out; rc=0
 for p in RegPes DranoBex; do
   dll=tests/$p.Tests/bin/Debug/net48/$p.Tests.dll
-  xvfb-run -a mono "$runner" "$dll" -parallel none -noshadow -xml ".out/$p.xml" || rc=1
+  xvfb-run -a mono "$runner" "$dll" -parallel none -noshadow -noappdomain -xml ".out/$p.xml" || rc=1
 done
 python3 - <<'PY'
 import glob, xml.etree.ElementTree as ET

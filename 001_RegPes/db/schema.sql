@@ -81,7 +81,17 @@ CREATE TABLE BANCO_AGENCIA (
 );
 CREATE TABLE BANCO_AGRUPAMENTO (
   bcaCodAgrup VARCHAR(255),
-  bcaDenominacao VARCHAR(255)
+  bcaDenominacao VARCHAR(255),
+  bcaAgenciaEmp VARCHAR(60),
+  bcaDigAgenEmp VARCHAR(60),
+  bcaContaEmp VARCHAR(60),
+  bcaDigContaEmp VARCHAR(60),
+  bcaNroContrato VARCHAR(60)
+);
+CREATE TABLE BANCO_GRUPO (
+  bcgCodAgrup INT NOT NULL,
+  bcgCodBancoAgencia VARCHAR(60) NOT NULL,
+  PRIMARY KEY (bcgCodAgrup, bcgCodBancoAgencia)
 );
 CREATE TABLE BXDBENEF (
   cadCodDetAssunto VARCHAR(60) NOT NULL,
@@ -257,7 +267,8 @@ CREATE TABLE CES_TABSAL_VIGENCIA (
   Ativa SMALLINT,
   CodEmpresa VARCHAR(255),
   CodGrupo VARCHAR(255),
-  CodTabela VARCHAR(255)
+  CodTabela VARCHAR(255),
+  DataVigencia DATETIME
 );
 CREATE TABLE CODRECEB (
   cadCodDetAssunto VARCHAR(60) NOT NULL,
@@ -275,6 +286,15 @@ CREATE TABLE CST_ORC_HISTORICO (
 );
 CREATE TABLE CST_SINALIZA_RONDA (
   ronCodPessoa INT
+);
+CREATE TABLE CST_VINC_TRANSF (
+  CodEmpresaOrigem VARCHAR(60) NOT NULL,
+  NroFilialOrigem SMALLINT NOT NULL,
+  CodLotacaoOrigem VARCHAR(60) NOT NULL,
+  CodEmpresaDestino VARCHAR(60) NOT NULL,
+  NroFilialDestino SMALLINT NOT NULL,
+  CodLotacaoDestino VARCHAR(60) NOT NULL,
+  PRIMARY KEY (CodEmpresaOrigem, NroFilialOrigem, CodLotacaoOrigem, CodEmpresaDestino, NroFilialDestino, CodLotacaoDestino)
 );
 CREATE TABLE DEPENDENTE (
   depBenefAssMedica VARCHAR(255),
@@ -391,11 +411,31 @@ CREATE TABLE ESTCIVIL (
   cadDenominacao VARCHAR(255),
   PRIMARY KEY (cadCodDetAssunto)
 );
+CREATE TABLE ESTRUTURA_CHEFIAS (
+  CodPessoa INT NOT NULL,
+  EstrutEspecifica VARCHAR(255),
+  EstrutNavegacao VARCHAR(255),
+  NivelChefia SMALLINT,
+  CodEmpresa VARCHAR(60),
+  NroFilial SMALLINT,
+  CodEmpLotac VARCHAR(60),
+  CodLotacao VARCHAR(60),
+  PRIMARY KEY (CodPessoa)
+);
 CREATE TABLE ESTRUT_CAMPO_USUARIO (
   ecuUsuDecimais INT,
   ecuUsuNomeCampo VARCHAR(255),
   ecuUsuNroSeql INT,
-  ecuUsuTipoCampo INT
+  ecuUsuTipoCampo INT,
+  ecuUsuTamanhoCampo INT,
+  ecuUsuEnumerado SMALLINT,
+  ecuUsuObservacao VARCHAR(255)
+);
+CREATE TABLE ESTRUT_CAMPO_USUARIO_ENUM (
+  eceUsuNroSeql INT NOT NULL,
+  eceString VARCHAR(255),
+  eceValorInt INT,
+  eceValorDbl DOUBLE
 );
 CREATE TABLE EXAME_MEDICO (
   exmCodEmpresa VARCHAR(255),
@@ -448,6 +488,15 @@ CREATE TABLE FILIAL (
   filCGCCompleto VARCHAR(255),
   filCodAtivEcon VARCHAR(255),
   filCPFCompleto VARCHAR(255),
+  filCEINumero VARCHAR(60),
+  filEndRua VARCHAR(255),
+  filEndNumero VARCHAR(60),
+  filEndComplem VARCHAR(255),
+  filEndBairro VARCHAR(255),
+  filEndCidade VARCHAR(255),
+  filEndEstado VARCHAR(60),
+  filEndCEP VARCHAR(60),
+  filCodMunIBGE VARCHAR(60),
   PRIMARY KEY (filCodEmpresa, filNroFilial)
 );
 CREATE TABLE FONTEREC (
@@ -494,6 +543,14 @@ CREATE TABLE GRAVIDAD (
   cadCodDetAssunto VARCHAR(60) NOT NULL,
   cadDenominacao VARCHAR(255),
   PRIMARY KEY (cadCodDetAssunto)
+);
+CREATE TABLE GRL_INFOR_ALVO_CLAUSULA (
+  gicCodInfAlvo VARCHAR(60) NOT NULL,
+  gicTipoBanco INT NOT NULL,
+  gicPropSentenca SMALLINT,
+  gicCodClausula VARCHAR(60),
+  gicNroSegmento SMALLINT,
+  gicTextoSegmento VARCHAR(255)
 );
 CREATE TABLE GRL_INFOR_ALVO_N (
   griCodInfAlvo VARCHAR(255),
@@ -598,6 +655,33 @@ CREATE TABLE HIST_AFASTAMENTO (
   hafReserva VARCHAR(255),
   hafTipoAfastamento VARCHAR(255)
 );
+CREATE TABLE HIST_CHEFIAS (
+  CodPessoa INT NOT NULL,
+  DataAlteracao DATETIME NOT NULL,
+  CodPessoaSuperv INT,
+  CodEmpresaSuperv VARCHAR(60),
+  NroFilialSuperv SMALLINT,
+  PRIMARY KEY (CodPessoa, DataAlteracao)
+);
+CREATE TABLE HIST_COD_GFIP (
+  hcgCodPessoa INT NOT NULL,
+  hcgDataCodigo DATETIME NOT NULL,
+  hcgCategTrab VARCHAR(255),
+  hcgClasseContrib VARCHAR(255),
+  hcgOcorrencia VARCHAR(255),
+  hcgReserva VARCHAR(255),
+  hcgESCodCateg VARCHAR(255),
+  hcgESGrauExp VARCHAR(255),
+  hcgCodEmpresa VARCHAR(60),
+  hcgNroFilial SMALLINT,
+  hcgNroMatrExterno INT,
+  hcgNroRegistro INT,
+  hcgNroDocumento VARCHAR(255),
+  hcgTipoMovimento VARCHAR(255),
+  hcgDataDocumento DATETIME,
+  hcgObservacaoDocumento VARCHAR(255),
+  PRIMARY KEY (hcgCodPessoa, hcgDataCodigo)
+);
 CREATE TABLE HIST_FERIAS_AQS (
   hfaCodEmpresa VARCHAR(255),
   hfaCodPessoa INT,
@@ -649,6 +733,24 @@ CREATE TABLE HIST_FUNCAO_CONFIANCA (
   TipoSubs INT,
   Valor DOUBLE
 );
+CREATE TABLE HIST_LIC_PREMIO_GOZO (
+  hlgCodPessoa INT NOT NULL,
+  hlgInicPerAquisitivo DATETIME NOT NULL,
+  hlgFimPerAquisitivo DATETIME,
+  hlgInicUsofruicao DATETIME,
+  hlgFimUsofruicao DATETIME,
+  hlgTipoLicenca SMALLINT,
+  hlgAbonoPecuniario SMALLINT,
+  hlgCompetPagamento INT,
+  hlgDataPagamento DATETIME,
+  hlgNroSeq SMALLINT,
+  hlgNroDias SMALLINT,
+  hlgAlteracaoManual SMALLINT,
+  hlgStatus SMALLINT,
+  hlgSituacao SMALLINT,
+  hlgObservacao VARCHAR(255),
+  PRIMARY KEY (hlgCodPessoa, hlgInicPerAquisitivo)
+);
 CREATE TABLE HIST_LOTACAO (
   hltCodEmpresa VARCHAR(255),
   hltCodLotacao VARCHAR(255),
@@ -656,7 +758,14 @@ CREATE TABLE HIST_LOTACAO (
   hltDataEntrada DATETIME,
   hltNroFilial INT,
   hltNroMatrExterno INT,
-  hltNroRegistro INT
+  hltNroRegistro INT,
+  hltReserva VARCHAR(255),
+  hltNroDocumento VARCHAR(255),
+  hltTipoDocumento VARCHAR(255),
+  hltDataDocumento DATETIME,
+  hltObservacaoDocumento VARCHAR(255),
+  hltEndCobranca VARCHAR(255),
+  hltEndCobranca1 VARCHAR(255)
 );
 CREATE TABLE HIST_LOTACAO_COMPLEMENTO (
   hltCodLotacao VARCHAR(255),
@@ -734,6 +843,11 @@ CREATE TABLE HIST_SALARIO_GRADE (
   hsgCondicao VARCHAR(255),
   PRIMARY KEY (hsgCodPessoa, hsgDataAlteracao, hsgTipoAlteracao)
 );
+CREATE TABLE HIST_SUBSTITUICAO (
+  CodPessoa INT NOT NULL,
+  CodPessoaDemitido INT,
+  PRIMARY KEY (CodPessoa)
+);
 CREATE TABLE HIST_SUBSTITUICAO_REL (
   Agrupamento VARCHAR(255),
   CodEmpresa VARCHAR(255),
@@ -754,6 +868,27 @@ CREATE TABLE INSTALACAO (
   insNumMatr SMALLINT,
   insControleMatricula SMALLINT,
   insMatriculaPorAgrupamento SMALLINT
+);
+CREATE TABLE LIC_PREMIO_PROGRAMACAO (
+  lppCodPessoa INT NOT NULL,
+  lppCompetLP INT NOT NULL,
+  lppNroSeq SMALLINT NOT NULL,
+  lppInicPerAquisitivo DATETIME NOT NULL,
+  lppFimPerAquisitivo DATETIME,
+  lppCodEmpresa VARCHAR(60),
+  lppNroMatrExterno INT,
+  lppInicUsofruicao DATETIME,
+  lppFimUsofruicao DATETIME,
+  lppTipoLicenca SMALLINT,
+  lppAbonoPecuniario SMALLINT,
+  lppDataPagamento DATETIME,
+  lppCompetPagamento INT,
+  lppNroDias SMALLINT,
+  lppStatus SMALLINT,
+  lppHistorico SMALLINT,
+  lppSituacao SMALLINT,
+  lppObservacao VARCHAR(255),
+  PRIMARY KEY (lppCodPessoa, lppCompetLP, lppNroSeq, lppInicPerAquisitivo)
 );
 CREATE TABLE LINHA_PRECO_ATUAL (
   lpaCodEmpresa VARCHAR(255),
@@ -847,6 +982,41 @@ CREATE TABLE NACIONAL (
   cadCodDetAssunto VARCHAR(60) NOT NULL,
   cadDenominacao VARCHAR(255),
   PRIMARY KEY (cadCodDetAssunto)
+);
+CREATE TABLE PARAM_CALCULO (
+  pcaCodEmpresa VARCHAR(60) NOT NULL,
+  pcaDataCompetencia INT NOT NULL,
+  pcaCodFolha INT NOT NULL,
+  pcaDtInicVigencia DATETIME NOT NULL,
+  pcaDtFimVigencia DATETIME,
+  pcaCaracFolha SMALLINT,
+  pcaValidFolha SMALLINT,
+  PRIMARY KEY (pcaCodEmpresa, pcaDataCompetencia, pcaCodFolha, pcaDtInicVigencia)
+);
+CREATE TABLE PESSOA_CANDIDATO (
+  cndCodPessoa INT NOT NULL,
+  cndCodCargoPretend VARCHAR(60),
+  cndCodCargoAltern VARCHAR(60),
+  cndRemMinPretend DOUBLE,
+  cndRemMaxPretend DOUBLE,
+  cndDispViagem SMALLINT,
+  cndTransfCidade SMALLINT,
+  cndTransfEstado SMALLINT,
+  cndTransfPais SMALLINT,
+  cndEmpregado SMALLINT,
+  cndDtRegistro DATETIME,
+  cndRecomendPor VARCHAR(255),
+  cndNroVaga VARCHAR(60),
+  cndObservacao VARCHAR(255),
+  cndManterNoCadastro SMALLINT,
+  cndFonteRecrutamento VARCHAR(60),
+  cndNotaConcurso DOUBLE,
+  PRIMARY KEY (cndCodPessoa)
+);
+CREATE TABLE PESSOA_DEFICIENCIA (
+  pdfCodPessoa INT NOT NULL,
+  pdfTipoDeficiencia VARCHAR(60),
+  pdfObservacao VARCHAR(255)
 );
 CREATE TABLE PESSOA_FISICA (
   pfiCodPessoa INT NOT NULL,
@@ -1062,6 +1232,34 @@ CREATE TABLE PESSOA_PESS (
   pesRamal VARCHAR(255),
   PRIMARY KEY (pesCodPessoa)
 );
+CREATE TABLE PES_CAND_HIST_SELECAO (
+  CodPessoa INT NOT NULL,
+  CodEmpresa VARCHAR(60),
+  CodProcSeletivo VARCHAR(60),
+  DataSelecao DATETIME,
+  Resultado VARCHAR(255)
+);
+CREATE TABLE PES_CAND_HIST_SITUACAO (
+  CodPessoa INT NOT NULL,
+  DataSituacao DATETIME,
+  Situacao VARCHAR(60),
+  Observacao VARCHAR(255)
+);
+CREATE TABLE PES_CAND_TREINAMENTO (
+  CodPessoa INT NOT NULL,
+  CodCurso VARCHAR(60),
+  DataInicio DATETIME,
+  DataFim DATETIME,
+  CargaHoraria DOUBLE
+);
+CREATE TABLE PES_PREFERENCIAS (
+  CodPessoa INT NOT NULL,
+  CodCargo VARCHAR(60),
+  CodLotacao VARCHAR(60),
+  Turno VARCHAR(60),
+  Observacao VARCHAR(255),
+  PRIMARY KEY (CodPessoa)
+);
 CREATE TABLE PES_SOLICITACAO_MOVIMENTO (
   CodSolicitante INT NOT NULL,
   NroSolicitacao INT NOT NULL,
@@ -1089,6 +1287,29 @@ CREATE TABLE PES_SOLICITACAO_MOVIMENTO (
   OrigemSolicitacao INT,
   Situacao INT,
   PRIMARY KEY (CodSolicitante, NroSolicitacao)
+);
+CREATE TABLE PONTO_MOVEL (
+  codPes INT NOT NULL,
+  Tipo SMALLINT NOT NULL,
+  DataProc DATETIME NOT NULL,
+  id INT,
+  Status SMALLINT,
+  Name VARCHAR(255),
+  CPF VARCHAR(60),
+  PIS VARCHAR(60),
+  CTPS VARCHAR(60),
+  Cell VARCHAR(60),
+  Email VARCHAR(255),
+  DepName VARCHAR(255),
+  IvrRoute SMALLINT,
+  TelAllow VARCHAR(60),
+  CarNumber VARCHAR(60),
+  State VARCHAR(60),
+  DtAdmissao DATETIME,
+  Empresa VARCHAR(60),
+  Filial SMALLINT,
+  ApiKey VARCHAR(255),
+  PRIMARY KEY (codPes, Tipo, DataProc)
 );
 CREATE TABLE PROJETO (
   prjCodProjeto VARCHAR(255),
@@ -1156,13 +1377,18 @@ CREATE TABLE REL_SAL_CONTRIB (
   rscVlrRecolh_1 DOUBLE
 );
 CREATE TABLE RES_FASES_SELECAO (
-  fasCodProcSeletivo VARCHAR(255)
+  fasCodProcSeletivo VARCHAR(255),
+  fasCodPessoa INT,
+  fasCodFase VARCHAR(60),
+  fasDenominacao VARCHAR(255),
+  fasStatus VARCHAR(60)
 );
 CREATE TABLE RES_PROC_CANDIDATO (
   cnpCodProcesso VARCHAR(255),
   cnpCodPessoa INT,
   cnpCodLotacao VARCHAR(255),
-  cnpCodCargo VARCHAR(255)
+  cnpCodCargo VARCHAR(255),
+  cnpStatus SMALLINT
 );
 CREATE TABLE RES_PROC_SELETIVO (
   pslCodEmpresa VARCHAR(60) NOT NULL,
@@ -1227,6 +1453,34 @@ CREATE TABLE RGL_HISTORICO_SALARIAL (
   ValorSalario DOUBLE,
   VariacaoPercentual DOUBLE
 );
+CREATE TABLE RGL_HIST_CONV_INTERM (
+  CodPessoa INT NOT NULL,
+  CodConv VARCHAR(60) NOT NULL,
+  DataInicio DATETIME,
+  DataFinal DATETIME,
+  DtPrevPgto DATETIME,
+  CodHorContrat VARCHAR(60),
+  DscJornada1 VARCHAR(255),
+  DscJornada2 VARCHAR(255),
+  DscJornada3 VARCHAR(255),
+  DscJornada4 VARCHAR(255),
+  LocTrabIndLocal SMALLINT,
+  LocTrabTpLograd VARCHAR(60),
+  LocTrabDscLograd VARCHAR(255),
+  LocTrabNrLograd VARCHAR(60),
+  LocTrabComplem VARCHAR(255),
+  LocTrabBairro VARCHAR(255),
+  LocTrabCidade VARCHAR(255),
+  LocTrabUF VARCHAR(60),
+  LocTrabCEP VARCHAR(60),
+  LocTrabCodMunic VARCHAR(60),
+  Habilitado SMALLINT,
+  CodEmpresa VARCHAR(60),
+  NroFilial SMALLINT,
+  NroMatrExterno INT,
+  NroRegistro INT,
+  PRIMARY KEY (CodPessoa, CodConv)
+);
 CREATE TABLE RGL_HORARIO (
   CodEmpresa VARCHAR(60) NOT NULL,
   CodHorario VARCHAR(60) NOT NULL,
@@ -1272,6 +1526,16 @@ CREATE TABLE RUBRICA (
   rubCodigoRubrica VARCHAR(255),
   rubDenominacao VARCHAR(255),
   rubHabilitada SMALLINT
+);
+CREATE TABLE RUBRICA_FIXA (
+  rfxCodEmpresa VARCHAR(60) NOT NULL,
+  rfxCriCodEmpresa VARCHAR(60) NOT NULL,
+  rfxCriNroFilial SMALLINT NOT NULL,
+  rfxCriCodPessoa INT NOT NULL,
+  rfxCodRubrica VARCHAR(60) NOT NULL,
+  rfxReferencia DOUBLE,
+  rfxValor DOUBLE,
+  PRIMARY KEY (rfxCodEmpresa, rfxCriCodEmpresa, rfxCriNroFilial, rfxCriCodPessoa, rfxCodRubrica)
 );
 CREATE TABLE SAU_CIPA (
   cipCodCipa VARCHAR(255),
@@ -1419,6 +1683,17 @@ CREATE TABLE SOLICITACAO_DEPEND (
   TipoDepend VARCHAR(255),
   PRIMARY KEY (CodEmpresa, NroSolicitacao)
 );
+CREATE TABLE TAB_VERBASMOV (
+  vbmCodEmpresa VARCHAR(60) NOT NULL,
+  vbmCodPessoa INT NOT NULL,
+  vbmDataCompetencia INT NOT NULL,
+  vbmCodVerba VARCHAR(60) NOT NULL,
+  vbmTipoFolha VARCHAR(60),
+  vbmTipoFolhaSecund VARCHAR(60),
+  vbmReferencia DOUBLE,
+  vbmValor DOUBLE,
+  PRIMARY KEY (vbmCodEmpresa, vbmCodPessoa, vbmDataCompetencia, vbmCodVerba)
+);
 CREATE TABLE TIPBENEF (
   cadCodDetAssunto VARCHAR(60) NOT NULL,
   cadDenominacao VARCHAR(255),
@@ -1475,6 +1750,10 @@ CREATE TABLE TIPO_AFASTAMENTO (
   tafRetCodCAGED VARCHAR(255),
   tafRetCodFGTS VARCHAR(255),
   tafRetCodRAIS VARCHAR(255),
+  tafESIntegraESocial SMALLINT,
+  tafESCodESocial VARCHAR(60),
+  tafESContemplaCAT SMALLINT,
+  tafIndEstabilidade SMALLINT,
   PRIMARY KEY (tafTipoAfastamento)
 );
 CREATE TABLE TIPO_DEPEND (
@@ -1509,6 +1788,16 @@ CREATE TABLE TIPO_PESSOA (
   tppPesFisCad SMALLINT,
   tppTipoFisJur SMALLINT,
   tppHabilitado SMALLINT,
+  tppCodEspAgrupMatr VARCHAR(60),
+  tppCodRetencao VARCHAR(60),
+  tppESTipoCategoria SMALLINT,
+  tppESTipoVinculo SMALLINT,
+  tppESTpRegimeTrab SMALLINT,
+  tppESTpRegimePrev SMALLINT,
+  tppESNatAtividade SMALLINT,
+  tppESParticipaESocial SMALLINT,
+  tppDVAtivo SMALLINT,
+  tppImpCurriculo SMALLINT,
   PRIMARY KEY (tppCodTipoPessoa)
 );
 CREATE TABLE TPDPESOC (

@@ -14,6 +14,10 @@ Partial Class F77AlojamentoEdita
     ''' with "00011".
     ''' </summary>
     Dim lfLoading As Boolean
+    ''' <summary>A_ADM.P_ModoOperacao as F77AlojamentoCadastro sets it: 1 for INCLUI (0 for EDITA).</summary>
+    Private Enum crEnumModoOperacao
+        crIncluir = 1
+    End Enum
     Dim CgcFormat As String = ""
     Dim CgcMask As String = ""
     Dim CEIFormat As String = ""

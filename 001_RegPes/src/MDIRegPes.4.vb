@@ -274,7 +274,7 @@ Partial Class MDIRegPes
                     CR_oWinUtil.CR_ForcaFoco("fHstMov")
                 End If
             Case 1
-                ' Installations with this CustomID get the newer salary history screen.
+                ' Both branches open the one salary history screen (the newer one joined to it).
                 If HSIS.CustomID <> "CST0139" Then
 
                     ativo = CR_oWinUtil.CR_FormAtivo("f77HistoricoSalarial", indice)
@@ -286,11 +286,11 @@ Partial Class MDIRegPes
 
                 Else
 
-                    ativo = CR_oWinUtil.CR_FormAtivo("f77HistoricoSalarialNew", indice)
+                    ativo = CR_oWinUtil.CR_FormAtivo("f77HistoricoSalarial", indice)
                     If ativo = 0 Then
-                        f77HistoricoSalarialNew.Show()
+                        f77HistoricoSalarial.Show()
                     Else
-                        CR_oWinUtil.CR_ForcaFoco("f77HistoricoSalarialNew")
+                        CR_oWinUtil.CR_ForcaFoco("f77HistoricoSalarial")
                     End If
 
                 End If
@@ -641,6 +641,17 @@ Ajuste:
         End Select
 
 
+    End Sub
+
+    ''' <summary>
+    ''' Starts the system's screen steps recorder (psr.exe); where it can't be started, says why.
+    ''' </summary>
+    Private Sub sAbreGravador()
+        On Error GoTo Trata
+        Shell("psr.exe", AppWinStyle.NormalFocus, False, -1)
+        Exit Sub
+Trata:
+        oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Gravador de telas", 0)
     End Sub
 
     ''' <summary>

@@ -12,6 +12,10 @@ Partial Friend Class f77ExpColaboradores
 	
 	Private vEstruturaCampos() As TEstruturaCampos
 	Const iTipoForm As Short = 30
+	''' <summary>The griTipoBanco of this form's saved queries (the PL1 picklist lists griTipoBanco = 30).</summary>
+	Private Enum eTipoConexao
+		eTpSqlServer = 30
+	End Enum
 
 	
 	Private iIdxBanco As Short

@@ -21,6 +21,31 @@ Partial Friend Class f77ExpDependentes
 
     Private Const iTipoForm As Short = 20
 
+    ''' <summary>The Dados (tab slot) of the filters this form tests, as B_Filtros numbers them: 1 Empresa,
+    ''' 8 Banco, 9 Folha, 10 Rubrica, 11 Filtro_Funcionario (the same numbers f77ExpColaboradores tests).</summary>
+    Private Enum ENUM_dados_filtros
+        bdfFolhaTrabPessoal = 1
+        bdfTipoBanco = 8
+        bdfFolhaMesAno = 9
+        bdfClaulasGrupoTpo = 10
+        bdfOrdem = 11
+    End Enum
+
+    ''' <summary>Field codes (B_Funcoes.fMontaEstruturaCampos Indice) that fGeraReg works out by age.</summary>
+    Private Enum ENUM_DP_CAMPOS_DEPEND
+        DEP_VALIDO_FILHO_IRRF = 46
+        DEP_VALIDO_FILHO_SF = 47
+    End Enum
+
+    ''' <summary>The griTipoBanco of this form's saved queries: its iTipoForm, as f77ExpColaboradores keeps its own under 30.</summary>
+    Private Enum eTipoInformacao
+        eIAPessoaDependente = 20
+    End Enum
+
+    ' CRTBAR2 buttons clicked after a saved query is deleted or saved (f77ExpColaboradores clicks 7 and 1).
+    Private Const FRM_CONS As Short = 7
+    Private Const FRM_SALVA As Short = 1
+
     Private iIdxBanco As Short
     Private iIdxFolha As Short
     Private iIdxRubri As Short

@@ -25,6 +25,18 @@ Partial Friend Class f77HistoricoMultAmbTrab
 
     ' Indica em que modo esta a edicao alteracao 0, inclusao 1
     Private iModoEdicao As Short
+    Private Const crEnumEdicao As Short = 0
+    Private Const crEnumInclusao As Short = 1
+
+    ' Colunas da grid, na ordem em que sMostraGrid as preenche (EDITA e EXCLUI leem 0, 1, 3 e 4)
+    Private Const crEnumGRDCotCodEmpresa As Short = 0
+    Private Const crEnumGRDCotNomeFilial As Short = 1
+    Private Const crEnumGRDCotNomeColab As Short = 2
+    Private Const crEnumGRDCotDscLotacao As Short = 3
+    Private Const crEnumGRDCotHistDtInicio As Short = 4
+    Private Const crEnumGRDCotHistDtFim As Short = 5
+    Private Const crEnumGRDCotHistCodGPS As Short = 6
+    Private Const crEnumGRDCotCodPessoa As Short = 7
 
     '----------------------------
     ' Chave para a tabela Historico Multiambiente de Trabalho 

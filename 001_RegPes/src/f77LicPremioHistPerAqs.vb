@@ -8,6 +8,11 @@ Partial Friend Class f77LicPremioHistPerAqs
 	Private oHstLG As New oHistLicPremioGozo
 	Private oProgLP As New o77LicPremioProgramacao
     Private lsUsrPrivInd As String = ""
+	' P_ModoOperacao for f77LicPremioHistPerAqsEdita: 0 edits the chosen record, any other value inserts.
+	Private Enum ModoAcesso
+		macAlterar = 0
+		macIncluir = 1
+	End Enum
 
 	<System.Diagnostics.DebuggerNonUserCode()> _
 	Public Sub New()

@@ -69,6 +69,7 @@ Partial Friend Class fImporta
         Me.ChkHLot = New VBLibrary.VB6CheckBox
         Me.ChkHMovim = New VBLibrary.VB6CheckBox
         Me.CmdImporta = New VBLibrary.VB6CommandButton
+        Me.ChkContinua = New VBLibrary.VB6CheckBox
         Me.CRTBAR1 = New CRToolBar80.CRTBAR
         Me.frDirOrigem.SuspendLayout
         Me.Frame2.SuspendLayout
@@ -343,6 +344,14 @@ Partial Friend Class fImporta
         Me.CmdImporta.UseVisualStyleBackColor = False
         Me.CmdImporta.Visible = False
         '
+        'ChkContinua
+        '
+        Me.ChkContinua.Location = New System.Drawing.Point(8, 282)
+        Me.ChkContinua.Name = "ChkContinua"
+        Me.ChkContinua.Size = New System.Drawing.Size(300, 17)
+        Me.ChkContinua.TabIndex = 21
+        Me.ChkContinua.Text = "Continua a importação após erro de validação"
+        '
         'CRTBAR1
         '
         Me.CRTBAR1.Align = VBLibrary.VBRUN.AlignConstants.vbAlignTop
@@ -366,6 +375,7 @@ Partial Friend Class fImporta
         Me.Controls.Add(Me.frDirOrigem)
         Me.Controls.Add(Me.frArqImportados)
         Me.Controls.Add(Me.CmdImporta)
+        Me.Controls.Add(Me.ChkContinua)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Location = New System.Drawing.Point(3, 22)
         Me.MaxButton = False

@@ -9,6 +9,7 @@ Partial Class fImporta
     Public WithEvents ChkHFerias As VBLibrary.VB6CheckBox
     Public WithEvents ChkHLot As VBLibrary.VB6CheckBox
     Public WithEvents ChkHMovim As VBLibrary.VB6CheckBox
+    Public WithEvents ChkContinua As VBLibrary.VB6CheckBox
     Public WithEvents CmdImporta As VBLibrary.VB6CommandButton
     Public WithEvents CRTBAR1 As CRToolBar80.CRTBAR
 End Class

@@ -6,6 +6,28 @@ Class o77BaixadaDet
    '** Variaveis da classe
    Private Const ctObj = "o77BaixadaDet"
 
+   '** Codigos usados pela classe: Retorno (0 ok, 1 fim do set, 2 erro, como as demais classes),
+   '** estilo e registro em log das mensagens de CR_ExibeErros, e o modo de Salva (1 inclui, 0 altera)
+   Private Enum eCodRetorno
+      RET_SEM_ERROS = 0
+      RET_EOF = 1
+      RET_ERROS = 2
+   End Enum
+
+   Private Enum eLevelErrors
+      ERRO_BANCO = 16
+   End Enum
+
+   Private Enum eLogErrors
+      LOG_NAO = 0
+      LOG_SIM = 1
+   End Enum
+
+   Private Enum eModo
+      MODO_EDICAO = 0
+      MODO_NOVO = 1
+   End Enum
+
    '** Variaveis de Chave Existe e BuscaChave
    Private mChaveExiste As Boolean = False
    Private mBuscaChave As Boolean = False

@@ -25,8 +25,8 @@ Namespace CRLib80
     End Module
 
     Public Enum crEnumClasseBD
-        crMSAccess = 0
-        crOracle = 1
+        crMSAccess = 0 : IsAccess = 0
+        crOracle = 1 : IsOracle = 1
         crMSSQLServer = 2
         crDB2 = 3
         crAdabas = 4

@@ -53,5 +53,17 @@ Namespace CRLibMatric
         Public Const crTodos As CRSelMat80.crEnumUltimaSituacao = CRSelMat80.crEnumUltimaSituacao.crTodos
         Public Const crTodas As CRSelMat80.crEnumUltimaSituacao = CRSelMat80.crEnumUltimaSituacao.crTodas
         Public Const crUltimaSituacao As CRSelMat80.crEnumUltimaSituacao = CRSelMat80.crEnumUltimaSituacao.crUltimaSituacao
+        Public Const cr_novo As CRToolBar80.crEnumTBBotoes = CRToolBar80.crEnumTBBotoes.cr_novo
+        Public Const cr_inclui As CRToolBar80.crEnumTBBotoes = CRToolBar80.crEnumTBBotoes.cr_inclui
+        Public Const cr_salva As CRToolBar80.crEnumTBBotoes = CRToolBar80.crEnumTBBotoes.cr_salva
+        Public Const cr_recupera As CRToolBar80.crEnumTBBotoes = CRToolBar80.crEnumTBBotoes.cr_recupera
+        Public Const crBTList As CRToolBar80.crEnumTBBotoes = CRToolBar80.crEnumTBBotoes.crBTList
+        Public Const crBTSave As CRToolBar80.crEnumTBBotoes = CRToolBar80.crEnumTBBotoes.crBTSave
+        Public Const cr_habilitado As CRToolBar80.crEnumTBBotaoStatus = CRToolBar80.crEnumTBBotaoStatus.cr_habilitado
+        Public Const cr_desabilitado As CRToolBar80.crEnumTBBotaoStatus = CRToolBar80.crEnumTBBotaoStatus.cr_desabilitado
+        Public Const crSemRestEmpresa As CRSegMgr80.cr_Base.crEnumTipoRestricao = CRSegMgr80.cr_Base.crEnumTipoRestricao.crSemRestEmpresa
+        Public Const crOK As CRCadPes80.crEnumRetornoSet = CRCadPes80.crEnumRetornoSet.crOK
+        ''' <summary>The action of CRRelMgr80's Action that runs the report (the forms call Action(1)).</summary>
+        Public Const crAbrirEngine As Integer = 1
     End Module
 End Namespace

@@ -14,7 +14,7 @@ Namespace CRPLst80
         SimpleList = 1 : crEnumPLNormal = 1 : PLCaracteristica = 1 : crTipoCarac = 1 : crPickListAmbos = 1 : crPickListCarac = 1
         crPLSQLPadrao = 1 : crPickListTipo2 = 1 : CR_CODDESC = 1 : crPLTLista = 1 : crPickPadrao = 1 : PlstClassica = 1
         crPkListPadrao = 1 : plPickList = 1 : crLkUp = 1 : crPLOutros = 1 : crPLTDescricao = 1 : crEnumNenhumPL = 1
-        crTPLcompleta = 1 : crPicklist = 1 : PLST_TABELA_TIPO = 1
+        crTPLcompleta = 1 : crPicklist = 1 : PLST_TABELA_TIPO = 1 : PICK_BUSCA = 1
     End Enum
 
     ''' <summary>

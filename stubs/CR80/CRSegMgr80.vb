@@ -22,7 +22,7 @@ Namespace CRSegMgr80
         crPrivExclui = 3 : crExcluir = 3 : csExcluir = 3 : crApaga = 3 : privExclusao = 3 : prvExclusao = 3
         prvExcluir = 3 : crExclusão = 3 : Exclusao = 3 : crPrivExclusao = 3 : crPrivExcluir = 3
         crPrivCriarEditarExcluir = 3 : crPrivInclAltDel = 3 : crPrivConsIncExc = 3 : crPrvExclusao = 3
-        Priv_Exclui = 3 : crTPrv_Excl_Dir = 3 : iPodeExcluir = 3 : crExclusao = 3
+        Priv_Exclui = 3 : crTPrv_Excl_Dir = 3 : iPodeExcluir = 3 : crExclusao = 3 : cr_exclui = 3
 
         crPrivImpressao = 4 : crPrivImprime = 4 : crImprimir = 4 : crPrivImprimir = 4 : CRSEG_IMPRIMIR = 4
         prImprime = 4 : csImprimir = 4 : crImprime = 4 : privImpressao = 4 : prvImpressao = 4 : crRelatórios = 4
@@ -35,6 +35,18 @@ Namespace CRSegMgr80
         Public Const crPrivAltera As crEnumPrivilegios = crEnumPrivilegios.crPrivAltera
         Public Const crPrivExclui As crEnumPrivilegios = crEnumPrivilegios.crPrivExclui
         Public Const crPrivImpressao As crEnumPrivilegios = crEnumPrivilegios.crPrivImpressao
+        Public Const crPrvInclusao As crEnumPrivilegios = crEnumPrivilegios.crPrvInclusao
+        Public Const Priv_Inclui As crEnumPrivilegios = crEnumPrivilegios.Priv_Inclui
+        Public Const crAlteracao As crEnumPrivilegios = crEnumPrivilegios.crAlteracao
+        Public Const cr_altera As crEnumPrivilegios = crEnumPrivilegios.cr_altera
+        Public Const crPrvExclusao As crEnumPrivilegios = crEnumPrivilegios.crPrvExclusao
+        Public Const Priv_Exclui As crEnumPrivilegios = crEnumPrivilegios.Priv_Exclui
+        Public Const crExclusao As crEnumPrivilegios = crEnumPrivilegios.crExclusao
+        ' fDirSind also passes cr_exclui to CR_SetBotao: 3 is the EXCLUI button too.
+        Public Const cr_exclui As crEnumPrivilegios = crEnumPrivilegios.cr_exclui
+        Public Const crPrvImpressao As crEnumPrivilegios = crEnumPrivilegios.crPrvImpressao
+        Public Const crImpressao As crEnumPrivilegios = crEnumPrivilegios.crImpressao
+        Public Const cr_imprime As crEnumPrivilegios = crEnumPrivilegios.cr_imprime
     End Module
 
     Public Enum crEnumModoBusca

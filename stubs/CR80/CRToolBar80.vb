@@ -7,18 +7,18 @@ Namespace CRToolBar80
     ''' </summary>
     Public Enum crEnumTBBotoes
         crTBIncluir = 1 : crTBInclui = 1 : tbIncluir = 1 : tbInclui = 1 : tbbInclui = 1 : tbrInclui = 1 : botao_Inclui = 1
-        crTBIncluiBtn = 1 : crToolBarBotaoNew = 1 : tbBotaoNovo = 1 : CR_TBinclui = 1 : csIncluir = 1
+        crTBIncluiBtn = 1 : crToolBarBotaoNew = 1 : tbBotaoNovo = 1 : CR_TBinclui = 1 : csIncluir = 1 : cr_novo = 1
         crTBEdita = 2 : crTBModificar = 2 : crBotModifica = 2 : crBotEDITA = 2 : tbAlterar = 2 : TBBotaoAlterar = 2 : tbEdita = 2
         tbbAltera = 2 : tbrEdita = 2 : botao_Edita = 2 : crTBEditaBtn = 2 : crToolBarBotaoEdit = 2 : tbBotaoEdita = 2
-        crtbrEditar = 2 : csEditar = 2 : CR77_Edita = 2 : crTBAltera = 2 : crEditar = 2 : crTBTeclaEdita = 2
+        crtbrEditar = 2 : csEditar = 2 : CR77_Edita = 2 : crTBAltera = 2 : crEditar = 2 : crTBTeclaEdita = 2 : cr_inclui = 2 : crBTSave = 2
         crTBExclui = 3 : tbExclui = 3 : tbExcluir = 3 : tbbExclui = 3 : tbrExclui = 3 : botao_Exclui = 3 : crTBExcluiBtn = 3
-        crToolBarBotaoDelete = 3 : cr_tbExcluir = 3 : CR77_Exclui = 3
+        crToolBarBotaoDelete = 3 : cr_tbExcluir = 3 : CR77_Exclui = 3 : cr_exclui = 3
         crTBSalva = 4 : crTBGravar = 4 : crTBBotaoGravar = 4 : tbGravar = 4 : csSalvar = 4 : tbSalva = 4 : tbBotaoSalva = 4
-        Salva = 4 : crBotSALVA = 4 : tbbSalva = 4 : cr_tbGravar = 4 : CR_TBsalva = 4 : crTBGravaSair = 4 : TBB6 = 4 : crSalvar = 4
+        Salva = 4 : crBotSALVA = 4 : tbbSalva = 4 : cr_tbGravar = 4 : CR_TBsalva = 4 : crTBGravaSair = 4 : TBB6 = 4 : crSalvar = 4 : cr_salva = 4
         crTBCancela = 5 : crTBBotaoDesfazer = 5 : tbrCancela = 5 : csCancelar = 5 : TBBotaoCancelar = 5 : tbDesfaz = 5
         tbCancela = 5 : crToolBarBotaoCancel = 5 : botao_Cancelar = 5 : tbCancelar = 5 : crTBEsvaziaBtn = 5 : tbLimpar = 5
         crTBLimpa = 5 : crBotPrxReg = 5 : toBTRegAnt = 5 : crTBTeclaF8 = 5 : crtbrConsultar = 5 : crTBConsulta = 5
-        tbbFechar = 5 : crCancelar = 5
+        tbbFechar = 5 : crCancelar = 5 : cr_recupera = 5 : crBTList = 5
         TBBotaoAtualizar = 6 : tbrRefresh = 6 : cr_tbListar = 6 : CR_TB_EXIBIR = 6
         botao_Imprime = 7 : crTBImprimeBtn = 7 : crToolBarBotaoPrint = 7 : CR_TBimprime = 7 : tbImprimir = 7 : CR77_Imprime = 7
         crTBImprime = 7 : tbExecuta = 7 : crTBConsultar = 7 : crTBProcuraCandidato = 7
@@ -31,11 +31,11 @@ Namespace CRToolBar80
         crTBBotaoHabilitado = 1 : crHabilitado = 1 : TBBotaoStatusDisponivel = 1 : CR_TB_HABILITA = 1 : botao_Habilitado = 1
         crTBBotaoEnabled = 1 : tbrAtivo = 1 : crTBStatusHabilitado = 1 : tbsHabilitado = 1 : tbBtnHabilitado = 1
         tbBotaoPermitido = 1 : cr_Normal = 1 : CR_TBenabled = 1 : Ativa = 1 : crTBHabilitado = 1 : CRTB_VISIBLE = 1
-        tbBotaoOK = 1 : crTBBotaoAtivado = 1 : crTBEstBotão_Normal = 1 : CR_TB_HABILITADO = 1
+        tbBotaoOK = 1 : crTBBotaoAtivado = 1 : crTBEstBotão_Normal = 1 : CR_TB_HABILITADO = 1 : cr_habilitado = 1
         tbrInativo = 2 : tbsDesabilitado = 2 : botao_Desabilitado = 2 : crTBBotaoDisabled = 2 : TBBotaoStatusIndisponivel = 2
         tbBtnDesabilitado = 2 : crTBStatusDesabilitado = 2 : CR_TB_BLOQ = 2 : CR_TBdisabled = 2 : crDesabilitado = 2
         crTBBloqueado = 2 : tbBotaoDesativado = 2 : Inativa = 2 : crTBdesabilitado = 2 : crTBBotaoDesativado = 2
-        CR_TB_DESABILITADO = 2
+        CR_TB_DESABILITADO = 2 : cr_desabilitado = 2
     End Enum
 
     Public Class CRTBAR

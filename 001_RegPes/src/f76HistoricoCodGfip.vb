@@ -1,0 +1,203 @@
+Imports VBLibrary
+
+''' <summary>
+''' Reg. Legais > Históricos > Códigos GFIP/eSocial: the GFIP and eSocial codes of the worker chosen in
+''' the selector, each from a date (HIST_COD_GFIP through o76HistoricoCodGfip, the class fMovimento
+''' writes the history with), listed, added, edited and deleted as f76HistoricoAfastamentosNv does.
+''' MDIRegPes hands the help topic (HelpID) and the user's privileges (Privilegios) before Show.
+''' </summary>
+Partial Friend Class f76HistoricoCodGfip
+    Inherits VB6Form
+
+    Private oHstGfip As New o76HistoricoCodGfip
+    Private Report1 As New CRRelMgr80.CRGerenciadorRelatorios
+    ''' <summary>1 while a new code is being added, 0 while the one of date P_hdcData is edited.</summary>
+    Private liModoEdicao As Short
+    Private lCodPessoa As Integer = -1
+
+    Public Property HelpID() As Integer
+        Get
+            Return HelpContextID
+        End Get
+        Set(ByVal value As Integer)
+            HelpContextID = value
+        End Set
+    End Property
+
+    Public Property Privilegios() As String = ""
+
+    Private Sub Form_Load() Handles MyBase.Load
+        Me.Icon = CR77LibView.FMDI.Icon
+        Me.Top = 45
+        Me.Left = 45
+        CRTBAR1.CR_MostraTitulo(CR77LibLogin.HSIS.MostraTituloTBar)
+        CRTBAR1.CR_SetBarra("2222202")
+        Report1 = New CRRelMgr80.CRGerenciadorRelatorios
+        Call CR77LibRelats.CR_s77SetRPreviewDim(Report1, Me.Caption)
+        oHstGfip.BD = CR77LibLogin.HSIS.BDConexao
+        oHstGfip.TipoBanco = CR77LibLogin.HSIS.BDClasse
+        sPreparaGrid(grCot, {"Data", "Categoria", "Classe Contrib.", "Ocorrência", "Categ. eSocial", "Grau Exp."}, {1200, 900, 1200, 1000, 1200, 900})
+        With MATRIC
+            .Cadastro = crTFAtivos
+            .Pessoa = crTPColaborador
+            .Situacao = crSitNaoDefinido
+            .Candidato = 0
+            .PermiteSelecao = True
+        End With
+        If CR_fStartMATRIC(CRMATR1) = False Then VB6Methods.Unload6(Me)
+    End Sub
+
+    Private Sub CRMATR1_Erro(ByVal CodErro As Integer, ByVal Descricao As String, ByVal Onde As String, ByVal Tipo As Short) Handles CRMATR1.Erro
+        Call CR77Lib.oErr.CR_ExibeErros(CodErro, Descricao, 16, Onde, Tipo)
+    End Sub
+
+    Private Sub CRMATR1_Resposta(ByVal Status As Boolean) Handles CRMATR1.Resposta
+        If Status Then
+            lCodPessoa = CRMATR1.CR_oCodPessoa
+            A_ADM.P_hdcNroFilial = CRMATR1.CR_oNroFilial
+            A_ADM.P_hdcNroMatricula = CRMATR1.CR_oMatricula
+            A_ADM.P_hdcCodAgrupMatr = CRMATR1.CR_oCodAgrupMatr
+            sMostraGrid()
+        Else
+            lCodPessoa = -1
+            sPreparaGrid(grCot, {"Data", "Categoria", "Classe Contrib.", "Ocorrência", "Categ. eSocial", "Grau Exp."}, {1200, 900, 1200, 1000, 1200, 900})
+            CRTBAR1.CR_SetBarra("2222202")
+            MATRIC.Candidato = 0
+            CR_fStartMATRIC(CRMATR1)
+        End If
+    End Sub
+
+    Private Sub sMostraGrid()
+        Dim iLin As Integer = 1
+        grCot.Rows = 1
+        grCot.Rows = 2
+        With oHstGfip
+            .CodPessoa = lCodPessoa
+            .TotalSet = True
+            .MontaSet()
+            Do While .Retorno = 0
+                grCot.Rows = iLin + 2
+                grCot.TextMatrix(iLin, 0) = fTextoCampo(.DataCodigo)
+                grCot.TextMatrix(iLin, 1) = .CategTrab
+                grCot.TextMatrix(iLin, 2) = .ClasseContrib
+                grCot.TextMatrix(iLin, 3) = .Ocorrencia
+                grCot.TextMatrix(iLin, 4) = .ESCodCateg
+                grCot.TextMatrix(iLin, 5) = .ESGrauExp
+                iLin = iLin + 1
+                .LeProximo()
+            Loop
+        End With
+        CRTBAR1.CR_SetBarra("1222201")
+    End Sub
+
+    Private Sub grCot_Click() Handles grCot.Click
+        If Trim(grCot.TextMatrix(grCot.Row, 0)) = "" Then
+            CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
+        Else
+            A_ADM.P_hdcData = grCot.TextMatrix(grCot.Row, 0)
+            CRTBAR1.CR_SetBarra("1112101")
+        End If
+    End Sub
+
+    Private Sub grCot_DblClick() Handles grCot.DblClick
+        grCot_Click()
+        If Trim(grCot.TextMatrix(grCot.Row, 0)) <> "" Then CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBEdita)
+    End Sub
+
+    Private Sub CRTBAR1_Clicado(ByVal Button As VB6Button) Handles CRTBAR1.Clicado
+        On Error GoTo Trata_Erro
+        Select Case Button.Key
+            Case "SAI"
+                VB6Methods.Unload6(Me)
+                Exit Sub
+            Case "INCLUI", "EDITA"
+                If lCodPessoa <= 0 Then Exit Sub
+                If Not CR77Lib.CR_f76ChecaUsrPriv(Privilegios, CRSegMgr80.crEnumPrivilegios.Edicao, 0) Then Exit Sub
+                liModoEdicao = IIf(Button.Key = "INCLUI", 1, 0)
+                txeData.Text = "" : txCategTrab.Text = "" : txClasseContrib.Text = "" : txOcorrencia.Text = "" : txESCodCateg.Text = "" : txESGrauExp.Text = ""
+                If liModoEdicao = 0 Then
+                    With oHstGfip
+                        .CodPessoa = lCodPessoa
+                        .DataCodigo = A_ADM.P_hdcData
+                        If .BuscaChave() Then
+                            txeData.Text = Replace(fTextoCampo(.DataCodigo), "/", "")
+                            txCategTrab.Text = .CategTrab
+                            txClasseContrib.Text = .ClasseContrib
+                            txOcorrencia.Text = .Ocorrencia
+                            txESCodCateg.Text = .ESCodCateg
+                            txESGrauExp.Text = .ESGrauExp
+                        End If
+                    End With
+                End If
+                txeData.Enabled = (liModoEdicao = 1)
+                frEdicao.Text = IIf(liModoEdicao = 1, "Inclusão", "Edição")
+                frEdicao.Visible = True
+                grCot.Enabled = False
+                CRMATR1.CR_iBloqueado = True
+                CRTBAR1.CR_SetBarra("2221101")
+            Case "EXCLUI"
+                If Not CR77Lib.CR_f76ChecaUsrPriv(Privilegios, CRSegMgr80.crEnumPrivilegios.Exclusao, 0) Then Exit Sub
+                If CR77Lib.oErr.CR_ExibeErros(12, "", vbQuestion + vbYesNo + vbDefaultButton2, "Confirmação", 1) = vbNo Then Exit Sub
+                With oHstGfip
+                    .CodPessoa = lCodPessoa
+                    .DataCodigo = A_ADM.P_hdcData
+                    .Exclui()
+                    If .Retorno = 0 Then
+                        CR77Lib.oAudit.CR_Registra("Hist. Cód. GFIP/Exclui/Matr.: " & A_ADM.P_hdcNroMatricula & " - " & A_ADM.P_hdcData)
+                        CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
+                    End If
+                End With
+            Case "SALVA"
+                If IsDBNull(fDataSql(txeData.FormattedText)) Then
+                    CR77Lib.oErr.CR_Msg(22, vbCritical, "Crítica")
+                    Exit Sub
+                End If
+                If Trim(txCategTrab.Text) = "" And Trim(txESCodCateg.Text) = "" Then
+                    CR77Lib.oErr.CR_Msg(13, vbCritical, "Crítica")
+                    txCategTrab.SetFocus()
+                    Exit Sub
+                End If
+                With oHstGfip
+                    .CodPessoa = lCodPessoa
+                    .DataCodigo = txeData.FormattedText
+                    .BuscaChave()
+                    .CategTrab = Trim(txCategTrab.Text)
+                    .ClasseContrib = Trim(txClasseContrib.Text)
+                    .Ocorrencia = Trim(txOcorrencia.Text)
+                    .ESCodCateg = Trim(txESCodCateg.Text)
+                    .ESGrauExp = Trim(txESGrauExp.Text)
+                    .CodEmpresa = CR77LibLogin.HSIS.CodEmpresa
+                    .NroFilial = A_ADM.P_hdcNroFilial
+                    .NroMatrExterno = A_ADM.P_hdcNroMatricula
+                    .NroRegistro = CR77Lib.oModObj.CR_fGetNroRegistro(lCodPessoa)
+                    .Salva(liModoEdicao)
+                    If .Retorno = 15 Then
+                        CR77Lib.oErr.CR_Msg(15, vbCritical, "Salva")
+                    ElseIf .Retorno = 0 Then
+                        CR77Lib.oAudit.CR_Registra("Hist. Cód. GFIP/" & IIf(liModoEdicao = 1, "Inclui", "Edita") & "/Matr.: " & A_ADM.P_hdcNroMatricula & " - " & txeData.FormattedText)
+                        CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
+                    End If
+                End With
+            Case "CANCELA"
+                frEdicao.Visible = False
+                grCot.Enabled = True
+                CRMATR1.CR_iBloqueado = False
+                liModoEdicao = 0
+                If lCodPessoa > 0 Then sMostraGrid()
+            Case "IMPRIME"
+                If Not CR77Lib.CR_f76ChecaUsrPriv(Privilegios, CRSegMgr80.crEnumPrivilegios.Impressao, 0) Then Exit Sub
+                MousePointer = VBRUN.MousePointerConstants.vbHourglass
+                Report1.LogOnServer(CR77Lib.CR_oRegConexao.FonteDados, CR77Lib.CR_oRegConexao.UserID, CR77Lib.CR_oRegConexao.UserPWD)
+                Report1.SelectionFormula = "{HIST_COD_GFIP.hcgCodPessoa} = " & lCodPessoa
+                Report1.SetFormula("NomEmpr = '" & CR77LibLogin.HSIS.NomeEmpresa & "'", 1)
+                Report1.ReportFileName = CR77Lib.CR_f76MontaNomeExterno("rahsgf", False, 0)
+                If Not Report1.Action(1) Then CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, vbCritical, "Impressão", 0)
+        End Select
+Fim:
+        MousePointer = VBRUN.MousePointerConstants.vbDefault
+        Exit Sub
+Trata_Erro:
+        CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, vbCritical, "Operação", 0)
+        Resume Fim
+    End Sub
+End Class

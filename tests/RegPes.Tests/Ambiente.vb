@@ -1,0 +1,114 @@
+Imports System.Linq
+Imports RegPes
+
+''' <summary>
+''' What the tests share: the settings the installer writes (in the registry of MONO_REGISTRY_PATH),
+''' an open session on the project's database, and answers to the dialogs a path shows.
+''' </summary>
+Friend Module Ambiente
+
+    ''' <summary>Writes the installer's settings for a version, as start-regpes.sh does, with the project's database.</summary>
+    Sub GravaConfiguracao(ByVal versao As String)
+        Dim raiz As String = IO.Path.Combine(IO.Path.GetTempPath(), "regpes-tests") & IO.Path.DirectorySeparatorChar
+        IO.Directory.CreateDirectory(raiz)
+        Using k = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE\Mitadex\" & versao & "\Aplicativo")
+            k.SetValue("DirSistema", raiz) : k.SetValue("DirTemp", raiz) : k.SetValue("DirComp", raiz)
+            k.SetValue("ConfirmaFechamModulo", "0") : k.SetValue("MostraTituloToolbar", "0")
+        End Using
+        Using k = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE\Mitadex\" & versao & "\Conexao")
+            k.SetValue("DefaultUserID", "ADMIN") : k.SetValue("DSNRelatorios", "")
+            k.SetValue("Servidor", "127.0.0.1") : k.SetValue("Porta", "3307") : k.SetValue("BaseDados", "regpes")
+            k.SetValue("Usuario", "regpes") : k.SetValue("Senha", "regpes")
+        End Using
+    End Sub
+
+    ''' <summary>A session as the start leaves it (configuration, connection, ADMIN logged in, boot-up), without the dialogs.</summary>
+    Sub AbreSessao()
+        If HSIS.BDConexao IsNot Nothing AndAlso HSIS.BDConexao.State = ADODB.ObjectStateEnum.adStateOpen AndAlso CR77Lib.oModObj IsNot Nothing Then Exit Sub
+        HSIS.VERSAO = "8.0" : HSIS.NroModulo = 4
+        GravaConfiguracao(HSIS.VERSAO)
+        Assert.True(CR_f77BuscaConfiguracao())
+        Assert.True(CR_f77AbreConexao(0, False, 0, False, "", ""))
+        HSIS.UsrNome = "ADMIN" : HSIS.UsrNivel = 0
+        Assert.True(CR_f77BootUp())
+    End Sub
+
+    Function Executa(ByVal sql As String) As ADODB.Recordset
+        Return HSIS.BDConexao.Execute(sql)
+    End Function
+
+End Module
+
+''' <summary>Answers the dialogs of a path in order: each step waits for its window, then acts on it.</summary>
+Friend Class Respondedor
+    Private ReadOnly mPassos As New Queue(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
+    Private WithEvents mTimer As New Timer With {.Interval = 100}
+    Private mEspera As Integer
+    ''' <summary>The titles of the windows answered, in order.</summary>
+    Public ReadOnly Vistos As New List(Of String)
+
+    Public Function Quando(ByVal condicao As Func(Of Form, Boolean), ByVal acao As Action(Of Form)) As Respondedor
+        mPassos.Enqueue(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(condicao, acao))
+        mTimer.Start()
+        Return Me
+    End Function
+
+    Public ReadOnly Property Pendentes As Integer
+        Get
+            Return mPassos.Count
+        End Get
+    End Property
+
+    Private Sub mTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles mTimer.Tick
+        If mPassos.Count = 0 Then mTimer.Stop() : Exit Sub
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            If f.Visible AndAlso mPassos.Peek().Key(f) Then
+                mEspera = 0
+                Vistos.Add(f.Text)
+                mPassos.Dequeue().Value.Invoke(f)
+                Exit Sub
+            End If
+        Next
+        ' A window that is not the one awaited is closed after 10 s, so a test fails instead of hanging.
+        mEspera += 1
+        If mEspera > 100 Then
+            mEspera = 0
+            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                If f.Modal Then Vistos.Add("(fechada) " & f.Text & " " & Texto(f)) : f.Close()
+            Next
+        End If
+    End Sub
+
+    ''' <summary>What a message box says (Mono keeps it in a field of its form).</summary>
+    Private Shared Function Texto(ByVal f As Form) As String
+        Dim campo = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Return If(campo Is Nothing, "", CStr(campo.GetValue(f)))
+    End Function
+
+    Public Shared Function Mensagem(ByVal titulo As String) As Func(Of Form, Boolean)
+        Return Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Text = titulo
+    End Function
+
+    Public Shared Function Janela(ByVal titulo As String) As Func(Of Form, Boolean)
+        Return Function(f) f.GetType().Name <> "MessageBoxForm" AndAlso f.Text = titulo
+    End Function
+
+    Public Shared Function Clica(ByVal botao As String) As Action(Of Form)
+        Return Sub(f)
+                   If f.GetType().Name = "MessageBoxForm" Then
+                       f.Controls.OfType(Of Button)().First().PerformClick()
+                   Else
+                       DirectCast(f.Controls.Find(botao, True).First(), Button).PerformClick()
+                   End If
+               End Sub
+    End Function
+
+    ''' <summary>Types the user and password in the login dialog and presses OK.</summary>
+    Public Shared Function Entra(ByVal usuario As String, ByVal senha As String) As Action(Of Form)
+        Return Sub(f)
+                   f.Controls.Find("txUsuario", True).First().Text = usuario
+                   f.Controls.Find("txSenha", True).First().Text = senha
+                   DirectCast(f.Controls.Find("cmdOK", True).First(), Button).PerformClick()
+               End Sub
+    End Function
+End Class
