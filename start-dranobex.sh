@@ -7,7 +7,8 @@ if [ ! -f "$exe" ] || [ -n "$(find "$root/002_DranoBex/src" "$root/stubs" -path 
      \( -name '*.vb' -o -name '*.resx' -o -name '*.vbproj' \) -newer "$exe" -print | head -1)" ]; then
   env -u BUILD_OUT dotnet build "$root/002_DranoBex/src/DranoBex.vbproj" -nologo -v q || exit 1
 fi
-export MONO_IOMAP=all MONO_REGISTRY_PATH="$root/.registry"
+# The program is written for a Brazilian Portuguese locale (dd/mm/yyyy dates).
+export LANG=pt_BR.UTF-8 MONO_IOMAP=all MONO_REGISTRY_PATH="$root/.registry"
 mkdir -p "$MONO_REGISTRY_PATH"
 cd "$(dirname "$exe")"
 if [ -z "$DISPLAY" ]; then exec xvfb-run -a mono "$exe" "$@"; fi

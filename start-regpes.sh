@@ -7,7 +7,8 @@ root=$(cd "$(dirname "$0")" && pwd)
 exe="$root/001_RegPes/src/bin/Debug/net48/RegPes.exe"
 "$root/001_RegPes/db/db.sh" start || exit 1
 
-export MONO_IOMAP=all MONO_REGISTRY_PATH="$root/.registry"
+# The program is written for a Brazilian Portuguese locale (dd/mm/yyyy dates).
+export LANG=pt_BR.UTF-8 MONO_IOMAP=all MONO_REGISTRY_PATH="$root/.registry"
 mkdir -p "$MONO_REGISTRY_PATH"
 # The installer's settings, written only where they are missing: HKLM\SOFTWARE\Mitadex\8.0\Aplicativo
 # and ...\8.0\Conexao, with the connection to the project's database beside DefaultUserID and DSNRelatorios.

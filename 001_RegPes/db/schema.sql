@@ -163,6 +163,11 @@ CREATE TABLE CAD_MUNICIPIO (
   Codigo VARCHAR(255),
   Denominacao VARCHAR(255)
 );
+CREATE TABLE CAGEDRES (
+  cadCodDetAssunto VARCHAR(60) NOT NULL,
+  cadDenominacao VARCHAR(255),
+  PRIMARY KEY (cadCodDetAssunto)
+);
 CREATE TABLE CAMPO_USUARIO (
   cusCodPessoa INT NOT NULL,
   cusUsuNroSeql INT NOT NULL,
@@ -185,6 +190,16 @@ CREATE TABLE CARGOCIP (
   PRIMARY KEY (cadCodDetAssunto)
 );
 CREATE TABLE CARGOSIN (
+  cadCodDetAssunto VARCHAR(60) NOT NULL,
+  cadDenominacao VARCHAR(255),
+  PRIMARY KEY (cadCodDetAssunto)
+);
+CREATE TABLE CATEGTRA (
+  cadCodDetAssunto VARCHAR(60) NOT NULL,
+  cadDenominacao VARCHAR(255),
+  PRIMARY KEY (cadCodDetAssunto)
+);
+CREATE TABLE CATTRAES (
   cadCodDetAssunto VARCHAR(60) NOT NULL,
   cadDenominacao VARCHAR(255),
   PRIMARY KEY (cadCodDetAssunto)
@@ -401,6 +416,11 @@ CREATE TABLE ESO_S1050_TAB_HORARIO (
   Exportado VARCHAR(255),
   nroRecibo VARCHAR(255)
 );
+CREATE TABLE ESPECIAL (
+  cadCodDetAssunto VARCHAR(60) NOT NULL,
+  cadDenominacao VARCHAR(255),
+  PRIMARY KEY (cadCodDetAssunto)
+);
 CREATE TABLE ESTADO (
   cadCodDetAssunto VARCHAR(60) NOT NULL,
   cadDenominacao VARCHAR(255),
@@ -448,6 +468,11 @@ CREATE TABLE EXAME_MEDICO_PESSOA (
   expCodPessoa INT,
   expDataExame DATETIME,
   expParecer VARCHAR(255)
+);
+CREATE TABLE FGCAURES (
+  cadCodDetAssunto VARCHAR(60) NOT NULL,
+  cadDenominacao VARCHAR(255),
+  PRIMARY KEY (cadCodDetAssunto)
 );
 CREATE TABLE FICHAFINANC_DETALHE (
   finCaracFolha VARCHAR(255),
@@ -953,6 +978,11 @@ CREATE TABLE MOTAFAES (
   cadDenominacao VARCHAR(255),
   PRIMARY KEY (cadCodDetAssunto)
 );
+CREATE TABLE MOTCONTR (
+  cadCodDetAssunto VARCHAR(60) NOT NULL,
+  cadDenominacao VARCHAR(255),
+  PRIMARY KEY (cadCodDetAssunto)
+);
 CREATE TABLE MOTVOSAI (
   cadCodDetAssunto VARCHAR(60) NOT NULL,
   cadDenominacao VARCHAR(255),
@@ -1328,14 +1358,21 @@ CREATE TABLE PROJETO_ATIVIDADE (
 CREATE TABLE PROJETO_PESSOA (
   pjpCodPessoa INT,
   pjpCodProjeto VARCHAR(255),
-  pjpCompetInicial INT
+  pjpCompetInicial INT,
+  pjpCompetFinal INT,
+  pjpParticipacao DOUBLE,
+  pjpPreponderante SMALLINT,
+  pjpReserva VARCHAR(255)
 );
 CREATE TABLE PROJETO_PESSOA_ATIV (
   pjpCodAtividade VARCHAR(255),
   pjpCodPessoa INT,
   pjpCodProjeto VARCHAR(255),
   pjpCompetFinal INT,
-  pjpCompetInicial INT
+  pjpCompetInicial INT,
+  pjpParticipacao DOUBLE,
+  pjpPreponderante SMALLINT,
+  pjpReserva VARCHAR(255)
 );
 CREATE TABLE PROJETO_PESSOA_ATIV_LOTAC (
   pjpCodAtividade VARCHAR(60) NOT NULL,
@@ -1355,6 +1392,16 @@ CREATE TABLE PROJETO_TIME (
   CodTime VARCHAR(255),
   Denominacao VARCHAR(255),
   Habilitado VARCHAR(255)
+);
+CREATE TABLE RACACOR (
+  cadCodDetAssunto VARCHAR(60) NOT NULL,
+  cadDenominacao VARCHAR(255),
+  PRIMARY KEY (cadCodDetAssunto)
+);
+CREATE TABLE RACAURES (
+  cadCodDetAssunto VARCHAR(60) NOT NULL,
+  cadDenominacao VARCHAR(255),
+  PRIMARY KEY (cadCodDetAssunto)
 );
 CREATE TABLE REL_SAL_CONTRIB (
   rscCmpSalCtbrP1_3 VARCHAR(255),
@@ -1590,6 +1637,7 @@ CREATE TABLE SIS_MODULO (
   NroModulo INT NOT NULL,
   Nome VARCHAR(255),
   VersaoBD VARCHAR(20),
+  ServicePack SMALLINT,
   PRIMARY KEY (NroModulo)
 );
 CREATE TABLE SIS_NIVEL (
@@ -1682,6 +1730,16 @@ CREATE TABLE SOLICITACAO_DEPEND (
   Status SMALLINT,
   TipoDepend VARCHAR(255),
   PRIMARY KEY (CodEmpresa, NroSolicitacao)
+);
+CREATE TABLE TABOCESO (
+  cadCodDetAssunto VARCHAR(60) NOT NULL,
+  cadDenominacao VARCHAR(255),
+  PRIMARY KEY (cadCodDetAssunto)
+);
+CREATE TABLE TABOCOR (
+  cadCodDetAssunto VARCHAR(60) NOT NULL,
+  cadDenominacao VARCHAR(255),
+  PRIMARY KEY (cadCodDetAssunto)
 );
 CREATE TABLE TAB_VERBASMOV (
   vbmCodEmpresa VARCHAR(60) NOT NULL,
@@ -1800,6 +1858,26 @@ CREATE TABLE TIPO_PESSOA (
   tppImpCurriculo SMALLINT,
   PRIMARY KEY (tppCodTipoPessoa)
 );
+CREATE TABLE TPADCAGE (
+  cadCodDetAssunto VARCHAR(60) NOT NULL,
+  cadDenominacao VARCHAR(255),
+  PRIMARY KEY (cadCodDetAssunto)
+);
+CREATE TABLE TPADFGTS (
+  cadCodDetAssunto VARCHAR(60) NOT NULL,
+  cadDenominacao VARCHAR(255),
+  PRIMARY KEY (cadCodDetAssunto)
+);
+CREATE TABLE TPADRAIS (
+  cadCodDetAssunto VARCHAR(60) NOT NULL,
+  cadDenominacao VARCHAR(255),
+  PRIMARY KEY (cadCodDetAssunto)
+);
+CREATE TABLE TPDEFIC (
+  cadCodDetAssunto VARCHAR(60) NOT NULL,
+  cadDenominacao VARCHAR(255),
+  PRIMARY KEY (cadCodDetAssunto)
+);
 CREATE TABLE TPDPESOC (
   cadCodDetAssunto VARCHAR(60) NOT NULL,
   cadDenominacao VARCHAR(255),
@@ -1849,4 +1927,9 @@ CREATE TABLE UNIDADE_NEGOCIO_X_LOTACAO (
   CodEmpresaLotacaoUnidade VARCHAR(255),
   CodLotacao VARCHAR(255),
   CodUnidade VARCHAR(255)
+);
+CREATE TABLE VINCRAIS (
+  cadCodDetAssunto VARCHAR(60) NOT NULL,
+  cadDenominacao VARCHAR(255),
+  PRIMARY KEY (cadCodDetAssunto)
 );

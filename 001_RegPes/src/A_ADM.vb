@@ -30,9 +30,35 @@ Module A_ADM
 	''' are shared by every caller.
 	''' </summary>
 	Public oOpcMgr As New CROpcMgr80.CRGerenciadorOpcoes
-	Public oBaixadaDet As New o77BaixadaDet
-	Public oBaixada As New o77Baixada
-	Public oBaixadaHist As New o77BaixadaHist
+	' VB6 As New: the Baixada screens set these to Nothing when they close and the next screen reads them again.
+	Private mBaixadaDet As o77BaixadaDet, mBaixada As o77Baixada, mBaixadaHist As o77BaixadaHist
+	Public Property oBaixadaDet() As o77BaixadaDet
+		Get
+			If mBaixadaDet Is Nothing Then mBaixadaDet = New o77BaixadaDet
+			Return mBaixadaDet
+		End Get
+		Set(ByVal Value As o77BaixadaDet)
+			mBaixadaDet = Value
+		End Set
+	End Property
+	Public Property oBaixada() As o77Baixada
+		Get
+			If mBaixada Is Nothing Then mBaixada = New o77Baixada
+			Return mBaixada
+		End Get
+		Set(ByVal Value As o77Baixada)
+			mBaixada = Value
+		End Set
+	End Property
+	Public Property oBaixadaHist() As o77BaixadaHist
+		Get
+			If mBaixadaHist Is Nothing Then mBaixadaHist = New o77BaixadaHist
+			Return mBaixadaHist
+		End Get
+		Set(ByVal Value As o77BaixadaHist)
+			mBaixadaHist = Value
+		End Set
+	End Property
 	Public oCadMun As New o77BaixadaMun
 	
 	'Objeto para o cadastro de pessoal

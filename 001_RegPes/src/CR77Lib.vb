@@ -309,6 +309,7 @@ Namespace Global.CR77Lib
 
         ''' <summary>A value read from a field or typed (as the user's culture writes it) as a number; NULL or empty as 0.</summary>
         Public Shared Function CR_fFormataValor(ByVal pValor As Object) As Double
+            If TypeOf pValor Is ADODB.Field Then pValor = CType(pValor, ADODB.Field).Value
             If pValor Is Nothing OrElse IsDBNull(pValor) Then Return 0
             If IsNumeric(pValor) AndAlso Not TypeOf pValor Is String Then Return CDbl(pValor)
             Dim d As Double

@@ -71,9 +71,11 @@ Public Class CR77LibObjetos
         Return CR77LibLogin.HSIS.BDConexao
     End Function
 
-    ''' <summary>The database's name and version ("MariaDB 10.11.x").</summary>
+    ''' <summary>The version of the module's database with its service pack, "8.0 (SP18)" (SIS_MODULO).</summary>
     Public Function CR_f76GetDBVersao() As String
-        Return "MariaDB " & Txt("SELECT VERSION()")
+        Dim oRs As ADODB.Recordset = Rs("SELECT VersaoBD, ServicePack FROM SIS_MODULO WHERE NroModulo = ?", CR77LibLogin.HSIS.NroModulo)
+        If oRs.EOF Then Return ""
+        Return oRs.Fields("VersaoBD").Value & " (SP" & oRs.Fields("ServicePack").Value & ")"
     End Function
 
     ''' <summary>Whether the update service (SIS_CONTROLE_SERVICO) of that number has run for the version.</summary>
@@ -371,6 +373,8 @@ Public Class CR77LibObjetos
             pCombo.ItemData(pCombo.NewIndex) = oRs.Fields("filNroFilial").Value
             oRs.MoveNext()
         Loop
+        ' The first entry comes selected (callers read ItemData(ListIndex); fDSindImp clears it on purpose).
+        If pCombo.ListCount > 0 Then pCombo.ListIndex = 0
     End Sub
 
     Public Function CR_fGetNomeLotacao(ByVal pEmpLotac As String, ByVal pCodLotacao As String) As String

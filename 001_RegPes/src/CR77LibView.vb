@@ -98,12 +98,13 @@ Public Class CR77Calendario
     Public Function CR_GetData(ByVal pData As String) As Object
         Dim d As Date
         Using f As New Form With {.Text = "Calendário", .FormBorderStyle = FormBorderStyle.FixedDialog, .MaximizeBox = False, .MinimizeBox = False,
-                                  .StartPosition = FormStartPosition.CenterScreen, .AutoSize = True, .AutoSizeMode = AutoSizeMode.GrowAndShrink}
+                                  .StartPosition = FormStartPosition.CenterScreen}
             Dim cal As New MonthCalendar With {.Name = "calData", .MaxSelectionCount = 1}
             If Global.CR77Lib.oLib.fData(pData, d) Then cal.SetDate(d)
             Dim ok As New Button With {.Name = "cmdOK", .Text = "OK", .DialogResult = DialogResult.OK, .Dock = DockStyle.Bottom}
             f.Controls.Add(cal) : f.Controls.Add(ok)
             cal.Location = New Drawing.Point(0, 0)
+            f.ClientSize = New Drawing.Size(cal.Width, cal.Height + ok.Height)
             f.AcceptButton = ok
             If f.ShowDialog() <> DialogResult.OK Then Return ""
             Return cal.SelectionStart.Date

@@ -59,7 +59,7 @@ Erro_Exibe:
         Me.Icon = CR77LibView.FMDI.Icon
         Me.Top = 45
         Me.Left = 45
-        lsUsrPrivInd = A_ADM.A_Rec(1).Privilegio ' COLAB
+        lsUsrPrivInd = If(A_ADM.A_Rec Is Nothing, "", A_ADM.A_Rec(1).Privilegio) ' COLAB
         CRTBAR1.CR_MostraTitulo(CR77LibLogin.HSIS.MostraTituloTBar)
         sPreparaGrid(grCot, {"Nro.", "Nome", "Tipo", "Nascimento", "Sexo", "Beneficiário"}, {500, 3400, 1600, 1100, 600, 1000})
     End Sub

@@ -22,7 +22,7 @@ Partial Friend Class f77CadBasico
         Me.Icon = CR77LibView.FMDI.Icon
         Me.Top = 45
         Me.Left = 45
-        lsUsrPrivInd = A_ADM.A_Rec(1).Privilegio ' COLAB
+        lsUsrPrivInd = If(A_ADM.A_Rec Is Nothing, "", A_ADM.A_Rec(1).Privilegio) ' COLAB
         CRTBAR1.CR_MostraTitulo(CR77LibLogin.HSIS.MostraTituloTBar)
         CR77Lib.oModObj.CR_sCarregaFiliais(cbFilial, 2)
         rs = fExecutaSql("SELECT tppCodTipoPessoa, tppDenominacao FROM TIPO_PESSOA WHERE tppHabilitado = 0 OR tppHabilitado IS NULL ORDER BY tppCodTipoPessoa")

@@ -27,7 +27,7 @@ Partial Friend Class f77HistoricoSalarial
         Me.Icon = CR77LibView.FMDI.Icon
         Me.Top = 45
         Me.Left = 45
-        lsUsrPrivInd = A_ADM.A_Rec(18).Privilegio ' HSALARIAL
+        lsUsrPrivInd = CR77Lib.I_PrivHistSal ' HSALARIAL
         CRTBAR1.CR_MostraTitulo(CR77LibLogin.HSIS.MostraTituloTBar)
         CRTBAR1.CR_SetBarra("2222202")
         Report1 = New CRRelMgr80.CRGerenciadorRelatorios

@@ -715,6 +715,8 @@ L0:
                 Exit Sub
 
             Case "INCLUI"
+                ' Form_Load's tab setup clicks it before the lists are filled; nothing to clear yet.
+                If cbESTipoCategoria.ListCount = 0 Then Exit Sub
                 If Not SSTab1.TabEnabled(1) Then
                     If Not CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.Edicao, 0) Then Exit Sub
                     SSTab1.TabEnabled(1) = True

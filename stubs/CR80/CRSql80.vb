@@ -25,7 +25,8 @@ Namespace CRSql80
 
         ''' <summary>
         ''' Outside quoted text: $[text] becomes a quoted literal, %n a number, @date a date literal
-        ''' (day/month/year, with or without a time); an empty % or @ value becomes NULL. pMostraErro
+        ''' (day/month/year, with or without a time); an empty % or @ value becomes NULL. An @ glued to a
+        ''' column name marks the outer side of a join (its JOIN says so already) and is dropped. pMostraErro
         ''' shows a failure in a message box.
         ''' </summary>
         Public Function CR_Traduz(ByVal pSQL As String, ByVal pMostraErro As Boolean) As Boolean
@@ -48,6 +49,8 @@ Namespace CRSql80
                     End If
                     s.Append("'").Append(pSQL.Substring(i + 2, f - i - 2).Replace("'", "''")).Append("'")
                     i = f + 1
+                ElseIf c = "@"c AndAlso i > 0 AndAlso (Char.IsLetterOrDigit(pSQL(i - 1)) OrElse pSQL(i - 1) = "_"c) Then
+                    i += 1
                 ElseIf c = "%"c OrElse c = "@"c Then
                     Dim f As Integer = FimValor(pSQL, i + 1, c = "@"c)
                     Dim v As String = pSQL.Substring(i + 1, f - i - 1).Trim()

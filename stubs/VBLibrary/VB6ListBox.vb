@@ -7,6 +7,7 @@ Namespace VBLibrary
         Public Shadows Event Click()
 
         Private mNewIndex As Integer = -1
+        Private mQuieto As Boolean
 
         ''' <summary>The design-time list and its ItemData.</summary>
         Public WriteOnly Property ItemDataValues() As String
@@ -71,8 +72,17 @@ Namespace VBLibrary
             mNewIndex = VB6ListItem.Add(Items, Item, Index)
         End Sub
 
+        ''' <summary>Removes the item; the items after it keep their selection, as in VB6 (Mono leaves the selected positions behind).</summary>
         Public Sub RemoveItem(ByVal Index As Integer)
+            Dim marcados = SelectedIndices.Cast(Of Integer)().Where(Function(i) i <> Index).Select(Function(i) If(i > Index, i - 1, i)).ToList()
             Items.RemoveAt(Index)
+            If SelectionMode <> SelectionMode.MultiSimple AndAlso SelectionMode <> SelectionMode.MultiExtended Then Exit Sub
+            mQuieto = True
+            ClearSelected()
+            For Each i In marcados
+                SetSelected(i, True)
+            Next
+            mQuieto = False
         End Sub
 
         Public Sub Clear()
@@ -86,7 +96,7 @@ Namespace VBLibrary
 
         Protected Overrides Sub OnSelectedIndexChanged(ByVal e As EventArgs)
             MyBase.OnSelectedIndexChanged(e)
-            If VB6ControlEvents.IsLive(Me) Then RaiseEvent Click()
+            If VB6ControlEvents.IsLive(Me) AndAlso Not mQuieto Then RaiseEvent Click()
         End Sub
     End Class
 End Namespace

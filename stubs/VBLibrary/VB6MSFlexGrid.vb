@@ -333,36 +333,6 @@ Namespace VBLibrary
             Focus()
         End Sub
 
-        ''' <summary>Width in twips, as VB6 code reads and sets it.</summary>
-        Public Shadows Property Width() As Single
-            Get
-                Return VB6Support.PixelsToTwips(MyBase.Width)
-            End Get
-            Set(ByVal value As Single)
-                MyBase.Width = VB6Support.TwipsToPixels(value)
-            End Set
-        End Property
-
-        ''' <summary>Left in twips.</summary>
-        Public Shadows Property Left() As Single
-            Get
-                Return VB6Support.PixelsToTwips(MyBase.Left)
-            End Get
-            Set(ByVal value As Single)
-                MyBase.Left = VB6Support.TwipsToPixels(value)
-            End Set
-        End Property
-
-        ''' <summary>Top in twips.</summary>
-        Public Shadows Property Top() As Single
-            Get
-                Return VB6Support.PixelsToTwips(MyBase.Top)
-            End Get
-            Set(ByVal value As Single)
-                MyBase.Top = VB6Support.TwipsToPixels(value)
-            End Set
-        End Property
-
         ''' <summary>The control the grid sits in; setting it moves the grid there.</summary>
         Public Shadows Property Container() As Control
             Get

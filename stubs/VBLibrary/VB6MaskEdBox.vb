@@ -38,6 +38,16 @@ Namespace VBLibrary
             End Set
         End Property
 
+        ''' <summary>Text: Nothing clears it, as in .NET (Mono's MaskedTextBox fails on it; VB's Replace gives Nothing for "").</summary>
+        Public Overrides Property Text() As String
+            Get
+                Return MyBase.Text
+            End Get
+            Set(ByVal value As String)
+                MyBase.Text = If(value, "")
+            End Set
+        End Property
+
         ''' <summary>VB6 FormattedText: the text as shown without the focus (literals in; prompts unless hidden on leave).</summary>
         Public ReadOnly Property FormattedText() As String
             Get

@@ -30,6 +30,7 @@ Friend Module Ambiente
         Assert.True(CR_f77BuscaConfiguracao())
         Assert.True(CR_f77AbreConexao(0, False, 0, False, "", ""))
         HSIS.UsrNome = "ADMIN" : HSIS.UsrNivel = 0
+        oLogin = New CRLgnMgr80.CRGerenciadorLogin With {.CR_Conexao = HSIS.BDConexao}
         Assert.True(CR_f77BootUp())
     End Sub
 

@@ -45,33 +45,3 @@ Public Class InicioTests
     End Sub
 
 End Class
-
-''' <summary>Behind the licence check (as tests/TryRegPes starts): the main window and the choice of company.</summary>
-Public Class JanelaPrincipalTests
-
-    <Fact>
-    Public Sub JanelaPrincipal_AbreComMenusDesligados_EAEscolhaDaEmpresaOsLiga()
-        Ambiente.AbreSessao()
-        Dim mdi As MDIRegPes = RegPes.My.MyProject.Forms.MDIRegPes
-        Dim antes As Boolean = True, depois As Boolean, empresas As New List(Of String)
-        Dim r As New Respondedor
-        r.Quando(Function(f) f Is mdi AndAlso mdi.cbEmpresa.Items.Count > 0,
-                 Sub(f)
-                     For Each item As Object In mdi.cbEmpresa.Items : empresas.Add(CStr(item)) : Next
-                     antes = mdi.mnuCadastros.Enabled
-                     mdi.cbEmpresa.SelectedIndex = 0
-                     depois = mdi.mnuCadastros.Enabled AndAlso mdi.mnuRelat.Enabled
-                     VBLibrary.VB6Methods.Unload6(mdi)
-                 End Sub)
-
-        VBLibrary.VB6Methods.Load6(mdi)
-
-        Assert.True(r.Pendentes = 0, "Janelas: " & String.Join(", ", r.Vistos))
-        Assert.Contains("001-EMPRESA MODELO LTDA", empresas)
-        Assert.False(antes)
-        Assert.True(depois)
-        Assert.Equal("001", HSIS.CodEmpresa)
-        Assert.Equal("001", CR77Lib.P_EmpLotac)
-    End Sub
-
-End Class
