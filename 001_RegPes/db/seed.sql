@@ -47,7 +47,7 @@ INSERT INTO PESSOA_PESS (pesCodPessoa, pesCandidato, pesNomeExtenso, pesNomeRedu
 VALUES (1, 0, 'JOSE DA SILVA', 'JOSE', 1, 1, '01');
 INSERT INTO MATRICULA_EXTERNA (mteCodPessoa, mteCandidato, mteCodAgrupMatr, mteCodEmpresa, mteNomeExtenso, mteNroFilial, mteNroFilialChave, mteNroMatrExterno, mteUltSituacao)
 VALUES (1, 0, '', '001', 'JOSE DA SILVA', 1, 1, 1, '1');
-INSERT INTO PESSOA_FISICA (pfiCodPessoa, pfiDataNascim, pfiSexo, pfiEstadoCivil, pfiNomeMae) VALUES (1, '1980-05-10', 'M', '1', 'MARIA DA SILVA');
+INSERT INTO PESSOA_FISICA (pfiCodPessoa, pfiDataNascim, pfiSexo, pfiEstadoCivil, pfiNomeMae) VALUES (1, '1980-05-10', '1', '1', 'MARIA DA SILVA');
 INSERT INTO PESSOA_FUNC (pfuCodPessoa, pfuDataAdmissao, pfuCodLotacao) VALUES (1, '2020-01-02', '');
 INSERT INTO PESSOA_FIS_FUNC (pffCodPessoa, pffNroRegistro, pffValorSalario) VALUES (1, 1, 3000);
 INSERT INTO SITUACAO (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'ATIVO'), ('3', 'DESLIGADO');
@@ -126,7 +126,7 @@ INSERT INTO PESSOA_PESS (pesCodPessoa, pesCandidato, pesNomeExtenso, pesNomeRedu
 VALUES (4, 0, 'MARIA OLIVEIRA', 'MARIA', 1, 4, '01');
 INSERT INTO MATRICULA_EXTERNA (mteCodPessoa, mteCandidato, mteCodAgrupMatr, mteCodEmpresa, mteNomeExtenso, mteNroFilial, mteNroFilialChave, mteNroMatrExterno, mteUltSituacao)
 VALUES (4, 0, '', '001', 'MARIA OLIVEIRA', 1, 1, 4, '1');
-INSERT INTO PESSOA_FISICA (pfiCodPessoa, pfiDataNascim, pfiSexo, pfiEstadoCivil) VALUES (4, '1985-09-15', 'F', '1');
+INSERT INTO PESSOA_FISICA (pfiCodPessoa, pfiDataNascim, pfiSexo, pfiEstadoCivil) VALUES (4, '1985-09-15', '0', '1');
 INSERT INTO PESSOA_FUNC (pfuCodPessoa, pfuDataAdmissao, pfuCodLotacao) VALUES (4, '2021-03-01', '01');
 INSERT INTO PESSOA_FIS_FUNC (pffCodPessoa, pffNroRegistro, pffValorSalario, pffCodCargo, pffCodHorario, pffCodSindicato) VALUES (4, 4, 2800, '01', '001', '01');
 INSERT INTO SITUACAO_PESSOA (sitCodPessoa, sitCodSituacao, sitDataInicio) VALUES (4, '1', '2021-03-01');
@@ -165,7 +165,7 @@ INSERT INTO PESSOA_PESS (pesCodPessoa, pesCandidato, pesNomeExtenso, pesNomeRedu
 VALUES (3, 0, 'PEDRO SANTOS', 'PEDRO', 1, 3, '01');
 INSERT INTO MATRICULA_EXTERNA (mteCodPessoa, mteCandidato, mteCodAgrupMatr, mteCodEmpresa, mteNomeExtenso, mteNroFilial, mteNroFilialChave, mteNroMatrExterno, mteUltSituacao)
 VALUES (3, 0, '', '001', 'PEDRO SANTOS', 1, 1, 3, '3');
-INSERT INTO PESSOA_FISICA (pfiCodPessoa, pfiDataNascim, pfiSexo, pfiEstadoCivil) VALUES (3, '1975-02-20', 'M', '1');
+INSERT INTO PESSOA_FISICA (pfiCodPessoa, pfiDataNascim, pfiSexo, pfiEstadoCivil) VALUES (3, '1975-02-20', '1', '1');
 INSERT INTO PESSOA_FUNC (pfuCodPessoa, pfuDataAdmissao, pfuDtInicioContrato, pfuCodLotacao) VALUES (3, '2015-04-01', '2015-04-01', '01');
 INSERT INTO PESSOA_FIS_FUNC (pffCodPessoa, pffNroRegistro, pffValorSalario, pffCodCargo, pffDtRescisao, pffCodMotivoSaida) VALUES (3, 3, 2500, '01', '2019-12-20', '01');
 INSERT INTO SITUACAO_PESSOA (sitCodPessoa, sitCodSituacao, sitDataInicio) VALUES (3, '1', '2015-04-01'), (3, '3', '2019-12-20');
@@ -216,3 +216,8 @@ INSERT INTO CAMPO_USUARIO (cusCodPessoa, cusUsuNroSeql, cusString) VALUES (1, 1,
 -- GPS 1 of company 001, which persons 1 and 4 pay through.
 INSERT INTO GPRS (grpCodEmpresa, grpCodGRPS, grpDenominacao, grpHabilitado) VALUES ('001', '1', 'GPS PADRAO', 0);
 UPDATE PESSOA_FUNC SET pfuCodGRPS = 1 WHERE pfuCodPessoa IN (1, 4);
+-- Relatórios ▸ Exportação ▸ Dependentes (f77ExpDependentes): person 1's daughter, a dependant for income tax and family allowance.
+INSERT INTO TIPBENEF (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'DEPENDENTE');
+INSERT INTO ESTCIVIL (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'SOLTEIRO(A)'), ('2', 'CASADO(A)');
+INSERT INTO DEPENDENTE (depCodPessoa, depNroDepend, depNomeDepend, depDataNascDep, depSexoDepend, depEstadoCivil, depTipoDepend, depTipoBeneficiario, depBeneficiario, depIdFalecimento, depNomeMae)
+VALUES (1, 1, 'ANA DA SILVA', '2015-03-20', '1', '1', '3', 1, 1, 0, 'MARIA SOUZA');

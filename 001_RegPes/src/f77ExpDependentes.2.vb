@@ -288,11 +288,11 @@ Resume Sai_funcao
         z = ""
         pDataAux = Nothing
         With pRs
-            ' The recordset has seven more columns than are exported, so x runs from 0 to Count -
-            ' 8. Field x is paired with item x of lstCampos(1), so the query must return the
-            ' exported columns in that list's order. With 17 fields, x runs from 0 to 9 and ten
-            ' values are written.
-            For x = 0 To (pRs.Fields.Count - 8)
+            ' The recordset has eight more columns than are exported (cmdGera adds them), so x
+            ' runs from 0 to Count - 9. Field x is paired with item x of lstCampos(1), so the query
+            ' must return the exported columns in that list's order. With 18 fields, x runs from 0
+            ' to 9 and ten values are written.
+            For x = 0 To (pRs.Fields.Count - 9)
                 y = lstCampos(1).get_ItemData(x)
                 z = ""
                 Select Case y
