@@ -221,3 +221,6 @@ INSERT INTO TIPBENEF (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'DEPENDENTE
 INSERT INTO ESTCIVIL (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'SOLTEIRO(A)'), ('2', 'CASADO(A)');
 INSERT INTO DEPENDENTE (depCodPessoa, depNroDepend, depNomeDepend, depDataNascDep, depSexoDepend, depEstadoCivil, depTipoDepend, depTipoBeneficiario, depBeneficiario, depIdFalecimento, depNomeMae)
 VALUES (1, 1, 'ANA DA SILVA', '2015-03-20', '1', '1', '3', 1, 1, 0, 'MARIA SOUZA');
+
+-- Cadastro de Pessoal (new person): the last person code handed out, past the seeded people
+INSERT INTO CONTROLE_GLOBAL (ctlUltColab) SELECT MAX(pesCodPessoa) FROM PESSOA_PESS;
