@@ -34,6 +34,37 @@ Friend Module Ambiente
         Assert.True(CR_f77BootUp())
     End Sub
 
+    ''' <summary>Opens the main window as the start does, chooses the seed's company (which turns the menus on) and
+    ''' runs the step inside its message loop; then Sair. The program loads the main window once; A_ADM's
+    ''' options manager, which its Unload lets go, is made anew as VB6's "As New" did.</summary>
+    Sub NaJanelaPrincipal(ByVal passo As Action(Of MDIRegPes))
+        AbreSessao()
+        If A_ADM.oOpcMgr Is Nothing Then A_ADM.oOpcMgr = New CROpcMgr80.CRGerenciadorOpcoes
+        Dim mdi = RegPes.My.MyProject.Forms.MDIRegPes
+        Dim erro As Exception = Nothing
+        Dim r As New Respondedor
+        r.Quando(Function(f) f Is mdi AndAlso mdi.cbEmpresa.Items.Count > 0,
+                 Sub(f)
+                     Try
+                         Assert.Contains("001-EMPRESA MODELO LTDA", mdi.cbEmpresa.Items.Cast(Of Object)().Select(Function(x) CStr(x)))
+                         Assert.False(mdi.mnuCadastros.Enabled OrElse mdi.mnuRelat.Enabled)
+                         mdi.cbEmpresa.SelectedIndex = 0
+                         Assert.True(mdi.mnuCadastros.Enabled AndAlso mdi.mnuRelat.Enabled)
+                         Assert.Equal("001", HSIS.CodEmpresa)
+                         Assert.Equal("001", CR77Lib.P_EmpLotac)
+                         passo(mdi)
+                     Catch ex As Exception
+                         erro = ex
+                     End Try
+                     ' Sair, from the message loop as a user's click comes: it ends the main window and the loop.
+                     mdi.BeginInvoke(New Action(Sub() mdi.mnuArqOpc_006.PerformClick()))
+                 End Sub)
+        VBLibrary.VB6Methods.Load6(mdi)
+        Assert.True(r.Pendentes = 0, "Janelas: " & String.Join(", ", r.Vistos))
+        Assert.True(mdi.IsDisposed, "Sair não fechou a janela principal")
+        Assert.True(erro Is Nothing, If(erro Is Nothing, "", erro.ToString()))
+    End Sub
+
     Function Executa(ByVal sql As String) As ADODB.Recordset
         Return HSIS.BDConexao.Execute(sql)
     End Function

@@ -91,42 +91,13 @@ Public Class MenuTests
         Return String.Join(", ", mVistas)
     End Function
 
-    ''' <summary>Opens the main window (once a process: the program loads it once), chooses the seed's company and runs the step inside its message loop.</summary>
-    Private Sub NaJanelaPrincipal(ByVal passo As Action)
-        Ambiente.AbreSessao()
-        mdi = RegPes.My.MyProject.Forms.MDIRegPes
-        Dim erro As Exception = Nothing
-        Dim r As New Respondedor
-        r.Quando(Function(f) f Is mdi AndAlso mdi.cbEmpresa.Items.Count > 0,
-                 Sub(f)
-                     Try
-                         ' The company choice turns the menus on.
-                         Assert.Contains("001-EMPRESA MODELO LTDA", mdi.cbEmpresa.Items.Cast(Of Object)().Select(Function(x) CStr(x)))
-                         Assert.False(mdi.mnuCadastros.Enabled OrElse mdi.mnuRelat.Enabled)
-                         mdi.cbEmpresa.SelectedIndex = 0
-                         Assert.True(mdi.mnuCadastros.Enabled AndAlso mdi.mnuRelat.Enabled)
-                         Assert.Equal("001", HSIS.CodEmpresa)
-                         Assert.Equal("001", CR77Lib.P_EmpLotac)
-                         mFecha.Start()
-                         passo()
-                     Catch ex As Exception
-                         erro = ex
-                     End Try
-                     mFecha.Stop()
-                     ' Sair, from the message loop as a user's click comes: it ends the main window and the loop.
-                     mdi.BeginInvoke(New Action(Sub() mdi.mnuArqOpc_006.PerformClick()))
-                 End Sub)
-        VBLibrary.VB6Methods.Load6(mdi)
-        Assert.True(r.Pendentes = 0, "Janelas: " & String.Join(", ", r.Vistos))
-        Assert.True(mdi.IsDisposed, "Sair não fechou a janela principal")
-        Assert.True(erro Is Nothing, If(erro Is Nothing, "", erro.ToString()))
-    End Sub
-
     <Fact>
     Public Sub EscolhaDaEmpresa_LigaOsMenus_ECadaItemFazOSeuTrabalho()
         Dim faltas As New List(Of String)
-        NaJanelaPrincipal(
-            Sub()
+        Ambiente.NaJanelaPrincipal(
+            Sub(m)
+                mdi = m
+                mFecha.Start()
                 For Each t In Telas
                     Dim item = DirectCast(CallByName(mdi, t(0), CallType.Get), VBLibrary.VB6Menu)
                     Dim viu = Clica(item)
@@ -145,6 +116,7 @@ Public Class MenuTests
                 acao("mnuArqOpc_003", "janela Login", Function() mdi.mnuCadastros.Enabled AndAlso mdi.mnuRelat.Enabled)
                 mSenha = ""
                 acao("mnuArqOpc_000", "", Function() mdi.picSelEmp.Visible)
+                mFecha.Stop()
             End Sub)
         Assert.True(faltas.Count = 0, String.Join(Environment.NewLine, faltas))
     End Sub
