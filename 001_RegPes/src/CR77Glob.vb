@@ -55,7 +55,6 @@ End Module
 Namespace Global.CR77Glob
     ''' <summary>Constants the screens use by name (a file that imports CR77Glob.CR77Tipos).</summary>
     Public Module CR77Tipos
-        Public Const crHKEY_CURRENT_USER As Integer = &H80000001
         Public Const crHKEY_LOCAL_MACHINE As Integer = &H80000002
         ''' <summary>Parameter kind of the company's parameters (the GEF parameters of a company).</summary>
         Public Const crFAD_GEF077 As Short = 1

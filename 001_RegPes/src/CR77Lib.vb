@@ -252,7 +252,7 @@ Public Module CR77Lib
 
     Public Class CR77Parametros
         ''' <summary>Whether a report without rows is still shown (True) or reported as empty.</summary>
-        Public RelNoDataMode As Boolean = True
+        Public RelNoDataMode As Boolean
     End Class
 
 End Module

@@ -40,12 +40,6 @@ Public Class CR77LibObjetos
         Return If(s = "", pCodEmpresa, s)
     End Function
 
-    ''' <summary>A table or column name as the code gives it (letters, digits, _), so it can go in the SQL.</summary>
-    Private Shared Function Nome(ByVal pNome As String) As String
-        If Not System.Text.RegularExpressions.Regex.IsMatch(pNome, "^[A-Za-z_][A-Za-z0-9_]*$") Then Err.Raise(5, "CR77LibObjetos", "Nome inválido: " & pNome)
-        Return pNome
-    End Function
-
 #Region "Tabelas e colunas"
     ''' <summary>Whether the table exists (pColuna "*") or has the column.</summary>
     Public Function CR_f77ExisteColunaTabela(ByVal pTabela As String, ByVal pColuna As String) As Boolean
@@ -60,9 +54,9 @@ Public Class CR77LibObjetos
         Return bExiste
     End Function
 
-    ''' <summary>True, with a message, when the query finds rows that depend on what is to be deleted.</summary>
-    Public Function CR_fNaoPodeExcluir(ByVal pSql As String, ByVal pOnde As String) As Boolean
-        If HSISConexao().Execute(pSql).EOF Then Return False
+    ''' <summary>True, with a message, when the query (its ? marks filled with pValores) finds rows that depend on what is to be deleted.</summary>
+    Public Function CR_fNaoPodeExcluir(ByVal pSql As String, ByVal pOnde As String, ByVal ParamArray pValores() As Object) As Boolean
+        If Not Existe(pSql, pValores) Then Return False
         MsgBox("Exclusão não permitida: há registros dependentes em " & pOnde & ".", MsgBoxStyle.Critical, "Exclusão")
         Return True
     End Function
@@ -87,7 +81,7 @@ Public Class CR77LibObjetos
 #Region "Características e máscaras"
     ''' <summary>The description of a code in a characteristic table (ESTCIVIL, SITUACAO, TPLOGRAD ...).</summary>
     Public Function CR_fGetDescrCarac(ByVal pTabela As String, ByVal pCodigo As Object) As String
-        Return Txt("SELECT cadDenominacao FROM " & Nome(pTabela) & " WHERE cadCodDetAssunto = ?", Trim(CStr(pCodigo & "")))
+        Return Txt("SELECT cadDenominacao FROM " & pTabela & " WHERE cadCodDetAssunto = ?", Trim(CStr(pCodigo & "")))
     End Function
 
     ''' <summary>The edit mask of field pNroMascara (4 CGC, 5 CEI, 6 CPF ...) of a company or "global": 0 when found, 1 when not.</summary>

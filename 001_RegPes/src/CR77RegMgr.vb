@@ -33,15 +33,11 @@ Public Module CR77RegMgr
         Return True
     End Function
 
-    ''' <summary>A registry key named by root (CR_HKEY), permanent key and sub-key, as the screens set it up.</summary>
+    ''' <summary>A registry key named by root (CR_HKEY: HKLM, the only root the screens name), permanent key and sub-key, as the screens set it up.</summary>
     Public Class CR77Registro
         Public CR_HKEY As Integer = Global.CR77Glob.CR77Tipos.crHKEY_LOCAL_MACHINE
         Public CR_PermanentKey As String = "SOFTWARE"
         Public CR_SubKey As String = ""
-
-        Private Function fRaiz() As RegistryKey
-            Return If(CR_HKEY = Global.CR77Glob.CR77Tipos.crHKEY_CURRENT_USER, Registry.CurrentUser, Registry.LocalMachine)
-        End Function
 
         Private ReadOnly Property sChave(ByVal pSecao As String) As String
             Get
@@ -51,17 +47,10 @@ Public Module CR77RegMgr
 
         ''' <summary>Writes pValor as pNome under the section; True when written.</summary>
         Public Function CR_GravaValor(ByVal pSecao As String, ByVal pNome As String, ByVal pValor As Object) As Boolean
-            Using k As RegistryKey = fRaiz().CreateSubKey(sChave(pSecao))
+            Using k As RegistryKey = Registry.LocalMachine.CreateSubKey(sChave(pSecao))
                 k.SetValue(pNome, CStr(pValor))
             End Using
             Return True
-        End Function
-
-        Public Function CR_LeValor(ByVal pSecao As String, ByVal pNome As String, Optional ByVal pPadrao As String = "") As String
-            Using k As RegistryKey = fRaiz().OpenSubKey(sChave(pSecao))
-                If k Is Nothing Then Return pPadrao
-                Return CStr(k.GetValue(pNome, pPadrao))
-            End Using
         End Function
     End Class
 

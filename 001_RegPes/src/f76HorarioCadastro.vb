@@ -121,7 +121,7 @@ Partial Friend Class f76HorarioCadastro
                 CRTBAR1.CR_SetBarra("2221101")
             Case "EXCLUI"
                 If Not CR77Lib.CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.Exclusao, 0) Then Exit Sub
-                If CR77Lib.oModObj.CR_fNaoPodeExcluir("SELECT pffCodPessoa FROM PESSOA_FIS_FUNC WHERE pffCodHorario='" & Replace(A_ADM.P_horCodHorario, "'", "''") & "'", "Cadastro de Pessoal") = -1 Then Exit Sub
+                If CR77Lib.oModObj.CR_fNaoPodeExcluir("SELECT pffCodPessoa FROM PESSOA_FIS_FUNC WHERE pffCodHorario = ?", "Cadastro de Pessoal", A_ADM.P_horCodHorario) = -1 Then Exit Sub
                 If CR77Lib.oErr.CR_ExibeErros(12, "", vbQuestion + vbYesNo + vbDefaultButton2, "Confirmação", 1) = vbNo Then Exit Sub
                 fExecutaSql("DELETE FROM RGL_HORARIO_DIA WHERE CodHorario = ?", A_ADM.P_horCodHorario)
                 fExecutaSql("DELETE FROM RGL_HORARIO WHERE CodEmpresa = ? AND CodHorario = ?", CR77Lib.P_EmpHorar, A_ADM.P_horCodHorario)

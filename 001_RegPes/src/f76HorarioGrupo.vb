@@ -81,7 +81,7 @@ Partial Friend Class f76HorarioGrupo
                 CRTBAR1.CR_SetBarra("2222101")
             Case "EXCLUI"
                 If Not CR77Lib.CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.Exclusao, 0) Then Exit Sub
-                If CR77Lib.oModObj.CR_fNaoPodeExcluir("SELECT CodHorario FROM RGL_HORARIO WHERE CodEmpresa='" & Replace(CR77Lib.P_EmpHorar, "'", "''") & "' AND CodGrupo='" & Replace(A_ADM.P_horCodGrupo, "'", "''") & "'", "Horários") = -1 Then Exit Sub
+                If CR77Lib.oModObj.CR_fNaoPodeExcluir("SELECT CodHorario FROM RGL_HORARIO WHERE CodEmpresa = ? AND CodGrupo = ?", "Horários", CR77Lib.P_EmpHorar, A_ADM.P_horCodGrupo) = -1 Then Exit Sub
                 If CR77Lib.oErr.CR_ExibeErros(12, "", vbQuestion + vbYesNo + vbDefaultButton2, "Confirmação", 1) = vbNo Then Exit Sub
                 fExecutaSql("DELETE FROM RGL_GRUPO_HORARIO WHERE CodEmpresa = ? AND CodGrupo = ?", CR77Lib.P_EmpHorar, A_ADM.P_horCodGrupo)
                 CR77Lib.oAudit.CR_Registra("Grupos de Horários/Exclui/Grupo: " & A_ADM.P_horCodGrupo)

@@ -741,7 +741,7 @@ L0:
                 If Trim(txTipoPessoa.Text) = "" Then Exit Sub
                 If Not CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.Exclusao, 0) Then Exit Sub
                 ' A type still given to a person is kept.
-                If oModObj.CR_fNaoPodeExcluir("SELECT pesCodPessoa FROM PESSOA_PESS WHERE pesTipoPessoa='" & Replace(txTipoPessoa.Text, "'", "''") & "'", "Cadastro de Pessoal") = -1 Then Exit Sub
+                If oModObj.CR_fNaoPodeExcluir("SELECT pesCodPessoa FROM PESSOA_PESS WHERE pesTipoPessoa = ?", "Cadastro de Pessoal", txTipoPessoa.Text) = -1 Then Exit Sub
                 iRetorno = oErr.CR_ExibeErros(12, "", vbQuestion + vbYesNo + vbDefaultButton2, "Confirmação", 1)
                 If iRetorno = vbNo Then Exit Sub
                 With oTpPess

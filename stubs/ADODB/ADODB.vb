@@ -11,7 +11,6 @@ Namespace ADODB
     End Enum
 
     Public Enum CursorLocationEnum
-        adUseServer = 2
         adUseClient = 3
     End Enum
 
@@ -38,8 +37,7 @@ Namespace ADODB
         Private mCn As MySqlConnection
         Private mTr As MySqlTransaction
 
-        Public Property ConnectionString As String = ""
-        Public Property CursorLocation As CursorLocationEnum = CursorLocationEnum.adUseServer
+        Public Property CursorLocation As CursorLocationEnum
         Public Property ConnectionTimeout As Integer = 15
 
         Public ReadOnly Property State As ObjectStateEnum
@@ -50,8 +48,7 @@ Namespace ADODB
 
         ''' <summary>Keys MySqlConnector does not know (Provider, ...) are left out, as ADO hands them to its provider.</summary>
         Public Sub Open(Optional ByVal ConnectionString As String = "")
-            If ConnectionString <> "" Then Me.ConnectionString = ConnectionString
-            Dim given As New Common.DbConnectionStringBuilder With {.ConnectionString = Me.ConnectionString}
+            Dim given As New Common.DbConnectionStringBuilder With {.ConnectionString = ConnectionString}
             Dim csb As New MySqlConnectionStringBuilder
             For Each k As String In given.Keys
                 Try

@@ -142,12 +142,11 @@ Namespace CRComum80
         End Sub
     End Class
 
-    ''' <summary>Modal list of rows to choose one from; typing in the search box narrows it, a double click or OK chooses.</summary>
+    ''' <summary>Modal list of rows to choose one from; a double click or OK chooses.</summary>
     Public Class CRListaEscolha
         Inherits Form
 
         Private lvLista As New ListView
-        Private txProcura As New TextBox
         Private opOrdem(1) As RadioButton
         Private mCarrega As Func(Of Boolean, List(Of String()))
         Private mLinhas As New List(Of String())
@@ -157,9 +156,8 @@ Namespace CRComum80
         ''' Shows the rows pCarrega gives (its argument: alphabetical order instead of by code) under pTitulos
         ''' and returns the row chosen, or Nothing when the list is closed without a choice.
         ''' </summary>
-        Public Shared Function Escolhe(ByVal pTitulo As String, ByVal pTitulos() As String, ByVal pCarrega As Func(Of Boolean, List(Of String())), ByVal pOrdena As Boolean, Optional ByVal pProcura As String = "") As String()
+        Public Shared Function Escolhe(ByVal pTitulo As String, ByVal pTitulos() As String, ByVal pCarrega As Func(Of Boolean, List(Of String())), ByVal pOrdena As Boolean) As String()
             Using f As New CRListaEscolha(pTitulo, pTitulos, pCarrega, pOrdena)
-                f.txProcura.Text = pProcura
                 f.ShowDialog()
                 Return f.mEscolhida
             End Using
@@ -182,8 +180,6 @@ Namespace CRComum80
                 AddHandler opOrdem(i).CheckedChanged, Sub() Recarrega()
                 rodape.Controls.Add(opOrdem(i))
             Next
-            txProcura.Dock = DockStyle.Top
-            AddHandler txProcura.TextChanged, Sub() Mostra()
             lvLista.Dock = DockStyle.Fill
             lvLista.View = View.Details
             lvLista.FullRowSelect = True
@@ -194,7 +190,6 @@ Namespace CRComum80
             Next
             AddHandler lvLista.DoubleClick, Sub() Confirma()
             Controls.Add(lvLista)
-            Controls.Add(txProcura)
             Controls.Add(rodape)
             AcceptButton = cmdOK
             CancelButton = cmdCancela
@@ -206,15 +201,11 @@ Namespace CRComum80
             Mostra()
         End Sub
 
-        ''' <summary>Lists the rows holding the search text in any column.</summary>
         Private Sub Mostra()
-            Dim procura As String = Trim(txProcura.Text)
             lvLista.BeginUpdate()
             lvLista.Items.Clear()
             For Each linha As String() In mLinhas
-                If procura = "" OrElse Array.Exists(linha, Function(c) c.IndexOf(procura, StringComparison.CurrentCultureIgnoreCase) >= 0) Then
-                    lvLista.Items.Add(New ListViewItem(linha) With {.Tag = linha})
-                End If
+                lvLista.Items.Add(New ListViewItem(linha) With {.Tag = linha})
             Next
             If lvLista.Items.Count > 0 Then lvLista.Items(0).Selected = True
             lvLista.EndUpdate()

@@ -4,13 +4,10 @@ Namespace VBLibrary.MSFlexGridLib
         flexAlignLeftTop = 0
         flexAlignLeftCenter = 1
         flexAlignLeftBottom = 2
-        flexAlignCenterTop = 3
         flexAlignCenterCenter = 4
         AlignMiddleCenter = 4
         flexAlignCenterBottom = 5
-        flexAlignRightTop = 6
         flexAlignRightCenter = 7
-        flexAlignRightBottom = 8
         ''' <summary>Text to the left, numbers to the right (the default).</summary>
         flexAlignGeneral = 9
     End Enum
@@ -47,7 +44,6 @@ Namespace VBLibrary.MSFlexGridLib
     End Enum
 
     Public Enum SelectionModeSettings
-        flexSelectionFree = 0
         flexSelectionByRow = 1
         ByRow = 1
     End Enum
@@ -59,7 +55,6 @@ Namespace VBLibrary.MSFlexGridLib
     End Enum
 
     Public Enum ScrollBarsSettings
-        flexScrollBarNone = 0
         flexScrollBarHorizontal = 1
         flexScrollBarVertical = 2
         Vertical = 2
@@ -67,7 +62,6 @@ Namespace VBLibrary.MSFlexGridLib
     End Enum
 
     Public Enum MergeCellsSettings
-        flexMergeNever = 0
         flexMergeFree = 1
     End Enum
 End Namespace

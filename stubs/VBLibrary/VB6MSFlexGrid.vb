@@ -549,13 +549,7 @@ Namespace VBLibrary
                 If mResizeCol >= 0 Then mResizeWidth = ColPx(mResizeCol)
                 Dim r, c As Integer
                 If mResizeCol < 0 AndAlso HitTest(e.Location, r, c) Then
-                    If r >= mFixedRows AndAlso c >= mFixedCols Then
-                        mRow = r : mRowSel = r : mCol = c : mColSel = c
-                    ElseIf AllowBigSelection AndAlso r < mFixedRows AndAlso c >= mFixedCols AndAlso Rows > mFixedRows Then
-                        mRow = mFixedRows : mRowSel = Rows - 1 : mCol = c : mColSel = c
-                    ElseIf AllowBigSelection AndAlso c < mFixedCols AndAlso r >= mFixedRows AndAlso Cols > mFixedCols Then
-                        mRow = r : mRowSel = r : mCol = mFixedCols : mColSel = Cols - 1
-                    End If
+                    If r >= mFixedRows AndAlso c >= mFixedCols Then mRow = r : mRowSel = r : mCol = c : mColSel = c
                     Invalidate()
                 End If
             End If
