@@ -49,7 +49,7 @@ CREATE TABLE ALJ_CAD_ALOJAMENTO (
 CREATE TABLE ALJ_CTRL_ALOJAMENTO (
   CodAlojamento VARCHAR(60) NOT NULL,
   CodEmpresa VARCHAR(60) NOT NULL,
-  Dia DATETIME NOT NULL,
+  Dia SMALLINT NOT NULL,
   NroEstacao INT NOT NULL,
   Antigo INT,
   Entrada INT,
@@ -161,7 +161,8 @@ CREATE TABLE BXD_MUNICIPIO (
 );
 CREATE TABLE CAD_MUNICIPIO (
   Codigo VARCHAR(255),
-  Denominacao VARCHAR(255)
+  Denominacao VARCHAR(255),
+  Estado VARCHAR(60)
 );
 CREATE TABLE CAGEDRES (
   cadCodDetAssunto VARCHAR(60) NOT NULL,
@@ -1022,6 +1023,11 @@ CREATE TABLE PARAM_CALCULO (
   pcaCaracFolha SMALLINT,
   pcaValidFolha SMALLINT,
   PRIMARY KEY (pcaCodEmpresa, pcaDataCompetencia, pcaCodFolha, pcaDtInicVigencia)
+);
+CREATE TABLE PESSOA_ASSINATURA (
+  pasCodPessoa INT NOT NULL,
+  pasAssinatura LONGBLOB,
+  PRIMARY KEY (pasCodPessoa)
 );
 CREATE TABLE PESSOA_CANDIDATO (
   cndCodPessoa INT NOT NULL,
@@ -1893,9 +1899,8 @@ CREATE TABLE TPMOTMOV (
   cadDenominacao VARCHAR(255),
   PRIMARY KEY (cadCodDetAssunto)
 );
-CREATE TABLE TPOCORDISCIPLINAR (
-  codTpOcor VARCHAR(255)
-);
+CREATE VIEW TPOCORDISCIPLINAR AS SELECT todCodTipo AS codTpOcor, todDescricao AS descricao,
+  todSuspendeAtividade AS SuspendeAtividade, todESIntegraESocial AS ESIntegraESocial FROM RGL_TIPOOCORR_DISCIPLINAR;
 CREATE TABLE TREINAM_NR (
   tnrCargaHoraria VARCHAR(255),
   tnrCodNorRegul VARCHAR(255),

@@ -28,7 +28,7 @@ INSERT INTO SIS_OPCAO_MODULO (NroModulo, NroOpcao, Descricao, Valor) VALUES
 INSERT INTO EMPRESA (empCodEmpresa, empRazaoSocial, empTipoEmpresa) VALUES ('001', 'EMPRESA MODELO LTDA', '1');
 INSERT INTO EMPRESA_DESCRITOR (dcrCodEmpresa, dcrCodEmpLotac, dcrCodEmpCargo, dcrCodEmpHorar, dcrCodEmpCCusto, dcrCodEmpRubrica,
   dcrCodEmpTabSalar, dcrCodEmpExMed, dcrCodEmpTpFolha) VALUES ('001', '001', '001', '001', '001', '001', '001', '001', '001');
-INSERT INTO FILIAL (filCodEmpresa, filNroFilial, filNomeFilial, filHabilitado) VALUES ('001', 1, 'MATRIZ', 0);
+INSERT INTO FILIAL (filCodEmpresa, filNroFilial, filNomeFilial, filHabilitado) VALUES ('001', 1, 'MATRIZ', 0), ('001', 2, 'FILIAL CAMPINAS', 0);
 
 -- Edit masks of the documents (mscNroMascara: 4 CNPJ, 5 CEI, 6 CPF, 7 inscr. estadual, 8 inscr. municipal, 12 município IBGE, 13 identidade, 14 PIS).
 INSERT INTO MASCARA_EDICAO (mscNroMascara, mscCodEmpresa, mscMascara, mscFormato) VALUES
@@ -42,9 +42,10 @@ INSERT INTO MASCARA_EDICAO (mscNroMascara, mscCodEmpresa, mscMascara, mscFormato
   (14, 'global', '###.#####.##-#', '@@@.@@@@@.@@-@');
 
 -- One collaborator (person 1, registration 1 of company 001, branch 1), shared by the screens that show a person's records.
-INSERT INTO TIPO_PESSOA (tppCodTipoPessoa, tppDenominacao, tppTipoFisJur, tppPesFisCad, tppHabilitado, tppCodAgrupMatr) VALUES ('01', 'EMPREGADO', 1, 1, 0, '');
-INSERT INTO PESSOA_PESS (pesCodPessoa, pesCandidato, pesNomeExtenso, pesNomeReduzido, pesNroFilial, pesMatrExterna, pesTipoPessoa)
-VALUES (1, 0, 'JOSE DA SILVA', 'JOSE', 1, 1, '01');
+INSERT INTO TIPO_PESSOA (tppCodTipoPessoa, tppDenominacao, tppTipoFisJur, tppPesFisCad, tppHabilitado, tppCodAgrupMatr) VALUES ('01', 'EMPREGADO', 1, 1, 0, '01');
+INSERT INTO PESSOA_PESS (pesCodPessoa, pesCandidato, pesNomeExtenso, pesNomeReduzido, pesNroFilial, pesMatrExterna, pesTipoPessoa,
+  pesEndRua, pesEndNumero, pesEndBairro, pesEndCidade, pesEndEstado, pesEndCEP)
+VALUES (1, 0, 'JOSE DA SILVA', 'JOSE', 1, 1, '01', 'RUA DAS PALMEIRAS', '25', 'CENTRO', 'SAO PAULO', 'SP', '01001000');
 INSERT INTO MATRICULA_EXTERNA (mteCodPessoa, mteCandidato, mteCodAgrupMatr, mteCodEmpresa, mteNomeExtenso, mteNroFilial, mteNroFilialChave, mteNroMatrExterno, mteUltSituacao)
 VALUES (1, 0, '', '001', 'JOSE DA SILVA', 1, 1, 1, '1');
 INSERT INTO PESSOA_FISICA (pfiCodPessoa, pfiDataNascim, pfiSexo, pfiEstadoCivil, pfiNomeMae) VALUES (1, '1980-05-10', '1', '1', 'MARIA DA SILVA');
@@ -55,19 +56,25 @@ INSERT INTO SITUACAO_PESSOA (sitCodPessoa, sitCodSituacao, sitDataInicio) VALUES
 
 -- Cadastros ▸ Extensão do Cadastro de Pessoal (f76EstrutExtCadastro): one extension field.
 INSERT INTO ESTRUT_CAMPO_USUARIO (ecuUsuNroSeql, ecuUsuNomeCampo, ecuUsuTipoCampo, ecuUsuTamanhoCampo, ecuUsuDecimais, ecuUsuEnumerado, ecuUsuObservacao)
-VALUES (1, 'TAMANHO DA CAMISA', 1, 3, 0, 0, '');
+VALUES (1, 'TAMANHO DA CAMISA', 1, 3, 0, 0, ''), (2, 'ADICIONAL DE FUNCAO', 2, 10, 2, 0, '');
 -- Cadastros ▸ Grupos de Horários / Horários (f76HorarioGrupo, f76HorarioCadastro).
 INSERT INTO RGL_GRUPO_HORARIO (CodEmpresa, CodGrupo, Descricao, HorasDiaPadrao) VALUES ('001', '01', 'ADMINISTRATIVO', 8);
 INSERT INTO RGL_HORARIO (CodEmpresa, CodHorario, Descricao, CodGrupo, CHSemanal, CHMensal, Habilitado) VALUES ('001', '001', 'COMERCIAL 08-17', '01', 44, 220, '0');
 -- Cadastros ▸ Tipos de Dependentes (fTpDepen).
 INSERT INTO TIPO_DEPEND (tdpTipoDepend, tdpDescTpDepend, tdpValidoIRRF, tdpIRRFLimiteIdade, tdpValidoSF, tdpSFLimiteIdade, tdpReserva, tdpTipoDepDIRF, tdpESTpDepESocial, tdpTipoDepDIRFESocial)
 VALUES ('3', 'FILHO(A) ATE 21 ANOS', 1, 21, 1, 14, '', '3', '03', '3');
+INSERT INTO TPDPESOC (cadCodDetAssunto, cadDenominacao) VALUES ('03', 'FILHO(A) OU ENTEADO(A)');
 -- Cadastros ▸ Tipos de Movimentação (fTpMovim).
 INSERT INTO TIPO_MOVIMENTACAO (tpmCodTipMovim, tpmDenominacao, tpmFichaRegistro, tpmCodFGTS, tpmCodRAIS, tpmCodCAGED, tpmCodESocial, tpmReserva)
 VALUES ('01', 'TRANSFERENCIA DE SETOR', 1, '', '', '', '', '');
+INSERT INTO MOVREMAG (cadCodDetAssunto, cadDenominacao) VALUES ('N1', 'TRANSFERENCIA PARA OUTRO ESTABELECIMENTO DA MESMA EMPRESA');
+INSERT INTO MOVRAIS (cadCodDetAssunto, cadDenominacao) VALUES ('30', 'TRANSFERENCIA ENTRE ESTABELECIMENTOS COM ONUS');
+INSERT INTO MOVCAGED (cadCodDetAssunto, cadDenominacao) VALUES ('70', 'TRANSFERENCIA DE ENTRADA');
+INSERT INTO MOVESOC (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'TRANSFERENCIA ENTRE ESTABELECIMENTOS');
 -- Cadastros ▸ Tipos de Afastamentos (fTpAfast).
 INSERT INTO TIPO_AFASTAMENTO (tafTipoAfastamento, tafDenominacao, tafAfetaFerias, tafAfetaRais, tafCodFGTS, tafCodRAIS, tafCodCAGED, tafRetCodFGTS, tafRetCodRAIS, tafRetCodCAGED, tafReserva, tafESIntegraESocial, tafESCodESocial, tafESContemplaCAT, tafIndEstabilidade)
 VALUES ('10', 'DOENCA ATE 15 DIAS', 0, 0, '', '', '', '', '', '', '', 0, '', 0, 0);
+INSERT INTO MOTAFAES (cadCodDetAssunto, cadDenominacao) VALUES ('01', 'ACIDENTE/DOENCA DO TRABALHO'), ('03', 'ACIDENTE/DOENCA NAO RELACIONADA AO TRABALHO');
 -- Cadastros ▸ Tipos de Ocorrências Disciplinares (f76DisciplinaTpOcorr).
 INSERT INTO RGL_TIPOOCORR_DISCIPLINAR (todCodTipo, todDescricao, todSuspendeAtividade, todESIntegraESocial) VALUES ('01', 'ADVERTENCIA ESCRITA', 0, 0);
 -- Cadastros ▸ Dirigentes Sindicais (fDirSind): person 1 leads union 01.
@@ -79,18 +86,21 @@ VALUES ('001', 1, '01', '2024-01-01', '1', '2026-12-31', '2027-12-31', '');
 INSERT INTO RGL_MOTIVO_PUNICAO (mpdCodMotivo, mpdDescricao, mpdNroPontos, mpdClassificacao) VALUES ('01', 'ATRASO INJUSTIFICADO', 1, 1);
 -- Cadastros ▸ Alojamentos (F77AlojamentoCadastro).
 INSERT INTO TIPOALOJ (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'REPUBLICA');
+INSERT INTO ESTADO (cadCodDetAssunto, cadDenominacao) VALUES ('SP', 'SAO PAULO');
 INSERT INTO ALJ_CAD_ALOJAMENTO (alcCodAlojamento, alcCodEmpresa, alcRazaoSocial, alcNomeFantasia, alcTipoAlojamento, alcTipoEmpresa, alcNroVagas, alcNroVagasDisp, alcVagasOcup, alcEndRua, alcEndNumero, alcEndCidade, alcEndEstado)
 VALUES ('01', '001', 'ALOJAMENTO CENTRAL', 'CENTRAL', '1', 1, 10, 10, 0, 'RUA DAS FLORES', '100', 'SAO PAULO', 'SP');
 -- Cadastros ▸ Solicitação de Inclusão de Dependente (F77CadSolicDepend): one approved request of person 1
 -- (an open one, Status 0, makes the company choice ask about pending requests).
 INSERT INTO SOLICITACAO_DEPEND (CodEmpresa, NroSolicitacao, CodSolicitante, NomeDepend, DataNascDep, SexoDepend, EstadoCivil, NomeMae, TipoDepend, CpfDep, DataInclusao, Status, OrigemSolicitacao, CodPessoaDepend)
-VALUES ('001', 1, 1, 'ANA DA SILVA', '2015-03-20', '0', '1', 'MARIA SOUZA', '3', '', '2026-12-01', 1, 0, 0);
+VALUES ('001', 1, 1, 'ANA DA SILVA', '2015-03-20', '0', '1', 'MARIA SOUZA', '3', '', '2026-12-01', 1, 0, 1);
 -- Cadastros ▸ Controle de Baixada (f77Baixada, f77BaixadaHist, f77BaixadaMunicipio): person 1 has the benefit.
 INSERT INTO BXDBENEF (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'PASSAGEM RODOVIARIA');
-INSERT INTO CAD_MUNICIPIO (Codigo, Denominacao) VALUES ('3550308', 'SAO PAULO');
+INSERT INTO CAD_MUNICIPIO (Codigo, Denominacao, Estado) VALUES ('3550308', 'SAO PAULO', 'SP');
 INSERT INTO BXD_MUNICIPIO (CodEmpresa, CodMunicipio, Filial, TpBenef, Valor) VALUES ('001', 3550308, 1, '1', 250);
 UPDATE PESSOA_FUNC SET pfuDireitoBaixada = 1 WHERE pfuCodPessoa = 1;
 INSERT INTO BXD_BAIXADA (CodPessoa, Baixadas, DiasUteis, DtInicBenef, DtInicDireito, Intervalo, TpBenef, Valor) VALUES (1, 1, 5, '2024-01-02', '2024-04-01', 90, '1', 250);
+INSERT INTO BXD_BAIXADA_DET (CodPessoa, Compet, InicDireito, DtCadastro, DtViagem, DtRetorno, DtFolga, DtCompensacao, DtDireitoProx, DiasUteis, Status, Valor)
+VALUES (1, 202404, '2024-04-01', '2024-03-25', '2024-04-01', '2024-04-08', '2024-04-01', '2024-04-08', '2024-06-30', 5, 1, 250);
 INSERT INTO BXD_HIST_BAIXADA (CodPessoa, Baixadas, DiasUteis, DtCadastro, DtInicDir, DtViagem, DtFolga, DtRetorno, Status, TpBenef, Valor)
 VALUES (1, 1, 5, '2024-03-25', '2024-01-02', '2024-04-01', '2024-04-01', '2024-04-08', 1, '1', 250);
 
@@ -127,7 +137,7 @@ VALUES (4, 0, 'MARIA OLIVEIRA', 'MARIA', 1, 4, '01');
 INSERT INTO MATRICULA_EXTERNA (mteCodPessoa, mteCandidato, mteCodAgrupMatr, mteCodEmpresa, mteNomeExtenso, mteNroFilial, mteNroFilialChave, mteNroMatrExterno, mteUltSituacao)
 VALUES (4, 0, '', '001', 'MARIA OLIVEIRA', 1, 1, 4, '1');
 INSERT INTO PESSOA_FISICA (pfiCodPessoa, pfiDataNascim, pfiSexo, pfiEstadoCivil) VALUES (4, '1985-09-15', '0', '1');
-INSERT INTO PESSOA_FUNC (pfuCodPessoa, pfuDataAdmissao, pfuCodLotacao) VALUES (4, '2021-03-01', '01');
+INSERT INTO PESSOA_FUNC (pfuCodPessoa, pfuDataAdmissao, pfuDtInicioContrato, pfuCodLotacao) VALUES (4, '2021-03-01', '2021-03-01', '01');
 INSERT INTO PESSOA_FIS_FUNC (pffCodPessoa, pffNroRegistro, pffValorSalario, pffCodCargo, pffCodHorario, pffCodSindicato) VALUES (4, 4, 2800, '01', '001', '01');
 INSERT INTO SITUACAO_PESSOA (sitCodPessoa, sitCodSituacao, sitDataInicio) VALUES (4, '1', '2021-03-01');
 INSERT INTO GRATIFICACAO (gtfCodEmpresa, gtfCodTabela, gtfDataVigencia, gtfDenominacao) VALUES ('001', 'T1', '2024-01-01', 'FUNCOES GRATIFICADAS');
@@ -139,7 +149,8 @@ VALUES (1, 4, '001', 1, 'T1', '2024-01-01', 'G1', '001', 1, '2025-01-10', 'PORT-
 -- Históricos ▸ Movimentação (fHstMov).
 INSERT INTO HIST_MOVIMENTACAO (hmvCodPessoa, hmvDataMovimentacao, hmvTipoMovimentacao, hmvCodEmpresa, hmvNroFilial, hmvNroMatrExterno, hmvNroRegistro, hmvCodMovimCAGED, hmvCodMovimRAIS)
 VALUES (1, '2024-06-01', '01', '001', 1, 1, 1, '', '');
--- Históricos ▸ Salarial (f77HistoricoSalarial).
+-- Históricos ▸ Salarial (f77HistoricoSalarial), Manutenção ▸ Cópia de Cadastro Individual (f77RotCopCadInd): the reasons.
+INSERT INTO HSTSALAR (cadCodDetAssunto, cadDenominacao) VALUES ('01', 'ADMISSAO'), ('02', 'PROMOCAO');
 INSERT INTO RGL_HISTORICO_SALARIAL (CodPessoa, DataAlteracao, DataVigencia, CodMotivo, Denominacao, ValorSalario, CodEmpresa, NroFilial, NroMatricula, NroRegistro)
 VALUES (1, '2020-01-02', '2020-01-02', '01', 'ADMISSAO', 2500, '001', 1, 1, 1), (1, '2024-06-01', '2024-06-01', '02', 'PROMOCAO', 3000, '001', 1, 1, 1);
 -- Históricos ▸ Férias (fFeriasHistPerAqs): one acquisition period and its leave.
@@ -148,7 +159,7 @@ VALUES (1, '2020-01-02', '2021-01-01', 30, 0, 0, 0, 0, '001', 1, 1, 1);
 INSERT INTO HIST_FERIAS_GOZO (hfgCodPessoa, hfgInicPerAquisitivo, hfgFimPerAquisitivo, hfgNroPeriodoGozo, hfgInicUsoFruicao, hfgFimUsoFruicao, hfgDiasGozados, hfgDataRetorno, hfgDataPagamento, hfgAbonoPecuniario, hfgAdto13Salario)
 VALUES (1, '2020-01-02', '2021-01-01', 1, '2021-02-01', '2021-03-02', 30, '2021-03-03', '2021-01-29', '0', 0);
 -- Históricos ▸ Lotação (f76HistoricoLotacao): person 1 in lotação 01.
-INSERT INTO LOTACAO (lotCodEmpresa, lotCodLotacao, lotDenominacao, lotHabilitado, lotTipoLotacao) VALUES ('001', '01', 'ADMINISTRACAO', 0, 1);
+INSERT INTO LOTACAO (lotCodEmpresa, lotCodLotacao, lotDenominacao, lotHabilitado, lotTipoLotacao) VALUES ('001', '01', 'ADMINISTRACAO', 0, 1), ('001', '02', 'PRODUCAO', 0, 0);
 UPDATE PESSOA_FUNC SET pfuCodLotacao = '01' WHERE pfuCodPessoa = 1;
 INSERT INTO HIST_LOTACAO (hltCodPessoa, hltDataEntrada, hltCodEmpresa, hltCodLotacao, hltNroFilial, hltNroMatrExterno, hltNroRegistro)
 VALUES (1, '2020-01-02', '001', '01', 1, 1, 1);
@@ -180,6 +191,10 @@ INSERT INTO SIS_OPCAO_MODULO (NroModulo, NroOpcao, Descricao, Valor) VALUES (4, 
 INSERT INTO GRUPO (grpCodEmpresa, grpCodGrupo, grpDenominacao) VALUES ('001', '5', 'CONTRIBUICAO SINDICAL');
 INSERT INTO RUBRICA (rubcodempresa, rubCodigoRubrica, rubDenominacao, rubHabilitada) VALUES ('001', '500', 'CONTRIBUICAO SINDICAL', 0);
 INSERT INTO GRUPAMENTO_RUBRICA (grrCodEmpresa, grrCodGrupo, grrCodigoRubrica, grrCodSubGrupo) VALUES ('001', 5, '500', '');
+-- Relatórios ▸ Ficha de Anotações CTPS ▸ Busca Folhas (f77FichaAnotacaoCTPS): the monthly payroll 101 of March 2025.
+INSERT INTO TIPOFOLHA (tflCodEmpresa, tflCodFolha, tflDenominFolha, tflTipoFolha) VALUES ('001', '101', 'FOLHA MENSAL', 1);
+INSERT INTO PARAM_CALCULO (pcaCodEmpresa, pcaDataCompetencia, pcaCodFolha, pcaDtInicVigencia, pcaDtFimVigencia, pcaCaracFolha, pcaValidFolha)
+VALUES ('001', 202503, 101, '2025-03-01', '2025-03-31', 0, 0);
 INSERT INTO FICHAFINANC_HEADER (fihCodPessoa, fihCodEmpresa, fihNroFilial, fihNroMatrExterno, fihDataCompet, fihTipoFolha, fihTipoFolhaSecund, fihDtInicVigencia, fihCaracFolha, fihCodSindicato, fihCodLotacao)
 VALUES (1, '001', 1, 1, 202503, '1', '0', '2025-03-01', '1', '01', '01');
 INSERT INTO FICHAFINANC_DETALHE (finCodPessoa, finDataCompet, finTipoFolha, finTipoFolhaSecund, finDtInicVigencia, finCaracFolha, finCodigoRubrica, finValorMonetario)
@@ -191,7 +206,7 @@ VALUES (1, 'CONV001', '2025-04-01', '2025-04-05', '2025-05-05', '01', '08:00 AS 
 INSERT INTO HIST_MULT_AMB_TRAB (CodEmpresa, NroFilial, CodPessoa, CodLotacao, CodCargo, CodAmbiente, CodGPS, HistDtInicio, HistDtFim)
 VALUES ('001', 1, 1, '01', '', '', 0, '2024-01-01', '2024-12-31');
 -- Históricos ▸ Descanso Pessoa Jurídica (f77HistPerDescPJur): person 2 is a legal person (registration 2) with one rest period.
-INSERT INTO TIPO_PESSOA (tppCodTipoPessoa, tppDenominacao, tppTipoFisJur, tppPesFisCad, tppHabilitado, tppCodAgrupMatr) VALUES ('02', 'PRESTADOR PJ', 2, 1, 0, '');
+INSERT INTO TIPO_PESSOA (tppCodTipoPessoa, tppDenominacao, tppTipoFisJur, tppPesFisCad, tppHabilitado, tppCodAgrupMatr) VALUES ('02', 'PRESTADOR PJ', 2, 1, 0, '01');
 INSERT INTO PESSOA_PESS (pesCodPessoa, pesCandidato, pesNomeExtenso, pesNomeReduzido, pesNroFilial, pesMatrExterna, pesTipoPessoa)
 VALUES (2, 0, 'CONSULTORIA SILVA LTDA', 'CONSULTORIA', 1, 2, '02');
 INSERT INTO MATRICULA_EXTERNA (mteCodPessoa, mteCandidato, mteCodAgrupMatr, mteCodEmpresa, mteNomeExtenso, mteNroFilial, mteNroFilialChave, mteNroMatrExterno, mteUltSituacao)
@@ -211,7 +226,7 @@ VALUES (4, '04', '2025-08-01', '2025-11-29', '', 'NASCIMENTO DO FILHO', '001', 1
 INSERT INTO SIS_OPCAO_MODULO (NroModulo, NroOpcao, Descricao, Valor) VALUES (4, 3, 'Grupo de rubricas do salário maternidade', '3');
 -- Manutenção ▸ Manutenção de Campos de Extensão (f76ManutCmpExtensao): extension field 1 belongs to person type 01; person 1's value.
 INSERT INTO CAMPO_USUARIO_TIPOPESSOA (cmpUsuNroSeql, cmpUsuTipoPessoa, cmpReserva) VALUES (1, '01', '');
-INSERT INTO CAMPO_USUARIO (cusCodPessoa, cusUsuNroSeql, cusString) VALUES (1, 1, 'M');
+INSERT INTO CAMPO_USUARIO (cusCodPessoa, cusUsuNroSeql, cusString, cusValorDbl) VALUES (1, 1, 'M', NULL), (1, 2, NULL, 150);
 -- Relatórios ▸ Exportação Colaborador/Dependentes (f77ExpColaboradores, f77ExpDependentes) and the GPS filters of the reports:
 -- GPS 1 of company 001, which persons 1 and 4 pay through.
 INSERT INTO GPRS (grpCodEmpresa, grpCodGRPS, grpDenominacao, grpHabilitado) VALUES ('001', '1', 'GPS PADRAO', 0);
