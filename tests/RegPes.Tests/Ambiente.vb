@@ -48,7 +48,11 @@ Friend Module Ambiente
                      Try
                          Assert.Contains("001-EMPRESA MODELO LTDA", mdi.cbEmpresa.Items.Cast(Of Object)().Select(Function(x) CStr(x)))
                          Assert.False(mdi.mnuCadastros.Enabled OrElse mdi.mnuRelat.Enabled)
-                         mdi.cbEmpresa.SelectedIndex = 0
+                         ' The company choice's warnings are answered No (or OK), as a user who goes on does.
+                         Using avisos As New Timer With {.Interval = 100, .Enabled = True}
+                             AddHandler avisos.Tick, Sub() Respondedor.Nao(Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Visible AndAlso Respondedor.Mensagem("Aviso")(x)))
+                             mdi.cbEmpresa.SelectedIndex = 0
+                         End Using
                          Assert.True(mdi.mnuCadastros.Enabled AndAlso mdi.mnuRelat.Enabled)
                          Assert.Equal("001", HSIS.CodEmpresa)
                          Assert.Equal("001", CR77Lib.P_EmpLotac)
@@ -134,6 +138,15 @@ Friend Class Respondedor
                    End If
                End Sub
     End Function
+
+    ''' <summary>Answers a message box with its No (or OK) button.</summary>
+    Public Shared Sub Nao(ByVal f As Form)
+        If f Is Nothing Then Exit Sub
+        Dim botoes = f.Controls.OfType(Of Button)()
+        Dim b = botoes.FirstOrDefault(Function(x) x.DialogResult = DialogResult.No)
+        If b Is Nothing Then b = botoes.FirstOrDefault(Function(x) x.DialogResult = DialogResult.OK)
+        If b IsNot Nothing Then b.PerformClick()
+    End Sub
 
     ''' <summary>Types the user and password in the login dialog and presses OK.</summary>
     Public Shared Function Entra(ByVal usuario As String, ByVal senha As String) As Action(Of Form)
