@@ -283,12 +283,14 @@ Public Module CR77LibLogin
         CR77Lib.oAudit.CR_Registra("Customização " & pChave)
     End Sub
 
-    ''' <summary>Closes the customisations still running that the module started.</summary>
+    ''' <summary>At the module's end: closes the customisations still running that the module started and
+    ''' writes back the settings the module changes (Arquivo ▸ Mostra títulos Toolbar), as the start reads them.</summary>
     Public Sub CR_s77FechaCustomizacoes()
         For Each p As Process In mCustomizacoes
             If Not p.HasExited Then p.CloseMainWindow()
         Next
         mCustomizacoes.Clear()
+        CR77RegMgr.CR_GravaRegistro(CR77RegMgr.CR_sChaveAplicativo, "MostraTituloToolbar", If(HSIS.MostraTituloTBar, "1", "0"))
     End Sub
 
     ''' <summary>True when the user declines to close the module (asked only when the configuration says so).</summary>

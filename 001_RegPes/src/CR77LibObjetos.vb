@@ -354,7 +354,7 @@ Public Class CR77LibObjetos
     End Function
 
     ''' <summary>
-    ''' Fills a combo with the company's enabled branches ("0001 - name", the number in ItemData), those
+    ''' Fills a combo with the company's enabled branches ("0001", the number in ItemData), those
     ''' of the user's profiles when he is restricted by branch; pModo 1 puts "TODAS" first.
     ''' </summary>
     Public Sub CR_sCarregaFiliais(ByVal pCombo As Object, ByVal pModo As Short)
@@ -369,7 +369,8 @@ Public Class CR77LibObjetos
         pCombo.Clear()
         If pModo = 1 Then pCombo.AddItem("TODAS")
         Do While Not oRs.EOF
-            pCombo.AddItem(Strings.Format(oRs.Fields("filNroFilial").Value, "0000") & " - " & oRs.Fields("filNomeFilial").Value)
+            ' The text is the branch number alone: callers read it with Val, Left(, 4) or as a Short.
+            pCombo.AddItem(Strings.Format(oRs.Fields("filNroFilial").Value, "0000"))
             pCombo.ItemData(pCombo.NewIndex) = oRs.Fields("filNroFilial").Value
             oRs.MoveNext()
         Loop
@@ -474,11 +475,12 @@ Public Class CR77LibObjetos
         Return Val(Txt("SELECT tppPesFisCad FROM TIPO_PESSOA WHERE tppCodTipoPessoa = ?", Trim(pTipoPessoa & "")))
     End Function
 
-    ''' <summary>The person types ("code-name") in a combo; pModo 1 puts "TODOS" first.</summary>
+    ''' <summary>The person types ("code-name") in a combo, the first selected; pModo 1 and 5 put "TODOS" first.</summary>
     Public Sub CR_sCarregaTpPess(ByVal pCombo As Object, ByVal pModo As Short)
         pCombo.Clear()
-        If pModo = 1 Then pCombo.AddItem("TODOS")
+        If pModo = 1 Or pModo = 5 Then pCombo.AddItem("TODOS")
         sCarregaTipos(pCombo)
+        If pCombo.ListCount > 0 Then pCombo.ListIndex = 0
     End Sub
 
     Public Sub CR_sCarregaTpPessLstBox(ByVal pLista As Object, ByVal pModo As Short)

@@ -14,9 +14,10 @@ Partial Friend Class f77ExpColaboradores
 
         pObj.Clear()
 
-        ' Element 0 of vEstruturaCampos is skipped, and so is any entry with a blank CampoSql.
+        ' Element 0 of vEstruturaCampos is skipped, and so is any entry with a blank CampoSql. The
+        ' alternative order moves every member but CampoSql, so an entry's CampoSql is at its Indice.
         For i = 1 To VBLibrary.VB6ArrayMethods.UBound6(vEstruturaCampos, 1)
-            If Trim(vEstruturaCampos(i).CampoSql) <> "" Then
+            If Trim(vEstruturaCampos(vEstruturaCampos(i).Indice).CampoSql) <> "" Then
                 ' The text is OrdemReal padded to three digits, so 7 with the name "Nome" shows as
                 ' "007 - Nome". ItemData holds Indice, which sGravaConsulta later saves as the
                 ' column value.

@@ -306,11 +306,12 @@ Trata_Erro:
 
 	''' <summary>
 	''' Hands the link back to f77VinculacaoProjetos through A_ADM, which saves it; P_CodRetorno is
-	''' set only when the form closes through SALVA. Joined by the AddHandler in the designer.
+	''' 0 when the form closes through SALVA and non-zero (the parent clears its screen) when it is
+	''' cancelled. Joined by the AddHandler in the designer.
 	''' </summary>
 	Private Sub Form_Unload(ByRef Cancel As Short)
 		If lfCancela Then
-			P_CodRetorno = False
+			P_CodRetorno = True
 			Exit Sub
 		End If
 		P_pjpCodProjeto = Trim(txCodProjeto.Text)
@@ -326,6 +327,6 @@ Trata_Erro:
 		P_pjpCompetFinal = CInt(Val(CRLib80.CRBiblioteca.GetTextBoxValue(txeCompetFinal)))
 		P_pjpParticipacao = CSng(txParticipacao.Text)
 		P_pjpPreponderante = chkProjetoPreponderante.Value
-		P_CodRetorno = True
+		P_CodRetorno = 0
 	End Sub
 End Class
