@@ -183,8 +183,10 @@ Public Module CR77Lib
         End If
     End Sub
 
+    ''' <summary>Ends a batch: closes its progress window and, as VB6's Reset, the files it left open.</summary>
     Public Sub CR_sResetProgresso()
         oProgresso.CR_Termina()
+        VB.FileSystem.Reset()
     End Sub
 
     ''' <summary>Looks the address of a CEP up in the CEP table; False when the CEP is not there.</summary>

@@ -25,7 +25,8 @@ Public Module CR77LibView
 
     ''' <summary>
     ''' The progress window of a batch: pModo 2 opens it with its title, 1 moves it to pValor percent
-    ''' with the process text. Returns 1 when the user asked to stop the batch, else 0.
+    ''' with the process text; at 100 the batch is over and the progress is reset. Returns 1 when the
+    ''' user asked to stop the batch, else 0.
     ''' </summary>
     Public Function CR_fSetProgresso(ByVal pTitulo As String, ByVal pModo As Short, ByVal pProcesso As String, ByVal pDetalhe As String, ByVal pValor As Object) As Short
         With CR77Lib.oProgresso
@@ -35,7 +36,8 @@ Public Module CR77LibView
             End If
             .CR_iTituloProcesso = pProcesso
             .CR_SetProgresso(pDetalhe, Val(pValor))
-            Return If(.CR_Interrompido, 1, 0)
+            CR_fSetProgresso = If(.CR_Interrompido, 1, 0)
+            If pModo = 1 AndAlso CInt(Val(pValor)) >= 100 Then CR77Lib.CR_sResetProgresso()
         End With
     End Function
 
