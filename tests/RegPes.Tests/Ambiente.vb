@@ -44,7 +44,9 @@ Friend Module Ambiente
         Dim erro As Exception = Nothing
         Dim r As New Respondedor
         r.Quando(Function(f) f Is mdi AndAlso mdi.cbEmpresa.Items.Count > 0,
-                 Sub(f)
+                 Sub(f) mdi.BeginInvoke(New Action(
+                 Sub()
+                     ' Posted, so that the timers (the Respondedor's among them) go on while the step's dialogs are up.
                      Try
                          Assert.Contains("001-EMPRESA MODELO LTDA", mdi.cbEmpresa.Items.Cast(Of Object)().Select(Function(x) CStr(x)))
                          Assert.False(mdi.mnuCadastros.Enabled OrElse mdi.mnuRelat.Enabled)
@@ -62,7 +64,7 @@ Friend Module Ambiente
                      End Try
                      ' Sair, from the message loop as a user's click comes: it ends the main window and the loop.
                      mdi.BeginInvoke(New Action(Sub() mdi.mnuArqOpc_006.PerformClick()))
-                 End Sub)
+                 End Sub)))
         VBLibrary.VB6Methods.Load6(mdi)
         Assert.True(r.Pendentes = 0, "Janelas: " & String.Join(", ", r.Vistos))
         Assert.True(mdi.IsDisposed, "Sair não fechou a janela principal")
