@@ -32,4 +32,65 @@ Public Class HistoricosTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub Salarial_IncluiEExcluiUmaAlteracaoDeSalario()
+        Const Onde = "RGL_HISTORICO_SALARIAL WHERE CodPessoa = 1 AND DataAlteracao = '2025-07-15'"
+        Ambiente.NaTela(Of f77HistoricoSalarial)(Function(m) m.mnuRLegHst_001,
+            Sub(t)
+                ' A reason of the reasons' register (HSTSALAR).
+                Dim motivo = CStr(Ambiente.Valor("SELECT MIN(cadCodDetAssunto) FROM HSTSALAR") & "")
+                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Confirmação"), Respondedor.Clica(""))
+                t.CRMATR1.CR_SetPessoa(1)
+                Ambiente.Aperta(t.CRTBAR1, "INCLUI")
+                t.txeData.Text = "15/07/2025" : t.txMotivo.Text = motivo : t.txCargo.Text = "01" : t.txSalario.Text = "3.300,00"
+                Ambiente.Aperta(t.CRTBAR1, "SALVA")
+                Assert.Equal(1, Conta(Onde & " AND ValorSalario = 3300 AND CodMotivo = '" & motivo & "' AND NroRegistro = 1"))
+                Ambiente.ClicaLinha(t.grCot, 0, "15/07/2025")
+                Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
+                Assert.Equal(0, Conta(Onde))
+                Assert.Equal(0, r.Pendentes)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Ferias_IncluiEExcluiUmPeriodoAquisitivo()
+        Const Onde = "HIST_FERIAS_AQS WHERE hfaCodPessoa = 1 AND hFAInicPerAquisitivo = '2021-01-02'"
+        Ambiente.NaTela(Of fFeriasHistPerAqs)(Function(m) m.mnuRLegHst_002,
+            Sub(t)
+                Dim r As New Respondedor
+                r.Quando(Respondedor.Janela("Inclui Histórico de Período Aquisitivo"),
+                         Sub(f)
+                             Dim ed = DirectCast(f, fFeriasHistPerAqsEdita)
+                             ed.txeData.Text = "02/01/2021" : ed.txeData1.Text = "01/01/2022"
+                             Ambiente.Aperta(ed.CRTBAR1, "SALVA")
+                         End Sub) _
+                 .Quando(Respondedor.Mensagem("Exclusão"), Respondedor.Clica(""))
+                t.CRMATR1.CR_SetPessoa(1)
+                Ambiente.Aperta(t.CRTBAR1, "INCLUI")
+                Assert.Equal(1, Conta(Onde & " AND hfaFimPerAquisitivo = '2022-01-01' AND hfaQtdeDiasDireito = 30 AND hfaCodEmpresa = '001'"))
+                Ambiente.ClicaLinha(t.grCot, 0, "02/01/2021")
+                Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
+                Assert.Equal(0, Conta(Onde))
+                Assert.Equal(0, r.Pendentes)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Disciplinar_IncluiEExcluiUmaOcorrencia()
+        Const Onde = "RGL_HISTORICO_DISCIPLINAR WHERE hdcCodPessoa = 1 AND hdcDataOcorrencia = '2025-03-10'"
+        Ambiente.NaTela(Of f76HistoricoDisciplinar)(Function(m) m.mnuRLegHst_005,
+            Sub(t)
+                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Confirmação"), Respondedor.Clica(""))
+                t.CRMATR1.CR_SetPessoa(1)
+                Ambiente.Aperta(t.CRTBAR1, "INCLUI")
+                t.txeDataOcorrencia.Text = "10/03/2025" : t.txTipo.Text = "01" : t.txMotivo.Text = "01" : t.txObservacao.Text = "SAIU SEM AVISAR"
+                Ambiente.Aperta(t.CRTBAR1, "SALVA")
+                Assert.Equal(1, Conta(Onde & " AND hdcCodTipo = '01' AND hdcCodMotivo = '01' AND hdcObservacao = 'SAIU SEM AVISAR'"))
+                Ambiente.ClicaLinha(t.grCot, 0, "10/03/2025")
+                Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
+                Assert.Equal(0, Conta(Onde))
+                Assert.Equal(0, r.Pendentes)
+            End Sub)
+    End Sub
+
 End Class
