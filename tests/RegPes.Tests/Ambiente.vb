@@ -75,18 +75,19 @@ Friend Module Ambiente
     End Function
 
     ''' <summary>Clicks a menu item of the main window (behind the licence check, company chosen) and runs the step
-    ''' on the screen it opened, the open form of type T; then unloads the screen. With a CustomID, the session runs
-    ''' as that installation's (INSTALACAO.insCustomID, read at login) and is put back after. A dialog left
+    ''' on the screen it opened, the open form of type T; then unloads the screen. With a CustomID, the screen runs
+    ''' as that installation's (INSTALACAO.insCustomID, read at login), put back after; it is set once the company
+    ''' is chosen, past the choice's warnings (a hidden item is clicked as the menu's code clicks it). A dialog left
     ''' unanswered for 10 s is closed and fails the test with its text.</summary>
     Sub NaTela(Of T As Form)(ByVal item As Func(Of MDIRegPes, VBLibrary.VB6Menu), ByVal passo As Action(Of T), Optional ByVal customID As String = Nothing)
         AbreSessao()
         Dim antes As String = HSIS.CustomID
-        If customID IsNot Nothing Then HSIS.CustomID = customID
         Try
             NaJanelaPrincipal(
                 Sub(mdi)
                     Dim vigia As New Vigia
                     Try
+                        If customID IsNot Nothing Then HSIS.CustomID = customID
                         item(mdi).PerformClick()
                         Dim tela = Application.OpenForms.OfType(Of T)().Single()
                         passo(tela)

@@ -93,4 +93,146 @@ Public Class HistoricosTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub CodigosGfip_IncluiEExcluiUmCodigo()
+        Const Onde = "HIST_COD_GFIP WHERE hcgCodPessoa = 1 AND hcgDataCodigo = '2025-02-01'"
+        Ambiente.NaTela(Of f76HistoricoCodGfip)(Function(m) m.mnuRLegHst_004,
+            Sub(t)
+                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Confirmação"), Respondedor.Clica(""))
+                t.CRMATR1.CR_SetPessoa(1)
+                Ambiente.Aperta(t.CRTBAR1, "INCLUI")
+                t.txeData.Text = "01/02/2025" : t.txCategTrab.Text = "01" : t.txOcorrencia.Text = "00" : t.txESCodCateg.Text = "103"
+                Ambiente.Aperta(t.CRTBAR1, "SALVA")
+                Assert.Equal(1, Conta(Onde & " AND hcgCategTrab = '01' AND hcgESCodCateg = '103' AND hcgCodEmpresa = '001' AND hcgNroRegistro = 1"))
+                Ambiente.ClicaLinha(t.grCot, 0, "01/02/2025")
+                Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
+                Assert.Equal(0, Conta(Onde))
+                Assert.Equal(0, r.Pendentes)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Vistos_IncluiEExcluiUmVisto()
+        Const Onde = "CST_ORC_HISTORICO WHERE ohsCodPessoa = 1 AND ohsVectoVisto = '2027-12-31'"
+        Ambiente.NaTela(Of f76HistoricoVisto)(Function(m) m.mnuRLegHst_006,
+            Sub(t)
+                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Confirmação"), Respondedor.Clica(""))
+                t.CRMATR1.CR_SetPessoa(1)
+                Ambiente.Aperta(t.CRTBAR1, "INCLUI")
+                t.txeVencto.Text = "31/12/2027" : t.txNroVisto.Text = "V999" : t.opTpVisto(0).Value = True
+                Ambiente.Aperta(t.CRTBAR1, "SALVA")
+                Assert.Equal(1, Conta(Onde & " AND ohsTpVisto = 1 AND ohsNroVisto = 'V999'"))
+                Ambiente.ClicaLinha(t.grCot, 0, "31/12/2027")
+                Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
+                Assert.Equal(0, Conta(Onde))
+                Assert.Equal(0, r.Pendentes)
+            End Sub, "CST0034")
+    End Sub
+
+    <Fact>
+    Public Sub Substituicao_LigaEDesligaOSubstituidoDaPessoa()
+        Const Onde = "HIST_SUBSTITUICAO WHERE CodPessoa = 4"
+        Ambiente.NaTela(Of f76HistoricoSubstituicao)(Function(m) m.mnuRLegHst_007,
+            Sub(t)
+                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Confirmação"), Respondedor.Clica(""))
+                ' MARIA (4) was admitted in place of PEDRO (3), dismissed.
+                t.CRMATR1.CR_SetPessoa(4)
+                Ambiente.Aperta(t.CRTBAR1, "INCLUI")
+                t.CRMATR2.CR_SetPessoa(3)
+                Ambiente.Aperta(t.CRTBAR1, "SALVA")
+                Assert.Equal(1, Conta(Onde & " AND CodPessoaDemitido = 3"))
+                Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
+                Assert.Equal(0, Conta(Onde))
+                Assert.Equal(0, r.Pendentes)
+            End Sub, "CST0046")
+    End Sub
+
+    <Fact>
+    Public Sub LicencaPremio_IncluiEExcluiUmPeriodo()
+        Const Onde = " WHERE hlgCodPessoa = 1 AND hlgInicPerAquisitivo = '2025-01-02'"
+        Ambiente.NaTela(Of f77LicPremioHistPerAqs)(Function(m) m.mnuRLegHst_008,
+            Sub(t)
+                Dim r As New Respondedor
+                r.Quando(Respondedor.Janela("Inclui Histórico de Período Aquisitivo"),
+                         Sub(f)
+                             Dim ed = DirectCast(f, f77LicPremioHistPerAqsEdita)
+                             ed.txeDtIniAqs.Text = "02/01/2025" : ed.txeDtFimAqs.Text = "01/01/2026"
+                             ed.txeDtIniUsu.Text = "01/03/2026" : ed.txeCompetPagto.Text = "2026/03"
+                             ed.cmdVerifica.PerformClick()
+                             Ambiente.Aperta(ed.CRTBAR1, "SALVA")
+                         End Sub) _
+                 .Quando(Respondedor.Mensagem("Exclusão"), Respondedor.Clica(""))
+                t.CRMATR1.CR_SetPessoa(1)
+                Ambiente.Aperta(t.CRTBAR1, "INCLUI")
+                ' One year of acquisition gives one period of 6 days, from 01/03/2026.
+                Assert.Equal(1, Conta("HIST_LIC_PREMIO_GOZO" & Onde & " AND hlgFimPerAquisitivo = '2026-01-01' AND hlgNroDias = 6 AND hlgInicUsofruicao = '2026-03-01'"))
+                Assert.Equal(1, Conta("LIC_PREMIO_PROGRAMACAO WHERE lppCodPessoa = 1 AND lppInicPerAquisitivo = '2025-01-02' AND lppCompetLP = 202603"))
+                Ambiente.ClicaLinha(t.grCot, 0, "02/01/2025")
+                Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
+                Assert.Equal(0, Conta("HIST_LIC_PREMIO_GOZO" & Onde))
+                Assert.Equal(0, Conta("LIC_PREMIO_PROGRAMACAO WHERE lppCodPessoa = 1 AND lppInicPerAquisitivo = '2025-01-02'"))
+                Assert.Equal(0, r.Pendentes)
+            End Sub, "CST0139")
+    End Sub
+
+    <Fact>
+    Public Sub ContribuicaoSindical_MostraOsMesesEImprimeOsDaPessoa()
+        Dim arquivo = IO.Path.Combine(IO.Path.GetTempPath(), "rahscs.txt")
+        IO.File.Delete(arquivo)
+        Ambiente.NaTela(Of fHstContSind)(Function(m) m.mnuRLegHst_009,
+            Sub(t)
+                t.CRMATR1.CR_SetPessoa(1)
+                ' March 2025: 100,00 to union 01 (group 5 of module option 4/2).
+                Assert.Contains("100,00", Enumerable.Range(0, t.grCot.Cols).Select(Function(c) Trim(t.grCot.TextMatrix(1, c))))
+                Ambiente.Aperta(t.CRTBAR1, "IMPRIME")
+                Dim imp = Application.OpenForms.OfType(Of fHstContSindImp)().Single()
+                imp.optOpc(2).Value = True
+                imp.txeCompet(0).Text = "2025/01" : imp.txeCompet(1).Text = "2025/03"
+                Ambiente.Aperta(imp.CRTBAR1, "IMPRIME")
+                VBLibrary.VB6Methods.Unload6(imp)
+            End Sub)
+        Dim texto = IO.File.ReadAllText(arquivo)
+        IO.File.Delete(arquivo)
+        Assert.Contains("{GRUPAMENTO_RUBRICA.grrCodGrupo} = 5 AND {FICHAFINANC_HEADER.fihDataCompet} >= 202501 AND {FICHAFINANC_HEADER.fihDataCompet} <= 202503", texto)
+        Assert.Contains("{MATRICULA_EXTERNA.mteNroMatrExterno} = 1", texto)
+    End Sub
+
+    <Fact>
+    Public Sub Multiambientes_IncluiEExcluiUmPeriodo()
+        Const Onde = "HIST_MULT_AMB_TRAB WHERE CodPessoa = 1 AND HistDtInicio = '2025-01-01'"
+        Ambiente.NaTela(Of f77HistoricoMultAmbTrab)(Function(m) m.mnuRLegHst_011,
+            Sub(t)
+                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Exclusão"), Respondedor.Clica(""))
+                t.CRMATR1.CR_SetPessoa(1)
+                Ambiente.Aperta(t.CRTBAR1, "INCLUI")
+                t.txeDataInicio.Text = "01/01/2025" : t.txeDataFim.Text = "30/06/2025"
+                t.txNroFilial(0).Text = "1" : t.txcodGPS(0).Text = "1" : t.txCodLotac(0).Text = "01"
+                Ambiente.Aperta(t.CRTBAR1, "SALVA")
+                Assert.Equal(1, Conta(Onde & " AND HistDtFim = '2025-06-30' AND CodEmpresa = '001' AND NroFilial = 1 AND CodLotacao = '01' AND CodGPS = 1"))
+                Ambiente.ClicaLinha(t.grCot, 4, "01/01/2025")
+                Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
+                Assert.Equal(0, Conta(Onde))
+                Assert.Equal(0, r.Pendentes)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DescansoPJ_IncluiEExcluiUmDescanso()
+        Const Onde = "HIST_PER_DESC_PJUR WHERE hdJCodPessoa = 2 AND hdJDataIniPA = '2023-01-02' AND hdJNroPeriodo = 2"
+        Ambiente.NaTela(Of f77HistPerDescPJur)(Function(m) m.mnuRLegHst_012,
+            Sub(t)
+                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Confirmação"), Respondedor.Clica(""))
+                ' The legal person 2: its period 2023-2024 had 15 days left; a second rest of 5 days.
+                t.CRMATR1.CR_SetPessoa(2)
+                Ambiente.Aperta(t.CRTBAR1, "INCLUI")
+                t.txeDataIniPDesc.Text = "01/03/2024" : t.txeDataFimPDesc.Text = "05/03/2024"
+                Ambiente.Aperta(t.CRTBAR1, "SALVA")
+                Assert.Equal(1, Conta(Onde & " AND hdJDataIniPDesc = '2024-03-01' AND hdJDataFimPDesc = '2024-03-05' AND hdJSaldo = 10 AND hdJCodLotacao = '01'"))
+                Ambiente.ClicaLinha(t.grCot, 2, "2")
+                Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
+                Assert.Equal(0, Conta(Onde))
+                Assert.Equal(0, r.Pendentes)
+            End Sub, "CST0203")
+    End Sub
+
 End Class
