@@ -1,0 +1,53 @@
+Imports System.Linq
+Imports RegPes
+
+''' <summary>Reg. Legais: each job through its screen as the menu opens it.</summary>
+Public Class RegLegaisTests
+
+    ''' <summary>How many rows the query counts.</summary>
+    Private Shared Function Conta(ByVal sql As String) As Integer
+        Return CInt(Ambiente.Valor("SELECT COUNT(*) FROM " & sql))
+    End Function
+
+    <Fact>
+    Public Sub Afastamentos_IncluiEExcluiUmAfastamento()
+        Const Onde = "HIST_AFASTAMENTO WHERE hafCodPessoa = 1 AND hafDataInicioAfast = '2025-09-01'"
+        Ambiente.NaTela(Of f76HistoricoAfastamentosNv)(Function(m) m.mnuRLegOpc_000,
+            Sub(t)
+                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Confirmação"), Respondedor.Clica(""))
+                ' An eSocial reason of its register (MOTAFAES).
+                Dim motivo = CStr(Ambiente.Valor("SELECT MIN(cadCodDetAssunto) FROM MOTAFAES") & "")
+                t.CRMATR1.CR_SetPessoa(1)
+                Ambiente.Aperta(t.CRTBAR1, "INCLUI")
+                t.txTipoAfast.Text = "10" : t.txMotivo.Text = motivo : t.txeDataInicio.Text = "01/09/2025" : t.txeDataRetorno.Text = "05/09/2025"
+                Ambiente.Aperta(t.CRTBAR1, "SALVA")
+                Assert.Equal(1, Conta(Onde & " AND hafTipoAfastamento = '10' AND hafDataRetorno = '2025-09-05' AND hafMotivoAfastamento = '" & motivo & "' AND hafNroRegistro = 1"))
+                Ambiente.ClicaLinha(t.grCot, 2, "01/09/2025")
+                Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
+                Assert.Equal(0, Conta(Onde))
+                Assert.Equal(0, r.Pendentes)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SolicitacaoDeMovimento_IncluiEExcluiUmaSolicitacao()
+        Const Onde = "PES_SOLICITACAO_MOVIMENTO WHERE CodSolicitante = 1 AND CodPessoaMov = 4 AND Justificativa1 = 'FERIAS DA EQUIPE'"
+        Ambiente.NaTela(Of f77CadSolicMovimento)(Function(m) m.mnuRLegOpc_008,
+            Sub(t)
+                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Confirmação"), Respondedor.Clica(""))
+                Ambiente.Aperta(t.CRTBAR1, "INCLUI")
+                Dim nro = t.txCodSolicitacao.Text
+                ' JOSE (1) asks that MARIA (4) move to branch 1, lotação 01.
+                t.CRMATR1.CR_SetPessoa(1) : t.CRMATR2.CR_SetPessoa(4)
+                t.cbEmpresaDestino.ListIndex = 0 : t.txeFilialDestino.Text = "1" : t.cbLotacaoDestino.ListIndex = 0
+                t.txJustificativa1.Text = "FERIAS DA EQUIPE"
+                Ambiente.Aperta(t.CRTBAR1, "SALVA")
+                Assert.Equal(1, Conta(Onde & " AND NroSolicitacao = " & nro & " AND CodEmpresaDestino = '001' AND Situacao = 0"))
+                Ambiente.ClicaLinha(t.grGrid, 0, nro)
+                Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
+                Assert.Equal(0, Conta(Onde))
+                Assert.Equal(0, r.Pendentes)
+            End Sub)
+    End Sub
+
+End Class
