@@ -50,4 +50,47 @@ Public Class RegLegaisTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub FichaDeRegistro_MostraAPessoaEImprimeASuaFicha()
+        Dim arquivo = IO.Path.Combine(IO.Path.GetTempPath(), "rafcad.txt")
+        IO.File.Delete(arquivo)
+        Ambiente.NaTela(Of f76FichaRegistro)(Function(m) m.mnuRLegOpc_006,
+            Sub(t)
+                t.CRMATR1.CR_SetPessoa(4)
+                ' The employer tab and MARIA's admission.
+                Assert.Equal("EMPRESA MODELO LTDA", Trim(t.txRazaoSocial.Text))
+                Assert.Equal("01/03/2021", t.txeAdmissao.FormattedText)
+                Ambiente.Aperta(t.CRTBAR1, "IMPRIME")
+                Dim imp = Application.OpenForms.OfType(Of fFichaGeralImp)().Single()
+                imp.lstNomeRel.Selected(0) = True
+                Ambiente.Aperta(imp.CRTBAR1, "IMPRIME")
+                VBLibrary.VB6Methods.Unload6(imp)
+            End Sub)
+        Dim texto = IO.File.ReadAllText(arquivo)
+        IO.File.Delete(arquivo)
+        Assert.Contains("{MATRICULA_EXTERNA.mteCodEmpresa} = '001' and {MATRICULA_EXTERNA.mteNroFilialChave} = 0", texto)
+        Assert.Contains("{MATRICULA_EXTERNA.mteNroMatrExterno} = 4", texto)
+    End Sub
+
+    <Fact>
+    Public Sub GerenciadorDeFotos_RemoveAFotoDaPessoa()
+        ' JOSE's photo, kept aside (as person 999) to be put back.
+        Ambiente.AbreSessao()
+        Ambiente.Executa("INSERT INTO PESSOA_FOTO1 (ftoCodPessoa, ftoFoto) SELECT 999, ftoFoto FROM PESSOA_FOTO1 WHERE ftoCodPessoa = 1")
+        Try
+            Ambiente.NaTela(Of F77GerFotos)(Function(m) m.mnuRLegOpc_007,
+                Sub(t)
+                    Dim r = New Respondedor().Quando(Respondedor.Mensagem("Confirmação"), Respondedor.Clica(""))
+                    t.CRMATR1.CR_SetPessoa(1)
+                    t.cmdRemove.PerformClick()
+                    Assert.Equal(0, Conta("PESSOA_FOTO1 WHERE ftoCodPessoa = 1"))
+                    Assert.Equal(0, r.Pendentes)
+                End Sub)
+        Finally
+            Ambiente.AbreSessao()
+            Ambiente.Executa("DELETE FROM PESSOA_FOTO1 WHERE ftoCodPessoa = 1")
+            Ambiente.Executa("UPDATE PESSOA_FOTO1 SET ftoCodPessoa = 1 WHERE ftoCodPessoa = 999")
+        End Try
+    End Sub
+
 End Class
