@@ -373,6 +373,7 @@ CREATE TABLE DIR_SINDICAL (
 CREATE TABLE EMPRESA (
   empCodEmpresa VARCHAR(60) NOT NULL,
   empRazaoSocial VARCHAR(255),
+  empNomeFantasia VARCHAR(255),
   empTipoEmpresa VARCHAR(255),
   PRIMARY KEY (empCodEmpresa)
 );

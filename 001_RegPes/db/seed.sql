@@ -8,6 +8,12 @@ INSERT INTO SIS_MODULO (NroModulo, Nome, VersaoBD, ServicePack) VALUES (4, 'Regi
 
 INSERT INTO SIS_NIVEL (Nivel, Denominacao, Privilegio) VALUES (0, 'Administrador', '3');
 INSERT INTO SIS_USUARIO (CodUsuario, Senha, Nivel, Restricao) VALUES ('ADMIN', 'regpes80', 0, 0);
+-- A second user, OPERADOR / operador80 (level 1, no level privilege): a privilege is a level (0 denied,
+-- 1 consult and print, 2 include/alter, 3 delete); what is not listed here is denied.
+INSERT INTO SIS_USUARIO (CodUsuario, Senha, Nivel, Restricao) VALUES ('OPERADOR', 'operador80', 1, 0);
+INSERT INTO SIS_USUARIO_RECURSO (CodUsuario, NroModulo, ItemID, Privilegio) VALUES
+  ('OPERADOR', 4, 'CADASTRO', '3'), ('OPERADOR', 4, 'TPDEPEND', '0'), ('OPERADOR', 4, 'TPMOVIM', '1'), ('OPERADOR', 4, 'TPAFAST', '3'),
+  ('OPERADOR', 4, 'RELAT', '1'), ('OPERADOR', 4, 'RELANIV', '1');
 
 -- Options the start reads: 4 this module, 5 admission, 6 projects, 9 security.
 INSERT INTO SIS_OPCAO_MODULO (NroModulo, NroOpcao, Descricao, Valor) VALUES

@@ -71,7 +71,7 @@ Public Module CR77Lib
 
     ''' <summary>
     ''' Whether the user's privilege on a resource grants an action. A privilege is a level kept as
-    ''' text (0 denied, 1 consult, 2 include/alter/print, 3 delete too; CRSegMgr80.crEnumPrivilegios),
+    ''' text (0 denied, 1 consult and print, 2 include/alter too, 3 delete too; CRSegMgr80.crEnumPrivilegios),
     ''' each level granting what the lower ones grant. Mode 1 with crACESSO_NEGADO asks whether the
     ''' resource may be reached at all. A level-0 user (administrator) is granted everything.
     ''' </summary>

@@ -381,7 +381,8 @@ ErrorHandler:
   End Sub
 
   ''' <summary>
-  ''' Makes the company manager and the branch reader that sMostraTela reads, takes the edit masks
+  ''' Makes the company manager (filling the company's Razão Social and Nome de Fantasia from it) and
+  ''' the branch reader that sMostraTela reads, takes the edit masks
   ''' the GotFocus handlers apply (the same kinds fFichaGeralImp prints with), and starts the
   ''' employee selector. Print is offered once an employee is chosen; without a selector the form
   ''' closes.
@@ -394,6 +395,10 @@ ErrorHandler:
 
     oEmp = New CREmpMgr80.CRGerenciadorEmpresas
     oEmp.CR_Conexao = HSIS.BDConexao
+    oEmp.CR_CodEmpresa = HSIS.CodEmpresa
+    oEmp.CR_BuscaEmpresas()
+    txRazaoSocial.Text = oEmp.CR_RazaoSocial
+    txNomeFantasia.Text = oEmp.CR_NomeFantasia
     oFil = New o76Filial
 
     Call oModObj.CR_fGetMascEdicao(4, "global", CgcMask, CgcFormat)

@@ -11,6 +11,9 @@ Namespace CREmpMgr80
         Public CR_Conexao As ADODB.Connection
         Private mRetorno As Boolean = True
         Private mTipoEmpresa As String = ""
+        ''' <summary>EMPRESA.empRazaoSocial and empNomeFantasia of the company the last CR_BuscaEmpresas loaded.</summary>
+        Public ReadOnly Property CR_RazaoSocial As String = ""
+        Public ReadOnly Property CR_NomeFantasia As String = ""
 
         ''' <summary>True when the last CR_BuscaEmpresas found no company or failed.</summary>
         Public ReadOnly Property CR_Retorno As Boolean
@@ -28,10 +31,12 @@ Namespace CREmpMgr80
 
         Public Sub CR_BuscaEmpresas()
             Dim cn = CRLib80.Conexao(CR_Conexao)
-            Dim rs = If(CR_TotalSet, Abre(cn, "SELECT empCodEmpresa, empTipoEmpresa FROM EMPRESA ORDER BY empCodEmpresa"),
-                        Abre(cn, "SELECT empCodEmpresa, empTipoEmpresa FROM EMPRESA WHERE empCodEmpresa = ?", CR_CodEmpresa))
+            Const sql As String = "SELECT empCodEmpresa, empTipoEmpresa, empRazaoSocial, empNomeFantasia FROM EMPRESA"
+            Dim rs = If(CR_TotalSet, Abre(cn, sql & " ORDER BY empCodEmpresa"), Abre(cn, sql & " WHERE empCodEmpresa = ?", CR_CodEmpresa))
             mRetorno = rs.EOF
             mTipoEmpresa = If(rs.EOF, "", Texto(rs.Fields("empTipoEmpresa").Value))
+            _CR_RazaoSocial = If(rs.EOF, "", Texto(rs.Fields("empRazaoSocial").Value))
+            _CR_NomeFantasia = If(rs.EOF, "", Texto(rs.Fields("empNomeFantasia").Value))
             rs.Close()
         End Sub
     End Class

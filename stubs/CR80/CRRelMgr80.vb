@@ -188,12 +188,12 @@ Namespace CRRelMgr80
             mTitulos = If(pCabecalho, New String() {pTitulo, pSubTitulo1, pSubTitulo2}, New String() {})
         End Sub
 
-        ''' <summary>A column: its width and height in twips, alignment, heading, field ({TABLE.column}), text alignment, mask, decimals, total.</summary>
+        ''' <summary>A column: its width and height in twips, alignment, heading, field ({TABLE.column}), text alignment, mask, decimals, total; the heading and the field are kept.</summary>
         Public Sub CR_RelListAddDefinicaoColuna(ByVal pLargura As Integer, ByVal pAltura As Integer, ByVal pJustif As CRLib80.CRJustifColuna, ByVal pTitulo As String, ByVal pCampo As String, ByVal pJustifTexto As CRLib80.CRJustifTextoColuna, ByVal pMascara As String, ByVal pDecimais As Integer, ByVal pTotaliza As Boolean)
-            mColunas.Add(New String() {pTitulo, pCampo.Trim("{"c, "}"c).Split("."c).Last(), CStr(Math.Max(pLargura \ 120, pTitulo.Length)), CStr(CInt(pJustif)), pMascara})
+            mColunas.Add(New String() {pTitulo, pCampo.Trim("{"c, "}"c).Split("."c).Last()})
         End Sub
 
-        ''' <summary>Runs sCmd and writes the columns of its rows under their headings.</summary>
+        ''' <summary>Runs sCmd and writes its rows, one line a row, under the headings.</summary>
         Public Function CR_RelExecuta() As Boolean
             Try
                 Dim s = Descricao()
@@ -203,11 +203,11 @@ Namespace CRRelMgr80
                         If t <> "" Then s.AppendLine(t)
                     Next
                 End If
-                s.AppendLine(String.Join(" ", mColunas.Select(Function(c) Celula(c, c(0)))))
+                s.AppendLine(String.Join(" ", mColunas.Select(Function(c) c(0))))
                 Dim rs = Abre(CRLib80.Conexao(Nothing), sCmd)
                 Dim n As Integer = 0
                 Do While Not rs.EOF
-                    s.AppendLine(String.Join(" ", mColunas.Select(Function(c) Celula(c, rs.Fields(c(1)).Value))))
+                    s.AppendLine(String.Join(" ", mColunas.Select(Function(c) Texto(rs.Fields(c(1)).Value))))
                     n += 1
                     rs.MoveNext()
                 Loop
@@ -225,13 +225,6 @@ Namespace CRRelMgr80
                 mStatus = CRLib80.CRStatusReport.crFim
                 Return False
             End Try
-        End Function
-
-        Private Shared Function Celula(ByVal pColuna As String(), ByVal pValor As Object) As String
-            Dim v As String = If(pColuna(4) <> "" AndAlso Not IsDBNull(pValor), Format(pValor, pColuna(4)), Texto(pValor))
-            Dim w As Integer = CInt(pColuna(2))
-            If pColuna(3) = CStr(CInt(CRLib80.CRJustifColuna.crJustColunaCentro)) Then v = v.PadLeft((w + v.Length) \ 2)
-            Return v.PadRight(w)
         End Function
     End Class
 

@@ -4,9 +4,10 @@ Imports CRSql80.CRBanco
 Namespace CRSegMgr80
 
     ''' <summary>
-    ''' The actions a privilege grants: 1 consult, 2 include/alter/save, 3 delete, 4 print, each the
-    ''' position of its flag in a privilege ("1" grants it, e.g. "1101"), as SIS_USUARIO_RECURSO.Privilegio
-    ''' and SIS_NIVEL.Privilegio keep it (CR77Lib.CR_f76ChecaUsrPriv); 0 asks for access at all.
+    ''' The level an action needs of a privilege. A privilege is one level, kept as text in
+    ''' SIS_USUARIO_RECURSO.Privilegio and SIS_NIVEL.Privilegio: 0 denied, 1 consult and print (the
+    ''' report menus ask for consult), 2 include/alter/save too, 3 delete too; each level grants what
+    ''' the lower ones grant (CR77Lib.CR_f76ChecaUsrPriv). 0 asks for access at all.
     ''' </summary>
     Public Enum crEnumPrivilegios
         crACESSO_NEGADO = 0
@@ -24,9 +25,9 @@ Namespace CRSegMgr80
         crPrivCriarEditarExcluir = 3 : crPrivInclAltDel = 3 : crPrivConsIncExc = 3 : crPrvExclusao = 3
         Priv_Exclui = 3 : crTPrv_Excl_Dir = 3 : iPodeExcluir = 3 : crExclusao = 3 : cr_exclui = 3
 
-        crPrivImpressao = 4 : crPrivImprime = 4 : crImprimir = 4 : crPrivImprimir = 4 : CRSEG_IMPRIMIR = 4
-        prImprime = 4 : csImprimir = 4 : crImprime = 4 : privImpressao = 4 : prvImpressao = 4 : crRelatórios = 4
-        Impressao = 4 : crTPrv_ImpressaoFicha = 4 : cr_imprime = 4 : iPodeImprimir = 4 : crPrvImpressao = 4 : crImpressao = 4
+        crPrivImpressao = 1 : crPrivImprime = 1 : crImprimir = 1 : crPrivImprimir = 1 : CRSEG_IMPRIMIR = 1
+        prImprime = 1 : csImprimir = 1 : crImprime = 1 : privImpressao = 1 : prvImpressao = 1 : crRelatórios = 1
+        Impressao = 1 : crTPrv_ImpressaoFicha = 1 : cr_imprime = 1 : iPodeImprimir = 1 : crPrvImpressao = 1 : crImpressao = 1
     End Enum
 
     ' The privilege names that forms use without naming the enum.

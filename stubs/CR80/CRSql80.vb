@@ -24,9 +24,10 @@ Namespace CRSql80
         End Property
 
         ''' <summary>
-        ''' Outside quoted text: $[text] becomes a quoted literal, %n a number, @date a date literal
-        ''' (day/month/year, with or without a time); an empty % or @ value becomes NULL. An @ glued to a
-        ''' column name marks the outer side of a join (its JOIN says so already) and is dropped. pMostraErro
+        ''' Outside quoted text: $[text] becomes a quoted literal, %n a number, #n a decimal number (comma
+        ''' or point; #date# is left alone), @date a date literal (day/month/year, with or without a time);
+        ''' an empty % or @ value becomes NULL. An @ glued to a column name, and the NULL of "= X NULL)",
+        ''' mark the outer side of a join (its JOIN says so already) and are dropped. pMostraErro
         ''' shows a failure in a message box.
         ''' </summary>
         Public Function CR_Traduz(ByVal pSQL As String, ByVal pMostraErro As Boolean) As Boolean
@@ -49,6 +50,12 @@ Namespace CRSql80
                     End If
                     s.Append("'").Append(pSQL.Substring(i + 2, f - i - 2).Replace("'", "''")).Append("'")
                     i = f + 1
+                ElseIf c = "#"c AndAlso Regex.IsMatch(pSQL.Substring(i + 1), sDecimal) Then
+                    Dim v As String = Regex.Match(pSQL.Substring(i + 1), sDecimal).Value
+                    s.Append(Numero(v.Replace(",", ".")))
+                    i += 1 + v.Length
+                ElseIf Char.IsWhiteSpace(c) AndAlso Regex.IsMatch(pSQL.Substring(i), "^\s+NULL\s*\)", RegexOptions.IgnoreCase) AndAlso Regex.IsMatch(s.ToString(), "=\s*[\w.]+$") Then
+                    i += Regex.Match(pSQL.Substring(i), "^\s+NULL", RegexOptions.IgnoreCase).Length
                 ElseIf c = "@"c AndAlso i > 0 AndAlso (Char.IsLetterOrDigit(pSQL(i - 1)) OrElse pSQL(i - 1) = "_"c) Then
                     i += 1
                 ElseIf c = "%"c OrElse c = "@"c Then
@@ -70,6 +77,9 @@ Namespace CRSql80
             If mMsgErro <> "" AndAlso pMostraErro Then MsgBox(mMsgErro & vbCrLf & pSQL, MsgBoxStyle.Critical, "CR_Traduz")
             Return mMsgErro = ""
         End Function
+
+        ' A #value: digits with an optional decimal part, followed by a comma, a closing parenthesis, a blank or the end.
+        Private Const sDecimal As String = "^[-+]?\d+([.,]\d+)?([Ee][-+]?\d+)?(?=[\s,)]|$)"
 
         ' A value ends at a comma, a closing parenthesis or a blank; a date keeps its time part.
         Private Shared Function FimValor(ByVal sql As String, ByVal i As Integer, ByVal data As Boolean) As Integer

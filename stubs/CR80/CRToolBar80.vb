@@ -14,12 +14,12 @@ Namespace CRToolBar80
         crTBExclui = 3 : tbExclui = 3 : tbExcluir = 3 : tbbExclui = 3 : tbrExclui = 3 : botao_Exclui = 3 : crTBExcluiBtn = 3
         crToolBarBotaoDelete = 3 : cr_tbExcluir = 3 : CR77_Exclui = 3 : cr_exclui = 3
         crTBSalva = 4 : crTBGravar = 4 : crTBBotaoGravar = 4 : tbGravar = 4 : csSalvar = 4 : tbSalva = 4 : tbBotaoSalva = 4
-        Salva = 4 : crBotSALVA = 4 : tbbSalva = 4 : cr_tbGravar = 4 : CR_TBsalva = 4 : crTBGravaSair = 4 : TBB6 = 4 : crSalvar = 4 : cr_salva = 4
+        Salva = 4 : TBBotaoAtualizar = 4 : crBotSALVA = 4 : tbbSalva = 4 : cr_tbGravar = 4 : CR_TBsalva = 4 : crTBGravaSair = 4 : TBB6 = 4 : crSalvar = 4 : cr_salva = 4
         crTBCancela = 5 : crTBBotaoDesfazer = 5 : tbrCancela = 5 : csCancelar = 5 : TBBotaoCancelar = 5 : tbDesfaz = 5
         tbCancela = 5 : crToolBarBotaoCancel = 5 : botao_Cancelar = 5 : tbCancelar = 5 : crTBEsvaziaBtn = 5 : tbLimpar = 5
         crTBLimpa = 5 : crBotPrxReg = 5 : toBTRegAnt = 5 : crTBTeclaF8 = 5 : crtbrConsultar = 5 : crTBConsulta = 5
-        tbbFechar = 5 : crCancelar = 5 : cr_recupera = 5 : crBTList = 5
-        TBBotaoAtualizar = 6 : tbrRefresh = 6 : cr_tbListar = 6 : CR_TB_EXIBIR = 6
+        tbbFechar = 5 : cr_tbListar = 5 : crCancelar = 5 : cr_recupera = 5 : crBTList = 5
+        tbrRefresh = 6 : CR_TB_EXIBIR = 6
         botao_Imprime = 7 : crTBImprimeBtn = 7 : crToolBarBotaoPrint = 7 : CR_TBimprime = 7 : tbImprimir = 7 : CR77_Imprime = 7
         crTBImprime = 7 : tbExecuta = 7 : crTBConsultar = 7 : crTBProcuraCandidato = 7
         Sair = 8 : tbFechar = 8 : tbSair = 8
@@ -31,10 +31,10 @@ Namespace CRToolBar80
         crTBBotaoHabilitado = 1 : crHabilitado = 1 : TBBotaoStatusDisponivel = 1 : CR_TB_HABILITA = 1 : botao_Habilitado = 1
         crTBBotaoEnabled = 1 : tbrAtivo = 1 : crTBStatusHabilitado = 1 : tbsHabilitado = 1 : tbBtnHabilitado = 1
         tbBotaoPermitido = 1 : cr_Normal = 1 : CR_TBenabled = 1 : Ativa = 1 : crTBHabilitado = 1 : CRTB_VISIBLE = 1
-        tbBotaoOK = 1 : crTBBotaoAtivado = 1 : crTBEstBotão_Normal = 1 : CR_TB_HABILITADO = 1 : cr_habilitado = 1
+        tbBotaoOK = 1 : crTBBotaoAtivado = 1 : crTBBloqueado = 1 : crTBEstBotão_Normal = 1 : CR_TB_HABILITADO = 1 : cr_habilitado = 1
         tbrInativo = 2 : tbsDesabilitado = 2 : botao_Desabilitado = 2 : crTBBotaoDisabled = 2 : TBBotaoStatusIndisponivel = 2
         tbBtnDesabilitado = 2 : crTBStatusDesabilitado = 2 : CR_TB_BLOQ = 2 : CR_TBdisabled = 2 : crDesabilitado = 2
-        crTBBloqueado = 2 : tbBotaoDesativado = 2 : Inativa = 2 : crTBdesabilitado = 2 : crTBBotaoDesativado = 2
+        tbBotaoDesativado = 2 : Inativa = 2 : crTBdesabilitado = 2 : crTBBotaoDesativado = 2
         CR_TB_DESABILITADO = 2 : cr_desabilitado = 2
     End Enum
 
@@ -49,12 +49,14 @@ Namespace CRToolBar80
         Private mBotoes(7) As VBLibrary.VB6Button
         Private mStatus(7) As crEnumTBBotaoStatus
         Private mPermiteSelecao As Boolean = True
+        Private mEmCurso(7) As Boolean
 
         Public Sub New()
             Dim barra As New ToolStrip With {.Dock = DockStyle.Fill, .GripStyle = ToolStripGripStyle.Hidden}
             For i As Integer = 0 To 7
                 Dim b As New VBLibrary.VB6Button With {.Key = sChaves(i), .ToolTipText = sTitulos(i)}
-                AddHandler b.Click, Sub() RaiseEvent Clicado(b)
+                Dim n As Integer = i
+                AddHandler b.Click, Sub() Clica(n)
                 mBotoes(i) = b
                 barra.Items.Add(b)
             Next
@@ -87,9 +89,19 @@ Namespace CRToolBar80
             Return mStatus(pBotao - 1) = crEnumTBBotaoStatus.crTBBotaoEnabled
         End Function
 
-        ''' <summary>Raises Clicado for the button, whatever its state (the forms use it to run an action from code).</summary>
+        ''' <summary>Presses the button from code, as a click would: not when it is hidden or disabled, nor while its own Clicado still runs.</summary>
         Public Sub CR_ClicaBotao(ByVal pBotao As crEnumTBBotoes)
-            RaiseEvent Clicado(mBotoes(pBotao - 1))
+            If CR_BotaoAtivo(pBotao) AndAlso (pBotao <> 6 OrElse mPermiteSelecao) Then Clica(pBotao - 1)
+        End Sub
+
+        Private Sub Clica(ByVal i As Integer)
+            If mEmCurso(i) Then Exit Sub
+            mEmCurso(i) = True
+            Try
+                RaiseEvent Clicado(mBotoes(i))
+            Finally
+                mEmCurso(i) = False
+            End Try
         End Sub
 
         ''' <summary>Shows the buttons' captions, or only their initials.</summary>
