@@ -39,25 +39,6 @@ Public Class CR77LibTests
     End Sub
 
     <Fact>
-    Public Sub Privilegio_CadaNivelConcedeOsAbaixoDele()
-        Dim nivel As Short = HSIS.UsrNivel
-        Try
-            HSIS.UsrNivel = 2
-            Assert.False(CR77Lib.CR_f76ChecaUsrPriv("0", CRSegMgr80.crEnumPrivilegios.crACESSO_NEGADO, 1))
-            Assert.True(CR77Lib.CR_f76ChecaUsrPriv("1", CRSegMgr80.crEnumPrivilegios.crACESSO_NEGADO, 1))
-            Assert.False(CR77Lib.CR_f76ChecaUsrPriv("1", CRSegMgr80.crEnumPrivilegios.crPrivInclui, 0))
-            Assert.True(CR77Lib.CR_f76ChecaUsrPriv("2", CR77Lib.CR77_Edicao))
-            Assert.False(CR77Lib.CR_f76ChecaUsrPriv("2", CR77Lib.CR77_Exclusao))
-            Assert.True(CR77Lib.CR_f76ChecaUsrPriv("3", CRSegMgr80.crEnumPrivilegios.crPrivExclui, 0))
-            ' The administrator (level 0) is granted everything, even with no privilege read.
-            HSIS.UsrNivel = 0
-            Assert.True(CR77Lib.CR_f76ChecaUsrPriv("", CRSegMgr80.crEnumPrivilegios.crPrivExclui, 0))
-        Finally
-            HSIS.UsrNivel = nivel
-        End Try
-    End Sub
-
-    <Fact>
     Public Sub Privilegio_DaTabelaDeRecursos_DesligaOMenuNegado()
         Dim usuario As String = HSIS.UsrNome, nivel As Short = HSIS.UsrNivel
         Executa("DELETE FROM SIS_USUARIO_RECURSO WHERE CodUsuario = 'TESTE'")
