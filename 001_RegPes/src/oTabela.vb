@@ -112,10 +112,10 @@ Public MustInherit Class oTabela
         Return v
     End Function
 
-    ''' <summary>A date (or one typed dd/mm/yyyy) as a Date; "" or Nothing as NULL.</summary>
+    ''' <summary>A date (or one typed dd/mm/yyyy) as a Date; "", an empty mask ("  /  /") or Nothing as NULL.</summary>
     Protected Shared Function DataBanco(ByVal pValor As Object) As Object
         Dim d As Date
-        If pValor Is Nothing OrElse IsDBNull(pValor) OrElse Trim(CStr(pValor)) = "" Then Return DBNull.Value
+        If pValor Is Nothing OrElse IsDBNull(pValor) OrElse Trim(Replace(CStr(pValor), "/", "")) = "" Then Return DBNull.Value
         If CR77Lib.oLib.fData(pValor, d) Then Return d
         Return pValor
     End Function
