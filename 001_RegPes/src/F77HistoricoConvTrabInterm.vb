@@ -851,7 +851,7 @@ Trata_Erro:
     ''' <summary>
     ''' The call-ups of the chosen worker (RGL_HIST_CONV_INTERM through o77HistConvInterm): INCLUI
     ''' opens the edit frame for a new one, EDITA loads the one chosen in the grid, SALVA writes it
-    ''' (iModoEdicao 1 inserts, 0 updates), EXCLUI deletes it, CANCELA closes the frame. Joined by
+    ''' (iModoEdicao 1 inserts, 0 updates), EXCLUI deletes it, CANCELA closes the frame, IMPRIME opens the print dialog. Joined by
     ''' the AddHandler in the designer.
     ''' </summary>
     Private Sub CRTBAR1_Clicado(ByVal Button As VB6Button)
@@ -1009,6 +1009,15 @@ Trata_Erro:
                 frEdicao.Visible = False
                 CRMATR1.CR_iBloqueado = False
                 CRTBAR1.CR_SetBarra(If(lhciCodPessoa > 0, "1222201", "2222201"))
+
+            Case "IMPRIME"
+                If Not CR77Lib.CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.Impressao, 0) Then Exit Sub
+                f77HistoricoConvTrabIntermImp.CR_CodPessoa = lhciCodPessoa
+                f77HistoricoConvTrabIntermImp.CR_NroFilial = ihciNroFilial
+                f77HistoricoConvTrabIntermImp.CR_CodAgrupamento = lhciCodAgrupMatr
+                f77HistoricoConvTrabIntermImp.Show(0, Nothing)
+                VB6Methods.DoEvents6()
+                Me.Refresh()
         End Select
 Final:
         Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault

@@ -2,7 +2,7 @@ Imports VBLibrary
 
 ''' <summary>
 ''' The print dialog the history screens open (fHstMovImp, f76HistoricoLotacaoImp,
-''' f77HistoricoMultAmbTrabImp, f77HistPerDescPJurImp), after fHstSubImp: the company, the current
+''' f77HistoricoMultAmbTrabImp, f77HistPerDescPJurImp, f77HistoricoConvTrabIntermImp), after fHstSubImp: the company, the current
 ''' branch or the current worker, an optional date range on the history's date and whether dismissed
 ''' workers count; IMPRIME hands the report manager the history's report and selection. Each
 ''' dialog gives its report, title and date field, and the worker its screen has chosen.
