@@ -245,6 +245,7 @@ TrataErro:
                     .MontaRegistro(sCodTipo)
 
                     If .Retorno = RetEOF Then Exit Sub
+                    txTipo.Enabled = False
                     txTipo.Text = sCodTipo
                     txDenom.Text = .Descricao
                     chkSuspensao.CheckState = .SuspendeAtividade
@@ -392,8 +393,8 @@ TrataErro:
                 chkSuspensao.CheckState = False
                 chkESIntegraESocial.CheckState = False
 
-                ' txTipo starts disabled in the designer, and a disabled control cannot take
-                ' focus.
+                ' txTipo starts disabled in the designer; a new type's code is typed in it.
+                txTipo.Enabled = True
                 If txTipo.Enabled Then txTipo.Focus()
 
                 ' This mode makes Gravar call Inclui instead of Grava.
