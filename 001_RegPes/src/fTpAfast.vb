@@ -2,7 +2,7 @@ Option Explicit On
 Partial Friend Class fTpAfast
     Inherits VBLibrary.VB6Form
     'Definição do objeto para manipulação da tabela
-    Private oTpAfast As New o77TipoAfastamento
+    Private oTpAfast As New oTipoAfast
     'Buffer para nome do privilégio associado a esse programa/tela 
     Private lsUsrPrivInd As String = ""
 

@@ -38,47 +38,6 @@ Class o77TipoAfastamento
     Private mtafRetCodCAGED As String
     Private mtafCodHomolognet As String
     Private mtafCodRetHomologNet As String
-    Private mtafESIntegraESocial As Short
-    Private mtafESCodESocial As String
-    Private mtafESContemplaCAT As Short
-    Private mtafIndEstabilidade As Short
-
-    ' The eSocial columns that fTpAfast reads and writes.
-    Public Property ESIntegraESocial() As Short
-        Get
-            ESIntegraESocial = mtafESIntegraESocial
-        End Get
-        Set(ByVal Value As Short)
-            mtafESIntegraESocial = Value
-        End Set
-    End Property
-
-    Public Property ESCodESocial() As String
-        Get
-            ESCodESocial = mtafESCodESocial
-        End Get
-        Set(ByVal Value As String)
-            mtafESCodESocial = Value
-        End Set
-    End Property
-
-    Public Property ESContemplaCAT() As Short
-        Get
-            ESContemplaCAT = mtafESContemplaCAT
-        End Get
-        Set(ByVal Value As Short)
-            mtafESContemplaCAT = Value
-        End Set
-    End Property
-
-    Public Property IndEstabilidade() As Short
-        Get
-            IndEstabilidade = mtafIndEstabilidade
-        End Get
-        Set(ByVal Value As Short)
-            mtafIndEstabilidade = Value
-        End Set
-    End Property
 
     Public Property AfetaRais() As Short
         Get
@@ -329,8 +288,7 @@ Trata_Erro:
             SQL = SQL & "tafCodCAGED,"
             SQL = SQL & "tafRetCodFGTS,"
             SQL = SQL & "tafRetCodRAIS,"
-            SQL = SQL & "tafRetCodCAGED, tafCodHomologNet, tafCodRetHomologNet,"
-            SQL = SQL & " tafESIntegraESocial, tafESCodESocial, tafESContemplaCAT, tafIndEstabilidade)"
+            SQL = SQL & "tafRetCodCAGED, tafCodHomologNet, tafCodRetHomologNet)"
             SQL = SQL & " VALUES ("
             SQL = SQL & "'" & Replace(mtafTipoAfastamento, "'", "''") & "',"
             SQL = SQL & "'" & oLib.CR_fCheckTexto(mtafDenominacao) & "',"
@@ -345,8 +303,7 @@ Trata_Erro:
             SQL = SQL & "'" & Replace(mtafRetCodRAIS, "'", "''") & "',"
             SQL = SQL & "'" & Replace(mtafRetCodCAGED, "'", "''") & "',"
             SQL = SQL & "'" & Replace(mtafCodHomolognet, "'", "''") & "',"
-            SQL = SQL & "'" & Replace(mtafCodRetHomologNet, "'", "''") & "',"
-            SQL = SQL & mtafESIntegraESocial & ",'" & Replace(mtafESCodESocial & "", "'", "''") & "'," & mtafESContemplaCAT & "," & mtafIndEstabilidade & ")"
+            SQL = SQL & "'" & Replace(mtafCodRetHomologNet, "'", "''") & "')"
 
         Else
 
@@ -363,8 +320,6 @@ Trata_Erro:
             SQL = SQL & "tafRetCodRAIS ='" & Replace(mtafRetCodRAIS, "'", "''") & "',"
             SQL = SQL & "tafRetCodCAGED ='" & Replace(mtafRetCodCAGED, "'", "''") & "',"
             SQL = SQL & "tafCodHomologNet ='" & Replace(mtafCodHomolognet, "'", "''") & "',"
-            SQL = SQL & "tafESIntegraESocial =" & mtafESIntegraESocial & ", tafESCodESocial ='" & Replace(mtafESCodESocial & "", "'", "''") & "',"
-            SQL = SQL & "tafESContemplaCAT =" & mtafESContemplaCAT & ", tafIndEstabilidade =" & mtafIndEstabilidade & ","
             ' The closing quote of this value comes from the next line.
             SQL = SQL & "tafCodRetHomologNet ='" & Replace(mtafCodRetHomologNet, "'", "''")
             SQL = SQL & "' WHERE "
@@ -482,11 +437,6 @@ Trata_Erro:
         Else
             mtafCodRetHomologNet = mvarDset.Fields("tafCodRetHomologNet").Value
         End If
-
-        mtafESIntegraESocial = 0 & mvarDset.Fields("tafESIntegraESocial").Value
-        mtafESCodESocial = "" & mvarDset.Fields("tafESCodESocial").Value
-        mtafESContemplaCAT = 0 & mvarDset.Fields("tafESContemplaCAT").Value
-        mtafIndEstabilidade = 0 & mvarDset.Fields("tafIndEstabilidade").Value
 
         mvarRetorno = 0
 
