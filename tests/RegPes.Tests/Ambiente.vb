@@ -73,6 +73,53 @@ Friend Module Ambiente
         Return HSIS.BDConexao.Execute(sql)
     End Function
 
+    ''' <summary>The first column of the first row of a query (a count, a value).</summary>
+    Function Valor(ByVal sql As String) As Object
+        Return Executa(sql).Fields(0).Value
+    End Function
+
+    ''' <summary>Clicks a menu item of the main window (behind the licence check, company chosen) and runs the step
+    ''' on the screen it opened, the open form of type T; then unloads the screen. With a CustomID, the session runs
+    ''' as that installation's (INSTALACAO.insCustomID, read at login) and is put back after. A dialog left
+    ''' unanswered for 10 s is closed and fails the test with its text.</summary>
+    Sub NaTela(Of T As Form)(ByVal item As Func(Of MDIRegPes, VBLibrary.VB6Menu), ByVal passo As Action(Of T), Optional ByVal customID As String = Nothing)
+        AbreSessao()
+        Dim antes As String = HSIS.CustomID
+        If customID IsNot Nothing Then HSIS.CustomID = customID
+        Try
+            NaJanelaPrincipal(
+                Sub(mdi)
+                    Dim vigia As New Vigia
+                    Try
+                        item(mdi).PerformClick()
+                        Dim tela = Application.OpenForms.OfType(Of T)().Single()
+                        passo(tela)
+                        If Not tela.IsDisposed Then VBLibrary.VB6Methods.Unload6(tela)
+                    Finally
+                        vigia.Para()
+                    End Try
+                    Assert.True(vigia.Fechadas.Count = 0, "Sem resposta: " & String.Join(", ", vigia.Fechadas))
+                End Sub)
+        Finally
+            HSIS.CustomID = antes
+        End Try
+    End Sub
+
+    ''' <summary>Presses a toolbar button as a user does: it must be shown and enabled.</summary>
+    Sub Aperta(ByVal barra As CRToolBar80.CRTBAR, ByVal chave As String)
+        Dim b = barra.Controls.OfType(Of ToolStrip)().Single().Items.OfType(Of VBLibrary.VB6Button)().Single(Function(x) x.Key = chave)
+        Assert.True(b.Available AndAlso b.Enabled, "Botão " & chave & " desligado")
+        b.PerformClick()
+    End Sub
+
+    ''' <summary>Clicks the grid's row whose column col reads texto, as a user picks it.</summary>
+    Sub ClicaLinha(ByVal grade As VBLibrary.VB6MSFlexGridBase, ByVal col As Integer, ByVal texto As String)
+        Dim linha = Enumerable.Range(0, grade.Rows).FirstOrDefault(Function(r) r >= grade.FixedRows AndAlso Trim(grade.TextMatrix(r, col)) = texto)
+        Assert.True(linha > 0, "Linha " & texto & " não está na grade")
+        grade.Row = linha
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grade, {EventArgs.Empty})
+    End Sub
+
 End Module
 
 ''' <summary>Answers the dialogs of a path in order: each step waits for its window, then acts on it.</summary>
@@ -143,8 +190,9 @@ Friend Class Respondedor
     Public Shared Sub Nao(ByVal f As Form)
         If f Is Nothing Then Exit Sub
         Dim botoes = f.Controls.OfType(Of Button)()
-        Dim b = botoes.FirstOrDefault(Function(x) x.DialogResult = DialogResult.No)
-        If b Is Nothing Then b = botoes.FirstOrDefault(Function(x) x.DialogResult = DialogResult.OK)
+        ' Mono's message box sets its result in the buttons' Click, not in their DialogResult: their text tells them.
+        Dim b = botoes.FirstOrDefault(Function(x) x.DialogResult = DialogResult.No OrElse x.Text = "No")
+        If b Is Nothing Then b = botoes.FirstOrDefault(Function(x) x.DialogResult = DialogResult.OK OrElse x.Text = "OK")
         If b IsNot Nothing Then b.PerformClick()
     End Sub
 
@@ -156,4 +204,26 @@ Friend Class Respondedor
                    DirectCast(f.Controls.Find("cmdOK", True).First(), Button).PerformClick()
                End Sub
     End Function
+End Class
+
+''' <summary>Closes a modal window that stays open 10 s (one that no step answers), noting its title and text.</summary>
+Friend Class Vigia
+    Private WithEvents mTimer As New Timer With {.Interval = 500, .Enabled = True}
+    Private ReadOnly mVistas As New Dictionary(Of Form, Integer)
+    Public ReadOnly Fechadas As New List(Of String)
+
+    Public Sub Para()
+        mTimer.Stop()
+    End Sub
+
+    Private Sub mTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles mTimer.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso x.Modal).ToArray()
+            mVistas(f) = If(mVistas.ContainsKey(f), mVistas(f), 0) + 1
+            If mVistas(f) > 20 Then
+                Dim campo = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                Fechadas.Add(f.Text & " " & If(campo Is Nothing, "", CStr(campo.GetValue(f))))
+                f.Close()
+            End If
+        Next
+    End Sub
 End Class

@@ -4,6 +4,211 @@ Imports RegPes
 ''' <summary>Relatórios (Exportação included): each job through its screen as the menu opens it.</summary>
 Public Class RelatoriosTests
 
+    ''' <summary>Runs the step on the screen the menu item opens (it fills the screen and prints) and returns what
+    ''' the report stand-in wrote for report relatorio (its file, &lt;temp dir&gt;/relatorio.txt).</summary>
+    Private Shared Function Imprime(Of T As Form)(ByVal item As Func(Of MDIRegPes, VBLibrary.VB6Menu), ByVal relatorio As String, ByVal passo As Action(Of T), Optional ByVal customID As String = Nothing) As String
+        Dim arq = IO.Path.Combine(IO.Path.GetTempPath(), relatorio & ".txt")
+        IO.File.Delete(arq)
+        Ambiente.NaTela(item, passo, customID)
+        Assert.True(IO.File.Exists(arq), "Sem relatório " & relatorio)
+        Return IO.File.ReadAllText(arq)
+    End Function
+
+    ''' <summary>Selects the items of a list box whose text begins with codigo, as a user ticks them.</summary>
+    Private Shared Sub Marca(ByVal lista As Object, ByVal codigo As String)
+        For i = 0 To lista.ListCount - 1
+            If CStr(lista.List(i)).StartsWith(codigo) Then lista.Selected(i) = True
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Aniversariantes_ImprimeOMesEOTipoEscolhidos()
+        Dim r = Imprime(Of fAniverImp)(Function(m) m.mnuRelOpc_000, "raaniv",
+            Sub(t)
+                t.txMes.Text = "5" : Marca(t.lstTpPes, "01")
+                Ambiente.Aperta(t.CRTBAR1, "IMPRIME")
+            End Sub)
+        Assert.Contains("MesAniver= 5", r)
+        Assert.Contains("{PESSOA_PESS.pesTipoPessoa} in ['01']", r)
+    End Sub
+
+    <Fact>
+    Public Sub EmissaoDeDocumentos_ImprimeODocumentoDoColaboradorEscolhido()
+        Dim r = Imprime(Of fEmissDocum)(Function(m) m.mnuRelOpc_001, "raedvi",
+            Sub(t)
+                t.CRMATR1.CR_SetPessoa(3) : t.lstDocumento.ListIndex = 2
+                Ambiente.Aperta(t.CRTBAR1, "IMPRIME")
+            End Sub)
+        Assert.Contains("{MATRICULA_EXTERNA.mteCodPessoa} = 3", r)
+    End Sub
+
+    <Fact>
+    Public Sub RelacaoDeEnderecos_ImprimeOTipoDePessoaEscolhido()
+        Dim r = Imprime(Of f77RelacaoEnderecos)(Function(m) m.mnuRelOpc_003, "rarlen",
+            Sub(t)
+                Marca(t.lstTpPess, "02")
+                Ambiente.Aperta(t.CRTBAR1, "IMPRIME")
+            End Sub)
+        Assert.Contains("{MATRICULA_EXTERNA.mteCodEmpresa} in ['001']", r)
+        Assert.Contains("{PESSOA_PESS.pesTipoPessoa} in ['02']", r)
+    End Sub
+
+    <Fact>
+    Public Sub EtiquetasDeCartaoPonto_ImprimeOColaboradorEODiaEscolhidos()
+        Dim r = Imprime(Of fEtqCPonto)(Function(m) m.mnuRelOpc_004, "raetdj",
+            Sub(t)
+                t.mskCompetencia.Text = "2025/06" : t.optOpc(4).Value = True : t.CRMATR1.CR_SetPessoa(3) : t.txDiaSem.Text = "4"
+                Ambiente.Aperta(t.CRTBAR1, "IMPRIME")
+            End Sub)
+        Assert.Contains("{MATRICULA_EXTERNA.mteCodPessoa} = 3", r)
+        Assert.Contains("{RGL_HORARIO_DIA.DiaSemana} = 4", r)
+    End Sub
+
+    <Fact>
+    Public Sub VencimentosDosContratos_ImprimeAFilialEACompetenciaEscolhidas()
+        Dim r = Imprime(Of fRelVcCtrImp)(Function(m) m.mnuRelOpc_005, "rarlvc",
+            Sub(t)
+                t.txeCompet.Text = "202506" : Marca(t.lstTpPes, "01") : t.cbFilial.ListIndex = 1
+                Ambiente.Aperta(t.CRTBAR1, "IMPRIME")
+            End Sub)
+        Assert.Contains("{MATRICULA_EXTERNA.mteNroFilial} = 2", r)
+        Assert.Contains("MesComp= 6", r)
+    End Sub
+
+    <Fact>
+    Public Sub PerfilEstatistico_ImprimeAFilialEADataEscolhidas()
+        Dim r = Imprime(Of f76RelPerfilEstatistico)(Function(m) m.mnuRelOpc_007, "rapfes",
+            Sub(t)
+                t.txeDataRef.Text = "30/06/2025" : t.cbFilial.ListIndex = 2 : t.chkDist(1).Value = 0
+                Ambiente.Aperta(t.CRTBAR1, "IMPRIME")
+            End Sub)
+        Assert.Contains("{MATRICULA_EXTERNA.mteNroFilial} = 2", r)
+        Assert.Contains("DataReferencia = Date(2025,6,30)", r)
+        Assert.Contains("PorFaixaEtaria = 0", r)
+    End Sub
+
+    ''' <summary>The three charts of Gráficos: the period and grouping chosen reach the chart's report.</summary>
+    Private Shared Sub Grafico(Of T As fGrafico)(ByVal item As Func(Of MDIRegPes, VBLibrary.VB6Menu), ByVal relatorio As String)
+        Dim r = Imprime(Of T)(item, relatorio,
+            Sub(g)
+                g.txeDataInicio.Text = "01/02/2025" : g.txeDataFinal.Text = "31/03/2025" : g.optAgrup(1).Value = True
+                Ambiente.Aperta(g.CRTBAR1, "IMPRIME")
+            End Sub)
+        Assert.Contains(" In Date(2025,2,1) To Date(2025,3,31)", r)
+        Assert.Contains("Agrupamento = {PESSOA_FUNC.pfuCodLotacao}", r)
+    End Sub
+
+    <Fact>
+    Public Sub GraficoDeAfastamentos_ImprimeOPeriodoEscolhido()
+        Grafico(Of f76GrafAfastamento)(Function(m) m.mnuRelGrafOpc_000, "ragraf")
+    End Sub
+
+    <Fact>
+    Public Sub GraficoDeMovimentacao_ImprimeOPeriodoEscolhido()
+        Grafico(Of f76GrafMovimento)(Function(m) m.mnuRelGrafOpc_001, "ragrmv")
+    End Sub
+
+    <Fact>
+    Public Sub GraficoDeAbsenteismo_ImprimeOPeriodoEscolhido()
+        Grafico(Of f77GrafAbsenteismo)(Function(m) m.mnuRelGrafOpc_002, "ragrab")
+    End Sub
+
+    <Fact>
+    Public Sub Especiais_ImprimeORelatorioEscolhidoDaPastaEspeciais()
+        Dim pasta = IO.Path.Combine(IO.Path.GetTempPath(), "regpes-tests", "Relatorios", "Especiais")
+        IO.Directory.CreateDirectory(pasta)
+        Dim rpt = IO.Path.Combine(pasta, "rateste.rpt")
+        IO.File.WriteAllText(rpt, "")
+        Try
+            Dim r = Imprime(Of f77DlgRelatEspecial)(Function(m) m.mnuRelOpc_020, "rateste",
+                Sub(t)
+                    t.lstRelat.ListIndex = 0 : t.cbFilial.ListIndex = 2
+                    Ambiente.Aperta(t.CRTBAR1, "IMPRIME")
+                End Sub)
+            Assert.Contains("Relatório: " & rpt, r)
+            Assert.Contains("{MATRICULA_EXTERNA.mteNroFilial} = 2", r)
+        Finally
+            IO.File.Delete(rpt)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub RelacaoDeColaboradores_ImprimeAListaEACompetenciaEscolhidas()
+        Dim r = Imprime(Of f77RelacaoColaboradores)(Function(m) m.mnuRelOpc_002, "rarldf",
+            Sub(t)
+                t.opRel(2).Value = True : t.TxeCompetDef.Text = "2025/06" : Marca(t.lstTpPess, "01")
+                Ambiente.Aperta(t.CRTBAR1, "IMPRIME")
+            End Sub)
+        Assert.Contains("Competencia= 202506", r)
+        Assert.Contains("{PESSOA_PESS.pesTipoPessoa} in ['01']", r)
+    End Sub
+
+    <Fact>
+    Public Sub SalariosDeContribuicao_ImprimeOColaboradorEscolhido()
+        Ambiente.AbreSessao()
+        Try
+            Dim r = Imprime(Of fRelSalCtbrImp)(Function(m) m.mnuRelOpc_006, "rarlsc",
+                Sub(t)
+                    t.CRMATR1.CR_SetPessoa(1) : t.txeCompet.Text = "2024/12" : t.txeDtDoc.Text = "10/01/2025"
+                    Ambiente.Aperta(t.CRTBAR1, "IMPRIME")
+                    ' The report reads the salaries the screen wrote to its work table.
+                    Assert.True(CInt(Ambiente.Valor("SELECT COUNT(*) FROM REL_SAL_CONTRIB WHERE rscCodPessoa = 1")) > 0)
+                End Sub)
+            Assert.Contains("{MATRICULA_EXTERNA.mteCodPessoa} = 1", r)
+        Finally
+            Ambiente.AbreSessao()
+            Ambiente.Executa("DELETE FROM REL_SAL_CONTRIB WHERE rscCodPessoa = 1")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub MovimentacaoDePessoal_ImprimeOsDesligadosDoPeriodo()
+        Dim r = Imprime(Of f77MovimPessoalNew)(Function(m) m.mnuRelOpc_008, "rademi_o",
+            Sub(t)
+                t.optRel(1).Value = True : t.mskDataIni(0).Text = "01/01/2025" : t.mskDataFim(0).Text = "30/06/2025"
+                Ambiente.Aperta(t.CRTBAR1, "IMPRIME")
+            End Sub)
+        Assert.Contains("{PESSOA_FIS_FUNC.PFFDTRESCISAO} >= CDate('' & Date(2025,1,1))", r)
+        Assert.Contains("{PESSOA_FIS_FUNC.PFFDTRESCISAO} <= CDate('' & Date(2025,6,30))", r)
+    End Sub
+
+    <Fact>
+    Public Sub ConsistenciaVinculos_ImprimeAFilialEscolhida()
+        Dim r = Imprime(Of f77ConsistenciaVinculos)(Function(m) m.mnuRelOpc_009, "racsmo",
+            Sub(t)
+                t.opRel(1).Value = True : t.optOpc(1).Value = True : t.cbFilial.ListIndex = 1 : Marca(t.lstTpPes, "01")
+                t.chkInconsistencias.Value = 1
+                Ambiente.Aperta(t.CRTBAR1, "IMPRIME")
+            End Sub)
+        Assert.Contains("{MATRICULA_EXTERNA.mteNroFilial} = 2", r)
+        Assert.Contains("SoInconsistencias= 1", r)
+    End Sub
+
+    <Fact>
+    Public Sub FichaDeSalarioMaternidade_ImprimeAColaboradoraEscolhida()
+        Dim r = Imprime(Of f77RelSalMat)(Function(m) m.mnuRelOpc_010, "rafism",
+            Sub(t)
+                ' No one ticked: Imprimir opens the Colaboradoras tab, which lists (and ticks) those on maternity leave: MARIA.
+                t.mskDataIni(0).Text = "01/01/2024" : t.mskDataFim(0).Text = "31/12/2025"
+                Ambiente.Aperta(t.CRTBAR1, "IMPRIME")
+            End Sub)
+        Assert.Contains("{HIST_AFASTAMENTO.hafCodPessoa} in [4]", r)
+        Assert.Contains("{HIST_AFASTAMENTO.hafDataInicioAfast} >= CDate (2024,1,1)", r)
+    End Sub
+
+    <Fact>
+    Public Sub FichaDeAnotacoesCTPS_ImprimeOColaboradorEscolhido()
+        Dim r = Imprime(Of f77FichaAnotacaoCTPS)(Function(m) m.mnuRelOpc_016, "rafaac",
+            Sub(t)
+                t.CRMATR1.CR_SetPessoa(1)
+                Dim pl As New Respondedor
+                pl.Quando(Respondedor.Janela("Grupos de Rubricas"), Sub(f) DirectCast(f.AcceptButton, Button).PerformClick())
+                t.cmdPLst(0).PerformClick()
+                Ambiente.Aperta(t.CRTBAR1, "IMPRIME")
+            End Sub)
+        Assert.Contains("{MATRICULA_EXTERNA.mteCodPessoa} = 1", r)
+    End Sub
+
     <Fact>
     Public Sub MobilityBranch_FiltraAFilialEscolhida()
         For Each f In IO.Directory.GetFiles(IO.Path.GetTempPath(), "racmob*.txt") : IO.File.Delete(f) : Next
@@ -32,6 +237,50 @@ Public Class RelatoriosTests
                 Assert.Equal(naOrdem, nomes())
                 VBLibrary.VB6Methods.Unload6(t)
             End Sub)
+    End Sub
+
+    ''' <summary>Exports from the screen the menu item opens: moves the fields whose name holds campo to the chosen
+    ''' list, presses Exporta Dados, answers the Save dialog with a file in the temp dir; returns the file's lines.</summary>
+    Private Shared Function Exporta(Of T As Form)(ByVal item As Func(Of MDIRegPes, VBLibrary.VB6Menu), ByVal campo As String) As String()
+        Dim arq = IO.Path.Combine(IO.Path.GetTempPath(), "regpes-exporta.csv")
+        IO.File.Delete(arq)
+        Ambiente.NaTela(Of T)(item,
+            Sub(x)
+                Dim tela As Object = x
+                For i = 0 To tela.lstCampos(0).ListCount - 1
+                    tela.lstCampos(0).Selected(i) = CStr(tela.lstCampos(0).List(i)).Contains(campo)
+                Next
+                tela.cmdAdicionaOuRemove(0).PerformClick()
+                Dim r As New Respondedor
+                r.Quando(Respondedor.Janela("Selecione Arquivo Destino"),
+                    Sub(f)
+                        Dim nome = Todos(f).OfType(Of ComboBox)().First(Function(c) c.Text = "Colaboradores" OrElse c.Text = "Dependentes")
+                        nome.Text = arq
+                        DirectCast(f.AcceptButton, Button).PerformClick()
+                    End Sub)
+                r.Quando(Respondedor.Mensagem("AVISO"), AddressOf Respondedor.Nao)
+                tela.cmdGera.PerformClick()
+            End Sub)
+        Assert.True(IO.File.Exists(arq), "Sem arquivo exportado")
+        Return IO.File.ReadAllLines(arq)
+    End Function
+
+    Private Shared Function Todos(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Todos(x)))
+    End Function
+
+    <Fact>
+    Public Sub ExportacaoColaboradores_GravaOsColaboradoresNoArquivo()
+        Dim linhas = Exporta(Of f77ExpColaboradores)(Function(m) m.mnuRelExpOpc_000, "Nome")
+        Assert.Contains("Nome", linhas(0))
+        Assert.Contains(linhas, Function(l) l.Contains("JOSE DA SILVA"))
+    End Sub
+
+    <Fact>
+    Public Sub ExportacaoDependentes_GravaOsDependentesNoArquivo()
+        Dim linhas = Exporta(Of f77ExpDependentes)(Function(m) m.mnuRelExpOpc_001, "Nome")
+        Assert.Contains("Nome", linhas(0))
+        Assert.Contains(linhas, Function(l) l.Contains("ANA DA SILVA"))
     End Sub
 
 End Class

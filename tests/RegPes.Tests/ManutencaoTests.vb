@@ -1,0 +1,109 @@
+Imports System.Linq
+Imports RegPes
+
+''' <summary>Manutenção: each job through its screen as the menu opens it.</summary>
+Public Class ManutencaoTests
+
+    <Fact>
+    Public Sub TiposDePessoaDoColaborador_GravaONovoTipo()
+        ' A third type of natural persons, of the same registration space as MARIA's (none).
+        Ambiente.AbreSessao()
+        Ambiente.Executa("INSERT INTO TIPO_PESSOA (tppCodTipoPessoa, tppDenominacao, tppPesFisCad, tppTipoFisJur, tppHabilitado) VALUES ('03', 'ESTAGIARIO', 1, 1, 0)")
+        Try
+            Ambiente.NaTela(Of f76AlteraTipoPessoa)(Function(m) m.mnuManutOpc_000,
+                Sub(t)
+                    t.CRMATR1.CR_SetPessoa(4)
+                    t.CRTPES1.CR_CodTipoPessoa = "03"
+                    Dim r As New Respondedor
+                    r.Quando(Respondedor.Mensagem("Aviso Importante"), Respondedor.Clica(""))
+                    Ambiente.Aperta(t.CRTBAR1, "SALVA")
+                    Assert.Equal("03", Ambiente.Valor("SELECT pesTipoPessoa FROM PESSOA_PESS WHERE pesCodPessoa = 4"))
+                End Sub)
+        Finally
+            Ambiente.AbreSessao()
+            Ambiente.Executa("UPDATE PESSOA_PESS SET pesTipoPessoa = '01' WHERE pesCodPessoa = 4")
+            Ambiente.Executa("UPDATE MATRICULA_EXTERNA SET mteNroFilialChave = 1 WHERE mteCodPessoa = 4")
+            Ambiente.Executa("DELETE FROM TIPO_PESSOA WHERE tppCodTipoPessoa = '03'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub VinculacaoAProjetos_IncluiOVinculoDoColaborador()
+        Ambiente.AbreSessao()
+        Try
+            Ambiente.NaTela(Of f77VinculacaoProjetos)(Function(m) m.mnuManutOpc_001,
+                Sub(t)
+                    t.CRMATR1.CR_SetPessoa(3)
+                    Dim r As New Respondedor
+                    r.Quando(Function(f) TypeOf f Is f77VinculacaoProjetoEdita,
+                        Sub(f)
+                            Dim ed = DirectCast(f, f77VinculacaoProjetoEdita)
+                            ed.txCodProjeto.Text = "P01" : ed.txeCompetInicial.Text = "2025/03" : ed.txParticipacao.Text = "100"
+                            ed.chkProjetoPreponderante.Value = 1
+                            Ambiente.Aperta(ed.CRTBAR1, "SALVA")
+                        End Sub)
+                    Ambiente.Aperta(t.CRTBAR1, "INCLUI")
+                    Ambiente.Aperta(t.CRTBAR1, "SALVA")
+                    Assert.Equal(1, CInt(Ambiente.Valor("SELECT COUNT(*) FROM PROJETO_PESSOA WHERE pjpCodPessoa = 3 AND pjpCodProjeto = 'P01' AND pjpCompetInicial = 202503")))
+                End Sub)
+        Finally
+            Ambiente.AbreSessao()
+            Ambiente.Executa("DELETE FROM PROJETO_PESSOA WHERE pjpCodPessoa = 3")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ReajusteDeExtensao_SomaOValorAoCampoEscolhido()
+        Ambiente.AbreSessao()
+        Try
+            Ambiente.NaTela(Of f76CadExtensaoReajuste)(Function(m) m.mnuManutOpc_002,
+                Sub(t)
+                    t.txCodCus.Text = "2" : t.txVlAgregar.Text = "25"
+                    Dim r As New Respondedor
+                    r.Quando(Respondedor.Mensagem("Informação"), Respondedor.Clica(""))
+                    t.cmdReajusta.PerformClick()
+                    Assert.Equal(175.0, CDbl(Ambiente.Valor("SELECT cusValorDbl FROM CAMPO_USUARIO WHERE cusCodPessoa = 1 AND cusUsuNroSeql = 2")))
+                End Sub)
+        Finally
+            Ambiente.AbreSessao()
+            Ambiente.Executa("UPDATE CAMPO_USUARIO SET cusValorDbl = 150 WHERE cusCodPessoa = 1 AND cusUsuNroSeql = 2")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AjusteDaDataDeAdmissao_GravaANovaData()
+        Ambiente.AbreSessao()
+        Try
+            Ambiente.NaTela(Of f76AltDtAdmissao)(Function(m) m.mnuManutOpc_003,
+                Sub(t)
+                    t.CRMATR1.CR_SetPessoa(4)
+                    t.txeDtAdmissao.Text = "15/03/2021"
+                    t.cmdPrograma.PerformClick()
+                    Assert.Equal(#3/15/2021#, CDate(Ambiente.Valor("SELECT pfuDataAdmissao FROM PESSOA_FUNC WHERE pfuCodPessoa = 4")))
+                End Sub, "DMS0000")
+        Finally
+            Ambiente.AbreSessao()
+            Ambiente.Executa("UPDATE PESSOA_FUNC SET pfuDataAdmissao = '2021-03-01' WHERE pfuCodPessoa = 4")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ManutencaoDeCamposDeExtensao_GravaOValorDoColaborador()
+        Ambiente.AbreSessao()
+        Try
+            Ambiente.NaTela(Of f76ManutCmpExtensao)(Function(m) m.mnuManutOpc_004,
+                Sub(t)
+                    t.CRMATR1.CR_SetPessoa(1)
+                    Ambiente.ClicaLinha(t.grCot, 0, "2")
+                    Ambiente.Aperta(t.CRTBAR1, "EDITA")
+                    t.txNumero.Text = "200,50"
+                    Ambiente.Aperta(t.CRTBAR1, "SALVA")
+                    Assert.Equal(200.5, CDbl(Ambiente.Valor("SELECT cusValorDbl FROM CAMPO_USUARIO WHERE cusCodPessoa = 1 AND cusUsuNroSeql = 2")))
+                End Sub)
+        Finally
+            Ambiente.AbreSessao()
+            Ambiente.Executa("UPDATE CAMPO_USUARIO SET cusValorDbl = 150 WHERE cusCodPessoa = 1 AND cusUsuNroSeql = 2")
+        End Try
+    End Sub
+
+End Class
