@@ -29,7 +29,6 @@ Public Class ManutencaoTests
 
     <Fact>
     Public Sub VinculacaoAProjetos_IncluiOVinculoDoColaborador()
-        Ambiente.AbreSessao()
         Try
             Ambiente.NaTela(Of f77VinculacaoProjetos)(Function(m) m.mnuManutOpc_001,
                 Sub(t)
@@ -54,7 +53,6 @@ Public Class ManutencaoTests
 
     <Fact>
     Public Sub ReajusteDeExtensao_SomaOValorAoCampoEscolhido()
-        Ambiente.AbreSessao()
         Try
             Ambiente.NaTela(Of f76CadExtensaoReajuste)(Function(m) m.mnuManutOpc_002,
                 Sub(t)
@@ -72,7 +70,6 @@ Public Class ManutencaoTests
 
     <Fact>
     Public Sub AjusteDaDataDeAdmissao_GravaANovaData()
-        Ambiente.AbreSessao()
         Try
             Ambiente.NaTela(Of f76AltDtAdmissao)(Function(m) m.mnuManutOpc_003,
                 Sub(t)
@@ -89,20 +86,20 @@ Public Class ManutencaoTests
 
     <Fact>
     Public Sub ManutencaoDeCamposDeExtensao_GravaOValorDoColaborador()
-        Ambiente.AbreSessao()
         Try
             Ambiente.NaTela(Of f76ManutCmpExtensao)(Function(m) m.mnuManutOpc_004,
                 Sub(t)
+                    ' JOSE's type has one extension field, 1 (TAMANHO DA CAMISA, text).
                     t.CRMATR1.CR_SetPessoa(1)
-                    Ambiente.ClicaLinha(t.grCot, 0, "2")
+                    Ambiente.ClicaLinha(t.grCot, 0, "1")
                     Ambiente.Aperta(t.CRTBAR1, "EDITA")
-                    t.txNumero.Text = "200,50"
+                    t.txCadeia.Text = "G"
                     Ambiente.Aperta(t.CRTBAR1, "SALVA")
-                    Assert.Equal(200.5, CDbl(Ambiente.Valor("SELECT cusValorDbl FROM CAMPO_USUARIO WHERE cusCodPessoa = 1 AND cusUsuNroSeql = 2")))
+                    Assert.Equal("G", Ambiente.Valor("SELECT cusString FROM CAMPO_USUARIO WHERE cusCodPessoa = 1 AND cusUsuNroSeql = 1"))
                 End Sub)
         Finally
             Ambiente.AbreSessao()
-            Ambiente.Executa("UPDATE CAMPO_USUARIO SET cusValorDbl = 150 WHERE cusCodPessoa = 1 AND cusUsuNroSeql = 2")
+            Ambiente.Executa("UPDATE CAMPO_USUARIO SET cusString = 'M' WHERE cusCodPessoa = 1 AND cusUsuNroSeql = 1")
         End Try
     End Sub
 
