@@ -24,7 +24,9 @@ Friend Module Ambiente
 
     ''' <summary>A session as the start leaves it (configuration, connection, ADMIN logged in, boot-up), without the dialogs.</summary>
     Sub AbreSessao()
-        If HSIS.BDConexao IsNot Nothing AndAlso HSIS.BDConexao.State = ADODB.ObjectStateEnum.adStateOpen AndAlso CR77Lib.oModObj IsNot Nothing Then Exit Sub
+        ' A start that stopped at the licence leaves a new connection that the boot-up's objects don't hold.
+        If HSIS.BDConexao IsNot Nothing AndAlso HSIS.BDConexao.State = ADODB.ObjectStateEnum.adStateOpen AndAlso CR77Lib.oModObj IsNot Nothing _
+            AndAlso CR77Lib.oSegMgr.CR_Conexao Is HSIS.BDConexao Then Exit Sub
         HSIS.VERSAO = "8.0" : HSIS.NroModulo = 4
         GravaConfiguracao(HSIS.VERSAO)
         Assert.True(CR_f77BuscaConfiguracao())
