@@ -99,7 +99,7 @@ Public Class ManutencaoTests
                 End Sub)
         Finally
             Ambiente.AbreSessao()
-            Ambiente.Executa("UPDATE CAMPO_USUARIO SET cusString = 'M' WHERE cusCodPessoa = 1 AND cusUsuNroSeql = 1")
+            Ambiente.Executa("UPDATE CAMPO_USUARIO SET cusString = 'M', cusData = NULL, cusValorDbl = NULL, cusValorInt = NULL WHERE cusCodPessoa = 1 AND cusUsuNroSeql = 1")
         End Try
     End Sub
 
