@@ -17,13 +17,17 @@ Namespace VisualBasic6_Support
         End Property
 
         ' Under Mono every program's process is named after mono: there the command line (/proc) tells which
-        ' assembly it runs (mono [options] Program.exe).
+        ' assembly it runs (mono [options] Program.exe). A process that ends while they are listed can't be read: it is not this program.
         Private Function RunsProgram(ByVal p As Process, ByVal exe As String, ByVal processName As String) As Boolean
-            Dim cmdline = "/proc/" & p.Id & "/cmdline"
-            If Not IO.File.Exists(cmdline) Then Return String.Equals(p.ProcessName, processName, StringComparison.OrdinalIgnoreCase)
-            Dim args = IO.File.ReadAllText(cmdline).Split(ChrW(0))
-            Dim program = If(IO.Path.GetFileName(args(0)).StartsWith("mono", StringComparison.OrdinalIgnoreCase), args.Skip(1).FirstOrDefault(Function(a) Not a.StartsWith("-")), args(0))
-            Return String.Equals(IO.Path.GetFileName(If(program, "")), exe, StringComparison.OrdinalIgnoreCase)
+            Try
+                Dim cmdline = "/proc/" & p.Id & "/cmdline"
+                If Not IO.File.Exists(cmdline) Then Return String.Equals(p.ProcessName, processName, StringComparison.OrdinalIgnoreCase)
+                Dim args = IO.File.ReadAllText(cmdline).Split(ChrW(0))
+                Dim program = If(IO.Path.GetFileName(args(0)).StartsWith("mono", StringComparison.OrdinalIgnoreCase), args.Skip(1).FirstOrDefault(Function(a) Not a.StartsWith("-")), args(0))
+                Return String.Equals(IO.Path.GetFileName(If(program, "")), exe, StringComparison.OrdinalIgnoreCase)
+            Catch ex As Exception When TypeOf ex Is InvalidOperationException OrElse TypeOf ex Is IO.IOException
+                Return False
+            End Try
         End Function
     End Module
 End Namespace

@@ -9,8 +9,19 @@ Namespace VBLibrary
         <MethodImpl(MethodImplOptions.NoInlining)>
         Public Sub FileOpen6(ByVal FileNumber As Integer, ByVal FileName As String, ByVal Mode As OpenMode, Optional ByVal Access As OpenAccess = OpenAccess.Default, Optional ByVal Share As OpenShare = OpenShare.Default, Optional ByVal RecordLength As Integer = -1)
             UseFileNumbersOf(Assembly.GetCallingAssembly())
-            FileOpen(FileNumber, FileName, Mode, Access, Share, RecordLength)
+            FileOpen(FileNumber, OnDisk(FileName), Mode, Access, Share, RecordLength)
         End Sub
+
+        ''' <summary>The path as the disk spells it, whatever its letters' case, as Windows finds it (a name not there stays as given).</summary>
+        Friend Function OnDisk(ByVal path As String) As String
+            If String.IsNullOrEmpty(path) OrElse IO.File.Exists(path) OrElse IO.Directory.Exists(path) Then Return path
+            path = path.Replace("\"c, IO.Path.DirectorySeparatorChar)
+            Dim parent = IO.Path.GetDirectoryName(path), name = IO.Path.GetFileName(path)
+            If String.IsNullOrEmpty(parent) OrElse name = "" Then Return path
+            parent = OnDisk(parent)
+            Dim found = If(IO.Directory.Exists(parent), Array.Find(IO.Directory.GetFileSystemEntries(parent), Function(e) String.Equals(IO.Path.GetFileName(e), name, StringComparison.OrdinalIgnoreCase)), Nothing)
+            Return If(found, IO.Path.Combine(parent, name))
+        End Function
 
         <MethodImpl(MethodImplOptions.NoInlining)>
         Public Sub FileClose6(ByVal ParamArray FileNumbers As Integer())

@@ -19,6 +19,7 @@ Namespace VBLibrary
 
         Private mObjectIsInitializing As Boolean
         Private mLoaded As Boolean
+        Private mInLoad As Boolean
         Private mClosed As Boolean
         Private mUnloadMode As Short = -1
         Private mMousePointer As VBRUN.MousePointerConstants
@@ -214,6 +215,8 @@ Namespace VBLibrary
                 If mClosed AndAlso Not IsDisposed Then Dispose()
                 Return
             End If
+            ' Mono's MDI fails on a child shown while the MDI form's Load runs: the child shows once the MDI form is up.
+            If MDIChild AndAlso VB6MdiForm.Current IsNot Nothing AndAlso VB6MdiForm.Current.mInLoad Then VB6MdiForm.Current.BeginInvoke(New Action(Sub() Show(Modal, OwnerForm))) : Return
             If MDIChild AndAlso MdiParent Is Nothing AndAlso Not TypeOf Me Is VB6MdiForm Then MdiParent = VB6MdiForm.Current
             If OwnerForm IsNot Nothing AndAlso MdiParent Is Nothing Then Owner = TryCast(OwnerForm, Form)
             MyBase.Show()
@@ -224,7 +227,12 @@ Namespace VBLibrary
         Friend Sub Load6()
             If mLoaded Then Return
             mLoaded = True
-            RaiseEvent Load(Me, EventArgs.Empty)
+            mInLoad = True
+            Try
+                RaiseEvent Load(Me, EventArgs.Empty)
+            Finally
+                mInLoad = False
+            End Try
         End Sub
 
         Protected Overrides Sub OnLoad(ByVal e As EventArgs)
@@ -291,6 +299,8 @@ Namespace VBLibrary
 
         Protected Overrides Sub OnActivated(ByVal e As EventArgs)
             MyBase.OnActivated(e)
+            ' Mono activates an MDI child while Show makes its window; VB6's Activate comes once the form is shown.
+            If Not Created Then BeginInvoke(New Action(Sub() RaiseEvent Activate())) : Return
             RaiseEvent Activate()
         End Sub
     End Class

@@ -48,10 +48,10 @@ Namespace VBLibrary
             End Set
         End Property
 
-        ''' <summary>VB6 FormattedText: the text as shown without the focus (literals in; prompts unless hidden on leave).</summary>
+        ''' <summary>VB6 FormattedText: the text as shown without the focus (literals in; prompts unless hidden on leave, and always in a half-typed mask).</summary>
         Public ReadOnly Property FormattedText() As String
             Get
-                If MyBase.Mask <> "" Then Return MaskedTextProvider.ToString(Not HidePromptOnLeave, True)
+                If MyBase.Mask <> "" Then Return MaskedTextProvider.ToString(Not HidePromptOnLeave OrElse MaskedTextProvider.AssignedEditPositionCount > 0, True)
                 If Format <> "" AndAlso MyBase.Text <> "" Then Return VB6Methods.Format6(MyBase.Text, Format)
                 Return MyBase.Text
             End Get

@@ -12,6 +12,13 @@ Namespace VBLibrary
             Current = Me
         End Sub
 
+        ''' <summary>VB6 ActiveForm of an MDI form: its active MDI child (Nothing when no child is open).</summary>
+        Public Shadows ReadOnly Property ActiveForm() As Form
+            Get
+                Return ActiveMdiChild
+            End Get
+        End Property
+
         Protected Overrides Sub OnFormClosed(ByVal e As FormClosedEventArgs)
             If Current Is Me Then Current = Nothing
             MyBase.OnFormClosed(e)

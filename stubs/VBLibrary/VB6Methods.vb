@@ -5,8 +5,9 @@ Imports System.Text
 
 Namespace VBLibrary
     Public Module VB6Methods
+        <Runtime.CompilerServices.MethodImpl(Runtime.CompilerServices.MethodImplOptions.NoInlining)>
         Public Function MsgBox6(ByVal Prompt As Object, Optional ByVal Buttons As MsgBoxStyle = MsgBoxStyle.OkOnly, Optional ByVal Title As Object = Nothing) As MsgBoxResult
-            Return MsgBox(Prompt, Buttons, Title)
+            Return MsgBox(Prompt, Buttons, If(Title, Reflection.Assembly.GetCallingAssembly().GetName().Name))
         End Function
 
         ''' <summary>VB6 Len: the length of the text (a number counts as its text); of a structure, its size.</summary>
@@ -49,7 +50,7 @@ Namespace VBLibrary
         End Function
 
         Public Function Dir6(ByVal PathName As String, Optional ByVal Attributes As FileAttribute = FileAttribute.Normal) As String
-            Return Dir(PathName, Attributes)
+            Return Dir(VB6FileMethods.OnDisk(PathName), Attributes)
         End Function
 
         Public Sub DoEvents6()
@@ -62,10 +63,11 @@ Namespace VBLibrary
             Return Image.FromFile(CStr(FileName))
         End Function
 
-        ''' <summary>VB6 Load: the form runs its Load without showing; a form that shows itself keeps the application running.</summary>
+        ''' <summary>VB6 Load: the form runs its Load without showing (an MDI child shows, as under AutoShowChildren); a form that shows itself keeps the application running.</summary>
         Public Sub Load6(ByVal Form As Form)
             Dim f6 = TryCast(Form, VB6Form)
             If f6 IsNot Nothing Then f6.Load6() Else Form.CreateControl()
+            If f6 IsNot Nothing AndAlso f6.MDIChild AndAlso Not f6.IsDisposed Then f6.Show()
             If Not Form.IsDisposed AndAlso Form.Visible AndAlso Not Application.MessageLoop Then Application.Run(Form)
         End Sub
 

@@ -17,7 +17,7 @@ Namespace VBLibrary
         ''' <summary>The form the shape sits on.</summary>
         Public Property ParentForm() As Form
 
-        ''' <summary>VB6 Container: the frame or form the shape is drawn on, behind its other controls.</summary>
+        ''' <summary>VB6 Container: the frame or form the shape is drawn on, behind its other controls (once the form is built: EndInit).</summary>
         Public Shadows Property Container() As Control
             Get
                 Return mContainer
@@ -25,7 +25,6 @@ Namespace VBLibrary
             Set(ByVal value As Control)
                 mContainer = value
                 value.Controls.Add(Me)
-                SendToBack()
             End Set
         End Property
 
@@ -79,6 +78,7 @@ Namespace VBLibrary
 
         Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
             ResumeLayout(False)
+            SendToBack()
         End Sub
     End Class
 End Namespace
