@@ -46,7 +46,7 @@ INSERT INTO TIPO_PESSOA (tppCodTipoPessoa, tppDenominacao, tppTipoFisJur, tppPes
 INSERT INTO PESSOA_PESS (pesCodPessoa, pesCandidato, pesNomeExtenso, pesNomeReduzido, pesNroFilial, pesMatrExterna, pesTipoPessoa)
 VALUES (1, 0, 'JOSE DA SILVA', 'JOSE', 1, 1, '01');
 INSERT INTO MATRICULA_EXTERNA (mteCodPessoa, mteCandidato, mteCodAgrupMatr, mteCodEmpresa, mteNomeExtenso, mteNroFilial, mteNroFilialChave, mteNroMatrExterno, mteUltSituacao)
-VALUES (1, 0, '', '001', 'JOSE DA SILVA', 1, 1, 1, '1');
+VALUES (1, 0, '', '001', 'JOSE DA SILVA', 1, 0, 1, '1');
 INSERT INTO PESSOA_FISICA (pfiCodPessoa, pfiDataNascim, pfiSexo, pfiEstadoCivil, pfiNomeMae) VALUES (1, '1980-05-10', '1', '1', 'MARIA DA SILVA');
 INSERT INTO PESSOA_FUNC (pfuCodPessoa, pfuDataAdmissao, pfuCodLotacao) VALUES (1, '2020-01-02', '');
 INSERT INTO PESSOA_FIS_FUNC (pffCodPessoa, pffNroRegistro, pffValorSalario) VALUES (1, 1, 3000);
@@ -125,7 +125,7 @@ VALUES (1, 1, 4, 1, '2025-05-02', '2025-05-05', '001', 1, '01', '001', 'REFORCO 
 INSERT INTO PESSOA_PESS (pesCodPessoa, pesCandidato, pesNomeExtenso, pesNomeReduzido, pesNroFilial, pesMatrExterna, pesTipoPessoa)
 VALUES (4, 0, 'MARIA OLIVEIRA', 'MARIA', 1, 4, '01');
 INSERT INTO MATRICULA_EXTERNA (mteCodPessoa, mteCandidato, mteCodAgrupMatr, mteCodEmpresa, mteNomeExtenso, mteNroFilial, mteNroFilialChave, mteNroMatrExterno, mteUltSituacao)
-VALUES (4, 0, '', '001', 'MARIA OLIVEIRA', 1, 1, 4, '1');
+VALUES (4, 0, '', '001', 'MARIA OLIVEIRA', 1, 0, 4, '1');
 INSERT INTO PESSOA_FISICA (pfiCodPessoa, pfiDataNascim, pfiSexo, pfiEstadoCivil) VALUES (4, '1985-09-15', '0', '1');
 INSERT INTO PESSOA_FUNC (pfuCodPessoa, pfuDataAdmissao, pfuCodLotacao) VALUES (4, '2021-03-01', '01');
 INSERT INTO PESSOA_FIS_FUNC (pffCodPessoa, pffNroRegistro, pffValorSalario, pffCodCargo, pffCodHorario, pffCodSindicato) VALUES (4, 4, 2800, '01', '001', '01');
@@ -164,7 +164,7 @@ UPDATE PESSOA_FUNC SET pfuMotivoContrato = '01', pfuDtInicioContrato = '2020-01-
 INSERT INTO PESSOA_PESS (pesCodPessoa, pesCandidato, pesNomeExtenso, pesNomeReduzido, pesNroFilial, pesMatrExterna, pesTipoPessoa)
 VALUES (3, 0, 'PEDRO SANTOS', 'PEDRO', 1, 3, '01');
 INSERT INTO MATRICULA_EXTERNA (mteCodPessoa, mteCandidato, mteCodAgrupMatr, mteCodEmpresa, mteNomeExtenso, mteNroFilial, mteNroFilialChave, mteNroMatrExterno, mteUltSituacao)
-VALUES (3, 0, '', '001', 'PEDRO SANTOS', 1, 1, 3, '3');
+VALUES (3, 0, '', '001', 'PEDRO SANTOS', 1, 0, 3, '3');
 INSERT INTO PESSOA_FISICA (pfiCodPessoa, pfiDataNascim, pfiSexo, pfiEstadoCivil) VALUES (3, '1975-02-20', '1', '1');
 INSERT INTO PESSOA_FUNC (pfuCodPessoa, pfuDataAdmissao, pfuDtInicioContrato, pfuCodLotacao) VALUES (3, '2015-04-01', '2015-04-01', '01');
 INSERT INTO PESSOA_FIS_FUNC (pffCodPessoa, pffNroRegistro, pffValorSalario, pffCodCargo, pffDtRescisao, pffCodMotivoSaida) VALUES (3, 3, 2500, '01', '2019-12-20', '01');
@@ -195,7 +195,7 @@ INSERT INTO TIPO_PESSOA (tppCodTipoPessoa, tppDenominacao, tppTipoFisJur, tppPes
 INSERT INTO PESSOA_PESS (pesCodPessoa, pesCandidato, pesNomeExtenso, pesNomeReduzido, pesNroFilial, pesMatrExterna, pesTipoPessoa)
 VALUES (2, 0, 'CONSULTORIA SILVA LTDA', 'CONSULTORIA', 1, 2, '02');
 INSERT INTO MATRICULA_EXTERNA (mteCodPessoa, mteCandidato, mteCodAgrupMatr, mteCodEmpresa, mteNomeExtenso, mteNroFilial, mteNroFilialChave, mteNroMatrExterno, mteUltSituacao)
-VALUES (2, 0, '', '001', 'CONSULTORIA SILVA LTDA', 1, 1, 2, '1');
+VALUES (2, 0, '', '001', 'CONSULTORIA SILVA LTDA', 1, 0, 2, '1');
 INSERT INTO PESSOA_JURIDICA (pjuCodPessoa, pjuCGCCompleto, pjuNomeContato) VALUES (2, '12345678000190', 'JOAO SILVA');
 INSERT INTO PESSOA_FUNC (pfuCodPessoa, pfuDataAdmissao, pfuCodLotacao) VALUES (2, '2023-01-02', '01');
 INSERT INTO HIST_PER_DESC_PJUR (hdJCodPessoa, hdJCodEmpresa, hdJNroFilial, hdJCodLotacao, hdJNroPeriodo, hdJDataIniPA, hdJDataFimPA, hdJDataIniPDesc, hdJDataFimPDesc, hdJSaldo, hdJObservacao1)
@@ -219,6 +219,8 @@ UPDATE PESSOA_FUNC SET pfuCodGRPS = 1 WHERE pfuCodPessoa IN (1, 4);
 -- Relatórios ▸ Exportação ▸ Dependentes (f77ExpDependentes): person 1's daughter, a dependant for income tax and family allowance.
 INSERT INTO TIPBENEF (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'DEPENDENTE');
 INSERT INTO ESTCIVIL (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'SOLTEIRO(A)'), ('2', 'CASADO(A)');
+-- Cadastro de Pessoal ▸ Dados do Candidato (f76CadCandidato): the recruitment sources of its pick list.
+INSERT INTO FONTEREC (cadCodDetAssunto, cadDenominacao) VALUES ('01', 'ANUNCIO EM JORNAL'), ('02', 'INDICACAO'), ('03', 'SITE DA EMPRESA');
 INSERT INTO DEPENDENTE (depCodPessoa, depNroDepend, depNomeDepend, depDataNascDep, depSexoDepend, depEstadoCivil, depTipoDepend, depTipoBeneficiario, depBeneficiario, depIdFalecimento, depNomeMae)
 VALUES (1, 1, 'ANA DA SILVA', '2015-03-20', '1', '1', '3', 1, 1, 0, 'MARIA SOUZA');
 
