@@ -142,19 +142,19 @@ Namespace CRCadPes80
             rs.Close()
         End Sub
 
-        ''' <summary>Address, contacts and person type (PESSOA_PESS) and, for a natural person, PESSOA_FISICA.</summary>
+        ''' <summary>Address, contacts and person type (PESSOA_PESS) and, for a natural person, PESSOA_FISICA (a legal person's are empty).</summary>
         Public Sub CR_BuscaDadosPessoais()
             If Not Le("PESSOA_PESS") Then Exit Sub
-            If CR_iPessoaFisica AndAlso Not Le("PESSOA_FISICA") Then Exit Sub
+            If Not Le("PESSOA_FISICA", CR_iPessoaFisica) Then Exit Sub
             CR_PFIDenomEstCiv = Denominacao("ESTCIVIL", CR_PFIEstadoCivil)
             CR_PFIDenomNacion = Denominacao("NACIONAL", CR_PFINacionalidade)
             CR_PFIDenomGInstr = Denominacao("GRAUINST", CR_PFIGrauInstrucao)
         End Sub
 
-        ''' <summary>The contract (PESSOA_FUNC) and, for a natural person, the job data (PESSOA_FIS_FUNC).</summary>
+        ''' <summary>The contract (PESSOA_FUNC) and, for a natural person, the job data (PESSOA_FIS_FUNC; a legal person's are empty).</summary>
         Public Sub CR_BuscaDadosFuncionais()
             If Not Le("PESSOA_FUNC") Then Exit Sub
-            If CR_iPessoaFisica AndAlso Not Le("PESSOA_FIS_FUNC") Then Exit Sub
+            If Not Le("PESSOA_FIS_FUNC", CR_iPessoaFisica) Then Exit Sub
             CR_PFUDenomTipoSalario = Denominacao("TIPOSAL", CR_PFUTipoSalario)
             CR_PFUDenomCodRecebimento = Denominacao("CODRECEB", CR_PFUCodRecebimento)
             CR_PFFDenomCausaResc = Denominacao("CAUSARES", If(CR_iPessoaFisica, Texto(Pega(mLinhas("PESSOA_FIS_FUNC"), "pffCausaResc")), ""))
@@ -179,18 +179,20 @@ Namespace CRCadPes80
             If mRetorno = 0 AndAlso CR_iPessoaFisica Then Grava("PESSOA_FIS_FUNC")
         End Sub
 
-        ' Reads the row of the table for CR_EEMCodPessoa into its fields; False (CR_oRetorno 1) without a row.
-        Private Function Le(ByVal pTabela As String) As Boolean
+        ' Reads the row of the table for CR_EEMCodPessoa into its fields (not pLe: empties them); False (CR_oRetorno 1) without a row.
+        Private Function Le(ByVal pTabela As String, Optional ByVal pLe As Boolean = True) As Boolean
             Dim chave As String = ChaveDe(pTabela)
-            Dim rs = Abre(mCn, "SELECT * FROM " & pTabela & " WHERE " & chave & " = ?", CR_EEMCodPessoa)
             Dim linha As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
-            If Not rs.EOF Then
-                For Each f As ADODB.Field In rs.Fields
-                    linha(f.Name) = f.Value
-                Next
+            If pLe Then
+                Dim rs = Abre(mCn, "SELECT * FROM " & pTabela & " WHERE " & chave & " = ?", CR_EEMCodPessoa)
+                If Not rs.EOF Then
+                    For Each f As ADODB.Field In rs.Fields
+                        linha(f.Name) = f.Value
+                    Next
+                End If
+                mRetorno = If(rs.EOF, 1S, 0S)
+                rs.Close()
             End If
-            mRetorno = If(rs.EOF, 1S, 0S)
-            rs.Close()
             mLinhas(pTabela) = linha
             For i As Integer = 0 To Mapa.GetUpperBound(0)
                 If Not Mapa(i, 1).StartsWith(chave.Substring(0, 3)) Then Continue For
@@ -306,6 +308,11 @@ Namespace CRCadPes80
                      " mteCodPessoa, mteNomeExtenso, mteNroFilial, mteUltSituacao) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?)",
                      CR_EEMCodEmpresa, CR_EEMNroFilialChave, CR_EEMCodAgrupMatr, CR_EEMCandidato, CR_EEMNroMatricula, CR_EEMCodPessoa,
                      CR_EEMNomeExtenso, CR_EEMNroFilial, If(CR_EEMUltimaSituacao = "", "1", CR_EEMUltimaSituacao))
+                ' The new person starts from its own record: the row just written, the others empty.
+                For i As Integer = 0 To Tabelas.GetUpperBound(0)
+                    Le(Tabelas(i, 0))
+                Next
+                mRetorno = 0
                 Return CR_EEMNroMatricula
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical, "Matrícula")
