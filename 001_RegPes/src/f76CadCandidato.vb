@@ -618,7 +618,7 @@ Trata_erro:
 				sMostraTela()
 				Call CRTBAR1.CR_SetBarra("0002200")
 			Case "SALVA"
-				If txeDtRegistro.Text <> "" AndAlso Not VBLibrary.VB6Methods.IsDate6(txeDtRegistro.Text) Then
+				If oModObj.GetTextBoxValue(txeDtRegistro) <> "" AndAlso Not VBLibrary.VB6Methods.IsDate6(txeDtRegistro.FormattedText) Then
 					Call oErr.CR_Msg(22, 64, "Crítica")
 					txeDtRegistro.SetFocus()
 					Exit Sub
@@ -636,7 +636,7 @@ Trata_erro:
 					.TransfEstado = If(opTransfEstado(1).Value, 1, 0)
 					.TransfPais = If(opTransfPais(1).Value, 1, 0)
 					.Empregado = If(opSitAtual(1).Value, 1, 0)
-					.DtRegistro = txeDtRegistro.Text
+					.DtRegistro = IIf(oModObj.GetTextBoxValue(txeDtRegistro) = "", "", txeDtRegistro.FormattedText)
 					.RecomendPor = txRecomend.Text
 					.NroVaga = txNroVaga.Text
 					.Observacao = txObservacao.Text

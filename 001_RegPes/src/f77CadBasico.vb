@@ -149,13 +149,17 @@ Trata_Erro:
                 If lCodPessoa <= 0 Then Exit Sub
                 If Not CR77Lib.CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.Exclusao, 0) Then Exit Sub
                 ' A person with payroll, movements or salary history is kept.
-                If CR77Lib.oModObj.CR_fNaoPodeExcluir("SELECT fihCodPessoa FROM FICHAFINANC_HEADER WHERE fihCodPessoa=" & lCodPessoa, "Ficha Financeira") = -1 Then Exit Sub
-                If CR77Lib.oModObj.CR_fNaoPodeExcluir("SELECT hmvCodPessoa FROM HIST_MOVIMENTACAO WHERE hmvCodPessoa=" & lCodPessoa, "Histórico de Movimentação") = -1 Then Exit Sub
-                If CR77Lib.oModObj.CR_fNaoPodeExcluir("SELECT CodPessoa FROM RGL_HISTORICO_SALARIAL WHERE CodPessoa=" & lCodPessoa, "Histórico Salarial") = -1 Then Exit Sub
+                For Each sTabela As String In {"FICHAFINANC_HEADER|fihCodPessoa|Ficha Financeira", "HIST_MOVIMENTACAO|hmvCodPessoa|Histórico de Movimentação",
+                                               "RGL_HISTORICO_SALARIAL|CodPessoa|Histórico Salarial"}
+                    If Not CR77Lib.CR_fConsulta("SELECT " & Split(sTabela, "|")(1) & " FROM " & Split(sTabela, "|")(0) & " WHERE " & Split(sTabela, "|")(1) & " = ?", lCodPessoa).EOF Then
+                        MsgBox("Exclusão não permitida: há registros dependentes em " & Split(sTabela, "|")(2) & ".", MsgBoxStyle.Critical, "Exclusão")
+                        Exit Sub
+                    End If
+                Next
                 If CR77Lib.oErr.CR_ExibeErros(12, "", vbQuestion + vbYesNo + vbDefaultButton2, "Confirmação", 1) = vbNo Then Exit Sub
-                For Each sTabela As String In {"DEPENDENTE|depCodPessoa", "CAMPO_USUARIO|cusCodPessoa", "PESSOA_FOTO1|ftoCodPessoa", "PESSOA_FIS_FUNC|pffCodPessoa",
+                For Each sTabela As String In {"DEPENDENTE|depCodPessoa", "CAMPO_USUARIO|cusCodPessoa", "PESSOA_FOTO1|ftoCodPessoa", "PESSOA_CANDIDATO|cndCodPessoa", "PESSOA_FIS_FUNC|pffCodPessoa",
                                                "PESSOA_FUNC|pfuCodPessoa", "PESSOA_FISICA|pfiCodPessoa", "MATRICULA_EXTERNA|mteCodPessoa", "PESSOA_PESS|pesCodPessoa"}
-                    fExecutaSql("DELETE FROM " & Split(sTabela, "|")(0) & " WHERE " & Split(sTabela, "|")(1) & " = ?", lCodPessoa)
+                    CR77Lib.CR_fConsulta("DELETE FROM " & Split(sTabela, "|")(0) & " WHERE " & Split(sTabela, "|")(1) & " = ?", lCodPessoa)
                 Next
                 CR77Lib.oAudit.CR_Registra("Cadastro de Pessoal/Exclui/Matr.: " & CRMATR1.CR_oMatricula)
                 lCodPessoa = -1
@@ -231,11 +235,14 @@ Trata_Erro:
                     If .CR_oRetorno = 0 Then .CR_EditaDadosFuncionais()
                     If .CR_oRetorno <> 0 Then GoTo Fim
                 End With
+                ' A new person's admission date is the one typed.
+                If liModoEdicao = 1 Then CR77Lib.CR_fConsulta("UPDATE PESSOA_FUNC SET pfuDataAdmissao = ? WHERE pfuCodPessoa = ?", fDataSql(txeAdmissao.FormattedText), lCodPessoa)
                 ' The name the selector and the reports show.
                 fExecutaSql("UPDATE MATRICULA_EXTERNA SET mteNomeExtenso = ? WHERE mteCodPessoa = ?", Trim(txNome.Text), lCodPessoa)
                 CR77Lib.oAudit.CR_Registra("Cadastro de Pessoal/" & IIf(liModoEdicao = 1, "Inclui", "Edita") & "/Matr.: " & A_ADM.oCadPes.CR_EEMNroMatricula)
                 If liModoEdicao = 1 Then VB6Methods.MsgBox6("Matrícula " & A_ADM.oCadPes.CR_EEMNroMatricula & " incluída.", MsgBoxStyle.Information, "Cadastro de Pessoal")
-                sModo(-1)
+                ' The header shows the person saved (its Resposta shows it and ends the edit).
+                CRMATR1.CR_SetPessoa(lCodPessoa)
             Case "CANCELA"
                 If lCodPessoa > 0 Then sMostraTela() Else sLimpaTela()
                 sModo(-1)
@@ -249,6 +256,8 @@ Trata_Erro:
     End Sub
 
     Private Sub cmdDependentes_Click() Handles cmdDependentes.Click
+        ' Loaded before its properties are set, so its Load doesn't clear what CR_Exibe shows.
+        VB6Methods.Load6(f76CadDependentes)
         With f76CadDependentes
             .CR_CodPessoa = lCodPessoa
             .CR_Matricula = CRMATR1.CR_oMatricula
@@ -262,6 +271,7 @@ Trata_Erro:
         Dim bFisica As Boolean = rs.EOF OrElse Val(fTextoCampo(rs.Fields(0).Value)) <> 2
         A_ADM.P_colPesFisCadastro = CShort(If(rs.EOF, 1, Val(fTextoCampo(rs.Fields(1).Value))))
         rs.Close()
+        VB6Methods.Load6(f76CadCandidato)
         With f76CadCandidato
             .CR_PessoaFisica = bFisica
             .CR_CadastroNormal = (A_ADM.P_colPesFisCadastro <> 2)
