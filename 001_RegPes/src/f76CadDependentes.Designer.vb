@@ -46,6 +46,7 @@ Partial Class f76CadDependentes
 		Me.lblPessoa.Name = "lblPessoa"
 		Me.lblPessoa.Text = ""
 		Me.lblPessoa.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold)
+		Me.lblPessoa.AutoSize = True
 		Me.Controls.Add(Me.lblPessoa)
 		'
 		'grCot
