@@ -63,4 +63,86 @@ Public Class CadastrosTests
             End Sub)
     End Sub
 
+    ''' <summary>Inserts a movement type through fTpMovim's INCLUI and its editor; the step then answers what the save shows.</summary>
+    Private Shared Sub IncluiTipoMovim(ByVal f As fTpMovim, ByVal codigo As String, ByVal nome As String)
+        Dim r As New Respondedor
+        r.Quando(Eh(Of fEdTpMovim)(), Sub(e)
+                                          Dim ed = DirectCast(e, fEdTpMovim)
+                                          ed.txTipMovim.Text = codigo : ed.txDenominacao.Text = nome
+                                          Botao(ed.CRTBAR1, "SALVA")
+                                      End Sub)
+        Botao(f.CRTBAR1, "INCLUI")
+    End Sub
+
+    <Fact>
+    Public Sub TiposDeMovimentacao_IncluiEExclui()
+        Executa("DELETE FROM TIPO_MOVIMENTACAO WHERE tpmCodTipMovim = 'T9'")
+        NaJanelaPrincipal(
+            Sub(mdi)
+                mdi.mnuCadOpc_007.PerformClick()
+                Dim f = Tela(Of fTpMovim)()
+                IncluiTipoMovim(f, "T9", "Teste")
+                Assert.Equal("Teste", Valor("SELECT tpmDenominacao FROM TIPO_MOVIMENTACAO WHERE tpmCodTipMovim = 'T9'"))
+                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Exclusão"), Respondedor.Clica(""))
+                ClicaLinha(f.grCot, 0, "T9")
+                Botao(f.CRTBAR1, "EXCLUI")
+                Assert.Null(Valor("SELECT tpmDenominacao FROM TIPO_MOVIMENTACAO WHERE tpmCodTipMovim = 'T9'"))
+                VBLibrary.VB6Methods.Unload6(f)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Regra_CampoObrigatorioVazio_NaoGrava()
+        NaJanelaPrincipal(
+            Sub(mdi)
+                Dim antes = Valor("SELECT COUNT(*) FROM TIPO_MOVIMENTACAO")
+                mdi.mnuCadOpc_007.PerformClick()
+                Dim f = Tela(Of fTpMovim)()
+                ' The code left empty: the editor says so and stays open; the user then cancels. (A dialog that a
+                ' step opens is answered by another Respondedor: Mono does not tick a timer again inside its own tick.)
+                Dim critica = New Respondedor().Quando(Respondedor.Mensagem("Crítica"), Respondedor.Clica(""))
+                Dim r As New Respondedor
+                r.Quando(Eh(Of fEdTpMovim)(), Sub(e)
+                                                  Dim ed = DirectCast(e, fEdTpMovim)
+                                                  ed.txDenominacao.Text = "Sem codigo"
+                                                  Botao(ed.CRTBAR1, "SALVA")
+                                                  Botao(ed.CRTBAR1, "CANCELA")
+                                              End Sub)
+                Botao(f.CRTBAR1, "INCLUI")
+                Assert.Equal(0, r.Pendentes + critica.Pendentes)
+                Assert.Equal(antes, Valor("SELECT COUNT(*) FROM TIPO_MOVIMENTACAO"))
+                VBLibrary.VB6Methods.Unload6(f)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Regra_ChaveDuplicada_Recusada()
+        NaJanelaPrincipal(
+            Sub(mdi)
+                mdi.mnuCadOpc_007.PerformClick()
+                Dim f = Tela(Of fTpMovim)()
+                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Salva"), Respondedor.Clica(""))
+                IncluiTipoMovim(f, "01", "Outro nome")
+                Assert.Equal(0, r.Pendentes)
+                Assert.Equal("TRANSFERENCIA DE SETOR", Valor("SELECT tpmDenominacao FROM TIPO_MOVIMENTACAO WHERE tpmCodTipMovim = '01'"))
+                VBLibrary.VB6Methods.Unload6(f)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Regra_ExclusaoComLinhasDependentes_Recusada()
+        ' The seed's movement history uses type 01.
+        NaJanelaPrincipal(
+            Sub(mdi)
+                mdi.mnuCadOpc_007.PerformClick()
+                Dim f = Tela(Of fTpMovim)()
+                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Exclusão"), Respondedor.Clica(""))
+                ClicaLinha(f.grCot, 0, "01")
+                Botao(f.CRTBAR1, "EXCLUI")
+                Assert.Equal(0, r.Pendentes)
+                Assert.Equal("TRANSFERENCIA DE SETOR", Valor("SELECT tpmDenominacao FROM TIPO_MOVIMENTACAO WHERE tpmCodTipMovim = '01'"))
+                VBLibrary.VB6Methods.Unload6(f)
+            End Sub)
+    End Sub
+
 End Class
