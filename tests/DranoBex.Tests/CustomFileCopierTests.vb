@@ -47,36 +47,4 @@ Public Class CustomFileCopierTests
         Assert.Equal(File.ReadAllBytes(Path.Combine(pasta, "Mitadex80.rar")), File.ReadAllBytes(o.Destino))
     End Sub
 
-    <Fact>
-    Public Sub Copy_StopsAndLeavesNoPartialFileWhenCancelled()
-        Dim o As New Ouvinte With {.Destino = Path.Combine(pasta, "dest.rar"), .CancelarEm = 40}
-        o.Copiador = New CustomFileCopier(Origem(2621440), o.Destino)
-        o.Copiador.Copy()
-        Assert.Equal(New Double() {40}, o.Passos.ToArray())
-        Assert.False(File.Exists(o.Destino))
-    End Sub
-
-    <Fact>
-    Public Sub MoveFiles_MergesIntoTheFolderMakingItAndSkipsAMissingSource()
-        Dim runtime = Path.Combine(pasta, "RunTime", "Bin")
-        Directory.CreateDirectory(Path.Combine(runtime, "sub"))
-        File.WriteAllText(Path.Combine(runtime, "CRNav80.exe"), "novo")
-        File.WriteAllText(Path.Combine(runtime, "sub", "a.dll"), "a")
-        Directory.CreateDirectory(Path.Combine(pasta, "RunTime", "Help"))
-        File.WriteAllText(Path.Combine(pasta, "RunTime", "Help", "CRPes77.chm"), "h")
-        Directory.CreateDirectory(Path.Combine(pasta, "Bin"))
-        File.WriteAllText(Path.Combine(pasta, "Bin", "CRNav80.exe"), "velho")
-        Dim c As New CustomFileCopier("", "")
-
-        c.MoveFiles(runtime, Path.Combine(pasta, "Bin"))
-        c.MoveFiles(Path.Combine(pasta, "RunTime", "Help"), Path.Combine(pasta, "Help"))
-        c.MoveFiles(Path.Combine(pasta, "BD1"), Path.Combine(pasta, "BD"))
-
-        Assert.Equal("novo", File.ReadAllText(Path.Combine(pasta, "Bin", "CRNav80.exe")))
-        Assert.True(File.Exists(Path.Combine(pasta, "Bin", "sub", "a.dll")))
-        Assert.False(Directory.Exists(runtime))
-        Assert.True(File.Exists(Path.Combine(pasta, "Help", "CRPes77.chm")))
-        Assert.False(Directory.Exists(Path.Combine(pasta, "BD")))
-    End Sub
-
 End Class

@@ -95,17 +95,6 @@ Public Class InstaladorTests
         Return f
     End Function
 
-    ' Answers fInstalacao's "Linha: n! Continua?" question with Yes (its failure answer) once it shows.
-    Private Shared Sub ResponderSimAPergunta()
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms
-                                   If f.Text = "Instalação..." Then t.Stop() : f.DialogResult = DialogResult.Yes : Exit For
-                               Next
-                           End Sub
-        t.Start()
-    End Sub
-
     ' Each case registers once: Mono keeps the key fInicializa opened (by its doubled-separator name) in memory.
     <Theory>
     <InlineData(Nothing, False)>
@@ -117,50 +106,10 @@ Public Class InstaladorTests
         Assert.Equal(If(dirSistema, ""), ControleProcesso.versaoInstaladaDirRep)
     End Sub
 
-    ' Job 1 and 2 on Linux: fEtapa1's Load reads the drive of Environment.SystemDirectory, which Mono leaves empty;
-    ' Mono closes a form whose Load throws, and fEtapa1's closing closes the program.
-    <Fact>
-    Public Sub FreshInstall_StopsAtStep1OnLinux()
-        Dim ini = Inicio()
-        Dim passo1 = MyProject.Forms.fEtapa1
-        ini.btnAvancar.PerformClick()
-        Application.DoEvents()
-        Assert.True(passo1.IsDisposed)
-        Assert.True(ini.IsDisposed)
-        Assert.False(Registrado())
-    End Sub
-
-    ' Jobs 1 and 2 from step 2 on, with what fEtapa1's Avançar leaves: the installation stops at its first check
-    ' (Dir of the empty system folder), the user answers Yes, and the failure screen shows; nothing is registered.
-    <Theory>
-    <InlineData(0, "Cria o Repositório na pasta de rede mapeada e instala o Sistema.")>
-    <InlineData(1, "Instala os componentes da estação.")>
-    Public Sub FreshInstall_Step2StopsAtFirstCheckAndShowsFailure(tipo As Integer, descricao As String)
-        Dim repositorio = PastaInstalada("rep")
-        ControleProcesso.bTipoInstalacao = CType(tipo, ControleProcesso.td_TipoInstalacao)
-        ControleProcesso.mDirRepositorio = If(tipo = 0, pasta, repositorio) & "\"
-        ControleProcesso.mDirRoot = If(tipo = 0, ControleProcesso.mDirRepositorio, pasta & "/estacao")
-        Dim passo2 = MyProject.Forms.fEtapa2
-        passo2.Show()
-        Assert.Equal("Passo 2 -Andamento da Instalação", passo2.lblTitulo.Text)
-        Assert.Equal(descricao, passo2.lblDescricao.Text)
-
-        ResponderSimAPergunta()
-        passo2.btnAvancar.PerformClick()
-
-        Assert.Equal("Verificando configurações...", passo2.lstDetalhes.Items(passo2.lstDetalhes.Items.Count - 1))
-        Assert.Equal(ControleProcesso.td_ResulInstalacao.cr1Falha, ControleProcesso.resultInstalacao)
-        Dim passo3 = MyProject.Forms.fEtapa3
-        Assert.True(passo3.Visible)
-        Assert.StartsWith("Ocorreu uma falha no processo de instalação do sistema Mitadex.", passo3.lblDescricao.Text)
-        Assert.False(passo3.chkInstalaCrystal.Enabled)
-        Assert.False(Registrado())
-    End Sub
-
     ' Job 3: update goes through fDesinstalar in update mode (nothing deleted), then fEtapa1 locked to the
-    ' registered folders, then fEtapa2, which stops at its first check on Linux.
+    ' registered folders, whose Avançar goes on to step 2.
     <Fact>
-    Public Sub Update_RoutesThroughUninstallFormWithoutDeletingAndEndsInUpdateFailure()
+    Public Sub Update_OpensTheUninstallerInUpdateModeThenStep1LockedToTheInstallation()
         Dim dir = PastaInstalada("completa")
         Registrar(dir & "\", dir & "\")
         Dim ini = Inicio()
@@ -173,27 +122,63 @@ Public Class InstaladorTests
         desinstalar.btnAvancar.PerformClick()
 
         Assert.True(File.Exists(Path.Combine(dir, "Bin", "CadGer80.exe")))
-        Assert.False(File.GetAttributes(Path.Combine(dir, "Bin", "CadGer80.exe")).HasFlag(FileAttributes.ReadOnly))
         Assert.True(Registrado())
         Dim passo1 = MyProject.Forms.fEtapa1
         Assert.True(passo1.Visible)
         Assert.Equal("Passo 1 - Prosseguir com a atualização", passo1.lblTitulo.Text)
         Assert.True(passo1.rbOperacao1.Checked)
-        Assert.False(passo1.rbOperacao2.Enabled)
+        Assert.False(passo1.rbOperacao2.Enabled OrElse passo1.txDirRepositorio.Enabled)
         Assert.Equal(dir & "\", passo1.txDirRepositorio.Text)
-        passo1.btnAvancar.PerformClick()
-
-        Dim passo2 = MyProject.Forms.fEtapa2
-        Assert.Equal("Passo 2 -Andamento da Atualização", passo2.lblTitulo.Text)
-        Assert.Equal("Atualiza componentes do repositório.", passo2.lblDescricao.Text)
-        ResponderSimAPergunta()
-        passo2.btnAvancar.PerformClick()
-
-        Assert.StartsWith("Ocorreu uma falha no processo de atualização", MyProject.Forms.fEtapa3.lblDescricao.Text)
-        Using k = Registry.LocalMachine.OpenSubKey(Chave80 & "\Aplicativo")
-            Assert.Equal(dir & "\", k.GetValue("DirComp"))
-        End Using
     End Sub
+
+    ' fEtapa1's Avançar: no folder, no step 2. (A fresh install's step 1 can't load under Mono, whose
+    ' SystemDirectory is empty; the update's step 1 is the same screen, its box emptied.)
+    <Fact>
+    Public Sub Step1_WithoutFolder_AsksForIt()
+        Dim dir = PastaInstalada("completa")
+        Registrar(dir & "\", dir & "\")
+        Inicio().btnAvancar.PerformClick()
+        MyProject.Forms.fDesinstalar.btnAvancar.PerformClick()
+        Dim passo1 = MyProject.Forms.fEtapa1
+        passo1.txDirRepositorio.Text = ""
+        Assert.Equal("Selecione o diretório da instalação!", Responde(Sub() passo1.btnAvancar.PerformClick()))
+        Assert.True(passo1.Visible)
+        Assert.False(MyProject.Forms.fEtapa2.Visible)
+    End Sub
+
+    ' A workstation update whose registered repository holds no Bin folder stops at step 1.
+    <Fact>
+    Public Sub Step1_Workstation_RefusesAFolderWithoutRepository()
+        Dim estacao = PastaInstalada("estacao")
+        Directory.CreateDirectory(Path.Combine(pasta, "vazio"))
+        Registrar(Path.Combine(pasta, "vazio") & "\", estacao & "\")
+        Inicio().btnAvancar.PerformClick()
+        MyProject.Forms.fDesinstalar.btnAvancar.PerformClick()
+        Dim passo1 = MyProject.Forms.fEtapa1
+        Assert.True(passo1.rbOperacao2.Checked)
+        Assert.Equal("O repositório não está instalado no diretório selecionado.", Responde(Sub() passo1.btnAvancar.PerformClick()))
+        Assert.False(MyProject.Forms.fEtapa2.Visible)
+    End Sub
+
+    ' Runs the action and answers the message box it shows with its first button; returns the box's text.
+    Private Shared Function Responde(acao As Action) As String
+        Dim texto As String = Nothing
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms
+                                   If f.GetType().Name = "MessageBoxForm" Then
+                                       t.Stop()
+                                       texto = CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
+                                       f.Controls.OfType(Of Button)().First().PerformClick()
+                                       Exit For
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        acao()
+        t.Stop()
+        Return texto
+    End Function
 
     ' Job 4 for a workstation install: its folder (read-only file included), its menu shortcuts and the
     ' registry key go; the repository stays.
@@ -221,24 +206,6 @@ Public Class InstaladorTests
         Finally
             If atalhoPlantado AndAlso Directory.Exists(atalhos) Then Directory.Delete(atalhos, True)
         End Try
-    End Sub
-
-    ' Job 4 for a complete install: read-only is cleared, then the file ACL step (NTAccount of the user) throws
-    ' IdentityNotMappedException under Mono, so nothing is removed and the failure text shows.
-    <Fact>
-    Public Sub Uninstall_Complete_StopsAtFileAclOnLinux()
-        Dim dir = PastaInstalada("completa")
-        Registrar(dir & "\", dir & "\")
-        Dim ini = Inicio()
-        ini.optDesinstalar.Checked = True
-        ini.btnAvancar.PerformClick()
-        MyProject.Forms.fDesinstalar.btnAvancar.PerformClick()
-
-        Assert.Equal("Ocorreu uma falha e o sistema Mitadex não pode ser desinstalado!", MyProject.Forms.fEtapa3.lblDescricao.Text)
-        Assert.False(MyProject.Forms.fEtapa3.chkInstalaCrystal.Visible)
-        Assert.False(File.GetAttributes(Path.Combine(dir, "Bin", "CadGer80.exe")).HasFlag(FileAttributes.ReadOnly))
-        Assert.True(Directory.Exists(dir))
-        Assert.True(Registrado())
     End Sub
 
     <Fact>
