@@ -92,6 +92,44 @@ Public Class CadastrosTests
     End Sub
 
     <Fact>
+    Public Sub MotivosDeOcorrenciasDisciplinares_IncluiEExclui()
+        Executa("DELETE FROM RGL_MOTIVO_PUNICAO WHERE mpdCodMotivo = 'T9'")
+        NaJanelaPrincipal(
+            Sub(mdi)
+                mdi.mnuCadOpc_014.PerformClick()
+                Dim f = Tela(Of f76DisciplinaMotPunicao)()
+                Botao(f.CRTBAR1, "INCLUI")
+                f.txMotivo.Text = "T9" : f.txDenom.Text = "Teste" : f.txNroPontos.Text = "3"
+                Botao(f.CRTBAR1, "SALVA")
+                Assert.Equal(3, CInt(Valor("SELECT mpdNroPontos FROM RGL_MOTIVO_PUNICAO WHERE mpdCodMotivo = 'T9'")))
+                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Confirmação"), Respondedor.Clica(""))
+                ClicaLinha(f.grMot, 0, "T9")
+                Botao(f.CRTBAR1, "EXCLUI")
+                Assert.Null(Valor("SELECT mpdDescricao FROM RGL_MOTIVO_PUNICAO WHERE mpdCodMotivo = 'T9'"))
+                VBLibrary.VB6Methods.Unload6(f)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TiposDePessoa_IncluiEExclui()
+        Executa("DELETE FROM TIPO_PESSOA WHERE tppCodTipoPessoa = 'T9'")
+        NaJanelaPrincipal(
+            Sub(mdi)
+                mdi.mnuCadOpc_009.PerformClick()
+                Dim f = Tela(Of f77TipoPessoa)()
+                Botao(f.CRTBAR1, "INCLUI")
+                f.txTipoPessoa.Text = "T9" : f.txDenominacao.Text = "Teste"
+                Botao(f.CRTBAR1, "SALVA")
+                Assert.Equal("Teste", Valor("SELECT tppDenominacao FROM TIPO_PESSOA WHERE tppCodTipoPessoa = 'T9'"))
+                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Confirmação"), Respondedor.Clica(""))
+                ClicaLinha(f.grCot, 0, "T9")
+                Botao(f.CRTBAR1, "EXCLUI")
+                Assert.Null(Valor("SELECT tppDenominacao FROM TIPO_PESSOA WHERE tppCodTipoPessoa = 'T9'"))
+                VBLibrary.VB6Methods.Unload6(f)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Regra_CampoObrigatorioVazio_NaoGrava()
         NaJanelaPrincipal(
             Sub(mdi)
