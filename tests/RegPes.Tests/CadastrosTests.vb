@@ -34,6 +34,13 @@ Public Class CadastrosTests
         Clique(g)
     End Sub
 
+    ''' <summary>Types a registration number in a person selector and presses Enter.</summary>
+    Private Shared Sub Matricula(ByVal m As CRSelMat80.CRMATR, ByVal numero As Integer)
+        Dim tx = m.Controls(0).Controls.OfType(Of TextBox)().ElementAt(2)
+        tx.Text = CStr(numero)
+        tx.GetType().InvokeMember("OnKeyDown", Reflection.BindingFlags.InvokeMethod Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, tx, {New KeyEventArgs(Keys.Enter)})
+    End Sub
+
     ''' <summary>The first column of the query's first row, or Nothing when there is none.</summary>
     Private Shared Function Valor(ByVal sql As String) As Object
         Dim rs = Executa(sql)
@@ -125,6 +132,35 @@ Public Class CadastrosTests
                 ClicaLinha(f.grCot, 0, "T9")
                 Botao(f.CRTBAR1, "EXCLUI")
                 Assert.Null(Valor("SELECT tppDenominacao FROM TIPO_PESSOA WHERE tppCodTipoPessoa = 'T9'"))
+                VBLibrary.VB6Methods.Unload6(f)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DirigentesSindicais_IncluiEExclui()
+        Executa("DELETE FROM DIR_SINDICAL WHERE disCodPessoa = 4")
+        NaJanelaPrincipal(
+            Sub(mdi)
+                mdi.mnuCadOpc_012.PerformClick()
+                Dim f = Tela(Of fDirSind)()
+                Dim r As New Respondedor
+                r.Quando(Eh(Of fDirSindGr)(), Sub(e)
+                                                  Dim ed = DirectCast(e, fDirSindGr)
+                                                  Matricula(ed.CRMATR1, 4)
+                                                  ed.txsindicato.Text = "01" : ed.txcargo.Text = "1"
+                                                  ed.txeDataInicio.Text = "01/02/2025" : ed.txeDataFim.Text = "31/01/2027"
+                                                  Botao(ed.CRTBAR1, "SALVA")
+                                                  Botao(ed.CRTBAR1, "SAI")
+                                              End Sub)
+                Botao(f.CRTBAR1, "INCLUI")
+                Dim rs = Executa("SELECT disDtFimMandato, disDtFimEstabilidade FROM DIR_SINDICAL WHERE disCodPessoa = 4 AND disCodSindicato = '01' AND disDtInicioMandato = '2025-02-01'")
+                Assert.Equal(New Date(2027, 1, 31), CDate(rs.Fields(0).Value))
+                ' Estabilidade comes from the union's months (12) after the mandate's end.
+                Assert.Equal(New Date(2028, 1, 31), CDate(rs.Fields(1).Value))
+                r.Quando(Respondedor.Mensagem("Exclusão"), Respondedor.Clica(""))
+                ClicaLinha(f.GrDirSind, 3, "01/02/2025")
+                Botao(f.CRTBAR1, "EXCLUI")
+                Assert.Null(Valor("SELECT disCodPessoa FROM DIR_SINDICAL WHERE disCodPessoa = 4"))
                 VBLibrary.VB6Methods.Unload6(f)
             End Sub)
     End Sub
