@@ -1,0 +1,259 @@
+Imports System.Linq
+Imports Microsoft.Win32
+Imports RegPes
+
+''' <summary>Arquivo, Opções, Ajuda, the toolbar-only buttons, the company choice's warnings and the idle lock, from the main window.</summary>
+Public Class ArquivoTests
+
+    Public Sub New()
+        AbreSessao()
+    End Sub
+
+    Private Shared Function Valor(ByVal sql As String) As Object
+        Dim rs = Executa(sql)
+        Return If(rs.EOF, Nothing, rs.Fields(0).Value)
+    End Function
+
+    ''' <summary>Pumps the main window's messages until the Respondedor has answered all (10 s at most).</summary>
+    Private Shared Sub Espera(ByVal r As Respondedor)
+        Dim fim = Now.AddSeconds(10)
+        Do While r.Pendentes > 0 AndAlso Now < fim
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
+    ''' <summary>The audit entries written since the moment, newest last.</summary>
+    Private Shared Function Auditoria(ByVal desde As Date) As List(Of String)
+        Dim rs = Executa("SELECT Descricao FROM SIS_AUDITORIA WHERE DataHora >= '" & desde.ToString("yyyy-MM-dd HH:mm:ss") & "' ORDER BY DataHora")
+        Dim l As New List(Of String)
+        Do While Not rs.EOF
+            l.Add(CStr(rs.Fields(0).Value)) : rs.MoveNext()
+        Loop
+        Return l
+    End Function
+
+    Private Shared Sub Toolbar(ByVal mdi As MDIRegPes, ByVal chave As String)
+        mdi.Toolbar.Buttons.Item(chave).PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub SelecaoDeEmpresa_GravaAEscolhaERetomaOsMenus()
+        Using k = Registry.LocalMachine.CreateSubKey("SOFTWARE\Mitadex\8.0\UltimaSelecao")
+            k.DeleteValue("Empresa", False)
+        End Using
+        NaJanelaPrincipal(
+            Sub(mdi)
+                mdi.mnuArqOpc_000.PerformClick()
+                Assert.True(mdi.picSelEmp.Visible)
+                Assert.False(mdi.mnuCadastros.Enabled)
+                mdi.cbEmpresa.SelectedIndex = -1
+                mdi.cbEmpresa.SelectedIndex = 0
+                Assert.False(mdi.picSelEmp.Visible)
+                Assert.True(mdi.mnuCadastros.Enabled)
+            End Sub)
+        Using k = Registry.LocalMachine.OpenSubKey("SOFTWARE\Mitadex\8.0\UltimaSelecao")
+            Assert.Equal("001", CStr(k.GetValue("Empresa")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AlteraASenha_GravaANovaEAudita()
+        Dim inicio = Now.AddSeconds(-1)
+        Try
+            NaJanelaPrincipal(
+                Sub(mdi)
+                    Dim r = New Respondedor().Quando(Respondedor.Janela("Altera a Senha"),
+                        Sub(f)
+                            f.Controls.Find("txSenha", True).First().Text = "regpes80"
+                            f.Controls.Find("txNova", True).First().Text = "nova80"
+                            f.Controls.Find("txConfirma", True).First().Text = "nova80"
+                            DirectCast(f.Controls.Find("cmdOK", True).First(), Button).PerformClick()
+                        End Sub)
+                    mdi.mnuArqOpc_002.PerformClick()
+                    Assert.Equal("nova80", Valor("SELECT Senha FROM SIS_USUARIO WHERE CodUsuario = 'ADMIN'"))
+                    Assert.Contains("Troca de Senha", Auditoria(inicio))
+                End Sub)
+        Finally
+            AbreSessao()
+            Executa("UPDATE SIS_USUARIO SET Senha = 'regpes80' WHERE CodUsuario = 'ADMIN'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub BloqueiaModulo_RecusaSair_EDesbloqueiaComASenha()
+        NaJanelaPrincipal(
+            Sub(mdi)
+                mdi.mnuArqOpc_003.PerformClick()
+                Assert.Equal("BLOQUEADO", mdi.stBar.Panels.Item(3).Text)
+                Assert.False(mdi.mnuCadastros.Enabled OrElse mdi.mnuArqOpc_000.Enabled)
+                ' Sair is refused while locked.
+                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Aviso"), Respondedor.Clica(""))
+                mdi.mnuArqOpc_006.PerformClick()
+                Assert.False(mdi.IsDisposed)
+                Assert.Equal(0, r.Pendentes)
+                r.Quando(Respondedor.Janela("Login"), Respondedor.Entra("ADMIN", "regpes80"))
+                mdi.mnuArqOpc_003.PerformClick()
+                Assert.Equal("ATIVO", mdi.stBar.Panels.Item(3).Text)
+                Assert.True(mdi.mnuCadastros.Enabled)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MostraTitulos_LigaOsTitulosEGuardaAoSair()
+        Try
+            NaJanelaPrincipal(
+                Sub(mdi)
+                    Assert.False(mdi.mnuArqOpc_004.Checked)
+                    mdi.mnuArqOpc_004.PerformClick()
+                    Assert.True(mdi.mnuArqOpc_004.Checked AndAlso HSIS.MostraTituloTBar)
+                End Sub)
+            ' Issue 21.12: the module's end writes it back where the start reads it.
+            Using k = Registry.LocalMachine.OpenSubKey("SOFTWARE\Mitadex\8.0\Aplicativo")
+                Assert.Equal("1", CStr(k.GetValue("MostraTituloToolbar")))
+            End Using
+        Finally
+            GravaConfiguracao("8.0")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Sair_FechaAJanelaEAConexao()
+        Dim conexao As ADODB.Connection = Nothing
+        NaJanelaPrincipal(Sub(mdi) conexao = HSIS.BDConexao)
+        Assert.NotEqual(ADODB.ObjectStateEnum.adStateOpen, conexao.State)
+    End Sub
+
+    <Fact>
+    Public Sub Opcoes_GravaOValorEORecarrega()
+        Try
+            NaJanelaPrincipal(
+                Sub(mdi)
+                    Dim r = New Respondedor().Quando(Function(f) f.Text.StartsWith("Opções"),
+                        Sub(f)
+                            Dim g = DirectCast(f.Controls.Find("grOpcoes", True).First(), DataGridView)
+                            g.Rows.Cast(Of DataGridViewRow)().First(Function(x) CInt(x.Cells(0).Value) = 0).Cells(2).Value = "1"
+                            DirectCast(f.Controls.Find("cmdOK", True).First(), Button).PerformClick()
+                        End Sub)
+                    mdi.mnuOpcoes.PerformClick()
+                    Assert.Equal(0, r.Pendentes)
+                    ' Option 0, the admission approval, read again by A_sCarregaOpcoes.
+                    Assert.Equal(1, CInt(A_ADM.A_Opcoes.AprovAdmissao))
+                End Sub)
+        Finally
+            AbreSessao()
+            Executa("UPDATE SIS_OPCAO_MODULO SET Valor = '0' WHERE NroModulo = 4 AND NroOpcao = 0")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AjudaProcurar_PedeOArquivoDeAjudaDoModulo()
+        NaJanelaPrincipal(
+            Sub(mdi)
+                CR77LibHHelp.CR_sUltimaAjuda = ""
+                mdi.mnuAjuOpc_000.PerformClick()
+                Assert.EndsWith("CRPes77.chm", CR77LibHHelp.CR_sUltimaAjuda)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AjudaSobre_MostraASessao()
+        NaJanelaPrincipal(
+            Sub(mdi)
+                Dim texto As String = ""
+                Dim r = New Respondedor().Quando(Function(f) TypeOf f Is f77InfoSessao,
+                    Sub(f)
+                        texto = String.Join(" ", f.Controls.Cast(Of Control)().SelectMany(Function(c) Todos(c)).Select(Function(c) c.Text))
+                        VBLibrary.VB6Methods.Unload6(f)
+                    End Sub)
+                mdi.mnuAjuOpc_002.PerformClick()
+                Assert.Contains("ADMIN", texto)
+                Assert.Contains("EMPRESA MODELO", texto)
+            End Sub)
+    End Sub
+
+    Private Shared Function Todos(ByVal c As Control) As IEnumerable(Of Control)
+        Return {c}.Concat(c.Controls.Cast(Of Control)().SelectMany(Function(x) Todos(x)))
+    End Function
+
+    <Fact>
+    Public Sub Calendario_DevolveADataEscolhida()
+        NaJanelaPrincipal(
+            Sub(mdi)
+                Dim r = New Respondedor().Quando(Respondedor.Janela("Calendário"),
+                    Sub(f)
+                        DirectCast(f.Controls.Find("calData", True).First(), MonthCalendar).SetDate(New Date(2025, 3, 14))
+                        DirectCast(f.Controls.Find("cmdOK", True).First(), Button).PerformClick()
+                    End Sub)
+                Toolbar(mdi, "CALENDAR")
+                Assert.Equal(New Date(2025, 3, 14), CDate(CR77Lib.I_dArgRet))
+            End Sub)
+    End Sub
+
+    ''' <summary>CALC and GRAVATELA start Windows programs (calc.exe, psr.exe): here each ends in its error message.</summary>
+    <Fact>
+    Public Sub CalculadoraEGravadorDeTelas_ProgramasDoWindows()
+        NaJanelaPrincipal(
+            Sub(mdi)
+                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Gravador de telas"), Respondedor.Clica(""))
+                Toolbar(mdi, "GRAVATELA")
+                Assert.Equal(0, r.Pendentes)
+                r.Quando(Function(f) f.GetType().Name = "MessageBoxForm", Respondedor.Clica(""))
+                Toolbar(mdi, "CALC")
+                Assert.Equal(0, r.Pendentes)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EscolhaDaEmpresa_AvisaDasSolicitacoesDeMovimentoPendentes()
+        Executa("INSERT INTO PES_SOLICITACAO_MOVIMENTO (CodSolicitante, NroSolicitacao, CodPessoaMov, DataInclusao, CodEmpresaDestino, Situacao) VALUES (1, 99, 4, '2025-06-01', '001', 0)")
+        Try
+            NaJanelaPrincipal(
+                Sub(mdi)
+                    Dim linhas As Integer = -1
+                    Dim r = New Respondedor().Quando(Respondedor.Mensagem("Aviso"), Respondedor.Clica("")) _
+                        .Quando(Respondedor.Janela("Solicitações de movimentação pendentes"),
+                            Sub(f)
+                                linhas = DirectCast(f.Controls.Find("grLista", True).First(), DataGridView).Rows.Count
+                                f.Close()
+                            End Sub)
+                    mdi.mnuArqOpc_000.PerformClick()
+                    mdi.cbEmpresa.SelectedIndex = -1
+                    mdi.cbEmpresa.SelectedIndex = 0
+                    Assert.Equal(0, r.Pendentes)
+                    Assert.Equal(1, linhas)
+                End Sub)
+        Finally
+            AbreSessao()
+            Executa("DELETE FROM PES_SOLICITACAO_MOVIMENTO WHERE NroSolicitacao = 99")
+        End Try
+    End Sub
+
+    ''' <summary>Timer1 locks the module outside the user's hours (here: a user of level 1 with a window that has
+    ''' passed) and unlocks it with the login.</summary>
+    <Fact>
+    Public Sub Timer_BloqueiaForaDoHorario_EDesbloqueiaComOLogin()
+        Dim inicio = Now.AddSeconds(-1)
+        Executa("DELETE FROM SIS_USUARIO_HORARIO WHERE CodUsuario = 'ADMIN'")
+        Executa("INSERT INTO SIS_USUARIO_HORARIO (CodUsuario, DiaSemana, HoraInicio, HoraFim) VALUES ('ADMIN', " & Weekday(Now) & ", '00:00', '00:00')")
+        Try
+            NaJanelaPrincipal(
+                Sub(mdi)
+                    Dim r = New Respondedor().Quando(Respondedor.Janela("Login"), Respondedor.Entra("ADMIN", "regpes80"))
+                    CR77Lib.I_RestricaoHorario = 1 : HSIS.UsrNivel = 1
+                    mdi.Timer1.Interval = 200 : mdi.Timer1.Enabled = True
+                    Espera(r)
+                    mdi.Timer1.Enabled = False
+                    Assert.Equal(0, r.Pendentes)
+                    Assert.Equal(0, HSIS.UsrNivel)
+                    Assert.Equal("ATIVO", mdi.stBar.Panels.Item(3).Text)
+                    Assert.Equal({"Módulo bloqueado por entrada em horário restrito", "Módulo desbloqueado"}, Auditoria(inicio).ToArray())
+                End Sub)
+        Finally
+            CR77Lib.I_RestricaoHorario = 0 : HSIS.UsrNivel = 0
+            AbreSessao()
+            Executa("DELETE FROM SIS_USUARIO_HORARIO WHERE CodUsuario = 'ADMIN'")
+        End Try
+    End Sub
+
+End Class
