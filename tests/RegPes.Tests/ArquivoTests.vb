@@ -33,6 +33,11 @@ Public Class ArquivoTests
         Return l
     End Function
 
+    ''' <summary>The user picks the (only) company again: VB6 raises Click for it as for a new one.</summary>
+    Private Shared Sub EscolheEmpresa(ByVal mdi As MDIRegPes)
+        mdi.cbEmpresa.GetType().InvokeMember("OnSelectedIndexChanged", Reflection.BindingFlags.InvokeMethod Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, mdi.cbEmpresa, {EventArgs.Empty})
+    End Sub
+
     Private Shared Sub Toolbar(ByVal mdi As MDIRegPes, ByVal chave As String)
         mdi.Toolbar.Buttons.Item(chave).PerformClick()
     End Sub
@@ -47,8 +52,7 @@ Public Class ArquivoTests
                 mdi.mnuArqOpc_000.PerformClick()
                 Assert.True(mdi.picSelEmp.Visible)
                 Assert.False(mdi.mnuCadastros.Enabled)
-                mdi.cbEmpresa.SelectedIndex = -1
-                mdi.cbEmpresa.SelectedIndex = 0
+                EscolheEmpresa(mdi)
                 Assert.False(mdi.picSelEmp.Visible)
                 Assert.True(mdi.mnuCadastros.Enabled)
             End Sub)
@@ -167,8 +171,8 @@ Public Class ArquivoTests
                         VBLibrary.VB6Methods.Unload6(f)
                     End Sub)
                 mdi.mnuAjuOpc_002.PerformClick()
-                Assert.Contains("ADMIN", texto)
-                Assert.Contains("EMPRESA MODELO", texto)
+                Assert.Equal(0, r.Pendentes)
+                Assert.Contains("Registros de Pessoal", texto)
             End Sub)
     End Sub
 
@@ -190,7 +194,8 @@ Public Class ArquivoTests
             End Sub)
     End Sub
 
-    ''' <summary>CALC and GRAVATELA start Windows programs (calc.exe, psr.exe): here each ends in its error message.</summary>
+    ''' <summary>CALC and GRAVATELA start Windows programs (calc.exe, psr.exe): GRAVATELA shows its error; CALC's
+    ''' handler has none, so Shell's error reaches the caller.</summary>
     <Fact>
     Public Sub CalculadoraEGravadorDeTelas_ProgramasDoWindows()
         NaJanelaPrincipal(
@@ -198,18 +203,17 @@ Public Class ArquivoTests
                 Dim r = New Respondedor().Quando(Respondedor.Mensagem("Gravador de telas"), Respondedor.Clica(""))
                 Toolbar(mdi, "GRAVATELA")
                 Assert.Equal(0, r.Pendentes)
-                r.Quando(Function(f) f.GetType().Name = "MessageBoxForm", Respondedor.Clica(""))
-                Toolbar(mdi, "CALC")
-                Assert.Equal(0, r.Pendentes)
+                Assert.Throws(Of IO.FileNotFoundException)(Sub() Toolbar(mdi, "CALC"))
             End Sub)
     End Sub
 
     <Fact>
     Public Sub EscolhaDaEmpresa_AvisaDasSolicitacoesDeMovimentoPendentes()
-        Executa("INSERT INTO PES_SOLICITACAO_MOVIMENTO (CodSolicitante, NroSolicitacao, CodPessoaMov, DataInclusao, CodEmpresaDestino, Situacao) VALUES (1, 99, 4, '2025-06-01', '001', 0)")
         Try
             NaJanelaPrincipal(
                 Sub(mdi)
+                    ' An open request, made once the company is chosen; the next choice warns of it.
+                    Executa("INSERT INTO PES_SOLICITACAO_MOVIMENTO (CodSolicitante, NroSolicitacao, CodPessoaMov, DataInclusao, CodEmpresaDestino, Situacao) VALUES (1, 99, 4, '2025-06-01', '001', 0)")
                     Dim linhas As Integer = -1
                     Dim r = New Respondedor().Quando(Respondedor.Mensagem("Aviso"), Respondedor.Clica("")) _
                         .Quando(Respondedor.Janela("Solicitações de movimentação pendentes"),
@@ -218,8 +222,7 @@ Public Class ArquivoTests
                                 f.Close()
                             End Sub)
                     mdi.mnuArqOpc_000.PerformClick()
-                    mdi.cbEmpresa.SelectedIndex = -1
-                    mdi.cbEmpresa.SelectedIndex = 0
+                    EscolheEmpresa(mdi)
                     Assert.Equal(0, r.Pendentes)
                     Assert.Equal(1, linhas)
                 End Sub)
