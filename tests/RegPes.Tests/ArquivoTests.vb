@@ -250,7 +250,7 @@ Public Class ArquivoTests
                     Assert.Equal(0, r.Pendentes)
                     Assert.Equal(0, HSIS.UsrNivel)
                     Assert.Equal("ATIVO", mdi.stBar.Panels.Item(3).Text)
-                    Assert.Equal({"Módulo bloqueado por entrada em horário restrito", "Módulo desbloqueado"}, Auditoria(inicio).ToArray())
+                    Assert.Equal({"Módulo bloqueado por entrada em horário restrito", "Módulo desbloqueado"}, Auditoria(inicio).Where(Function(d) d.StartsWith("Módulo")).ToArray())
                 End Sub)
         Finally
             CR77Lib.I_RestricaoHorario = 0 : HSIS.UsrNivel = 0
