@@ -214,9 +214,11 @@ Public Class ArquivoTests
     Public Sub AjudaProcurar_PedeOArquivoDeAjudaDoModulo()
         NaJanelaPrincipal(
             Sub(mdi)
-                CR77LibHHelp.CR_sUltimaAjuda = ""
+                ' The help viewer is a stand-in that opens nothing: the module names its file, and no error or window comes.
+                Dim antes = Application.OpenForms.Count
                 mdi.mnuAjuOpc_000.PerformClick()
-                Assert.EndsWith("CRPes77.chm", CR77LibHHelp.CR_sUltimaAjuda)
+                Assert.EndsWith("CRPes77.chm", VisualBasic6_Support.App6.HelpFile)
+                Assert.Equal(antes, Application.OpenForms.Count)
             End Sub)
     End Sub
 

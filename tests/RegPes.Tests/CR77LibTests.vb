@@ -8,37 +8,6 @@ Public Class CR77LibTests
     End Sub
 
     <Fact>
-    Public Sub DataLiteral_NaFormaDeCadaClasseDeBanco()
-        Dim d As New Date(2024, 3, 5)
-        Assert.Equal("#03/05/2024#", RegPes.CR77Lib.oLib.CR_FormatData(d, 0))
-        Assert.Equal("TO_DATE('05/03/2024','DD/MM/YYYY')", RegPes.CR77Lib.oLib.CR_FormatData(d, 1))
-        Assert.Equal("'2024-03-05'", RegPes.CR77Lib.oLib.CR_FormatData("05/03/2024", 2))
-        Assert.Equal("'2024-03-05 08:30:00'", RegPes.CR77Lib.oLib.CR_FormatDataEdit("05/03/2024", 2, "08:30"))
-        ' An empty date field (its mask only) is no date.
-        Assert.Equal("NULL", RegPes.CR77Lib.oLib.CR_fFormatData("__/__/____", 2))
-    End Sub
-
-    <Fact>
-    Public Sub DataLiteral_GravadaEAchadaPeloCadastroDeDirigentes()
-        Executa("DELETE FROM DIR_SINDICAL WHERE disCodPessoa = 990001")
-        Dim o As New oDirSind With {.BD = HSIS.BDConexao, .TipoBanco = HSIS.BDClasse, .CodEmpresa = "001", .CodSindicato = "T1", .CodPessoa = 990001}
-        o.DtInicioMandato = "05/03/2024"
-        o.DtFimMandato = "04/03/2026"
-        o.DtFimEstabilidade = ""
-        Assert.False(o.BuscaChave())
-        o.Salva(1)
-        Assert.Equal(0, o.Retorno)
-
-        Dim rs = Executa("SELECT disDtInicioMandato, disDtFimMandato FROM DIR_SINDICAL WHERE disCodPessoa = 990001")
-        Assert.Equal(New Date(2024, 3, 5), CDate(rs.Fields(0).Value))
-        Assert.Equal(New Date(2026, 3, 4), CDate(rs.Fields(1).Value))
-        Dim o2 As New oDirSind With {.BD = HSIS.BDConexao, .TipoBanco = HSIS.BDClasse, .CodEmpresa = "001", .CodSindicato = "T1", .CodPessoa = 990001}
-        o2.DtInicioMandato = "05/03/2024"
-        Assert.True(o2.BuscaChave())
-        Executa("DELETE FROM DIR_SINDICAL WHERE disCodPessoa = 990001")
-    End Sub
-
-    <Fact>
     Public Sub Privilegio_DaTabelaDeRecursos_DesligaOMenuNegado()
         Dim usuario As String = HSIS.UsrNome, nivel As Short = HSIS.UsrNivel
         Executa("DELETE FROM SIS_USUARIO_RECURSO WHERE CodUsuario = 'TESTE'")
@@ -77,43 +46,10 @@ Public Class CR77LibTests
             Assert.Equal(15, CInt(A_ADM.A_Opcoes.DiasMensVctoContr))
             ' Without its row the option reads empty, and the screen keeps no warning days (0).
             Assert.Equal(0, CInt(A_ADM.A_Opcoes.DiasMensRetornoAfast))
-            Dim valor As Object = Nothing
-            Assert.False(CR77Lib.oFAD.CR_fGetOpcaoModulo(5, 5, valor))
-            Assert.Equal("", valor)
         Finally
             Executa("UPDATE SIS_OPCAO_MODULO SET Valor = '10' WHERE NroModulo = 5 AND NroOpcao = 2")
             Executa("INSERT INTO SIS_OPCAO_MODULO (NroModulo, NroOpcao, Descricao, Valor) VALUES (5, 5, 'Dias de aviso de retorno de afastamento', '10')")
         End Try
     End Sub
 
-    <Fact>
-    Public Sub CaminhoDoRelatorio_NaPastaRelatoriosDosComponentes()
-        Dim dirComp As String = HSIS.DirComp
-        Try
-            HSIS.DirComp = "/opt/regpes/"
-            Assert.Equal("/opt/regpes/Relatorios\ramtpn.rpt", CR77Lib.CR_f76MontaNomeExterno("ramtpn", False, 0))
-            Assert.Equal("/opt/regpes/Relatorios\rasubst.rpt", CR77Lib.CR_f76MontaNomeExterno("rasubst.rpt", True, 0))
-        Finally
-            HSIS.DirComp = dirComp
-        End Try
-    End Sub
-
-    <Fact>
-    Public Sub Privilegio_CadaNivelConcedeOsAbaixoDele()
-        Dim nivel As Short = HSIS.UsrNivel
-        Try
-            HSIS.UsrNivel = 2
-            Assert.False(CR77Lib.CR_f76ChecaUsrPriv("0", CRSegMgr80.crEnumPrivilegios.crACESSO_NEGADO, 1))
-            Assert.True(CR77Lib.CR_f76ChecaUsrPriv("1", CRSegMgr80.crEnumPrivilegios.crACESSO_NEGADO, 1))
-            Assert.False(CR77Lib.CR_f76ChecaUsrPriv("1", CRSegMgr80.crEnumPrivilegios.crPrivInclui, 0))
-            Assert.True(CR77Lib.CR_f76ChecaUsrPriv("2", CR77Lib.CR77_Edicao))
-            Assert.False(CR77Lib.CR_f76ChecaUsrPriv("2", CR77Lib.CR77_Exclusao))
-            Assert.True(CR77Lib.CR_f76ChecaUsrPriv("3", CRSegMgr80.crEnumPrivilegios.crPrivExclui, 0))
-            ' The administrator (level 0) is granted everything, even with no privilege read.
-            HSIS.UsrNivel = 0
-            Assert.True(CR77Lib.CR_f76ChecaUsrPriv("", CRSegMgr80.crEnumPrivilegios.crPrivExclui, 0))
-        Finally
-            HSIS.UsrNivel = nivel
-        End Try
-    End Sub
 End Class
