@@ -1,20 +1,9 @@
 ''' <summary>
-''' Parameterised reads and writes on the session's connection, and the grid filling, shared by the
+''' Values for parameterised SQL (dates, numbers) and the grid filling, shared by the
 ''' record and history screens that have no data class of their own (f76HorarioGrupo,
 ''' f76HorarioCadastro, f76HistoricoAfastamentosNv, f76CadDependentes, ...).
 ''' </summary>
 Module B_Registros
-
-    ''' <summary>Runs pSql on HSIS.BDConexao with its ? marks filled by pValores, in order; a SELECT returns its rows.</summary>
-    Public Function fExecutaSql(ByVal pSql As String, ByVal ParamArray pValores() As Object) As ADODB.Recordset
-        Dim cmdSql As New ADODB.Command
-        cmdSql.ActiveConnection = CR77LibLogin.HSIS.BDConexao
-        cmdSql.CommandText = pSql
-        For Each vValor As Object In pValores
-            cmdSql.Parameters.Append(cmdSql.CreateParameter("", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, vValor))
-        Next
-        Return cmdSql.Execute()
-    End Function
 
     ''' <summary>A date typed dd/mm/yyyy (or a Date) for a parameter; blank or not a date: NULL.</summary>
     Public Function fDataSql(ByVal pData As Object) As Object

@@ -72,8 +72,8 @@ Partial Friend Class F77GerFotos
         Using oImagem As Image = Image.FromFile(oDlg.FileName)
         End Using
         bFoto = IO.File.ReadAllBytes(oDlg.FileName)
-        fExecutaSql("DELETE FROM PESSOA_FOTO1 WHERE ftoCodPessoa = ?", lCodPessoa)
-        fExecutaSql("INSERT INTO PESSOA_FOTO1 (ftoCodPessoa, ftoFoto) VALUES (?, ?)", lCodPessoa, bFoto)
+        CR77Lib.CR_fConsulta("DELETE FROM PESSOA_FOTO1 WHERE ftoCodPessoa = ?", lCodPessoa)
+        CR77Lib.CR_fConsulta("INSERT INTO PESSOA_FOTO1 (ftoCodPessoa, ftoFoto) VALUES (?, ?)", lCodPessoa, bFoto)
         CR77Lib.oAudit.CR_Registra("Gerenciador de Fotos/Inclui/Matr.: " & CRMATR1.CR_oMatricula)
         CRFoto1.CR_BuscaFoto()
         lblArquivo.Caption = oDlg.FileName
@@ -85,7 +85,7 @@ Trata_Erro:
     Private Sub cmdRemove_Click() Handles cmdRemove.Click
         On Error GoTo Trata_Erro
         If CR77Lib.oErr.CR_ExibeErros(12, "", vbQuestion + vbYesNo + vbDefaultButton2, "Confirmação", 1) = vbNo Then Exit Sub
-        fExecutaSql("DELETE FROM PESSOA_FOTO1 WHERE ftoCodPessoa = ?", lCodPessoa)
+        CR77Lib.CR_fConsulta("DELETE FROM PESSOA_FOTO1 WHERE ftoCodPessoa = ?", lCodPessoa)
         CR77Lib.oAudit.CR_Registra("Gerenciador de Fotos/Exclui/Matr.: " & CRMATR1.CR_oMatricula)
         CRFoto1.CR_LimpaFoto()
         Exit Sub

@@ -67,7 +67,7 @@ Partial Friend Class f76CadDependEdita
         Me.Caption = IIf(mModoEdicao = 0, "Edita Dependente", "Inclui Dependente")
         cmdIncluiProximo.Visible = (mModoEdicao <> 0)
         If mModoEdicao = 0 Then
-            rs = fExecutaSql("SELECT depNomeDepend, depNomeMae, depTipoDepend, depEstadoCivil, depDataNascDep, depSexoDepend, depCPFNumeroDigito, depBeneficiario" &
+            rs = CR77Lib.CR_fConsulta("SELECT depNomeDepend, depNomeMae, depTipoDepend, depEstadoCivil, depDataNascDep, depSexoDepend, depCPFNumeroDigito, depBeneficiario" &
                              " FROM DEPENDENTE WHERE depCodPessoa = ? AND depNroDepend = ?", mCodPessoa, mNroDependente)
             If Not rs.EOF Then
                 txNomeDP.Text = fTextoCampo(rs.Fields(0).Value)
@@ -92,7 +92,7 @@ Erro_Exibe:
     End Function
 
     Private Function fNomeTipo(ByVal pTipo As String) As String
-        Dim rs As ADODB.Recordset = fExecutaSql("SELECT tdpDescTpDepend FROM TIPO_DEPEND WHERE tdpTipoDepend = ?", Trim(pTipo))
+        Dim rs As ADODB.Recordset = CR77Lib.CR_fConsulta("SELECT tdpDescTpDepend FROM TIPO_DEPEND WHERE tdpTipoDepend = ?", Trim(pTipo))
         fNomeTipo = If(rs.EOF, "", fTextoCampo(rs.Fields(0).Value))
         rs.Close()
     End Function
@@ -150,14 +150,14 @@ Erro_Exibe:
             Return False
         End If
         If mModoEdicao = 0 Then
-            fExecutaSql("UPDATE DEPENDENTE SET depNomeDepend = ?, depNomeMae = ?, depTipoDepend = ?, depEstadoCivil = ?, depDataNascDep = ?, depSexoDepend = ?, depCPFNumeroDigito = ?, depBeneficiario = ?" &
+            CR77Lib.CR_fConsulta("UPDATE DEPENDENTE SET depNomeDepend = ?, depNomeMae = ?, depTipoDepend = ?, depEstadoCivil = ?, depDataNascDep = ?, depSexoDepend = ?, depCPFNumeroDigito = ?, depBeneficiario = ?" &
                         " WHERE depCodPessoa = ? AND depNroDepend = ?", Trim(txNomeDP.Text), Trim(txNomeMae.Text), Trim(txTipoDepend.Text), Trim(txEstadoCivil.Text), dNasc,
                         IIf(opSexo(0).Value, 0, 1), Trim(txCPF.Text), chkBeneficiario.Value, mCodPessoa, mNroDependente)
         Else
-            rs = fExecutaSql("SELECT COALESCE(MAX(depNroDepend), 0) + 1 FROM DEPENDENTE WHERE depCodPessoa = ?", mCodPessoa)
+            rs = CR77Lib.CR_fConsulta("SELECT COALESCE(MAX(depNroDepend), 0) + 1 FROM DEPENDENTE WHERE depCodPessoa = ?", mCodPessoa)
             mNroDependente = CInt(rs.Fields(0).Value)
             rs.Close()
-            fExecutaSql("INSERT INTO DEPENDENTE (depCodPessoa, depNroDepend, depNomeDepend, depNomeMae, depTipoDepend, depEstadoCivil, depDataNascDep, depSexoDepend, depCPFNumeroDigito, depBeneficiario)" &
+            CR77Lib.CR_fConsulta("INSERT INTO DEPENDENTE (depCodPessoa, depNroDepend, depNomeDepend, depNomeMae, depTipoDepend, depEstadoCivil, depDataNascDep, depSexoDepend, depCPFNumeroDigito, depBeneficiario)" &
                         " VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", mCodPessoa, mNroDependente, Trim(txNomeDP.Text), Trim(txNomeMae.Text), Trim(txTipoDepend.Text), Trim(txEstadoCivil.Text), dNasc,
                         IIf(opSexo(0).Value, 0, 1), Trim(txCPF.Text), chkBeneficiario.Value)
         End If

@@ -65,7 +65,7 @@ Erro_Exibe:
     End Sub
 
     Private Sub sMostraGrid()
-        fMostraRegistros(grCot, fExecutaSql("SELECT D.depNroDepend, D.depNomeDepend, T.tdpDescTpDepend, D.depDataNascDep," &
+        fMostraRegistros(grCot, CR77Lib.CR_fConsulta("SELECT D.depNroDepend, D.depNomeDepend, T.tdpDescTpDepend, D.depDataNascDep," &
                                             " CASE WHEN D.depSexoDepend = '0' THEN 'Masc.' ELSE 'Fem.' END, CASE WHEN D.depBeneficiario = 1 THEN 'Sim' ELSE 'Não' END" &
                                             " FROM DEPENDENTE D LEFT JOIN TIPO_DEPEND T ON T.tdpTipoDepend = D.depTipoDepend WHERE D.depCodPessoa = ? ORDER BY D.depNroDepend", mCodPessoa))
         CRTBAR1.CR_SetBarra("1220000")
@@ -100,7 +100,7 @@ Erro_Exibe:
                 If Not CR77Lib.CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.Exclusao, 0) Then Exit Sub
                 If Trim(grCot.TextMatrix(grCot.Row, 0)) = "" Then Exit Sub
                 If CR77Lib.oErr.CR_ExibeErros(12, "", vbQuestion + vbYesNo + vbDefaultButton2, "Confirmação", 1) = vbNo Then Exit Sub
-                fExecutaSql("DELETE FROM DEPENDENTE WHERE depCodPessoa = ? AND depNroDepend = ?", mCodPessoa, CInt(Val(grCot.TextMatrix(grCot.Row, 0))))
+                CR77Lib.CR_fConsulta("DELETE FROM DEPENDENTE WHERE depCodPessoa = ? AND depNroDepend = ?", mCodPessoa, CInt(Val(grCot.TextMatrix(grCot.Row, 0))))
                 CR77Lib.oAudit.CR_Registra("Dependentes/Exclui/Matr.: " & mMatricula & " - Dep.: " & grCot.TextMatrix(grCot.Row, 0))
                 sMostraGrid()
         End Select

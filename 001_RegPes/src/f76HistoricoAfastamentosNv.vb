@@ -59,7 +59,7 @@ Partial Friend Class f76HistoricoAfastamentosNv
     End Sub
 
     Private Sub sMostraGrid()
-        fMostraRegistros(grCot, fExecutaSql("SELECT H.hafTipoAfastamento, T.tafDenominacao, H.hafDataInicioAfast, H.hafDataRetorno, H.hafMotivoAfastamento, H.hafObservacao" &
+        fMostraRegistros(grCot, CR77Lib.CR_fConsulta("SELECT H.hafTipoAfastamento, T.tafDenominacao, H.hafDataInicioAfast, H.hafDataRetorno, H.hafMotivoAfastamento, H.hafObservacao" &
                                             " FROM HIST_AFASTAMENTO H LEFT JOIN TIPO_AFASTAMENTO T ON T.tafTipoAfastamento = H.hafTipoAfastamento" &
                                             " WHERE H.hafCodPessoa = ? ORDER BY H.hafDataInicioAfast DESC", A_ADM.P_hafCodPessoa))
         CRTBAR1.CR_SetBarra("1222201")
@@ -128,7 +128,7 @@ Partial Friend Class f76HistoricoAfastamentosNv
                 txTipoAfast.Text = "" : lblTipoAfast.Caption = "" : txMotivo.Text = "" : lblMotivo.Caption = ""
                 txeDataInicio.Text = "" : txeDataRetorno.Text = "" : txObservacao.Text = ""
                 If liModoEdicao = 0 Then
-                    rs = fExecutaSql("SELECT H.hafTipoAfastamento, H.hafDataInicioAfast, H.hafDataRetorno, H.hafMotivoAfastamento, H.hafObservacao, T.tafDenominacao" &
+                    rs = CR77Lib.CR_fConsulta("SELECT H.hafTipoAfastamento, H.hafDataInicioAfast, H.hafDataRetorno, H.hafMotivoAfastamento, H.hafObservacao, T.tafDenominacao" &
                                      " FROM HIST_AFASTAMENTO H LEFT JOIN TIPO_AFASTAMENTO T ON T.tafTipoAfastamento = H.hafTipoAfastamento" &
                                      " WHERE H.hafCodPessoa = ? AND H.hafDataInicioAfast = ? AND H.hafTipoAfastamento = ?", A_ADM.P_hafCodPessoa, fDataSql(A_ADM.P_hafData), A_ADM.P_hafCodStr1)
                     If Not rs.EOF Then
@@ -150,11 +150,11 @@ Partial Friend Class f76HistoricoAfastamentosNv
             Case "EXCLUI"
                 If Not CR77Lib.CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.Exclusao, 0) Then Exit Sub
                 If CR77Lib.oErr.CR_ExibeErros(12, "", vbQuestion + vbYesNo + vbDefaultButton2, "Confirmação", 1) = vbNo Then Exit Sub
-                fExecutaSql("DELETE FROM HIST_AFASTAMENTO WHERE hafCodPessoa = ? AND hafDataInicioAfast = ? AND hafTipoAfastamento = ?", A_ADM.P_hafCodPessoa, fDataSql(A_ADM.P_hafData), A_ADM.P_hafCodStr1)
+                CR77Lib.CR_fConsulta("DELETE FROM HIST_AFASTAMENTO WHERE hafCodPessoa = ? AND hafDataInicioAfast = ? AND hafTipoAfastamento = ?", A_ADM.P_hafCodPessoa, fDataSql(A_ADM.P_hafData), A_ADM.P_hafCodStr1)
                 CR77Lib.oAudit.CR_Registra("Hist. Afastamentos/Exclui/Matr.: " & A_ADM.P_hafMatricula & " - " & A_ADM.P_hafData)
                 CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
             Case "SALVA"
-                rs = fExecutaSql("SELECT tafCodFGTS, tafRetCodFGTS, tafCodRAIS, tafRetCodRAIS FROM TIPO_AFASTAMENTO WHERE tafTipoAfastamento = ?", Trim(txTipoAfast.Text))
+                rs = CR77Lib.CR_fConsulta("SELECT tafCodFGTS, tafRetCodFGTS, tafCodRAIS, tafRetCodRAIS FROM TIPO_AFASTAMENTO WHERE tafTipoAfastamento = ?", Trim(txTipoAfast.Text))
                 If rs.EOF Then
                     CR77Lib.oErr.CR_Msg(24, vbCritical, "Crítica")
                     txTipoAfast.SetFocus()
@@ -171,7 +171,7 @@ Partial Friend Class f76HistoricoAfastamentosNv
                     Exit Sub
                 End If
                 ' No other leave of the worker (an open one runs on) may share a day with this one.
-                Dim rsSobre As ADODB.Recordset = fExecutaSql("SELECT COUNT(*) FROM HIST_AFASTAMENTO WHERE hafCodPessoa = ?" &
+                Dim rsSobre As ADODB.Recordset = CR77Lib.CR_fConsulta("SELECT COUNT(*) FROM HIST_AFASTAMENTO WHERE hafCodPessoa = ?" &
                     " AND NOT (hafDataInicioAfast = ? AND hafTipoAfastamento = ? AND ? = 0)" &
                     " AND hafDataInicioAfast <= COALESCE(?, '9999-12-31') AND (hafDataRetorno IS NULL OR hafDataRetorno >= ?)",
                     A_ADM.P_hafCodPessoa, fDataSql(A_ADM.P_hafData), A_ADM.P_hafCodStr1, liModoEdicao, dRetorno, dInicio)
@@ -180,9 +180,9 @@ Partial Friend Class f76HistoricoAfastamentosNv
                     Exit Sub
                 End If
                 If liModoEdicao = 0 Then
-                    fExecutaSql("DELETE FROM HIST_AFASTAMENTO WHERE hafCodPessoa = ? AND hafDataInicioAfast = ? AND hafTipoAfastamento = ?", A_ADM.P_hafCodPessoa, fDataSql(A_ADM.P_hafData), A_ADM.P_hafCodStr1)
+                    CR77Lib.CR_fConsulta("DELETE FROM HIST_AFASTAMENTO WHERE hafCodPessoa = ? AND hafDataInicioAfast = ? AND hafTipoAfastamento = ?", A_ADM.P_hafCodPessoa, fDataSql(A_ADM.P_hafData), A_ADM.P_hafCodStr1)
                 End If
-                fExecutaSql("INSERT INTO HIST_AFASTAMENTO (hafCodPessoa, hafTipoAfastamento, hafDataInicioAfast, hafDataRetorno, hafMotivoAfastamento, hafObservacao," &
+                CR77Lib.CR_fConsulta("INSERT INTO HIST_AFASTAMENTO (hafCodPessoa, hafTipoAfastamento, hafDataInicioAfast, hafDataRetorno, hafMotivoAfastamento, hafObservacao," &
                             " hafCodAfastREMAG, hafCodAfastRetREMAG, hafCodAfastRAIS, hafCodAfastRetRAIS, hafCodEmpresa, hafNroFilial, hafNroMatrExterno, hafNroRegistro)" &
                             " VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)",
                             A_ADM.P_hafCodPessoa, Trim(txTipoAfast.Text), dInicio, dRetorno, Trim(txMotivo.Text), txObservacao.Text,

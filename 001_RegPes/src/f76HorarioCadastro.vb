@@ -28,7 +28,7 @@ Partial Friend Class f76HorarioCadastro
     End Sub
 
     Private Sub sMostraGrid()
-        fMostraRegistros(grCot, fExecutaSql("SELECT CodHorario, Descricao, CodGrupo, CHSemanal, CHMensal, CASE WHEN Habilitado = '1' THEN 'Não' ELSE 'Sim' END" &
+        fMostraRegistros(grCot, CR77Lib.CR_fConsulta("SELECT CodHorario, Descricao, CodGrupo, CHSemanal, CHMensal, CASE WHEN Habilitado = '1' THEN 'Não' ELSE 'Sim' END" &
                                             " FROM RGL_HORARIO WHERE CodEmpresa = ? ORDER BY CodHorario", CR77Lib.P_EmpHorar))
         CRTBAR1.CR_SetBarra("1222201")
     End Sub
@@ -75,7 +75,7 @@ Partial Friend Class f76HorarioCadastro
                 If Not CR77Lib.CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.Edicao, 0) Then Exit Sub
                 liModoEdicao = IIf(Button.Key = "INCLUI", 1, 0)
                 cbGrupo.Clear()
-                rs = fExecutaSql("SELECT CodGrupo, Descricao FROM RGL_GRUPO_HORARIO WHERE CodEmpresa = ? ORDER BY CodGrupo", CR77Lib.P_EmpHorar)
+                rs = CR77Lib.CR_fConsulta("SELECT CodGrupo, Descricao FROM RGL_GRUPO_HORARIO WHERE CodEmpresa = ? ORDER BY CodGrupo", CR77Lib.P_EmpHorar)
                 Do While Not rs.EOF
                     cbGrupo.AddItem(fTextoCampo(rs.Fields(0).Value) & " - " & fTextoCampo(rs.Fields(1).Value))
                     rs.MoveNext()
@@ -91,7 +91,7 @@ Partial Friend Class f76HorarioCadastro
                     chkDescanso(d).Value = IIf(d = 0, 1, 0)
                 Next d
                 If liModoEdicao = 0 Then
-                    rs = fExecutaSql("SELECT CodHorario, Descricao, CodGrupo, Habilitado FROM RGL_HORARIO WHERE CodEmpresa = ? AND CodHorario = ?", CR77Lib.P_EmpHorar, A_ADM.P_horCodHorario)
+                    rs = CR77Lib.CR_fConsulta("SELECT CodHorario, Descricao, CodGrupo, Habilitado FROM RGL_HORARIO WHERE CodEmpresa = ? AND CodHorario = ?", CR77Lib.P_EmpHorar, A_ADM.P_horCodHorario)
                     If Not rs.EOF Then
                         txCodHorario.Text = fTextoCampo(rs.Fields(0).Value)
                         txDescricao.Text = fTextoCampo(rs.Fields(1).Value)
@@ -101,7 +101,7 @@ Partial Friend Class f76HorarioCadastro
                         chkDesabilitado.Value = IIf(fTextoCampo(rs.Fields(3).Value) = "1", 1, 0)
                     End If
                     rs.Close()
-                    rs = fExecutaSql("SELECT DiaSemana, HoraInicioTurno1, HoraFimTurno1, HoraInicioTurno2, HoraFimTurno2, Descanso FROM RGL_HORARIO_DIA WHERE CodHorario = ?", A_ADM.P_horCodHorario)
+                    rs = CR77Lib.CR_fConsulta("SELECT DiaSemana, HoraInicioTurno1, HoraFimTurno1, HoraInicioTurno2, HoraFimTurno2, Descanso FROM RGL_HORARIO_DIA WHERE CodHorario = ?", A_ADM.P_horCodHorario)
                     Do While Not rs.EOF
                         iDia = CShort(rs.Fields(0).Value) - 1
                         If iDia >= 0 And iDia <= 6 Then
@@ -123,8 +123,8 @@ Partial Friend Class f76HorarioCadastro
                 If Not CR77Lib.CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.Exclusao, 0) Then Exit Sub
                 If CR77Lib.oModObj.CR_fNaoPodeExcluir("SELECT pffCodPessoa FROM PESSOA_FIS_FUNC WHERE pffCodHorario = ?", "Cadastro de Pessoal", A_ADM.P_horCodHorario) = -1 Then Exit Sub
                 If CR77Lib.oErr.CR_ExibeErros(12, "", vbQuestion + vbYesNo + vbDefaultButton2, "Confirmação", 1) = vbNo Then Exit Sub
-                fExecutaSql("DELETE FROM RGL_HORARIO_DIA WHERE CodHorario = ?", A_ADM.P_horCodHorario)
-                fExecutaSql("DELETE FROM RGL_HORARIO WHERE CodEmpresa = ? AND CodHorario = ?", CR77Lib.P_EmpHorar, A_ADM.P_horCodHorario)
+                CR77Lib.CR_fConsulta("DELETE FROM RGL_HORARIO_DIA WHERE CodHorario = ?", A_ADM.P_horCodHorario)
+                CR77Lib.CR_fConsulta("DELETE FROM RGL_HORARIO WHERE CodEmpresa = ? AND CodHorario = ?", CR77Lib.P_EmpHorar, A_ADM.P_horCodHorario)
                 CR77Lib.oAudit.CR_Registra("Horários/Exclui/Horário: " & A_ADM.P_horCodHorario)
                 CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
             Case "SALVA"
@@ -154,7 +154,7 @@ Partial Friend Class f76HorarioCadastro
                     nSemanal = nSemanal + vHoras(d)
                 Next d
                 If liModoEdicao = 1 Then
-                    rs = fExecutaSql("SELECT COUNT(*) FROM RGL_HORARIO WHERE CodEmpresa = ? AND CodHorario = ?", CR77Lib.P_EmpHorar, Trim(txCodHorario.Text))
+                    rs = CR77Lib.CR_fConsulta("SELECT COUNT(*) FROM RGL_HORARIO WHERE CodEmpresa = ? AND CodHorario = ?", CR77Lib.P_EmpHorar, Trim(txCodHorario.Text))
                     If rs.Fields(0).Value > 0 Then
                         VB6Methods.MsgBox6("Horário já cadastrado!", MsgBoxStyle.Critical, "Crítica")
                         Exit Sub
@@ -162,16 +162,16 @@ Partial Friend Class f76HorarioCadastro
                 End If
                 Me.MousePointer = VBRUN.MousePointerConstants.vbHourglass
                 A_ADM.P_horCodHorario = Trim(txCodHorario.Text)
-                fExecutaSql("DELETE FROM RGL_HORARIO WHERE CodEmpresa = ? AND CodHorario = ?", CR77Lib.P_EmpHorar, A_ADM.P_horCodHorario)
+                CR77Lib.CR_fConsulta("DELETE FROM RGL_HORARIO WHERE CodEmpresa = ? AND CodHorario = ?", CR77Lib.P_EmpHorar, A_ADM.P_horCodHorario)
                 ' The month counts five weeks' load (44 a week: 220 a month).
-                fExecutaSql("INSERT INTO RGL_HORARIO (CodEmpresa, CodHorario, Descricao, CodGrupo, CHSemanal, CHMensal, Habilitado) VALUES (?, ?, ?, ?, ?, ?, ?)",
+                CR77Lib.CR_fConsulta("INSERT INTO RGL_HORARIO (CodEmpresa, CodHorario, Descricao, CodGrupo, CHSemanal, CHMensal, Habilitado) VALUES (?, ?, ?, ?, ?, ?, ?)",
                             CR77Lib.P_EmpHorar, A_ADM.P_horCodHorario, Trim(txDescricao.Text), Split(cbGrupo.Text, " - ")(0), Math.Round(nSemanal, 2), Math.Round(nSemanal * 5, 2), CStr(chkDesabilitado.Value))
-                fExecutaSql("DELETE FROM RGL_HORARIO_DIA WHERE CodHorario = ?", A_ADM.P_horCodHorario)
+                CR77Lib.CR_fConsulta("DELETE FROM RGL_HORARIO_DIA WHERE CodHorario = ?", A_ADM.P_horCodHorario)
                 For d = 0 To 6
                     For i As Integer = 0 To 3
                         vMin(i) = fMinutos(CRLib80.CRBiblioteca.GetTextBoxValue(vTx(i)(d)))
                     Next
-                    fExecutaSql("INSERT INTO RGL_HORARIO_DIA (CodHorario, DiaSemana, HoraInicioTurno1, HoraFimTurno1, HoraInicioTurno2, HoraFimTurno2, HorasDia, Descanso) VALUES (?, ?, ?, ?, ?, ?, ?, ?)",
+                    CR77Lib.CR_fConsulta("INSERT INTO RGL_HORARIO_DIA (CodHorario, DiaSemana, HoraInicioTurno1, HoraFimTurno1, HoraInicioTurno2, HoraFimTurno2, HorasDia, Descanso) VALUES (?, ?, ?, ?, ?, ?, ?, ?)",
                                 A_ADM.P_horCodHorario, d + 1, fHoraSql(vMin(0)), fHoraSql(vMin(1)), fHoraSql(vMin(2)), fHoraSql(vMin(3)), Math.Round(vHoras(d), 4), chkDescanso(d).Value)
                 Next d
                 CR77Lib.oAudit.CR_Registra("Horários/" & IIf(liModoEdicao = 1, "Inclui", "Edita") & "/Horário: " & A_ADM.P_horCodHorario)

@@ -28,7 +28,7 @@ Partial Friend Class f76HorarioGrupo
     End Sub
 
     Private Sub sMostraGrid()
-        fMostraRegistros(grCot, fExecutaSql("SELECT CodGrupo, Descricao, HorasDiaPadrao FROM RGL_GRUPO_HORARIO WHERE CodEmpresa = ? ORDER BY CodGrupo", CR77Lib.P_EmpHorar))
+        fMostraRegistros(grCot, CR77Lib.CR_fConsulta("SELECT CodGrupo, Descricao, HorasDiaPadrao FROM RGL_GRUPO_HORARIO WHERE CodEmpresa = ? ORDER BY CodGrupo", CR77Lib.P_EmpHorar))
         CRTBAR1.CR_SetBarra("1222201")
     End Sub
 
@@ -65,7 +65,7 @@ Partial Friend Class f76HorarioGrupo
                 txDescricao.Text = ""
                 txHorasDia.Text = ""
                 If liModoEdicao = 0 Then
-                    rs = fExecutaSql("SELECT CodGrupo, Descricao, HorasDiaPadrao FROM RGL_GRUPO_HORARIO WHERE CodEmpresa = ? AND CodGrupo = ?", CR77Lib.P_EmpHorar, A_ADM.P_horCodGrupo)
+                    rs = CR77Lib.CR_fConsulta("SELECT CodGrupo, Descricao, HorasDiaPadrao FROM RGL_GRUPO_HORARIO WHERE CodEmpresa = ? AND CodGrupo = ?", CR77Lib.P_EmpHorar, A_ADM.P_horCodGrupo)
                     If Not rs.EOF Then
                         txCodGrupo.Text = fTextoCampo(rs.Fields(0).Value)
                         txDescricao.Text = fTextoCampo(rs.Fields(1).Value)
@@ -83,7 +83,7 @@ Partial Friend Class f76HorarioGrupo
                 If Not CR77Lib.CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.Exclusao, 0) Then Exit Sub
                 If CR77Lib.oModObj.CR_fNaoPodeExcluir("SELECT CodHorario FROM RGL_HORARIO WHERE CodEmpresa = ? AND CodGrupo = ?", "Horários", CR77Lib.P_EmpHorar, A_ADM.P_horCodGrupo) = -1 Then Exit Sub
                 If CR77Lib.oErr.CR_ExibeErros(12, "", vbQuestion + vbYesNo + vbDefaultButton2, "Confirmação", 1) = vbNo Then Exit Sub
-                fExecutaSql("DELETE FROM RGL_GRUPO_HORARIO WHERE CodEmpresa = ? AND CodGrupo = ?", CR77Lib.P_EmpHorar, A_ADM.P_horCodGrupo)
+                CR77Lib.CR_fConsulta("DELETE FROM RGL_GRUPO_HORARIO WHERE CodEmpresa = ? AND CodGrupo = ?", CR77Lib.P_EmpHorar, A_ADM.P_horCodGrupo)
                 CR77Lib.oAudit.CR_Registra("Grupos de Horários/Exclui/Grupo: " & A_ADM.P_horCodGrupo)
                 CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
             Case "SALVA"
@@ -101,14 +101,14 @@ Partial Friend Class f76HorarioGrupo
                     Exit Sub
                 End If
                 If liModoEdicao = 1 Then
-                    rs = fExecutaSql("SELECT COUNT(*) FROM RGL_GRUPO_HORARIO WHERE CodEmpresa = ? AND CodGrupo = ?", CR77Lib.P_EmpHorar, Trim(txCodGrupo.Text))
+                    rs = CR77Lib.CR_fConsulta("SELECT COUNT(*) FROM RGL_GRUPO_HORARIO WHERE CodEmpresa = ? AND CodGrupo = ?", CR77Lib.P_EmpHorar, Trim(txCodGrupo.Text))
                     If rs.Fields(0).Value > 0 Then
                         VB6Methods.MsgBox6("Grupo de horários já cadastrado!", MsgBoxStyle.Critical, "Crítica")
                         Exit Sub
                     End If
-                    fExecutaSql("INSERT INTO RGL_GRUPO_HORARIO (CodEmpresa, CodGrupo, Descricao, HorasDiaPadrao) VALUES (?, ?, ?, ?)", CR77Lib.P_EmpHorar, Trim(txCodGrupo.Text), Trim(txDescricao.Text), fNumero(txHorasDia.Text))
+                    CR77Lib.CR_fConsulta("INSERT INTO RGL_GRUPO_HORARIO (CodEmpresa, CodGrupo, Descricao, HorasDiaPadrao) VALUES (?, ?, ?, ?)", CR77Lib.P_EmpHorar, Trim(txCodGrupo.Text), Trim(txDescricao.Text), fNumero(txHorasDia.Text))
                 Else
-                    fExecutaSql("UPDATE RGL_GRUPO_HORARIO SET Descricao = ?, HorasDiaPadrao = ? WHERE CodEmpresa = ? AND CodGrupo = ?", Trim(txDescricao.Text), fNumero(txHorasDia.Text), CR77Lib.P_EmpHorar, Trim(txCodGrupo.Text))
+                    CR77Lib.CR_fConsulta("UPDATE RGL_GRUPO_HORARIO SET Descricao = ?, HorasDiaPadrao = ? WHERE CodEmpresa = ? AND CodGrupo = ?", Trim(txDescricao.Text), fNumero(txHorasDia.Text), CR77Lib.P_EmpHorar, Trim(txCodGrupo.Text))
                 End If
                 CR77Lib.oAudit.CR_Registra("Grupos de Horários/" & IIf(liModoEdicao = 1, "Inclui", "Edita") & "/Grupo: " & Trim(txCodGrupo.Text))
                 CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)

@@ -15,7 +15,7 @@ Partial Friend Class f76SelecaoTabFaixa
         A_ADM.A_sNomeTbFaixas = ""
         A_ADM.A_dDtVigTbFaixas = Nothing
         sPreparaGrid(grTabela, {"Tabela", "Grupo", "Vigência", "Ativa"}, {1500, 1200, 1300, 700})
-        fMostraRegistros(grTabela, fExecutaSql("SELECT CodTabela, CodGrupo, DataVigencia, CASE WHEN Ativa = 1 THEN 'Sim' ELSE 'Não' END" &
+        fMostraRegistros(grTabela, CR77Lib.CR_fConsulta("SELECT CodTabela, CodGrupo, DataVigencia, CASE WHEN Ativa = 1 THEN 'Sim' ELSE 'Não' END" &
                                                " FROM CES_TABSAL_VIGENCIA WHERE CodEmpresa = ? ORDER BY CodTabela, DataVigencia DESC", CR77Lib.P_EmpCargo))
     End Sub
 

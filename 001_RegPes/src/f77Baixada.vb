@@ -714,7 +714,7 @@ ErrorHandler:
     ''' Returns the Codigo of the first CAD_MUNICIPIO row whose name starts with the text in
     ''' TxCidade, or 0 when there is none. The sCod argument is not read.
     ''' </summary>
-    Function fBuscaCodMun(ByRef sCod As String) As Short
+    Function fBuscaCodMun(ByRef sCod As String) As Integer
 
         Dim SQL As String
         Dim rs As ADODB.Recordset

@@ -25,7 +25,7 @@ Partial Friend Class f77CadBasico
         lsUsrPrivInd = If(A_ADM.A_Rec Is Nothing, "", A_ADM.A_Rec(1).Privilegio) ' COLAB
         CRTBAR1.CR_MostraTitulo(CR77LibLogin.HSIS.MostraTituloTBar)
         CR77Lib.oModObj.CR_sCarregaFiliais(cbFilial, 2)
-        rs = fExecutaSql("SELECT tppCodTipoPessoa, tppDenominacao FROM TIPO_PESSOA WHERE tppHabilitado = 0 OR tppHabilitado IS NULL ORDER BY tppCodTipoPessoa")
+        rs = CR77Lib.CR_fConsulta("SELECT tppCodTipoPessoa, tppDenominacao FROM TIPO_PESSOA WHERE tppHabilitado = 0 OR tppHabilitado IS NULL ORDER BY tppCodTipoPessoa")
         Do While Not rs.EOF
             cbTipoPessoa.AddItem(fTextoCampo(rs.Fields(0).Value) & " - " & fTextoCampo(rs.Fields(1).Value))
             rs.MoveNext()
@@ -185,7 +185,7 @@ Trata_Erro:
                             CR77Lib.oErr.CR_Msg(13, vbCritical, "Crítica")
                             GoTo Fim
                         End If
-                        rs = fExecutaSql("SELECT tppCodAgrupMatr, tppTipoFisJur FROM TIPO_PESSOA WHERE tppCodTipoPessoa = ?", Trim(Split(cbTipoPessoa.Text, " - ")(0)))
+                        rs = CR77Lib.CR_fConsulta("SELECT tppCodAgrupMatr, tppTipoFisJur FROM TIPO_PESSOA WHERE tppCodTipoPessoa = ?", Trim(Split(cbTipoPessoa.Text, " - ")(0)))
                         .CR_PESTipoPessoa = Trim(Split(cbTipoPessoa.Text, " - ")(0))
                         .CR_EEMCodAgrupMatr = If(rs.EOF, "", fTextoCampo(rs.Fields(0).Value))
                         .CR_iPessoaFisica = rs.EOF OrElse Val(fTextoCampo(rs.Fields(1).Value)) <> 2
@@ -238,7 +238,7 @@ Trata_Erro:
                 ' A new person's admission date is the one typed.
                 If liModoEdicao = 1 Then CR77Lib.CR_fConsulta("UPDATE PESSOA_FUNC SET pfuDataAdmissao = ? WHERE pfuCodPessoa = ?", fDataSql(txeAdmissao.FormattedText), lCodPessoa)
                 ' The name the selector and the reports show.
-                fExecutaSql("UPDATE MATRICULA_EXTERNA SET mteNomeExtenso = ? WHERE mteCodPessoa = ?", Trim(txNome.Text), lCodPessoa)
+                CR77Lib.CR_fConsulta("UPDATE MATRICULA_EXTERNA SET mteNomeExtenso = ? WHERE mteCodPessoa = ?", Trim(txNome.Text), lCodPessoa)
                 CR77Lib.oAudit.CR_Registra("Cadastro de Pessoal/" & IIf(liModoEdicao = 1, "Inclui", "Edita") & "/Matr.: " & A_ADM.oCadPes.CR_EEMNroMatricula)
                 If liModoEdicao = 1 Then VB6Methods.MsgBox6("Matrícula " & A_ADM.oCadPes.CR_EEMNroMatricula & " incluída.", MsgBoxStyle.Information, "Cadastro de Pessoal")
                 ' The header shows the person saved (its Resposta shows it and ends the edit).
@@ -267,7 +267,7 @@ Trata_Erro:
     End Sub
 
     Private Sub cmdCandidato_Click() Handles cmdCandidato.Click
-        Dim rs As ADODB.Recordset = fExecutaSql("SELECT T.tppTipoFisJur, T.tppPesFisCad FROM PESSOA_PESS P LEFT JOIN TIPO_PESSOA T ON T.tppCodTipoPessoa = P.pesTipoPessoa WHERE P.pesCodPessoa = ?", lCodPessoa)
+        Dim rs As ADODB.Recordset = CR77Lib.CR_fConsulta("SELECT T.tppTipoFisJur, T.tppPesFisCad FROM PESSOA_PESS P LEFT JOIN TIPO_PESSOA T ON T.tppCodTipoPessoa = P.pesTipoPessoa WHERE P.pesCodPessoa = ?", lCodPessoa)
         Dim bFisica As Boolean = rs.EOF OrElse Val(fTextoCampo(rs.Fields(0).Value)) <> 2
         A_ADM.P_colPesFisCadastro = CShort(If(rs.EOF, 1, Val(fTextoCampo(rs.Fields(1).Value))))
         rs.Close()

@@ -149,7 +149,7 @@ Partial Friend Class f77HistoricoSalarial
                 liModoEdicao = IIf(Button.Key = "INCLUI", 1, 0)
                 txeData.Text = "" : txMotivo.Text = "" : lblMotivo.Caption = "" : txCargo.Text = "" : lblCargo.Caption = "" : txSalario.Text = ""
                 If liModoEdicao = 0 Then
-                    rs = fExecutaSql("SELECT DataAlteracao, CodMotivo, CodCargo, ValorSalario FROM RGL_HISTORICO_SALARIAL WHERE CodPessoa = ? AND DataAlteracao = ? AND CodMotivo = ?",
+                    rs = CR77Lib.CR_fConsulta("SELECT DataAlteracao, CodMotivo, CodCargo, ValorSalario FROM RGL_HISTORICO_SALARIAL WHERE CodPessoa = ? AND DataAlteracao = ? AND CodMotivo = ?",
                                      lCodPessoa, fDataSql(A_ADM.P_hslData), A_ADM.p_hslMotivo)
                     If Not rs.EOF Then
                         txeData.Text = Replace(fTextoCampo(rs.Fields(0).Value), "/", "")
@@ -197,7 +197,7 @@ Partial Friend Class f77HistoricoSalarial
                     Exit Sub
                 End If
                 ' The salary in force just before this change, for the variation.
-                rs = fExecutaSql("SELECT ValorSalario FROM RGL_HISTORICO_SALARIAL WHERE CodPessoa = ? AND DataAlteracao < ? ORDER BY DataAlteracao DESC", lCodPessoa, fDataSql(txeData.FormattedText))
+                rs = CR77Lib.CR_fConsulta("SELECT ValorSalario FROM RGL_HISTORICO_SALARIAL WHERE CodPessoa = ? AND DataAlteracao < ? ORDER BY DataAlteracao DESC", lCodPessoa, fDataSql(txeData.FormattedText))
                 Dim nAnterior As Double = If(rs.EOF, 0, Val(fTextoCampo(rs.Fields(0).Value)))
                 rs.Close()
                 oHstSal = fNovoHistorico()

@@ -59,7 +59,7 @@ Friend Class o76EstrutExtCadastro
 
     ''' <summary>The number after the highest field number.</summary>
     Public Function GetProximoCampo() As Short
-        GetProximoCampo = Val(Executa("SELECT MAX(ecuUsuNroSeql) FROM ESTRUT_CAMPO_USUARIO").Fields(0).Value & "") + 1
+        GetProximoCampo = Val(CR77Lib.CR_fConsulta("SELECT MAX(ecuUsuNroSeql) FROM ESTRUT_CAMPO_USUARIO").Fields(0).Value & "") + 1
     End Function
 
     Public Sub Salva(ByVal pModo As Short)
@@ -69,7 +69,7 @@ Friend Class o76EstrutExtCadastro
     ''' <summary>Deletes the field and its enumerated values.</summary>
     Public Sub Exclui()
         Try
-            Executa("DELETE FROM ESTRUT_CAMPO_USUARIO_ENUM WHERE eceUsuNroSeql = ?", UsuNroSeql)
+            CR77Lib.CR_fConsulta("DELETE FROM ESTRUT_CAMPO_USUARIO_ENUM WHERE eceUsuNroSeql = ?", UsuNroSeql)
         Catch ex As Exception
             Falha("Exclui")
             Exit Sub
@@ -106,7 +106,7 @@ Friend Class o76EstrutExtCadastro
     ''' <summary>Opens the values of field pNroSeql in order and loads the first into ENUMValor.</summary>
     Public Sub ENUMBuscaValores(ByVal pNroSeql As Short)
         Try
-            mEnum = Executa("SELECT " & ColunaEnum() & " FROM ESTRUT_CAMPO_USUARIO_ENUM WHERE eceUsuNroSeql = ? AND " & ColunaEnum() & " IS NOT NULL ORDER BY 1", pNroSeql)
+            mEnum = CR77Lib.CR_fConsulta("SELECT " & ColunaEnum() & " FROM ESTRUT_CAMPO_USUARIO_ENUM WHERE eceUsuNroSeql = ? AND " & ColunaEnum() & " IS NOT NULL ORDER BY 1", pNroSeql)
             ENUMLeValor()
         Catch ex As Exception
             Falha("ENUMBuscaValores")
@@ -133,7 +133,7 @@ Friend Class o76EstrutExtCadastro
 
     Public Sub ENUMGravaValor(ByVal pNroSeql As Short, ByVal pValor As String)
         Try
-            Executa("INSERT INTO ESTRUT_CAMPO_USUARIO_ENUM (eceUsuNroSeql, " & ColunaEnum() & ") VALUES (?, ?)", pNroSeql, ValorEnum(pValor))
+            CR77Lib.CR_fConsulta("INSERT INTO ESTRUT_CAMPO_USUARIO_ENUM (eceUsuNroSeql, " & ColunaEnum() & ") VALUES (?, ?)", pNroSeql, ValorEnum(pValor))
             mvarRetorno = 0
         Catch ex As Exception
             Falha("ENUMGravaValor")
@@ -142,7 +142,7 @@ Friend Class o76EstrutExtCadastro
 
     Public Sub ENUMExcluiValor(ByVal pNroSeql As Short, ByVal pValor As String)
         Try
-            Executa("DELETE FROM ESTRUT_CAMPO_USUARIO_ENUM WHERE eceUsuNroSeql = ? AND " & ColunaEnum() & " = ?", pNroSeql, ValorEnum(pValor))
+            CR77Lib.CR_fConsulta("DELETE FROM ESTRUT_CAMPO_USUARIO_ENUM WHERE eceUsuNroSeql = ? AND " & ColunaEnum() & " = ?", pNroSeql, ValorEnum(pValor))
             mvarRetorno = 0
         Catch ex As Exception
             Falha("ENUMExcluiValor")
@@ -190,7 +190,7 @@ Friend Class o76EstrutExtCadastro
     ''' <summary>Loads the value of field pNroSeql for the person into the Vcu properties; False when there is none.</summary>
     Public Function BuscaValorCmpUsr(ByVal pCodPessoa As Integer, ByVal pNroSeql As Short) As Boolean
         Try
-            Dim rs As ADODB.Recordset = Executa("SELECT * FROM CAMPO_USUARIO WHERE cusCodPessoa = ? AND cusUsuNroSeql = ?", pCodPessoa, pNroSeql)
+            Dim rs As ADODB.Recordset = CR77Lib.CR_fConsulta("SELECT * FROM CAMPO_USUARIO WHERE cusCodPessoa = ? AND cusUsuNroSeql = ?", pCodPessoa, pNroSeql)
             If rs.EOF Then Return False
             mVcuString = rs.Fields("cusString").Value & ""
             mVcuData = If(IsDBNull(rs.Fields("cusData").Value), "", rs.Fields("cusData").Value)
@@ -205,12 +205,12 @@ Friend Class o76EstrutExtCadastro
     ''' <summary>Writes the Vcu properties as the value of field pNroSeql for the person.</summary>
     Public Sub SalvaValorCmpUsr(ByVal pCodPessoa As Integer, ByVal pNroSeql As Short)
         Try
-            Dim bExiste As Boolean = Not Executa("SELECT 1 FROM CAMPO_USUARIO WHERE cusCodPessoa = ? AND cusUsuNroSeql = ?", pCodPessoa, pNroSeql).EOF
+            Dim bExiste As Boolean = Not CR77Lib.CR_fConsulta("SELECT 1 FROM CAMPO_USUARIO WHERE cusCodPessoa = ? AND cusUsuNroSeql = ?", pCodPessoa, pNroSeql).EOF
             If bExiste Then
-                Executa("UPDATE CAMPO_USUARIO SET cusString = ?, cusData = ?, cusValorInt = ?, cusValorDbl = ? WHERE cusCodPessoa = ? AND cusUsuNroSeql = ?",
+                CR77Lib.CR_fConsulta("UPDATE CAMPO_USUARIO SET cusString = ?, cusData = ?, cusValorInt = ?, cusValorDbl = ? WHERE cusCodPessoa = ? AND cusUsuNroSeql = ?",
                         mVcuString, DataBanco(mVcuData), mVcuValorInt, mVcuValorDbl, pCodPessoa, pNroSeql)
             Else
-                Executa("INSERT INTO CAMPO_USUARIO (cusCodPessoa, cusUsuNroSeql, cusString, cusData, cusValorInt, cusValorDbl) VALUES (?, ?, ?, ?, ?, ?)",
+                CR77Lib.CR_fConsulta("INSERT INTO CAMPO_USUARIO (cusCodPessoa, cusUsuNroSeql, cusString, cusData, cusValorInt, cusValorDbl) VALUES (?, ?, ?, ?, ?, ?)",
                         pCodPessoa, pNroSeql, mVcuString, DataBanco(mVcuData), mVcuValorInt, mVcuValorDbl)
             End If
             mvarRetorno = 0
@@ -221,7 +221,7 @@ Friend Class o76EstrutExtCadastro
 
     Public Sub ExcluiCmpUsr(ByVal pCodPessoa As Integer, ByVal pNroSeql As Short)
         Try
-            Executa("DELETE FROM CAMPO_USUARIO WHERE cusCodPessoa = ? AND cusUsuNroSeql = ?", pCodPessoa, pNroSeql)
+            CR77Lib.CR_fConsulta("DELETE FROM CAMPO_USUARIO WHERE cusCodPessoa = ? AND cusUsuNroSeql = ?", pCodPessoa, pNroSeql)
             mvarRetorno = 0
         Catch ex As Exception
             Falha("ExcluiCmpUsr")

@@ -74,23 +74,23 @@ Friend Class o76InformacaoAlvo
 
     ''' <summary>The code after the highest numeric code of the kind.</summary>
     Public Function ConsultaProxIncl() As String
-        Dim v As Object = Executa("SELECT MAX(CAST(griCodInfAlvo AS DECIMAL(18, 0))) FROM GRL_INFOR_ALVO_N WHERE griTipoBanco = ?", mTipoInfo).Fields(0).Value
+        Dim v As Object = CR77Lib.CR_fConsulta("SELECT MAX(CAST(griCodInfAlvo AS DECIMAL(18, 0))) FROM GRL_INFOR_ALVO_N WHERE griTipoBanco = ?", mTipoInfo).Fields(0).Value
         ConsultaProxIncl = CStr(Val(v & "") + 1)
     End Function
 
     ''' <summary>pInclusao 1 inserts the query's header, any other value renames it.</summary>
     Public Sub SalvaCons(ByVal pInclusao As Short)
         Try
-            Dim bExiste As Boolean = Not Executa("SELECT 1 FROM GRL_INFOR_ALVO_N WHERE griCodInfAlvo = ? AND griTipoBanco = ?", CodInfAlvo, mTipoInfo).EOF
+            Dim bExiste As Boolean = Not CR77Lib.CR_fConsulta("SELECT 1 FROM GRL_INFOR_ALVO_N WHERE griCodInfAlvo = ? AND griTipoBanco = ?", CodInfAlvo, mTipoInfo).EOF
             If pInclusao = 1 And bExiste Then
                 mvarRetorno = 15
             ElseIf pInclusao <> 1 And Not bExiste Then
                 mvarRetorno = 45
             ElseIf pInclusao = 1 Then
-                Executa("INSERT INTO GRL_INFOR_ALVO_N (griCodInfAlvo, griDenominacao, griTipoBanco) VALUES (?, ?, ?)", CodInfAlvo, Denominacao, mTipoInfo)
+                CR77Lib.CR_fConsulta("INSERT INTO GRL_INFOR_ALVO_N (griCodInfAlvo, griDenominacao, griTipoBanco) VALUES (?, ?, ?)", CodInfAlvo, Denominacao, mTipoInfo)
                 mvarRetorno = 0
             Else
-                Executa("UPDATE GRL_INFOR_ALVO_N SET griDenominacao = ? WHERE griCodInfAlvo = ? AND griTipoBanco = ?", Denominacao, CodInfAlvo, mTipoInfo)
+                CR77Lib.CR_fConsulta("UPDATE GRL_INFOR_ALVO_N SET griDenominacao = ? WHERE griCodInfAlvo = ? AND griTipoBanco = ?", Denominacao, CodInfAlvo, mTipoInfo)
                 mvarRetorno = 0
             End If
         Catch ex As Exception
@@ -101,7 +101,7 @@ Friend Class o76InformacaoAlvo
     ''' <summary>Adds segment NroSegmento of clause CodClausula with the text pTexto.</summary>
     Public Sub fSalvaClausulaCons(ByVal pTexto As String)
         Try
-            Executa("INSERT INTO GRL_INFOR_ALVO_CLAUSULA (gicCodInfAlvo, gicTipoBanco, gicPropSentenca, gicCodClausula, gicNroSegmento, gicTextoSegmento)" &
+            CR77Lib.CR_fConsulta("INSERT INTO GRL_INFOR_ALVO_CLAUSULA (gicCodInfAlvo, gicTipoBanco, gicPropSentenca, gicCodClausula, gicNroSegmento, gicTextoSegmento)" &
                     " VALUES (?, ?, ?, ?, ?, ?)", CodInfAlvo, mTipoInfo, mPropSentenca, mCodClausula, mNroSegmento, pTexto)
             mvarRetorno = 0
         Catch ex As Exception
@@ -115,7 +115,7 @@ Friend Class o76InformacaoAlvo
     ''' </summary>
     Public Sub BuscaClausulaCons(ByVal pModo As Short)
         Try
-            mClausulas = Executa("SELECT gicCodClausula, gicTextoSegmento FROM GRL_INFOR_ALVO_CLAUSULA WHERE gicCodInfAlvo = ? AND gicTipoBanco = ?" &
+            mClausulas = CR77Lib.CR_fConsulta("SELECT gicCodClausula, gicTextoSegmento FROM GRL_INFOR_ALVO_CLAUSULA WHERE gicCodInfAlvo = ? AND gicTipoBanco = ?" &
                                  " AND gicPropSentenca = ? ORDER BY gicCodClausula, gicNroSegmento", CodInfAlvo, mTipoInfo, mPropSentenca)
             LeClausula()
         Catch ex As Exception
@@ -145,7 +145,7 @@ Friend Class o76InformacaoAlvo
     ''' <summary>Deletes the query's clauses.</summary>
     Public Sub ExcluiClausula()
         Try
-            Executa("DELETE FROM GRL_INFOR_ALVO_CLAUSULA WHERE gicCodInfAlvo = ? AND gicTipoBanco = ?", CodInfAlvo, mTipoInfo)
+            CR77Lib.CR_fConsulta("DELETE FROM GRL_INFOR_ALVO_CLAUSULA WHERE gicCodInfAlvo = ? AND gicTipoBanco = ?", CodInfAlvo, mTipoInfo)
             mvarRetorno = 0
         Catch ex As Exception
             Falha("ExcluiClausula")
@@ -157,7 +157,7 @@ Friend Class o76InformacaoAlvo
         ExcluiClausula()
         If mvarRetorno <> 0 Then Exit Sub
         Try
-            Executa("DELETE FROM GRL_INFOR_ALVO_N WHERE griCodInfAlvo = ? AND griTipoBanco = ?", CodInfAlvo, mTipoInfo)
+            CR77Lib.CR_fConsulta("DELETE FROM GRL_INFOR_ALVO_N WHERE griCodInfAlvo = ? AND griTipoBanco = ?", CodInfAlvo, mTipoInfo)
         Catch ex As Exception
             Falha("Exclui")
         End Try

@@ -73,7 +73,7 @@ Friend Class o76Movimento
         Try
             Dim v As New List(Of Object)
             Dim sWhere As String = Filtro(v)
-            Executa("DELETE FROM TAB_VERBASMOV WHERE " & sWhere, v.ToArray())
+            CR77Lib.CR_fConsulta("DELETE FROM TAB_VERBASMOV WHERE " & sWhere, v.ToArray())
             mvarRetorno = 0
         Catch ex As Exception
             Falha("Exclui")

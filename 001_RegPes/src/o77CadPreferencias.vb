@@ -15,7 +15,7 @@ Friend Class o77CadPreferencias
     Public Function BuscaPreferencias(ByVal pCodPessoa As Integer) As o77Preferencias
         Dim oPref As New o77Preferencias
         Try
-            Dim rs As ADODB.Recordset = Executa("SELECT * FROM PES_PREFERENCIAS WHERE CodPessoa = ?", pCodPessoa)
+            Dim rs As ADODB.Recordset = CR77Lib.CR_fConsulta("SELECT * FROM PES_PREFERENCIAS WHERE CodPessoa = ?", pCodPessoa)
             If Not rs.EOF Then
                 For Each c As ADODB.Field In rs.Fields
                     oPref.Colunas(c.Name) = c.Value
@@ -33,8 +33,8 @@ Friend Class o77CadPreferencias
     Public Sub SalvaPreferencias(ByVal pPref As o77Preferencias)
         Try
             pPref.Colunas("CodPessoa") = pPref.CodPessoa
-            Executa("DELETE FROM PES_PREFERENCIAS WHERE CodPessoa = ?", pPref.CodPessoa)
-            Executa("INSERT INTO PES_PREFERENCIAS (" & String.Join(", ", pPref.Colunas.Keys) & ") VALUES (" &
+            CR77Lib.CR_fConsulta("DELETE FROM PES_PREFERENCIAS WHERE CodPessoa = ?", pPref.CodPessoa)
+            CR77Lib.CR_fConsulta("INSERT INTO PES_PREFERENCIAS (" & String.Join(", ", pPref.Colunas.Keys) & ") VALUES (" &
                     String.Join(", ", Enumerable.Repeat("?", pPref.Colunas.Count)) & ")", pPref.Colunas.Values.ToArray())
             mvarRetorno = 0
         Catch ex As Exception

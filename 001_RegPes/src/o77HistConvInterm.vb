@@ -71,7 +71,7 @@ Friend Class o77HistConvInterm
         Grava(pModo)
         If mvarRetorno <> 0 Or Not mIdExCampoDtPrevPgto Then Exit Sub
         Try
-            Executa("UPDATE RGL_HIST_CONV_INTERM SET DtPrevPgto = ? WHERE " & Onde("CodPessoa", "CodConv"), DataBanco(mDtPrevPgto), CodPessoa, CodConv)
+            CR77Lib.CR_fConsulta("UPDATE RGL_HIST_CONV_INTERM SET DtPrevPgto = ? WHERE " & Onde("CodPessoa", "CodConv"), DataBanco(mDtPrevPgto), CodPessoa, CodConv)
         Catch ex As Exception
             Falha("Salva")
         End Try

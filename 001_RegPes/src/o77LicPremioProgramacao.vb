@@ -53,12 +53,12 @@ Friend Class o77LicPremioProgramacao
         If pNroSeq > 0 Then campos.Add("NroSeq")
         Dim v() As Object = Valores(campos.ToArray())
         If pNroSeq > 0 Then v(2) = pNroSeq
-        BuscaCompetencia = Val(Executa("SELECT MAX(lppCompetLP) FROM LIC_PREMIO_PROGRAMACAO WHERE " & Onde(campos.ToArray()), v).Fields(0).Value & "")
+        BuscaCompetencia = Val(CR77Lib.CR_fConsulta("SELECT MAX(lppCompetLP) FROM LIC_PREMIO_PROGRAMACAO WHERE " & Onde(campos.ToArray()), v).Fields(0).Value & "")
     End Function
 
     ''' <summary>The highest leave number of the person in competence pCompetLP; 0 when none.</summary>
     Public Function BuscaNroSeq(ByVal pCompetLP As Integer) As Short
-        BuscaNroSeq = Val(Executa("SELECT MAX(lppNroSeq) FROM LIC_PREMIO_PROGRAMACAO WHERE lppCodPessoa = ? AND lppCompetLP = ?", CodPessoa, pCompetLP).Fields(0).Value & "")
+        BuscaNroSeq = Val(CR77Lib.CR_fConsulta("SELECT MAX(lppNroSeq) FROM LIC_PREMIO_PROGRAMACAO WHERE lppCodPessoa = ? AND lppCompetLP = ?", CodPessoa, pCompetLP).Fields(0).Value & "")
     End Function
 
     Public Sub Salva(ByVal pModo As Short)
@@ -69,7 +69,7 @@ Friend Class o77LicPremioProgramacao
     Public Sub Exclui()
         If Historico Then
             Try
-                Executa("DELETE FROM HIST_LIC_PREMIO_GOZO WHERE hlgCodPessoa = ? AND hlgCompetPagamento = ? AND hlgNroSeq = ?", CodPessoa, CompetLP, NroSeq)
+                CR77Lib.CR_fConsulta("DELETE FROM HIST_LIC_PREMIO_GOZO WHERE hlgCodPessoa = ? AND hlgCompetPagamento = ? AND hlgNroSeq = ?", CodPessoa, CompetLP, NroSeq)
             Catch ex As Exception
                 Falha("Exclui")
                 Exit Sub

@@ -39,7 +39,7 @@ Friend Class o77PontoMovel
     Public Function BuscaChave() As Boolean
         Try
             If mvarTotalSet Then
-                BuscaChave = Not Executa("SELECT 1 FROM PONTO_MOVEL WHERE " & Onde("codPes"), Valores("codPes")).EOF
+                BuscaChave = Not CR77Lib.CR_fConsulta("SELECT 1 FROM PONTO_MOVEL WHERE " & Onde("codPes"), Valores("codPes")).EOF
             Else
                 BuscaChave = ExisteChave()
             End If

@@ -61,7 +61,7 @@ Friend Class o77TipoPessoa
             If Not ExisteChave() Then
                 mvarRetorno = 45
             Else
-                Executa("UPDATE TIPO_PESSOA SET tppCodEspAgrupMatr = ? WHERE " & Onde("CodTipoPessoa"), CodEspAgrupMatr, CodTipoPessoa)
+                CR77Lib.CR_fConsulta("UPDATE TIPO_PESSOA SET tppCodEspAgrupMatr = ? WHERE " & Onde("CodTipoPessoa"), CodEspAgrupMatr, CodTipoPessoa)
                 mvarRetorno = 0
             End If
         Catch ex As Exception
@@ -71,7 +71,7 @@ Friend Class o77TipoPessoa
 
     ''' <summary>False when types of one registration grouping differ in their check-digit setting.</summary>
     Public Function VerificaAgrupamentoDV() As Boolean
-        VerificaAgrupamentoDV = Executa("SELECT tppCodAgrupMatr FROM TIPO_PESSOA GROUP BY tppCodAgrupMatr" &
+        VerificaAgrupamentoDV = CR77Lib.CR_fConsulta("SELECT tppCodAgrupMatr FROM TIPO_PESSOA GROUP BY tppCodAgrupMatr" &
             " HAVING COUNT(DISTINCT COALESCE(tppDVAtivo, 0)) > 1").EOF
     End Function
 

@@ -41,7 +41,7 @@ Friend Class oHistLicPremioGozo
     ''' <summary>The start of the person's first acquisition period; "" when there is none.</summary>
     Public ReadOnly Property fBuscaInicioPerAqsLP() As String
         Get
-            Dim v As Object = Executa("SELECT MIN(hlgInicPerAquisitivo) FROM HIST_LIC_PREMIO_GOZO WHERE " & Onde("CodPessoa"), Valores("CodPessoa")).Fields(0).Value
+            Dim v As Object = CR77Lib.CR_fConsulta("SELECT MIN(hlgInicPerAquisitivo) FROM HIST_LIC_PREMIO_GOZO WHERE " & Onde("CodPessoa"), Valores("CodPessoa")).Fields(0).Value
             fBuscaInicioPerAqsLP = If(IsDBNull(v), "", Format(v, "dd/MM/yyyy"))
         End Get
     End Property

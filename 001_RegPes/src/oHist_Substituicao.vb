@@ -33,7 +33,7 @@ Friend Class oHist_Substituicao
 
     ''' <summary>True when pCodPessoa replaced pCodPessoaDemitido; asked for a pair the other way round, it tells that the chain loops.</summary>
     Public Function VerificaReferenciaCircular(ByVal pCodPessoa As Integer, ByVal pCodPessoaDemitido As Integer) As Boolean
-        VerificaReferenciaCircular = Not Executa("SELECT 1 FROM HIST_SUBSTITUICAO WHERE CodPessoa = ? AND CodPessoaDemitido = ?", pCodPessoa, pCodPessoaDemitido).EOF
+        VerificaReferenciaCircular = Not CR77Lib.CR_fConsulta("SELECT 1 FROM HIST_SUBSTITUICAO WHERE CodPessoa = ? AND CodPessoaDemitido = ?", pCodPessoa, pCodPessoaDemitido).EOF
     End Function
 
 End Class

@@ -120,17 +120,6 @@ Public MustInherit Class oTabela
         Return pValor
     End Function
 
-    ''' <summary>Runs pSQL with its ? marks taking pValores, in order.</summary>
-    Protected Function Executa(ByVal pSQL As String, ByVal ParamArray pValores() As Object) As ADODB.Recordset
-        Dim cmd As New ADODB.Command
-        cmd.ActiveConnection = If(mvarCn, CR77LibLogin.HSIS.BDConexao)
-        cmd.CommandText = pSQL
-        For Each v As Object In pValores
-            cmd.Parameters.Append(cmd.CreateParameter(Value:=If(v Is Nothing, DBNull.Value, v)))
-        Next
-        Return cmd.Execute()
-    End Function
-
     ''' <summary>Opens the rows of the table that pWhere picks, in pOrdem, and loads the first.</summary>
     Protected Sub Abre(ByVal pWhere As String, ByVal pOrdem As String, ByVal ParamArray pValores() As Object)
         AbreSQL("SELECT * FROM " & mTabela & If(pWhere = "", "", " WHERE " & pWhere) & If(pOrdem = "", "", " ORDER BY " & pOrdem), pValores)
@@ -140,7 +129,7 @@ Public MustInherit Class oTabela
     Protected Sub AbreSQL(ByVal pSQL As String, ByVal ParamArray pValores() As Object)
         Try
             FechaSet()
-            mvarDset = Executa(pSQL, pValores)
+            mvarDset = CR77Lib.CR_fConsulta(pSQL, pValores)
             If mvarDset.EOF Then mvarRetorno = 1 Else MoveDados(mvarDset)
         Catch ex As Exception
             Falha("MontaSet")
@@ -155,7 +144,7 @@ Public MustInherit Class oTabela
     ''' <summary>Loads the row of the key, if there is one, leaving the rows MontaSet opened as they are.</summary>
     Protected Function LeChave() As Boolean
         Try
-            Dim rs As ADODB.Recordset = Executa("SELECT * FROM " & mTabela & " WHERE " & Onde(mChave), Valores(mChave))
+            Dim rs As ADODB.Recordset = CR77Lib.CR_fConsulta("SELECT * FROM " & mTabela & " WHERE " & Onde(mChave), Valores(mChave))
             mvarRetorno = 1
             If Not rs.EOF Then MoveDados(rs)
         Catch ex As Exception
@@ -207,7 +196,7 @@ Public MustInherit Class oTabela
 
     ''' <summary>True when the row of the key is in the table.</summary>
     Protected Function ExisteChave() As Boolean
-        Return Not Executa("SELECT 1 FROM " & mTabela & " WHERE " & Onde(mChave), Valores(mChave)).EOF
+        Return Not CR77Lib.CR_fConsulta("SELECT 1 FROM " & mTabela & " WHERE " & Onde(mChave), Valores(mChave)).EOF
     End Function
 
     ''' <summary>pModo 1 inserts the row of the fields, any other value updates the row of the key.</summary>
@@ -236,10 +225,10 @@ Public MustInherit Class oTabela
             End If
         Next
         If pInclui Then
-            Executa("INSERT INTO " & mTabela & " (" & String.Join(", ", cols) & ") VALUES (" & String.Join(", ", Enumerable.Repeat("?", cols.Count)) & ")", vals.ToArray())
+            CR77Lib.CR_fConsulta("INSERT INTO " & mTabela & " (" & String.Join(", ", cols) & ") VALUES (" & String.Join(", ", Enumerable.Repeat("?", cols.Count)) & ")", vals.ToArray())
         Else
             vals.AddRange(Valores(mChave))
-            Executa("UPDATE " & mTabela & " SET " & String.Join(", ", cols) & " WHERE " & Onde(mChave), vals.ToArray())
+            CR77Lib.CR_fConsulta("UPDATE " & mTabela & " SET " & String.Join(", ", cols) & " WHERE " & Onde(mChave), vals.ToArray())
         End If
         mvarRetorno = 0
     End Sub
@@ -248,7 +237,7 @@ Public MustInherit Class oTabela
     Protected Sub Apaga(ByVal ParamArray pCampos() As String)
         Try
             If pCampos.Length = 0 Then pCampos = mChave
-            Executa("DELETE FROM " & mTabela & " WHERE " & Onde(pCampos), Valores(pCampos))
+            CR77Lib.CR_fConsulta("DELETE FROM " & mTabela & " WHERE " & Onde(pCampos), Valores(pCampos))
             mvarRetorno = 0
         Catch ex As Exception
             Falha("Exclui")
@@ -292,7 +281,7 @@ Public MustInherit Class oTabela
         Dim cols As List(Of String) = Nothing, vals As List(Of Object) = Nothing, prm As New List(Of Object)
         Try
             Copia(cols, vals)
-            ExisteCopia = Not Executa("SELECT 1 FROM " & mTabela & " WHERE " & OndeCopia(cols, vals, prm), prm.ToArray()).EOF
+            ExisteCopia = Not CR77Lib.CR_fConsulta("SELECT 1 FROM " & mTabela & " WHERE " & OndeCopia(cols, vals, prm), prm.ToArray()).EOF
             mvarRetorno = If(ExisteCopia, 0, 1)
         Catch ex As Exception
             Falha("BuscaChave")
@@ -304,7 +293,7 @@ Public MustInherit Class oTabela
         Dim cols As List(Of String) = Nothing, vals As List(Of Object) = Nothing, prm As New List(Of Object)
         Try
             Copia(cols, vals)
-            Executa("DELETE FROM " & mTabela & " WHERE " & OndeCopia(cols, vals, prm), prm.ToArray())
+            CR77Lib.CR_fConsulta("DELETE FROM " & mTabela & " WHERE " & OndeCopia(cols, vals, prm), prm.ToArray())
             mvarRetorno = 0
         Catch ex As Exception
             Falha("Exclui")
@@ -320,7 +309,7 @@ Public MustInherit Class oTabela
                 Exit Sub
             End If
             Copia(cols, vals)
-            Executa("INSERT INTO " & mTabela & " (" & String.Join(", ", cols) & ") VALUES (" & String.Join(", ", Enumerable.Repeat("?", cols.Count)) & ")", vals.ToArray())
+            CR77Lib.CR_fConsulta("INSERT INTO " & mTabela & " (" & String.Join(", ", cols) & ") VALUES (" & String.Join(", ", Enumerable.Repeat("?", cols.Count)) & ")", vals.ToArray())
             mvarRetorno = 0
         Catch ex As Exception
             Falha("Salva")

@@ -35,7 +35,7 @@ Friend Class oTransfPFU
     ''' <summary>Sets only the admission date of the person's row.</summary>
     Public Sub AjustaDtAdmissao()
         Try
-            Executa("UPDATE PESSOA_FUNC SET pfuDataAdmissao = ? WHERE " & Onde("CodPessoa"), DataBanco(DataAdmissao), CodPessoa)
+            CR77Lib.CR_fConsulta("UPDATE PESSOA_FUNC SET pfuDataAdmissao = ? WHERE " & Onde("CodPessoa"), DataBanco(DataAdmissao), CodPessoa)
             mvarRetorno = 0
         Catch ex As Exception
             Falha("AjustaDtAdmissao")

@@ -52,15 +52,18 @@ Friend Module Ambiente
                      Try
                          Assert.Contains("001-EMPRESA MODELO LTDA", mdi.cbEmpresa.Items.Cast(Of Object)().Select(Function(x) CStr(x)))
                          Assert.False(mdi.mnuCadastros.Enabled OrElse mdi.mnuRelat.Enabled)
-                         ' The company choice's warnings are answered No (or OK), as a user who goes on does.
+                         ' The company choice's warnings are answered No (or OK), as a user who goes on does; during the
+                         ' step, only the one of the seed's open dependant request, which every choice repeats.
+                         Dim escolhendo As Boolean = True
                          Using avisos As New Timer With {.Interval = 100, .Enabled = True}
-                             AddHandler avisos.Tick, Sub() Respondedor.Nao(Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Visible AndAlso Respondedor.Mensagem("Aviso")(x)))
+                             AddHandler avisos.Tick, Sub() Respondedor.Nao(Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Visible AndAlso Respondedor.Mensagem("Aviso")(x) AndAlso (escolhendo OrElse Respondedor.Texto(x).Contains("dependente"))))
                              mdi.cbEmpresa.SelectedIndex = 0
+                             escolhendo = False
+                             Assert.True(mdi.mnuCadastros.Enabled AndAlso mdi.mnuRelat.Enabled)
+                             Assert.Equal("001", HSIS.CodEmpresa)
+                             Assert.Equal("001", CR77Lib.P_EmpLotac)
+                             passo(mdi)
                          End Using
-                         Assert.True(mdi.mnuCadastros.Enabled AndAlso mdi.mnuRelat.Enabled)
-                         Assert.Equal("001", HSIS.CodEmpresa)
-                         Assert.Equal("001", CR77Lib.P_EmpLotac)
-                         passo(mdi)
                      Catch ex As Exception
                          erro = ex
                      End Try
@@ -77,9 +80,12 @@ Friend Module Ambiente
         Return HSIS.BDConexao.Execute(sql)
     End Function
 
-    ''' <summary>The first column of the first row of a query (a count, a value).</summary>
+    ''' <summary>The first column of the first row of a query (a count, a value), Nothing when it reads no row; on the
+    ''' session the main window's Sair leaves closed, opened again.</summary>
     Function Valor(ByVal sql As String) As Object
-        Return Executa(sql).Fields(0).Value
+        AbreSessao()
+        Dim rs = Executa(sql)
+        Return If(rs.EOF, Nothing, rs.Fields(0).Value)
     End Function
 
     ''' <summary>Clicks a menu item of the main window (behind the licence check, company chosen) and runs the step
@@ -168,7 +174,7 @@ Friend Class Respondedor
     End Sub
 
     ''' <summary>What a message box says (Mono keeps it in a field of its form).</summary>
-    Private Shared Function Texto(ByVal f As Form) As String
+    Friend Shared Function Texto(ByVal f As Form) As String
         Dim campo = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Return If(campo Is Nothing, "", CStr(campo.GetValue(f)))
     End Function

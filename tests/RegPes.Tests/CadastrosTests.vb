@@ -71,43 +71,33 @@ Public Class CadastrosTests
             End Sub)
     End Sub
 
-    ''' <summary>Presses a toolbar button as a user does (a disabled one does nothing).</summary>
-    Private Shared Sub Clica(ByVal barra As CRToolBar80.CRTBAR, ByVal chave As String)
-        barra.Controls.OfType(Of ToolStrip)().First().Items.OfType(Of VBLibrary.VB6Button)().First(Function(b) b.Key = chave).PerformClick()
-    End Sub
 
-    ''' <summary>The first value the SQL reads (on the session the main window's Sair leaves closed, opened again).</summary>
-    Private Shared Function Valor(ByVal sql As String) As String
-        Ambiente.AbreSessao()
-        Dim rs = Ambiente.Executa(sql)
-        Return If(rs.EOF, "(nenhuma linha)", rs.Fields(0).Value & "")
-    End Function
 
     ''' <summary>Cadastro de Pessoal, after reading JOSE: a new person gets a free registration, its own admission date and
     ''' none of JOSE's data, the header shows it, its candidate data are saved; deleting it leaves no row of it.</summary>
     <Fact>
     Public Sub CadastroDePessoal_NovaPessoa_ComMatriculaLivreEDadosProprios_ExcluidaSemRestos()
-        Dim cod As Integer = CInt(Valor("SELECT ctlUltColab FROM CONTROLE_GLOBAL")) + 1
+        Dim cod As Integer = CInt(CStr(Valor("SELECT ctlUltColab FROM CONTROLE_GLOBAL"))) + 1
         Try
             Ambiente.NaJanelaPrincipal(
                 Sub(mdi)
                     mdi.mnuCadOpc_000.PerformClick()
                     Dim f = Application.OpenForms.OfType(Of f77CadBasico)().First()
                     f.CRMATR1.CR_SetPessoa(1)
-                    Clica(f.CRTBAR1, "INCLUI")
+                    Aperta(f.CRTBAR1, "INCLUI")
                     f.txNome.Text = "PESSOA NOVA"
                     f.txeAdmissao.Text = "05/03/2024"
                     Dim r As New Respondedor
                     r.Quando(Respondedor.Mensagem("Cadastro de Pessoal"), Respondedor.Clica(""))
-                    Clica(f.CRTBAR1, "SALVA")
+                    Aperta(f.CRTBAR1, "SALVA")
                     Assert.Equal(0, r.Pendentes)
-                    Dim matr As String = Valor("SELECT mteNroMatrExterno FROM MATRICULA_EXTERNA WHERE mteCodPessoa = " & cod)
-                    Assert.Equal("1", Valor("SELECT COUNT(*) FROM MATRICULA_EXTERNA WHERE mteCodEmpresa = '001' AND mteNroMatrExterno = " & matr))
+                    Dim matr As String = CStr(Valor("SELECT mteNroMatrExterno FROM MATRICULA_EXTERNA WHERE mteCodPessoa = " & cod))
+                    Assert.Equal("1", CStr(Valor("SELECT COUNT(*) FROM MATRICULA_EXTERNA WHERE mteCodEmpresa = '001' AND mteNroMatrExterno = " & matr)))
                     Assert.Equal(cod, f.CRMATR1.CR_oCodPessoa)
-                    Assert.Equal("2024-03-05", CDate(Valor("SELECT pfuDataAdmissao FROM PESSOA_FUNC WHERE pfuCodPessoa = " & cod)).ToString("yyyy-MM-dd"))
-                    Assert.Equal("||||0", Valor("SELECT CONCAT_WS('|', IFNULL(P.pesNomeReduzido, ''), IFNULL(F.pfiNomeMae, ''), IFNULL(F.pfiDataNascim, ''), IFNULL(U.pfuCodGRPS, ''), IFNULL(X.pffNroRegistro, ''))" &
+                    Assert.Equal("2024-03-05", CDate(CStr(Valor("SELECT pfuDataAdmissao FROM PESSOA_FUNC WHERE pfuCodPessoa = " & cod))).ToString("yyyy-MM-dd"))
+                    Assert.Equal("||||0", CStr(Valor("SELECT CONCAT_WS('|', IFNULL(P.pesNomeReduzido, ''), IFNULL(F.pfiNomeMae, ''), IFNULL(F.pfiDataNascim, ''), IFNULL(U.pfuCodGRPS, ''), IFNULL(X.pffNroRegistro, ''))" &
                                                " FROM PESSOA_PESS P JOIN PESSOA_FISICA F ON F.pfiCodPessoa = P.pesCodPessoa JOIN PESSOA_FUNC U ON U.pfuCodPessoa = P.pesCodPessoa" &
-                                               " JOIN PESSOA_FIS_FUNC X ON X.pffCodPessoa = P.pesCodPessoa WHERE P.pesCodPessoa = " & cod))
+                                               " JOIN PESSOA_FIS_FUNC X ON X.pffCodPessoa = P.pesCodPessoa WHERE P.pesCodPessoa = " & cod)))
 
                     ' Dados do Candidato: a registration date and a job are saved; opened again, the job's name is shown.
                     ' (The deletion's answer waits from here, so a message the save shows is closed, not waited on.)
@@ -116,22 +106,22 @@ Public Class CadastrosTests
                     Dim c = Application.OpenForms.OfType(Of f76CadCandidato)().First()
                     c.txCodCargoPretend.Text = "01"
                     c.txeDtRegistro.Text = "10/02/2024"
-                    Clica(c.CRTBAR1, "SALVA")
-                    Dim salvo As String = Valor("SELECT CONCAT(DATE(cndDtRegistro), '|', cndCodCargoPretend) FROM PESSOA_CANDIDATO WHERE cndCodPessoa = " & cod)
-                    Clica(c.CRTBAR1, "SAI")
+                    Aperta(c.CRTBAR1, "SALVA")
+                    Dim salvo As String = CStr(Valor("SELECT CONCAT(DATE(cndDtRegistro), '|', cndCodCargoPretend) FROM PESSOA_CANDIDATO WHERE cndCodPessoa = " & cod))
+                    Aperta(c.CRTBAR1, "SAI")
                     Assert.Equal("2024-02-10|01", salvo)
                     f.cmdCandidato.PerformClick()
                     c = Application.OpenForms.OfType(Of f76CadCandidato)().First()
                     Assert.Equal("CHEFE DE SETOR", c.lblCargo.Caption)
-                    Clica(c.CRTBAR1, "SAI")
+                    Aperta(c.CRTBAR1, "SAI")
 
-                    Clica(f.CRTBAR1, "EXCLUI")
+                    Aperta(f.CRTBAR1, "EXCLUI")
                     Assert.Equal(0, r.Pendentes)
-                    Clica(f.CRTBAR1, "SAI")
+                    Aperta(f.CRTBAR1, "SAI")
                 End Sub)
             For Each t In {"PESSOA_PESS|pesCodPessoa", "MATRICULA_EXTERNA|mteCodPessoa", "PESSOA_FISICA|pfiCodPessoa", "PESSOA_FUNC|pfuCodPessoa",
                            "PESSOA_FIS_FUNC|pffCodPessoa", "PESSOA_CANDIDATO|cndCodPessoa"}
-                Assert.Equal(t & ": 0", t & ": " & Valor("SELECT COUNT(*) FROM " & Split(t, "|")(0) & " WHERE " & Split(t, "|")(1) & " >= " & cod))
+                Assert.Equal(t & ": 0", t & ": " & CStr(Valor("SELECT COUNT(*) FROM " & Split(t, "|")(0) & " WHERE " & Split(t, "|")(1) & " >= " & cod)))
             Next
         Finally
             Ambiente.AbreSessao()
@@ -164,19 +154,19 @@ Public Class CadastrosTests
                                  ed.txNomeDP.Text = "PEDRO DA SILVA"
                                  ed.txTipoDepend.Text = "3"
                                  ed.txeDataNascDep.Text = "01/06/2019"
-                                 Clica(ed.CRTBAR1, "SALVA")
+                                 Aperta(ed.CRTBAR1, "SALVA")
                              End Sub)
-                    Clica(d.CRTBAR1, "INCLUI")
+                    Aperta(d.CRTBAR1, "INCLUI")
                     Assert.Equal(0, r.Pendentes)
-                    Assert.Equal("PEDRO DA SILVA", Valor("SELECT depNomeDepend FROM DEPENDENTE WHERE depCodPessoa = 1 AND depNroDepend = 2"))
+                    Assert.Equal("PEDRO DA SILVA", CStr(Valor("SELECT depNomeDepend FROM DEPENDENTE WHERE depCodPessoa = 1 AND depNroDepend = 2")))
                     Assert.Equal("PEDRO DA SILVA", d.grCot.TextMatrix(2, 1))
                     d.grCot.Row = 2
                     r.Quando(Respondedor.Mensagem("Confirmação"), Respondedor.Clica(""))
-                    Clica(d.CRTBAR1, "EXCLUI")
+                    Aperta(d.CRTBAR1, "EXCLUI")
                     Assert.Equal(0, r.Pendentes)
-                    Assert.Equal("0", Valor("SELECT COUNT(*) FROM DEPENDENTE WHERE depCodPessoa = 1 AND depNroDepend = 2"))
-                    Clica(d.CRTBAR1, "SAI")
-                    Clica(f.CRTBAR1, "SAI")
+                    Assert.Equal("0", CStr(Valor("SELECT COUNT(*) FROM DEPENDENTE WHERE depCodPessoa = 1 AND depNroDepend = 2")))
+                    Aperta(d.CRTBAR1, "SAI")
+                    Aperta(f.CRTBAR1, "SAI")
                 End Sub)
         Finally
             Ambiente.AbreSessao()
@@ -198,21 +188,12 @@ Public Class CadastrosTests
         Return Function(f) TypeOf f Is T
     End Function
 
-    ''' <summary>Presses a toolbar button, as a user's click does.</summary>
-    Private Shared Sub Botao(ByVal barra As CRToolBar80.CRTBAR, ByVal chave As String)
-        barra.Controls.OfType(Of ToolStrip)().First().Items.OfType(Of VBLibrary.VB6Button)().First(Function(b) b.Key = chave).PerformClick()
-    End Sub
 
     ''' <summary>A user's click on a control (a grid row once Row is set).</summary>
     Private Shared Sub Clique(ByVal c As Control)
         c.GetType().InvokeMember("OnClick", Reflection.BindingFlags.InvokeMethod Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, c, {EventArgs.Empty})
     End Sub
 
-    ''' <summary>Clicks the grid's row whose column holds the text.</summary>
-    Private Shared Sub ClicaLinha(ByVal g As VBLibrary.VB6MSFlexGrid, ByVal col As Integer, ByVal texto As String)
-        g.Row = Enumerable.Range(g.FixedRows, g.Rows - g.FixedRows).First(Function(r) Trim(g.TextMatrix(r, col)) = texto)
-        Clique(g)
-    End Sub
 
     ''' <summary>Types a registration number in a person selector and presses Enter.</summary>
     Private Shared Sub Matricula(ByVal m As CRSelMat80.CRMATR, ByVal numero As Integer)
@@ -232,13 +213,13 @@ Public Class CadastrosTests
                 r.Quando(Eh(Of fEdTpDepen)(), Sub(e)
                                                  Dim ed = DirectCast(e, fEdTpDepen)
                                                  ed.txTipMovim.Text = "T9" : ed.txDenominacao.Text = "Teste"
-                                                 Botao(ed.CRTBAR1, "SALVA")
+                                                 Aperta(ed.CRTBAR1, "SALVA")
                                              End Sub)
-                Botao(f.CRTBAR1, "INCLUI")
+                Aperta(f.CRTBAR1, "INCLUI")
                 Assert.Equal("Teste", Valor("SELECT tdpDescTpDepend FROM TIPO_DEPEND WHERE tdpTipoDepend = 'T9'"))
                 r.Quando(Respondedor.Mensagem("Exclusão"), Respondedor.Clica(""))
                 ClicaLinha(f.grCot, 0, "T9")
-                Botao(f.CRTBAR1, "EXCLUI")
+                Aperta(f.CRTBAR1, "EXCLUI")
                 Assert.Null(Valor("SELECT tdpDescTpDepend FROM TIPO_DEPEND WHERE tdpTipoDepend = 'T9'"))
                 VBLibrary.VB6Methods.Unload6(f)
             End Sub)
@@ -250,9 +231,9 @@ Public Class CadastrosTests
         r.Quando(Eh(Of fEdTpMovim)(), Sub(e)
                                           Dim ed = DirectCast(e, fEdTpMovim)
                                           ed.txTipMovim.Text = codigo : ed.txDenominacao.Text = nome
-                                          Botao(ed.CRTBAR1, "SALVA")
+                                          Aperta(ed.CRTBAR1, "SALVA")
                                       End Sub)
-        Botao(f.CRTBAR1, "INCLUI")
+        Aperta(f.CRTBAR1, "INCLUI")
     End Sub
 
     <Fact>
@@ -266,7 +247,7 @@ Public Class CadastrosTests
                 Assert.Equal("Teste", Valor("SELECT tpmDenominacao FROM TIPO_MOVIMENTACAO WHERE tpmCodTipMovim = 'T9'"))
                 Dim r = New Respondedor().Quando(Respondedor.Mensagem("Exclusão"), Respondedor.Clica(""))
                 ClicaLinha(f.grCot, 0, "T9")
-                Botao(f.CRTBAR1, "EXCLUI")
+                Aperta(f.CRTBAR1, "EXCLUI")
                 Assert.Null(Valor("SELECT tpmDenominacao FROM TIPO_MOVIMENTACAO WHERE tpmCodTipMovim = 'T9'"))
                 VBLibrary.VB6Methods.Unload6(f)
             End Sub)
@@ -279,13 +260,13 @@ Public Class CadastrosTests
             Sub(mdi)
                 mdi.mnuCadOpc_014.PerformClick()
                 Dim f = Tela(Of f76DisciplinaMotPunicao)()
-                Botao(f.CRTBAR1, "INCLUI")
+                Aperta(f.CRTBAR1, "INCLUI")
                 f.txMotivo.Text = "T9" : f.txDenom.Text = "Teste" : f.txNroPontos.Text = "3"
-                Botao(f.CRTBAR1, "SALVA")
+                Aperta(f.CRTBAR1, "SALVA")
                 Assert.Equal(3, CInt(Valor("SELECT mpdNroPontos FROM RGL_MOTIVO_PUNICAO WHERE mpdCodMotivo = 'T9'")))
                 Dim r = New Respondedor().Quando(Respondedor.Mensagem("Confirmação"), Respondedor.Clica(""))
                 ClicaLinha(f.grMot, 0, "T9")
-                Botao(f.CRTBAR1, "EXCLUI")
+                Aperta(f.CRTBAR1, "EXCLUI")
                 Assert.Null(Valor("SELECT mpdDescricao FROM RGL_MOTIVO_PUNICAO WHERE mpdCodMotivo = 'T9'"))
                 VBLibrary.VB6Methods.Unload6(f)
             End Sub)
@@ -298,13 +279,13 @@ Public Class CadastrosTests
             Sub(mdi)
                 mdi.mnuCadOpc_009.PerformClick()
                 Dim f = Tela(Of f77TipoPessoa)()
-                Botao(f.CRTBAR1, "INCLUI")
+                Aperta(f.CRTBAR1, "INCLUI")
                 f.txTipoPessoa.Text = "T9" : f.txDenominacao.Text = "Teste"
-                Botao(f.CRTBAR1, "SALVA")
+                Aperta(f.CRTBAR1, "SALVA")
                 Assert.Equal("Teste", Valor("SELECT tppDenominacao FROM TIPO_PESSOA WHERE tppCodTipoPessoa = 'T9'"))
                 Dim r = New Respondedor().Quando(Respondedor.Mensagem("Confirmação"), Respondedor.Clica(""))
                 ClicaLinha(f.grCot, 0, "T9")
-                Botao(f.CRTBAR1, "EXCLUI")
+                Aperta(f.CRTBAR1, "EXCLUI")
                 Assert.Null(Valor("SELECT tppDenominacao FROM TIPO_PESSOA WHERE tppCodTipoPessoa = 'T9'"))
                 VBLibrary.VB6Methods.Unload6(f)
             End Sub)
@@ -323,17 +304,17 @@ Public Class CadastrosTests
                                                   Matricula(ed.CRMATR1, 4)
                                                   ed.txsindicato.Text = "01" : ed.txcargo.Text = "1"
                                                   ed.txeDataInicio.Text = "01/02/2025" : ed.txeDataFim.Text = "31/01/2027"
-                                                  Botao(ed.CRTBAR1, "SALVA")
-                                                  Botao(ed.CRTBAR1, "SAI")
+                                                  Aperta(ed.CRTBAR1, "SALVA")
+                                                  Aperta(ed.CRTBAR1, "SAI")
                                               End Sub)
-                Botao(f.CRTBAR1, "INCLUI")
+                Aperta(f.CRTBAR1, "INCLUI")
                 Dim rs = Executa("SELECT disDtFimMandato, disDtFimEstabilidade FROM DIR_SINDICAL WHERE disCodPessoa = 4 AND disCodSindicato = '01' AND disDtInicioMandato = '2025-02-01'")
                 Assert.Equal(New Date(2027, 1, 31), CDate(rs.Fields(0).Value))
                 ' Estabilidade comes from the union's months (12) after the mandate's end.
                 Assert.Equal(New Date(2028, 1, 31), CDate(rs.Fields(1).Value))
                 r.Quando(Respondedor.Mensagem("Exclusão"), Respondedor.Clica(""))
                 ClicaLinha(f.GrDirSind, 3, "01/02/2025")
-                Botao(f.CRTBAR1, "EXCLUI")
+                Aperta(f.CRTBAR1, "EXCLUI")
                 Assert.Null(Valor("SELECT disCodPessoa FROM DIR_SINDICAL WHERE disCodPessoa = 4"))
                 VBLibrary.VB6Methods.Unload6(f)
             End Sub)
@@ -353,10 +334,10 @@ Public Class CadastrosTests
                 r.Quando(Eh(Of fEdTpMovim)(), Sub(e)
                                                   Dim ed = DirectCast(e, fEdTpMovim)
                                                   ed.txDenominacao.Text = "Sem codigo"
-                                                  Botao(ed.CRTBAR1, "SALVA")
-                                                  Botao(ed.CRTBAR1, "CANCELA")
+                                                  Aperta(ed.CRTBAR1, "SALVA")
+                                                  Aperta(ed.CRTBAR1, "CANCELA")
                                               End Sub)
-                Botao(f.CRTBAR1, "INCLUI")
+                Aperta(f.CRTBAR1, "INCLUI")
                 Assert.Equal(0, r.Pendentes + critica.Pendentes)
                 Assert.Equal(antes, Valor("SELECT COUNT(*) FROM TIPO_MOVIMENTACAO"))
                 VBLibrary.VB6Methods.Unload6(f)
@@ -386,7 +367,7 @@ Public Class CadastrosTests
                 Dim f = Tela(Of fTpMovim)()
                 Dim r = New Respondedor().Quando(Respondedor.Mensagem("Exclusão"), Respondedor.Clica(""))
                 ClicaLinha(f.grCot, 0, "01")
-                Botao(f.CRTBAR1, "EXCLUI")
+                Aperta(f.CRTBAR1, "EXCLUI")
                 Assert.Equal(0, r.Pendentes)
                 Assert.Equal("TRANSFERENCIA DE SETOR", Valor("SELECT tpmDenominacao FROM TIPO_MOVIMENTACAO WHERE tpmCodTipMovim = '01'"))
                 VBLibrary.VB6Methods.Unload6(f)

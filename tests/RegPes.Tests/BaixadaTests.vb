@@ -1,0 +1,191 @@
+Imports System.Linq
+Imports RegPes
+
+''' <summary>Cadastros ▸ Controle de Baixada: each job through its screen as the menu opens it.</summary>
+Public Class BaixadaTests
+
+    ''' <summary>How many rows the query counts.</summary>
+    Private Shared Function Conta(ByVal sql As String) As Integer
+        Return CInt(Ambiente.Valor("SELECT COUNT(*) FROM " & sql))
+    End Function
+
+    ''' <summary>The folder the import tests write their files in (lower case: the screens upper-case it).</summary>
+    Private Shared ReadOnly Pasta As String = IO.Path.Combine(IO.Path.GetTempPath(), "regpes-tests", "baixada") & IO.Path.DirectorySeparatorChar
+
+    ''' <summary>Answers the file dialog of cmdBusca (title) with the file, as a user types its name and presses Open/Save.</summary>
+    Private Shared Function Escolhe(ByVal arquivo As String) As Action(Of Form)
+        Return Sub(f)
+                   Todos(f).OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = arquivo
+                   DirectCast(f.AcceptButton, Button).PerformClick()
+               End Sub
+    End Function
+
+    Private Shared Function Todos(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Todos(x)))
+    End Function
+
+    ''' <summary>Baixadas of JOSE (his seed row taken away first): INCLUI and SALVA; EDITA, Verifica takes the value
+    ''' of his city (SAO PAULO, 250), SALVA. (EXCLUI is refused by the screen's own check, which looks for the row
+    ''' being deleted itself: first-commit code, left as it is.)</summary>
+    <Fact>
+    Public Sub Baixadas_IncluiEEditaComOValorDaCidade()
+        Const Onde = "BXD_BAIXADA WHERE CodPessoa = 1"
+        Ambiente.AbreSessao()
+        Ambiente.Executa("DELETE FROM " & Onde)
+        Try
+            Ambiente.NaTela(Of f77Baixada)(Function(m) m.mnuCadOpcBxd_000,
+                Sub(t)
+                  ' A failing step leaves no screen open for the tests after it.
+                  Try
+                    t.CRMATR1.CR_SetPessoa(1)
+                    Ambiente.Aperta(t.CRTBAR1, "INCLUI")
+                    t.MskInicBenef.Text = "02/01/2024" : t.TxIntervalo.Text = "90" : t.MskDireito.Text = "01/04/2024"
+                    t.TxCodBenef.Text = "1" : t.TxDiasUteis.Text = "5" : t.TxValor.Text = "100"
+                    Ambiente.Aperta(t.CRTBAR1, "SALVA")
+                    ' SALVA opens the Programação Individual after saving.
+                    VBLibrary.VB6Methods.Unload6(Application.OpenForms.OfType(Of f77BaixadaDet)().Single())
+                    Assert.Equal(1, Conta(Onde & " AND Valor = 100 AND Intervalo = 90 AND TpBenef = '1' AND DATE(DtInicBenef) = '2024-01-02'"))
+                    t.CRMATR1.CR_SetPessoa(1)
+                    Ambiente.Aperta(t.CRTBAR1, "EDITA")
+                    t.TxIntervalo.Text = "60" : t.TxValor.Text = ""
+                    t.CmdVerifica.PerformClick()
+                    Assert.Equal("250,00", t.TxValor.Text)
+                    Ambiente.Aperta(t.CRTBAR1, "SALVA")
+                    VBLibrary.VB6Methods.Unload6(Application.OpenForms.OfType(Of f77BaixadaDet)().Single())
+                    Assert.Equal(1, Conta(Onde & " AND Intervalo = 60 AND Valor = 250"))
+                  Finally
+                    For Each f In Application.OpenForms.OfType(Of Form)().Where(Function(x) TypeOf x Is f77BaixadaDet OrElse x Is t).ToArray()
+                        VBLibrary.VB6Methods.Unload6(f)
+                    Next
+                  End Try
+                End Sub)
+        Finally
+            Ambiente.AbreSessao()
+            Ambiente.Executa("DELETE FROM " & Onde)
+            Ambiente.Executa("INSERT INTO BXD_BAIXADA (CodPessoa, Baixadas, DiasUteis, DtInicBenef, DtInicDireito, Intervalo, TpBenef, Valor) VALUES (1, 1, 5, '2024-01-02', '2024-04-01', 90, '1', 250)")
+        End Try
+    End Sub
+
+    ''' <summary>Histórico of JOSE: a period typed in and saved lands in BXD_HIST_BAIXADA and shows in the grid;
+    ''' picked there, EXCLUI takes it away.</summary>
+    <Fact>
+    Public Sub Historico_IncluiEExcluiUmPeriodo()
+        Const Onde = "BXD_HIST_BAIXADA WHERE CodPessoa = 1 AND DATE(DtInicDir) = '2025-02-03'"
+        Try
+            Ambiente.NaTela(Of f77BaixadaHist)(Function(m) m.mnuCadOpcBxd_001,
+                Sub(t)
+                    t.CRMATR1.CR_SetPessoa(1)
+                    Ambiente.Aperta(t.CRTBAR1, "INCLUI")
+                    t.MskDireito.Text = "03/02/2025" : t.MskDtCadastro.Text = "20/01/2025" : t.MskDtViagem.Text = "03/02/2025"
+                    t.MskDtRetorno.Text = "10/02/2025" : t.MskDtCompensacao.Text = "10/02/2025" : t.MskDtFolga.Text = "03/02/2025"
+                    t.TxBaixadas.Text = "2" : t.TxDiasUteis.Text = "5" : t.TxValor.Text = "250" : t.TxCodBenef.Text = "1"
+                    t.CbStatus.ListIndex = 1
+                    Ambiente.Aperta(t.CRTBAR1, "SALVA")
+                    Assert.Equal(1, Conta(Onde & " AND Status = 1 AND Baixadas = 2 AND Valor = 250 AND DATE(DtRetorno) = '2025-02-10'"))
+                    t.CRMATR1.CR_SetPessoa(1)
+                    Dim r = New Respondedor().Quando(Respondedor.Mensagem("Exclusão"), Respondedor.Clica(""))
+                    Ambiente.ClicaLinha(t.grCot, 0, "03/02/2025")
+                    Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
+                    Assert.Equal(0, r.Pendentes)
+                    Assert.Equal(0, Conta(Onde))
+                    Assert.Equal(1, Conta("BXD_HIST_BAIXADA WHERE CodPessoa = 1"))
+                End Sub)
+        Finally
+            Ambiente.AbreSessao()
+            Ambiente.Executa("DELETE FROM " & Onde)
+        End Try
+    End Sub
+
+    ''' <summary>Municípios ▸ Importa: CAD_MUNICIPIO.TXT (company;branch;benefit;municipality;value) chosen in a
+    ''' lower-case folder, which the screen upper-cases, is found and its row lands in BXD_MUNICIPIO.</summary>
+    <Fact>
+    Public Sub Municipios_ImportaOArquivoCadMunicipio()
+        Const Onde = "BXD_MUNICIPIO WHERE CodEmpresa = '001' AND Filial = 2 AND TpBenef = '1' AND CodMunicipio = 3509502"
+        Dim arq = Pasta & "CAD_MUNICIPIO.TXT"
+        IO.Directory.CreateDirectory(Pasta)
+        IO.File.WriteAllLines(arq, {"001;2;1;3509502;75"})
+        Try
+            Ambiente.NaTela(Of f77BaixadaMunicipio)(Function(m) m.mnuCadOpcBxd_002,
+                Sub(t)
+                    Dim r = New Respondedor().Quando(Respondedor.Janela("Selecione o arquivo de origem"), Escolhe(arq))
+                    t.cmdBusca.PerformClick()
+                    Assert.Equal(UCase(Pasta), t.TxtDir.Text)
+                    r.Quando(Respondedor.Mensagem("Importação"), Respondedor.Clica(""))
+                    t.cmdImporta.PerformClick()
+                    Assert.Equal(0, r.Pendentes)
+                    Assert.Equal(1, Conta(Onde & " AND Valor = 75"))
+                End Sub)
+        Finally
+            Ambiente.AbreSessao()
+            Ambiente.Executa("DELETE FROM " & Onde)
+            IO.File.Delete(arq)
+        End Try
+    End Sub
+
+    ''' <summary>Importação: CAD_INICIAL.txt (company;branch;person type;registration;benefit;start;right;value;
+    ''' interval;trips;note) puts MARIA OLIVEIRA's (registration 4) benefit in BXD_BAIXADA.</summary>
+    <Fact>
+    Public Sub Importacao_CadInicialGravaABaixadaDoColaborador()
+        Const Onde = "BXD_BAIXADA WHERE CodPessoa = 4"
+        Dim arq = Pasta & "CAD_INICIAL.txt"
+        IO.Directory.CreateDirectory(Pasta)
+        IO.File.WriteAllLines(arq, {"001;1;01;4;1;15/03/2025;15/06/2025;180;90;0;IMPORTADA"})
+        ' The import finds the registration under its type's grouping (01), as Cadastro de Pessoal writes it; the seed's is empty.
+        Ambiente.AbreSessao()
+        Ambiente.Executa("UPDATE MATRICULA_EXTERNA SET mteCodAgrupMatr = '01' WHERE mteCodPessoa = 4")
+        Try
+            Ambiente.NaTela(Of f77BaixadaImporta)(Function(m) m.mnuCadOpcBxd_003,
+                Sub(t)
+                    Dim r = New Respondedor().Quando(Respondedor.Janela("Selecione o arquivo de origem"), Escolhe(arq))
+                    t.cmdBusca.PerformClick()
+                    r.Quando(Respondedor.Mensagem("Importação"), Respondedor.Clica(""))
+                    t.cmdImporta.PerformClick()
+                    Assert.Equal(0, r.Pendentes)
+                End Sub)
+            Ambiente.AbreSessao()
+            Assert.Equal(1, Conta(Onde & " AND TpBenef = '1' AND DATE(DtInicBenef) = '2025-03-15' AND DATE(DtInicDireito) = '2025-06-15'" &
+                                  " AND Valor = 180 AND Intervalo = 90 AND Observacao1 = 'IMPORTADA'"))
+        Finally
+            Ambiente.AbreSessao()
+            Ambiente.Executa("DELETE FROM BXD_BAIXADA WHERE CodPessoa IN (0, 4)")
+            Ambiente.Executa("UPDATE MATRICULA_EXTERNA SET mteCodAgrupMatr = '' WHERE mteCodPessoa = 4")
+            IO.File.Delete(arq)
+        End Try
+    End Sub
+
+    ''' <summary>Relatórios ▸ Imprimir: the Programação report, broken by branch, goes to the report stand-in.</summary>
+    <Fact>
+    Public Sub Relatorios_ImprimeAProgramacaoPorFilial()
+        Dim arq = IO.Path.Combine(IO.Path.GetTempPath(), "rabxdp.txt")
+        IO.File.Delete(arq)
+        Ambiente.NaTela(Of f77BaixadaRelatorio)(Function(m) m.mnuCadOpcBxd_004,
+            Sub(t)
+                t.optRel(1).Value = True : t.optQuebra(2).Value = True
+                Ambiente.Aperta(t.CRTBAR1, "IMPRIME")
+            End Sub)
+        Assert.True(IO.File.Exists(arq), "Sem relatório rabxdp")
+        Dim r = IO.File.ReadAllText(arq)
+        IO.File.Delete(arq)
+        Assert.Contains("OptQbr=2", r)
+    End Sub
+
+    ''' <summary>Relatórios ▸ Exporta, Histórico: the .txt named in the Save dialog carries JOSE's trip.</summary>
+    <Fact>
+    Public Sub Relatorios_ExportaOHistorico()
+        Dim arq = IO.Path.Combine(IO.Path.GetTempPath(), "regpes-baixada-hist.txt")
+        IO.File.Delete(arq)
+        Ambiente.NaTela(Of f77BaixadaRelatorio)(Function(m) m.mnuCadOpcBxd_004,
+            Sub(t)
+                t.optRel(2).Value = True
+                Dim r = New Respondedor().Quando(Respondedor.Janela("Selecione Arquivo Destino"), Escolhe(arq)) _
+                    .Quando(Respondedor.Mensagem("Exportação Relatório"), Respondedor.Clica(""))
+                t.cmdExporta.PerformClick()
+                Assert.Equal(0, r.Pendentes)
+            End Sub)
+        Assert.True(IO.File.Exists(arq), "Sem arquivo exportado")
+        Dim linhas = IO.File.ReadAllLines(arq)
+        IO.File.Delete(arq)
+        Assert.Equal("RELATÓRIO - HISTORICO", linhas(0))
+        Assert.Contains(linhas, Function(l) l.Contains("JOSE DA SILVA") AndAlso l.Contains("01/04/2024"))
+    End Sub
+End Class
