@@ -67,10 +67,37 @@ Friend Module Ambiente
                      Catch ex As Exception
                          erro = ex
                      End Try
-                     ' Sair, from the message loop as a user's click comes: it ends the main window and the loop.
-                     mdi.BeginInvoke(New Action(Sub() mdi.mnuArqOpc_006.PerformClick()))
+                     ' What the step left open is closed (questions answered No), so that Sair, from the message loop as a
+                     ' user's click comes, ends the main window and the loop.
+                     Dim fecha As New Timer With {.Interval = 100, .Enabled = True}
+                     AddHandler fecha.Tick, Sub() Respondedor.Nao(Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Visible AndAlso x.GetType().Name = "MessageBoxForm"))
+                     For Each c In mdi.MdiChildren
+                         VBLibrary.VB6Methods.Unload6(c)
+                     Next
+                     mdi.BeginInvoke(New Action(Sub()
+                                                    mdi.mnuArqOpc_006.PerformClick()
+                                                    fecha.Dispose()
+                                                    If mdi.IsDisposed Then Exit Sub
+                                                    ' A screen that refuses to close fails the test instead of hanging the run.
+                                                    If erro Is Nothing Then erro = New Exception("Sair não fechou a janela principal: " & String.Join(", ", mdi.MdiChildren.Select(Function(c) c.Name)))
+                                                    For Each c In mdi.MdiChildren
+                                                        c.Dispose()
+                                                    Next
+                                                    mdi.Dispose()
+                                                End Sub))
                  End Sub)))
-        VBLibrary.VB6Methods.Load6(mdi)
+        ' A step that waits for ever (a window nothing answers) is ended after 90 s and fails the test.
+        Using vigia As New Threading.Timer(
+            Sub() mdi.BeginInvoke(New Action(
+                Sub()
+                    If erro Is Nothing Then erro = New Exception("Passo parado há 90 s: " & String.Join(", ", Application.OpenForms.Cast(Of Form)().Select(Function(x) x.Text)))
+                    For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x IsNot mdi).ToArray()
+                        f.Dispose()
+                    Next
+                    mdi.Dispose()
+                End Sub)), Nothing, 90000, Threading.Timeout.Infinite)
+            VBLibrary.VB6Methods.Load6(mdi)
+        End Using
         Assert.True(r.Pendentes = 0, "Janelas: " & String.Join(", ", r.Vistos))
         Assert.True(mdi.IsDisposed, "Sair não fechou a janela principal")
         Assert.True(erro Is Nothing, If(erro Is Nothing, "", erro.ToString()))
