@@ -305,7 +305,7 @@ Trata_Erro:
 	End Function
 
 	''' <summary>
-	''' Hands the link back to f77VinculacaoProjetos through A_ADM, which saves it; P_CodRetorno is
+	''' Hands the link back to f77VinculacaoProjetos through A_ADM and has its SALVA save it; P_CodRetorno is
 	''' 0 when the form closes through SALVA and non-zero (the parent clears its screen) when it is
 	''' cancelled. Joined by the AddHandler in the designer.
 	''' </summary>
@@ -328,5 +328,12 @@ Trata_Erro:
 		P_pjpParticipacao = CSng(txParticipacao.Text)
 		P_pjpPreponderante = chkProjetoPreponderante.Value
 		P_CodRetorno = 0
+		' The parent's own SALVA writes the link (its Salvar is enabled for this press only), so the
+		' parent's INCLUI and EDITA find it saved when Show returns 0.
+		With f77VinculacaoProjetos.CRTBAR1
+			.CR_SetBotao(CRToolBar80.crEnumTBBotoes.tbSalva, CRToolBar80.crEnumTBBotaoStatus.crTBBotaoHabilitado)
+			.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.tbSalva)
+			.CR_SetBotao(CRToolBar80.crEnumTBBotoes.tbSalva, CRToolBar80.crEnumTBBotaoStatus.crTBBotaoDisabled)
+		End With
 	End Sub
 End Class

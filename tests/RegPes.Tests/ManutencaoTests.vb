@@ -76,7 +76,6 @@ Public Class ManutencaoTests
                             Ambiente.Aperta(ed.CRTBAR1, "SALVA")
                         End Sub)
                     Ambiente.Aperta(t.CRTBAR1, "INCLUI")
-                    Ambiente.Aperta(t.CRTBAR1, "SALVA")
                     Assert.Equal(1, CInt(Ambiente.Valor("SELECT COUNT(*) FROM PROJETO_PESSOA WHERE pjpCodPessoa = 3 AND pjpCodProjeto = 'P01' AND pjpCompetInicial = 202503")))
                 End Sub)
         Finally
