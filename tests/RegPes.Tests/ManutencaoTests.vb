@@ -77,6 +77,22 @@ Public Class ManutencaoTests
                         End Sub)
                     Ambiente.Aperta(t.CRTBAR1, "INCLUI")
                     Assert.Equal(1, CInt(Ambiente.Valor("SELECT COUNT(*) FROM PROJETO_PESSOA WHERE pjpCodPessoa = 3 AND pjpCodProjeto = 'P01' AND pjpCompetInicial = 202503")))
+                    ' The grid shows the saved link once the person is picked again.
+                    t.CRMATR1.CR_SetPessoa(3)
+                    Ambiente.ClicaLinha(t.grCot, 2, "2025/03")
+                    r.Quando(Function(f) TypeOf f Is f77VinculacaoProjetoEdita,
+                        Sub(f)
+                            Dim ed = DirectCast(f, f77VinculacaoProjetoEdita)
+                            ed.txParticipacao.Text = "60"
+                            Ambiente.Aperta(ed.CRTBAR1, "SALVA")
+                        End Sub)
+                    Ambiente.Aperta(t.CRTBAR1, "EDITA")
+                    Assert.Equal(60.0, CDbl(Ambiente.Valor("SELECT pjpParticipacao FROM PROJETO_PESSOA WHERE pjpCodPessoa = 3 AND pjpCompetInicial = 202503")))
+                    t.CRMATR1.CR_SetPessoa(3)
+                    Ambiente.ClicaLinha(t.grCot, 2, "2025/03")
+                    r.Quando(Respondedor.Mensagem("Exclusão"), Respondedor.Clica(""))
+                    Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
+                    Assert.Equal(0, CInt(Ambiente.Valor("SELECT COUNT(*) FROM PROJETO_PESSOA WHERE pjpCodPessoa = 3")))
                 End Sub)
         Finally
             Ambiente.AbreSessao()
