@@ -3,18 +3,19 @@ Namespace CRToolBar80
 
     ''' <summary>
     ''' The buttons, by their position in CR_SetBarra's string: 1 INCLUI, 2 EDITA, 3 EXCLUI, 4 SALVA, 5 CANCELA,
-    ''' 6 SELECT, 7 IMPRIME; SAI (8) is not in the string and always shown. Each form names them its own way.
+    ''' 6 SELECT, 7 IMPRIME; SAI (8) is not in the string and always shown. Each form names them its own way
+    ''' (CR77_Edita: Solicitação de Movimento's Efetiva shows it on Movimentação as sMostraTela(1) shows Gravar, to save the filled form).
     ''' </summary>
     Public Enum crEnumTBBotoes
         crTBIncluir = 1 : crTBInclui = 1 : tbIncluir = 1 : tbInclui = 1 : tbbInclui = 1 : tbrInclui = 1 : botao_Inclui = 1
         crTBIncluiBtn = 1 : crToolBarBotaoNew = 1 : tbBotaoNovo = 1 : CR_TBinclui = 1 : csIncluir = 1 : cr_novo = 1
         crTBEdita = 2 : crTBModificar = 2 : crBotModifica = 2 : crBotEDITA = 2 : tbAlterar = 2 : TBBotaoAlterar = 2 : tbEdita = 2
         tbbAltera = 2 : tbrEdita = 2 : botao_Edita = 2 : crTBEditaBtn = 2 : crToolBarBotaoEdit = 2 : tbBotaoEdita = 2
-        crtbrEditar = 2 : csEditar = 2 : CR77_Edita = 2 : crTBAltera = 2 : crEditar = 2 : crTBTeclaEdita = 2 : cr_inclui = 2 : crBTSave = 2
+        crtbrEditar = 2 : csEditar = 2 : crTBAltera = 2 : crEditar = 2 : crTBTeclaEdita = 2 : cr_inclui = 2 : crBTSave = 2
         crTBExclui = 3 : tbExclui = 3 : tbExcluir = 3 : tbbExclui = 3 : tbrExclui = 3 : botao_Exclui = 3 : crTBExcluiBtn = 3
         crToolBarBotaoDelete = 3 : cr_tbExcluir = 3 : CR77_Exclui = 3 : cr_exclui = 3
         crTBSalva = 4 : crTBGravar = 4 : crTBBotaoGravar = 4 : tbGravar = 4 : csSalvar = 4 : tbSalva = 4 : tbBotaoSalva = 4
-        Salva = 4 : TBBotaoAtualizar = 4 : crBotSALVA = 4 : tbbSalva = 4 : cr_tbGravar = 4 : CR_TBsalva = 4 : crTBGravaSair = 4 : TBB6 = 4 : crSalvar = 4 : cr_salva = 4
+        Salva = 4 : TBBotaoAtualizar = 4 : crBotSALVA = 4 : tbbSalva = 4 : cr_tbGravar = 4 : CR_TBsalva = 4 : crTBGravaSair = 4 : TBB6 = 4 : crSalvar = 4 : cr_salva = 4 : CR77_Edita = 4
         crTBCancela = 5 : crTBBotaoDesfazer = 5 : tbrCancela = 5 : csCancelar = 5 : TBBotaoCancelar = 5 : tbDesfaz = 5
         tbCancela = 5 : crToolBarBotaoCancel = 5 : botao_Cancelar = 5 : tbCancelar = 5 : crTBEsvaziaBtn = 5 : tbLimpar = 5
         crTBLimpa = 5 : crBotPrxReg = 5 : toBTRegAnt = 5 : crTBTeclaF8 = 5 : crtbrConsultar = 5 : crTBConsulta = 5

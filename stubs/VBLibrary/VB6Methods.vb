@@ -68,7 +68,7 @@ Namespace VBLibrary
             Dim f6 = TryCast(Form, VB6Form)
             If f6 IsNot Nothing Then f6.Load6() Else Form.CreateControl()
             If f6 IsNot Nothing AndAlso f6.MDIChild AndAlso Not f6.IsDisposed Then f6.Show()
-            If Not Form.IsDisposed AndAlso Form.Visible AndAlso Not Application.MessageLoop Then Application.Run(Form)
+            If Not Form.IsDisposed AndAlso Form.Visible AndAlso Not Form.IsMdiChild AndAlso Not Application.MessageLoop Then Application.Run(Form)
         End Sub
 
         ''' <summary>VB6 Unload: QueryUnload and Unload run and, unless cancelled, the form closes.</summary>

@@ -107,25 +107,103 @@ Public Class RegLegaisTests
         End Try
     End Sub
 
-    ''' <summary>Solicitação de Movimento ▸ Efetiva: the seed's approved request fills Movimentação, which shows.</summary>
+    ''' <summary>Solicitação de Movimento ▸ Efetiva: the seed's approved request fills Movimentação, which shows and saves it.</summary>
     <Fact>
-    Public Sub SolicitacaoDeMovimento_Efetiva_MostraAMovimentacaoPreenchida()
-        Ambiente.NaJanelaPrincipal(
-            Sub(mdi)
-                mdi.mnuRLegOpc_008.PerformClick()
-                Dim f = RegPes.My.MyProject.Forms.f77CadSolicMovimento
-                f.grGrid.Row = 1 : f.grGrid.RowSel = 1
-                GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.grGrid, {EventArgs.Empty})
-                f.cmdEfetiva.PerformClick()
-                Dim mov = RegPes.My.MyProject.Forms.fMovimento
-                Try
-                    Assert.True(mov.Visible AndAlso mov.IsMdiChild, "Movimentação não apareceu")
-                    Assert.Equal("01", mov.txCodLotacao.Text)
-                    Assert.Equal("02/05/2025", mov.txeDtMovOrigem.Text)
-                Finally
-                    VBLibrary.VB6Methods.Unload6(mov)
-                    VBLibrary.VB6Methods.Unload6(f)
-                End Try
-            End Sub)
+    Public Sub SolicitacaoDeMovimento_Efetiva_SalvaAMovimentacaoPreenchida()
+        Ambiente.AbreSessao()
+        Guarda(4, False)
+        Try
+            Ambiente.NaJanelaPrincipal(
+                Sub(mdi)
+                    mdi.mnuRLegOpc_008.PerformClick()
+                    Dim f = RegPes.My.MyProject.Forms.f77CadSolicMovimento
+                    f.grGrid.Row = 1 : f.grGrid.RowSel = 1
+                    GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.grGrid, {EventArgs.Empty})
+                    f.cmdEfetiva.PerformClick()
+                    Dim mov = RegPes.My.MyProject.Forms.fMovimento
+                    Try
+                        Assert.True(mov.Visible AndAlso mov.IsMdiChild, "Movimentação não apareceu")
+                        Assert.Equal("01", mov.txCodLotacao.Text)
+                        Assert.Equal("02/05/2025", mov.txeDtMovOrigem.Text)
+                        ' What the request doesn't give is picked; then the filled form is saved.
+                        Completa(mov, "01")
+                        Dim r = New Respondedor().Quando(Respondedor.Mensagem("AVISO"), Respondedor.Clica(""))
+                        Ambiente.Aperta(mov.CRTBAR1, "SALVA")
+                        Assert.Equal(0, r.Pendentes)
+                        Assert.Equal(1, Conta("HIST_MOVIMENTACAO WHERE hmvCodPessoa = 4 AND hmvDataMovimentacao = '2025-05-05' AND hmvNroFilial = 1"))
+                    Finally
+                        VBLibrary.VB6Methods.Unload6(mov)
+                        VBLibrary.VB6Methods.Unload6(f)
+                    End Try
+                End Sub)
+        Finally
+            Ambiente.AbreSessao()
+            Guarda(4, True)
+        End Try
+    End Sub
+
+    ''' <summary>Picks on Movimentação what a movement needs beyond company, branch and dates: the movement types,
+    ''' schedule, GPS and union (each list's first row) and the lotação; keeps registration and register numbers.</summary>
+    Private Shared Sub Completa(ByVal mov As fMovimento, ByVal lotacao As String)
+        Dim r As New Respondedor
+        For Each lista In {"Tipos de Movimentação", "Tipos de Movimentação", "Lotação", "Horários", "Cód. GRPS", "Sindicatos"}
+            r.Quando(Respondedor.Janela(lista), Escolhe(If(lista = "Lotação", lotacao, Nothing)))
+        Next
+        For Each i As Short In {3, 4, 11, 12, 13, 15}
+            mov.cmdPList(i).PerformClick()
+        Next
+        mov.opAltMatr(0).Value = True : mov.opAltNroReg(0).Value = True
+        Assert.Equal(0, r.Pendentes)
+    End Sub
+
+    ''' <summary>Chooses in a pick list the row of that code (Nothing: the first row).</summary>
+    Private Shared Function Escolhe(ByVal codigo As String) As Action(Of Form)
+        Return Sub(f)
+                   Dim lv = f.Controls.OfType(Of ListView)().Single()
+                   If codigo IsNot Nothing Then lv.Items.Cast(Of ListViewItem)().Single(Function(i) Trim(i.Text) = codigo).Selected = True
+                   f.AcceptButton.PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>Movimentação: MARIA (4) moves to the second branch, lotação 02; read back, then put back.</summary>
+    <Fact>
+    Public Sub Movimentacao_MoveAPessoaParaOutraFilialELotacao()
+        Ambiente.AbreSessao()
+        Guarda(4, False)
+        Try
+            Ambiente.NaTela(Of fMovimento)(Function(m) m.mnuRLegOpc_001,
+                Sub(t)
+                    t.CRMATR1.CR_SetPessoa(4)
+                    Ambiente.Aperta(t.CRTBAR1, "INCLUI")
+                    Dim r = New Respondedor().Quando(Respondedor.Janela("Empresas"), Escolhe("001")).Quando(Respondedor.Janela("Filiais"), Escolhe("2"))
+                    t.cmdPList(1).PerformClick() : t.cmdPList(2).PerformClick()
+                    Completa(t, "02")
+                    t.txeDtMovOrigem.Text = "31/08/2025" : t.txeDtMovDestino.Text = "01/09/2025"
+                    r.Quando(Respondedor.Mensagem("AVISO"), Respondedor.Clica(""))
+                    Ambiente.Aperta(t.CRTBAR1, "SALVA")
+                    Assert.Equal(0, r.Pendentes)
+                    Assert.Equal(1, Conta("PESSOA_PESS WHERE pesCodPessoa = 4 AND pesNroFilial = 2"))
+                    Assert.Equal(1, Conta("PESSOA_FUNC WHERE pfuCodPessoa = 4 AND pfuCodLotacao = '02'"))
+                    Assert.Equal(1, Conta("HIST_MOVIMENTACAO WHERE hmvCodPessoa = 4 AND hmvDataMovimentacao = '2025-09-01' AND hmvNroFilial = 2"))
+                    Assert.Equal(1, Conta("HIST_LOTACAO WHERE hltCodPessoa = 4 AND hltCodLotacao = '02'"))
+                End Sub)
+        Finally
+            Ambiente.AbreSessao()
+            Guarda(4, True)
+        End Try
+    End Sub
+
+    ''' <summary>A person's rows in the tables a movement writes: kept aside (repoe False), or put back as they were.</summary>
+    Private Shared Sub Guarda(ByVal pessoa As Integer, ByVal repoe As Boolean)
+        For Each t In {"MATRICULA_EXTERNA mte", "PESSOA_PESS pes", "PESSOA_FUNC pfu", "PESSOA_FIS_FUNC pff", "HIST_MOVIMENTACAO hmv", "HIST_COD_GFIP hcg", "HIST_LOTACAO hlt"}
+            Dim p = Split(t)
+            If repoe Then
+                Ambiente.Executa("DELETE FROM " & p(0) & " WHERE " & p(1) & "CodPessoa = " & pessoa)
+                Ambiente.Executa("INSERT INTO " & p(0) & " SELECT * FROM GUARDA_" & p(0))
+                Ambiente.Executa("DROP TABLE GUARDA_" & p(0))
+            Else
+                Ambiente.Executa("CREATE TABLE GUARDA_" & p(0) & " AS SELECT * FROM " & p(0) & " WHERE " & p(1) & "CodPessoa = " & pessoa)
+            End If
+        Next
     End Sub
 End Class
