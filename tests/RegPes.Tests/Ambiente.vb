@@ -46,9 +46,7 @@ Friend Module Ambiente
         Dim erro As Exception = Nothing
         Dim r As New Respondedor
         r.Quando(Function(f) f Is mdi AndAlso mdi.cbEmpresa.Items.Count > 0,
-                 Sub(f) mdi.BeginInvoke(New Action(
-                 Sub()
-                     ' Posted, so that the timers (the Respondedor's among them) go on while the step's dialogs are up.
+                 Sub(f)
                      Try
                          Assert.Contains("001-EMPRESA MODELO LTDA", mdi.cbEmpresa.Items.Cast(Of Object)().Select(Function(x) CStr(x)))
                          Assert.False(mdi.mnuCadastros.Enabled OrElse mdi.mnuRelat.Enabled)
@@ -85,7 +83,7 @@ Friend Module Ambiente
                                                     Next
                                                     mdi.Dispose()
                                                 End Sub))
-                 End Sub)))
+                 End Sub)
         ' A step that waits for ever (a window nothing answers) is ended after 90 s and fails the test.
         Using vigia As New Threading.Timer(
             Sub() mdi.BeginInvoke(New Action(
@@ -98,7 +96,9 @@ Friend Module Ambiente
                 End Sub)), Nothing, 90000, Threading.Timeout.Infinite)
             VBLibrary.VB6Methods.Load6(mdi)
         End Using
-        Assert.True(r.Pendentes = 0, "Janelas: " & String.Join(", ", r.Vistos))
+        Dim pendentes = r.Pendentes
+        Respondedor.ParaTodos()
+        Assert.True(pendentes = 0, "Janelas: " & String.Join(", ", r.Vistos))
         Assert.True(mdi.IsDisposed, "Sair não fechou a janela principal")
         Assert.True(erro Is Nothing, If(erro Is Nothing, "", erro.ToString()))
     End Sub
@@ -168,11 +168,22 @@ Friend Class Respondedor
     ''' <summary>The titles of the windows answered, in order.</summary>
     Public ReadOnly Vistos As New List(Of String)
 
+    ''' <summary>The answerers with steps still waiting; a test's end stops them, so none answers the next test's windows.</summary>
+    Private Shared ReadOnly Ativos As New List(Of Respondedor)
+
     Public Function Quando(ByVal condicao As Func(Of Form, Boolean), ByVal acao As Action(Of Form)) As Respondedor
         mPassos.Enqueue(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(condicao, acao))
         mTimer.Start()
+        If Not Ativos.Contains(Me) Then Ativos.Add(Me)
         Return Me
     End Function
+
+    Public Shared Sub ParaTodos()
+        For Each r In Ativos
+            r.mTimer.Stop()
+        Next
+        Ativos.Clear()
+    End Sub
 
     Public ReadOnly Property Pendentes As Integer
         Get

@@ -56,7 +56,7 @@ Public Class ManutencaoTests
         Finally
             Ambiente.AbreSessao()
             Ambiente.Executa("UPDATE PESSOA_PESS SET pesTipoPessoa = '01' WHERE pesCodPessoa = 4")
-            Ambiente.Executa("UPDATE MATRICULA_EXTERNA SET mteNroFilialChave = 1 WHERE mteCodPessoa = 4")
+            Ambiente.Executa("UPDATE MATRICULA_EXTERNA SET mteNroFilialChave = 0 WHERE mteCodPessoa = 4")
             Ambiente.Executa("DELETE FROM TIPO_PESSOA WHERE tppCodTipoPessoa = '03'")
         End Try
     End Sub
