@@ -99,7 +99,7 @@ VALUES ('01', '001', 'ALOJAMENTO CENTRAL', 'CENTRAL', '1', 1, 10, 10, 0, 'RUA DA
 -- (an open one, Status 0, makes the company choice ask about pending requests).
 INSERT INTO SOLICITACAO_DEPEND (CodEmpresa, NroSolicitacao, CodSolicitante, NomeDepend, DataNascDep, SexoDepend, EstadoCivil, NomeMae, TipoDepend, CpfDep, DataInclusao, Status, OrigemSolicitacao, CodPessoaDepend)
 VALUES ('001', 1, 1, 'ANA DA SILVA', '2015-03-20', '0', '1', 'MARIA SOUZA', '3', '', '2026-12-01', 1, 0, 1),
-       ('001', 2, 1, 'PEDRO DA SILVA', '2020-07-10', '1', '1', 'MARIA SOUZA', '3', '', '2026-12-10', 0, 0, 0);
+       ('001', 2, 1, 'PEDRO DA SILVA', '2020-07-10', '1', '1', 'MARIA SOUZA', '3', '', '2026-12-10', 0, 0, 1);
 -- Cadastros ▸ Controle de Baixada (f77Baixada, f77BaixadaHist, f77BaixadaMunicipio): person 1 has the benefit.
 INSERT INTO BXDBENEF (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'PASSAGEM RODOVIARIA');
 INSERT INTO CAD_MUNICIPIO (Codigo, Denominacao, Estado) VALUES ('3550308', 'SAO PAULO', 'SP');

@@ -392,4 +392,185 @@ Public Class CadastrosTests
                 VBLibrary.VB6Methods.Unload6(f)
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub ExtensaoDoCadastro_IncluiCampoPeloEditorEExclui()
+        Const Onde = "ESTRUT_CAMPO_USUARIO WHERE ecuUsuNroSeql = 3"
+        Try
+            Ambiente.NaTela(Of f76EstrutExtCadastro)(Function(m) m.mnuCadOpc_001,
+                Sub(t)
+                    ' The editor proposes the next number (3); a text field of 20 positions.
+                    Dim r = New Respondedor().Quando(Respondedor.Janela("Campos de Extensão do Cadastro"),
+                        Sub(f)
+                            Dim ed = DirectCast(f, f76EstrutExtCadEdita)
+                            ed.txDenom.Text = "NUMERO DO CRACHA" : ed.cbTipoCampo.ListIndex = 1 : ed.txQtdePos.Text = "20"
+                            Ambiente.Aperta(ed.CRTBAR1, "SALVA")
+                        End Sub)
+                    Ambiente.Aperta(t.CRTBAR1, "INCLUI")
+                    Assert.Equal(0, r.Pendentes)
+                End Sub)
+            Assert.Equal("NUMERO DO CRACHA|1|20|0", Valor("SELECT CONCAT_WS('|', ecuUsuNomeCampo, ecuUsuTipoCampo, ecuUsuTamanhoCampo, ecuUsuDecimais) FROM " & Onde))
+            ' The list is read again when the screen opens (INCLUI's refresh is a click on CANCELA, which the bar has off).
+            Ambiente.NaTela(Of f76EstrutExtCadastro)(Function(m) m.mnuCadOpc_001,
+                Sub(t)
+                    Dim r = New Respondedor().Quando(Respondedor.Mensagem("Exclusão"), Respondedor.Clica(""))
+                    Ambiente.ClicaLinha(t.grCot, 0, "3")
+                    Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
+                    Assert.Equal(0, Conta(Onde))
+                    Assert.Equal(0, r.Pendentes)
+                End Sub)
+        Finally
+            Ambiente.AbreSessao()
+            Ambiente.Executa("DELETE FROM " & Onde)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub GruposDeHorarios_IncluiEExclui()
+        Const Onde = "RGL_GRUPO_HORARIO WHERE CodEmpresa = '001' AND CodGrupo = '90'"
+        Try
+            Ambiente.NaTela(Of f76HorarioGrupo)(Function(m) m.mnuCadOpc_003,
+                Sub(t)
+                    Ambiente.Aperta(t.CRTBAR1, "INCLUI")
+                    t.txCodGrupo.Text = "90" : t.txDescricao.Text = "PLANTAO" : t.txHorasDia.Text = "12"
+                    Ambiente.Aperta(t.CRTBAR1, "SALVA")
+                    Assert.Equal("PLANTAO|12", Valor("SELECT CONCAT_WS('|', Descricao, HorasDiaPadrao) FROM " & Onde))
+                    Dim r = New Respondedor().Quando(Respondedor.Mensagem("Confirmação"), Respondedor.Clica(""))
+                    Ambiente.ClicaLinha(t.grCot, 0, "90")
+                    Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
+                    Assert.Equal(0, Conta(Onde))
+                    Assert.Equal(0, r.Pendentes)
+                End Sub)
+        Finally
+            Ambiente.AbreSessao()
+            Ambiente.Executa("DELETE FROM " & Onde)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Horarios_IncluiASemanaComSuasCargasEExclui()
+        Const Onde = "RGL_HORARIO WHERE CodEmpresa = '001' AND CodHorario = '090'"
+        Try
+            Ambiente.NaTela(Of f76HorarioCadastro)(Function(m) m.mnuCadOpc_004,
+                Sub(t)
+                    Ambiente.Aperta(t.CRTBAR1, "INCLUI")
+                    t.txCodHorario.Text = "090" : t.txDescricao.Text = "MEIO PERIODO" : t.cbGrupo.ListIndex = 0
+                    ' Monday to Friday 08:00-12:00 and 13:00-15:00 (6 h); Sunday rests as proposed, Saturday too.
+                    For d As Short = 1 To 5
+                        t.txEnt1(d).Text = "0800" : t.txSai1(d).Text = "1200" : t.txEnt2(d).Text = "1300" : t.txSai2(d).Text = "1500"
+                    Next
+                    t.chkDescanso(6).Value = 1
+                    Ambiente.Aperta(t.CRTBAR1, "SALVA")
+                    Assert.Equal("MEIO PERIODO|01|30|150", Valor("SELECT CONCAT_WS('|', Descricao, CodGrupo, CHSemanal, CHMensal) FROM " & Onde))
+                    Assert.Equal("7|5|1500", Valor("SELECT CONCAT_WS('|', COUNT(*), SUM(HorasDia = 6), MAX(HoraFimTurno2)) FROM RGL_HORARIO_DIA WHERE CodHorario = '090'"))
+                    Dim r = New Respondedor().Quando(Respondedor.Mensagem("Confirmação"), Respondedor.Clica(""))
+                    Ambiente.ClicaLinha(t.grCot, 0, "090")
+                    Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
+                    Assert.Equal(0, Conta(Onde) + Conta("RGL_HORARIO_DIA WHERE CodHorario = '090'"))
+                    Assert.Equal(0, r.Pendentes)
+                End Sub)
+        Finally
+            Ambiente.AbreSessao()
+            Ambiente.Executa("DELETE FROM " & Onde)
+            Ambiente.Executa("DELETE FROM RGL_HORARIO_DIA WHERE CodHorario = '090'")
+        End Try
+    End Sub
+
+    ''' <summary>Clicks the lodging's node of the tree, as a user picks it.</summary>
+    Private Shared Sub ClicaAlojamento(ByVal t As F77AlojamentoCadastro, ByVal codigo As String)
+        Dim no = t.TVAloj.Nodes("P" & codigo)
+        GetType(TreeView).GetMethod("OnNodeMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(t.TVAloj, {New TreeNodeMouseClickEventArgs(no, MouseButtons.Left, 1, 0, 0)})
+    End Sub
+
+    <Fact>
+    Public Sub Alojamentos_IncluiEExclui()
+        Const Onde = "ALJ_CAD_ALOJAMENTO WHERE alcCodEmpresa = '001' AND alcCodAlojamento = '90'"
+        Try
+            Ambiente.NaTela(Of F77AlojamentoCadastro)(Function(m) m.mnuCadOpc_016,
+                Sub(t)
+                    Ambiente.Aperta(t.CRTBAR1, "INCLUI")
+                    Dim ed = Tela(Of F77AlojamentoEdita)()
+                    ed.txCodAloj.Text = "90" : ed.txRazaoSocial.Text = "CASA DO RIO" : ed.TxCodTPAloj.Text = "1" : ed.TxVagas.Text = "6"
+                    Ambiente.Aperta(ed.CRTBAR1, "SALVA")
+                    Ambiente.Aperta(ed.CRTBAR1, "SAI")
+                    Assert.Equal("CASA DO RIO|1|6|6|0", Valor("SELECT CONCAT_WS('|', alcRazaoSocial, alcTipoEmpresa, alcNroVagas, alcNroVagasDisp, alcVagasOcup) FROM " & Onde))
+                    Dim r = New Respondedor().Quando(Respondedor.Mensagem("Exclusão"), Respondedor.Clica(""))
+                    ClicaAlojamento(t, "90")
+                    Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
+                    Assert.Equal(0, Conta(Onde))
+                    Assert.Equal(0, r.Pendentes)
+                End Sub)
+        Finally
+            Ambiente.AbreSessao()
+            Ambiente.Executa("DELETE FROM " & Onde)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Alojamentos_EditaOAlojamentoDoEstadoSP()
+        Const Onde = "ALJ_CAD_ALOJAMENTO WHERE alcCodEmpresa = '001' AND alcCodAlojamento = '01'"
+        Try
+            Ambiente.NaTela(Of F77AlojamentoCadastro)(Function(m) m.mnuCadOpc_016,
+                Sub(t)
+                    ClicaAlojamento(t, "01")
+                    Ambiente.Aperta(t.CRTBAR1, "EDITA")
+                    Dim ed = Tela(Of F77AlojamentoEdita)()
+                    Assert.Equal("SP", ed.txEndEstado.Text)
+                    ed.txEndCidade.Text = "CAMPINAS" : ed.TxVagas.Text = "12"
+                    Ambiente.Aperta(ed.CRTBAR1, "SALVA")
+                    Ambiente.Aperta(ed.CRTBAR1, "SAI")
+                End Sub)
+            Assert.Equal("ALOJAMENTO CENTRAL|CAMPINAS|SP|12|12", Valor("SELECT CONCAT_WS('|', alcRazaoSocial, alcEndCidade, alcEndEstado, alcNroVagas, alcNroVagasDisp) FROM " & Onde))
+        Finally
+            Ambiente.AbreSessao()
+            Ambiente.Executa("UPDATE ALJ_CAD_ALOJAMENTO SET alcEndCidade = 'SAO PAULO', alcNroVagas = 10, alcNroVagasDisp = 10 WHERE alcCodEmpresa = '001' AND alcCodAlojamento = '01'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Alojamentos_ImprimeOControleMensalDoAlojamentoEscolhido()
+        Dim arquivo = IO.Path.Combine(IO.Path.GetTempPath(), "ractra.txt")
+        IO.File.Delete(arquivo)
+        ' Person 1 lodged from 10 to 20 March 2025.
+        Ambiente.Executa("INSERT INTO ALJ_VINC_ALOJAMENTO (alvCodAlojamento, alvCodEmpresa, alvCodPessoa, alvDataEntrada, alvDataSaida) VALUES ('01', '001', 1, '2025-03-10', '2025-03-20')")
+        Try
+            Ambiente.NaTela(Of F77AlojamentoCadastro)(Function(m) m.mnuCadOpc_016,
+                Sub(t)
+                    ClicaAlojamento(t, "01")
+                    Ambiente.Aperta(t.CRTBAR1, "IMPRIME")
+                    Dim imp = Tela(Of f77AlojamentoImprime)()
+                    imp.OpRel(2).Value = True : imp.optOpc(1).Value = True : imp.MskCompet.Text = "202503"
+                    Ambiente.Aperta(imp.CRTBAR1, "IMPRIME")
+                    VBLibrary.VB6Methods.Unload6(imp)
+                End Sub)
+            Assert.Equal("31|1|1|0|1|0", Valor("SELECT CONCAT_WS('|', COUNT(*), SUM(Entrada * (Dia = 10)), SUM(Saida * (Dia = 20)), SUM(Antigo * (Dia = 10)), SUM(Antigo * (Dia = 20)), SUM(Antigo * (Dia = 21)))" &
+                                               " FROM ALJ_CTRL_ALOJAMENTO WHERE CodEmpresa = '001' AND CodAlojamento = '01'"))
+            Assert.Matches("\{ALJ_CTRL_ALOJAMENTO.CodEmpresa} = '001' AND \{ALJ_CTRL_ALOJAMENTO.NroEstacao} = \d+ AND \{ALJ_CTRL_ALOJAMENTO.CodAlojamento} = '01'", IO.File.ReadAllText(arquivo))
+        Finally
+            Ambiente.AbreSessao()
+            Ambiente.Executa("DELETE FROM ALJ_VINC_ALOJAMENTO WHERE alvCodAlojamento = '01' AND alvCodPessoa = 1")
+            Ambiente.Executa("DELETE FROM ALJ_CTRL_ALOJAMENTO WHERE CodEmpresa = '001'")
+        End Try
+    End Sub
+
+    ''' <summary>Solicitação de Inclusão de Dependente ▸ Efetiva on the open request 2 (PEDRO, of JOSE): the dependant
+    ''' screen comes prefilled, its save adds him to JOSE's dependants, and the request is approved.</summary>
+    <Fact>
+    Public Sub SolicitacaoDeDependente_EfetivaIncluiODependenteEAprovaOPedido()
+        Try
+            Ambiente.NaTela(Of F77CadSolicDepend)(Function(m) m.mnuCadOpc_020,
+                Sub(t)
+                    Dim r = New Respondedor().Quando(Respondedor.Janela("Inclui Dependente"), Sub(f) Ambiente.Aperta(DirectCast(f, f76CadDependEdita).CRTBAR1, "SALVA"))
+                    Ambiente.ClicaLinha(t.grGrid, 0, "2")
+                    t.cmdEfetiva.PerformClick()
+                    Assert.Equal(0, r.Pendentes)
+                End Sub)
+            Assert.Equal("PEDRO DA SILVA|MARIA SOUZA|3|2020-07-10|1", Valor("SELECT CONCAT_WS('|', depNomeDepend, depNomeMae, depTipoDepend, DATE(depDataNascDep), depSexoDepend) FROM DEPENDENTE WHERE depCodPessoa = 1 AND depNroDepend = 2"))
+            Assert.Equal("1", Valor("SELECT Status FROM SOLICITACAO_DEPEND WHERE CodEmpresa = '001' AND NroSolicitacao = 2"))
+        Finally
+            Ambiente.AbreSessao()
+            Ambiente.Executa("DELETE FROM DEPENDENTE WHERE depCodPessoa = 1 AND depNroDepend > 1")
+            Ambiente.Executa("UPDATE SOLICITACAO_DEPEND SET Status = 0, CodAprovador = NULL WHERE CodEmpresa = '001' AND NroSolicitacao = 2")
+        End Try
+    End Sub
 End Class
