@@ -115,6 +115,11 @@ Friend Module Ambiente
         Return If(rs.EOF, Nothing, rs.Fields(0).Value)
     End Function
 
+    ''' <summary>How many rows "FROM …" reads (the text after FROM).</summary>
+    Function Conta(ByVal sql As String) As Integer
+        Return CInt(Valor("SELECT COUNT(*) FROM " & sql))
+    End Function
+
     ''' <summary>Clicks a menu item of the main window (behind the licence check, company chosen) and runs the step
     ''' on the screen it opened, the open form of type T; then unloads the screen. With a CustomID, the screen runs
     ''' as that installation's (INSTALACAO.insCustomID, read at login), put back after; it is set once the company

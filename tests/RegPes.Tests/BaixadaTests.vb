@@ -4,11 +4,6 @@ Imports RegPes
 ''' <summary>Cadastros ▸ Controle de Baixada: each job through its screen as the menu opens it.</summary>
 Public Class BaixadaTests
 
-    ''' <summary>How many rows the query counts.</summary>
-    Private Shared Function Conta(ByVal sql As String) As Integer
-        Return CInt(Ambiente.Valor("SELECT COUNT(*) FROM " & sql))
-    End Function
-
     ''' <summary>The folder the import tests write their files in (lower case: the screens upper-case it).</summary>
     Private Shared ReadOnly Pasta As String = IO.Path.Combine(IO.Path.GetTempPath(), "regpes-tests", "baixada") & IO.Path.DirectorySeparatorChar
 
@@ -23,7 +18,6 @@ Public Class BaixadaTests
     Private Shared Function Todos(ByVal c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Todos(x)))
     End Function
-
 
     ''' <summary>Histórico of JOSE: a period typed in and saved lands in BXD_HIST_BAIXADA and shows in the grid;
     ''' picked there, EXCLUI takes it away.</summary>

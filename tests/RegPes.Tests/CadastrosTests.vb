@@ -19,11 +19,6 @@ Public Class CadastrosTests
             End Sub)
     End Sub
 
-    ''' <summary>How many rows the query counts.</summary>
-    Private Shared Function Conta(ByVal sql As String) As Integer
-        Return CInt(Ambiente.Valor("SELECT COUNT(*) FROM " & sql))
-    End Function
-
     <Fact>
     Public Sub TiposDeOcorrenciasDisciplinares_IncluiComCodigoDigitadoEExclui()
         Const Onde = "RGL_TIPOOCORR_DISCIPLINAR WHERE todCodTipo = '90'"
@@ -70,8 +65,6 @@ Public Class CadastrosTests
                 Assert.Equal(0, r.Pendentes)
             End Sub)
     End Sub
-
-
 
     ''' <summary>Cadastro de Pessoal, after reading JOSE: a new person gets a free registration, its own admission date and
     ''' none of JOSE's data, the header shows it, its candidate data are saved; deleting it leaves no row of it.</summary>
@@ -133,7 +126,6 @@ Public Class CadastrosTests
         End Try
     End Sub
 
-
     Public Sub New()
         AbreSessao()
     End Sub
@@ -148,12 +140,10 @@ Public Class CadastrosTests
         Return Function(f) TypeOf f Is T
     End Function
 
-
     ''' <summary>A user's click on a control (a grid row once Row is set).</summary>
     Private Shared Sub Clique(ByVal c As Control)
         c.GetType().InvokeMember("OnClick", Reflection.BindingFlags.InvokeMethod Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, c, {EventArgs.Empty})
     End Sub
-
 
     ''' <summary>Types a registration number in a person selector and presses Enter.</summary>
     Private Shared Sub Matricula(ByVal m As CRSelMat80.CRMATR, ByVal numero As Integer)

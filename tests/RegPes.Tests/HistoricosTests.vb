@@ -4,11 +4,6 @@ Imports RegPes
 ''' <summary>Reg. Legais ▸ Históricos: each history's entry for a person, through its screen as the menu opens it.</summary>
 Public Class HistoricosTests
 
-    ''' <summary>How many rows the query counts.</summary>
-    Private Shared Function Conta(ByVal sql As String) As Integer
-        Return CInt(Ambiente.Valor("SELECT COUNT(*) FROM " & sql))
-    End Function
-
     <Fact>
     Public Sub Movimentacao_IncluiEExcluiUmaMovimentacaoDaPessoa()
         Const Onde = "HIST_MOVIMENTACAO WHERE hmvCodPessoa = 1 AND hmvDataMovimentacao = '2025-07-15'"
@@ -74,7 +69,6 @@ Public Class HistoricosTests
                 Assert.Equal(0, r.Pendentes)
             End Sub)
     End Sub
-
 
     <Fact>
     Public Sub CodigosGfip_IncluiEExcluiUmCodigo()
@@ -198,7 +192,6 @@ Public Class HistoricosTests
                 Assert.Equal(0, r.Pendentes)
             End Sub)
     End Sub
-
 
     <Fact>
     Public Sub Lotacao_IncluiSemDataDeDocumentoEExclui()

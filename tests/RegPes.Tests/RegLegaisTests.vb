@@ -18,11 +18,6 @@ Public Class RegLegaisTests
             End Sub)
     End Sub
 
-    ''' <summary>How many rows the query counts.</summary>
-    Private Shared Function Conta(ByVal sql As String) As Integer
-        Return CInt(Ambiente.Valor("SELECT COUNT(*) FROM " & sql))
-    End Function
-
     <Fact>
     Public Sub Afastamentos_IncluiEExcluiUmAfastamento()
         Const Onde = "HIST_AFASTAMENTO WHERE hafCodPessoa = 1 AND hafDataInicioAfast = '2025-09-01'"
