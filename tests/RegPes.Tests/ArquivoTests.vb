@@ -320,4 +320,30 @@ Public Class ArquivoTests
             Executa("DELETE FROM SIS_USUARIO_HORARIO WHERE CodUsuario = 'ADMIN'")
         End Try
     End Sub
+
+    ''' <summary>Customização lists the module's registered programs; its item starts one with the session's line.</summary>
+    <Fact>
+    Public Sub Customizacao_ExecutaOProgramaRegistrado()
+        Dim saida = IO.Path.Combine(IO.Path.GetTempPath(), "regpes-custom.txt")
+        IO.File.Delete(saida)
+        IO.File.WriteAllText(saida & ".sh", "#!/bin/sh" & vbLf & "printf %s ""$1"" > " & saida & vbLf)
+        Process.Start("chmod", "+x " & saida & ".sh").WaitForExit()
+        AbreSessao()
+        Executa("INSERT INTO SIS_CUSTOMIZACAO VALUES (4, 'TESTE', 'Programa de Teste', '" & saida & ".sh')")
+        Try
+            NaJanelaPrincipal(
+                Sub(mdi)
+                    Assert.Equal("Programa de Teste", mdi.mnuCustomOpc_000.Text)
+                    mdi.mnuCustomOpc_000.PerformClick()
+                    Dim fim = Now.AddSeconds(10)
+                    Do Until IO.File.Exists(saida) OrElse Now > fim
+                        Threading.Thread.Sleep(50)
+                    Loop
+                End Sub)
+            Assert.Contains("ADMIN", IO.File.ReadAllText(saida))
+        Finally
+            AbreSessao()
+            Executa("DELETE FROM SIS_CUSTOMIZACAO WHERE Chave = 'TESTE'")
+        End Try
+    End Sub
 End Class
