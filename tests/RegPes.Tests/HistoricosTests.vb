@@ -230,4 +230,22 @@ Public Class HistoricosTests
         Assert.Contains("{MATRICULA_EXTERNA.mteNroMatrExterno} = 1", texto)
         Assert.Contains("{RGL_HIST_CONV_INTERM.DataInicio} In Date(2025,1,1) To Date(2025,12,31)", texto)
     End Sub
+
+    <Fact>
+    Public Sub ConvocacoesTrabInterm_IncluiEExcluiUmaConvocacao()
+        Const Onde = "RGL_HIST_CONV_INTERM WHERE CodPessoa = 1 AND CodConv = 'C99'"
+        Ambiente.NaTela(Of f77HistoricoConvTrabInterm)(Function(m) m.mnuRLegHst_010,
+            Sub(t)
+                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Confirmação"), Respondedor.Clica(""))
+                t.CRMATR1.CR_SetPessoa(1)
+                Ambiente.Aperta(t.CRTBAR1, "INCLUI")
+                t.txCodConv.Text = "C99" : t.txeDataInicio.Text = "01/03/2025" : t.txeDataFim.Text = "31/03/2025"
+                Ambiente.Aperta(t.CRTBAR1, "SALVA")
+                Assert.Equal(1, Conta(Onde & " AND DataInicio = '2025-03-01' AND DataFinal = '2025-03-31' AND CodEmpresa = '001'"))
+                Ambiente.ClicaLinha(t.grCot, 0, "C99")
+                Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
+                Assert.Equal(0, Conta(Onde))
+                Assert.Equal(0, r.Pendentes)
+            End Sub)
+    End Sub
 End Class
