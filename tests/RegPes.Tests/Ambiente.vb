@@ -43,7 +43,7 @@ Friend Module Ambiente
         AbreSessao()
         If A_ADM.oOpcMgr Is Nothing Then A_ADM.oOpcMgr = New CROpcMgr80.CRGerenciadorOpcoes
         Dim mdi = RegPes.My.MyProject.Forms.MDIRegPes
-        Dim erro As Exception = Nothing
+        Dim erro As Exception = Nothing, pendentes As Integer, fecha As Timer = Nothing
         Dim r As New Respondedor
         r.Quando(Function(f) f Is mdi AndAlso mdi.cbEmpresa.Items.Count > 0,
                  Sub(f)
@@ -67,7 +67,7 @@ Friend Module Ambiente
                      End Try
                      ' What the step left open is closed (questions answered No), so that Sair, from the message loop as a
                      ' user's click comes, ends the main window and the loop.
-                     Dim fecha As New Timer With {.Interval = 100, .Enabled = True}
+                     fecha = New Timer With {.Interval = 100, .Enabled = True}
                      AddHandler fecha.Tick, Sub() Respondedor.Nao(Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Visible AndAlso x.GetType().Name = "MessageBoxForm"))
                      For Each c In mdi.MdiChildren
                          VBLibrary.VB6Methods.Unload6(c)
@@ -94,10 +94,16 @@ Friend Module Ambiente
                     Next
                     mdi.Dispose()
                 End Sub)), Nothing, 90000, Threading.Timeout.Infinite)
-            VBLibrary.VB6Methods.Load6(mdi)
+            Try
+                VBLibrary.VB6Methods.Load6(mdi)
+            Catch ex As Exception When erro IsNot Nothing
+                ' A step stopped by the watchdog ends the loop with an error of its own; the step's is reported below.
+            Finally
+                pendentes = r.Pendentes
+                Respondedor.ParaTodos()
+                If fecha IsNot Nothing Then fecha.Dispose()
+            End Try
         End Using
-        Dim pendentes = r.Pendentes
-        Respondedor.ParaTodos()
         Assert.True(pendentes = 0, "Janelas: " & String.Join(", ", r.Vistos))
         Assert.True(mdi.IsDisposed, "Sair não fechou a janela principal")
         Assert.True(erro Is Nothing, If(erro Is Nothing, "", erro.ToString()))
