@@ -90,9 +90,10 @@ Namespace CRToolBar80
             Return mStatus(pBotao - 1) = crEnumTBBotaoStatus.crTBBotaoEnabled
         End Function
 
-        ''' <summary>Presses the button from code, as a click would: not when it is hidden or disabled, nor while its own Clicado still runs.</summary>
+        ''' <summary>Runs the button's action from code, whatever its state (the screens reset themselves by a disabled or
+        ''' hidden Cancelar), but not while its own Clicado still runs.</summary>
         Public Sub CR_ClicaBotao(ByVal pBotao As crEnumTBBotoes)
-            If CR_BotaoAtivo(pBotao) AndAlso (pBotao <> 6 OrElse mPermiteSelecao) Then Clica(pBotao - 1)
+            If pBotao <> 6 OrElse mPermiteSelecao Then Clica(pBotao - 1)
         End Sub
 
         Private Sub Clica(ByVal i As Integer)

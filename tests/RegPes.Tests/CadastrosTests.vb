@@ -126,6 +126,47 @@ Public Class CadastrosTests
         End Try
     End Sub
 
+    ''' <summary>Cadastro de Pessoal ▸ Dependentes… of JOSE: his dependant and his name are shown; one added through the
+    ''' edit window lands, and Excluir takes it away.</summary>
+    <Fact>
+    Public Sub CadastroDePessoal_Dependentes_ListaIncluiEExclui()
+        Try
+            Ambiente.NaJanelaPrincipal(
+                Sub(mdi)
+                    mdi.mnuCadOpc_000.PerformClick()
+                    Dim f = Application.OpenForms.OfType(Of f77CadBasico)().First()
+                    f.CRMATR1.CR_SetPessoa(1)
+                    f.cmdDependentes.PerformClick()
+                    Dim d = Application.OpenForms.OfType(Of f76CadDependentes)().First()
+                    Assert.Equal("1 - JOSE DA SILVA", d.lblPessoa.Caption)
+                    Assert.Equal("ANA DA SILVA", d.grCot.TextMatrix(1, 1))
+                    Dim r As New Respondedor
+                    r.Quando(Respondedor.Janela("Inclui Dependente"),
+                             Sub(e)
+                                 Dim ed = DirectCast(e, f76CadDependEdita)
+                                 ed.txNomeDP.Text = "PEDRO DA SILVA"
+                                 ed.txTipoDepend.Text = "3"
+                                 ed.txeDataNascDep.Text = "01/06/2019"
+                                 Aperta(ed.CRTBAR1, "SALVA")
+                             End Sub)
+                    Aperta(d.CRTBAR1, "INCLUI")
+                    Assert.Equal(0, r.Pendentes)
+                    Assert.Equal("PEDRO DA SILVA", CStr(Valor("SELECT depNomeDepend FROM DEPENDENTE WHERE depCodPessoa = 1 AND depNroDepend = 2")))
+                    Assert.Equal("PEDRO DA SILVA", d.grCot.TextMatrix(2, 1))
+                    ClicaLinha(d.grCot, 1, "PEDRO DA SILVA")
+                    r.Quando(Respondedor.Mensagem("Confirmação"), Respondedor.Clica(""))
+                    Aperta(d.CRTBAR1, "EXCLUI")
+                    Assert.Equal(0, r.Pendentes)
+                    Assert.Equal("0", CStr(Valor("SELECT COUNT(*) FROM DEPENDENTE WHERE depCodPessoa = 1 AND depNroDepend = 2")))
+                    Aperta(d.CRTBAR1, "SAI")
+                    Aperta(f.CRTBAR1, "SAI")
+                End Sub)
+        Finally
+            Ambiente.AbreSessao()
+            Ambiente.Executa("DELETE FROM DEPENDENTE WHERE depCodPessoa = 1 AND depNroDepend > 1")
+        End Try
+    End Sub
+
     Public Sub New()
         AbreSessao()
     End Sub

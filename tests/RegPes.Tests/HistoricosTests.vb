@@ -71,6 +71,24 @@ Public Class HistoricosTests
     End Sub
 
     <Fact>
+    Public Sub Disciplinar_IncluiEExcluiUmaOcorrencia()
+        Const Onde = "RGL_HISTORICO_DISCIPLINAR WHERE hdcCodPessoa = 1 AND hdcDataOcorrencia = '2025-03-10'"
+        Ambiente.NaTela(Of f76HistoricoDisciplinar)(Function(m) m.mnuRLegHst_005,
+            Sub(t)
+                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Confirmação"), Respondedor.Clica(""))
+                t.CRMATR1.CR_SetPessoa(1)
+                Ambiente.Aperta(t.CRTBAR1, "INCLUI")
+                t.txeDataOcorrencia.Text = "10/03/2025" : t.txTipo.Text = "01" : t.txMotivo.Text = "01" : t.txObservacao.Text = "SAIU SEM AVISAR"
+                Ambiente.Aperta(t.CRTBAR1, "SALVA")
+                Assert.Equal(1, Conta(Onde & " AND hdcCodTipo = '01' AND hdcCodMotivo = '01' AND hdcObservacao = 'SAIU SEM AVISAR'"))
+                Ambiente.ClicaLinha(t.grCot, 0, "10/03/2025")
+                Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
+                Assert.Equal(0, Conta(Onde))
+                Assert.Equal(0, r.Pendentes)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub CodigosGfip_IncluiEExcluiUmCodigo()
         Const Onde = "HIST_COD_GFIP WHERE hcgCodPessoa = 1 AND hcgDataCodigo = '2025-02-01'"
         Ambiente.NaTela(Of f76HistoricoCodGfip)(Function(m) m.mnuRLegHst_004,
@@ -191,6 +209,25 @@ Public Class HistoricosTests
                 Assert.Equal(0, Conta(Onde))
                 Assert.Equal(0, r.Pendentes)
             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DescansoPJ_IncluiEExcluiUmDescanso()
+        Const Onde = "HIST_PER_DESC_PJUR WHERE hdJCodPessoa = 2 AND hdJDataIniPA = '2023-01-02' AND hdJNroPeriodo = 2"
+        Ambiente.NaTela(Of f77HistPerDescPJur)(Function(m) m.mnuRLegHst_012,
+            Sub(t)
+                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Confirmação"), Respondedor.Clica(""))
+                ' The legal person 2: its period 2023-2024 had 15 days left; a second rest of 5 days.
+                t.CRMATR1.CR_SetPessoa(2)
+                Ambiente.Aperta(t.CRTBAR1, "INCLUI")
+                t.txeDataIniPDesc.Text = "01/03/2024" : t.txeDataFimPDesc.Text = "05/03/2024"
+                Ambiente.Aperta(t.CRTBAR1, "SALVA")
+                Assert.Equal(1, Conta(Onde & " AND hdJDataIniPDesc = '2024-03-01' AND hdJDataFimPDesc = '2024-03-05' AND hdJSaldo = 10 AND hdJCodLotacao = '01'"))
+                Ambiente.ClicaLinha(t.grCot, 2, "2")
+                Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
+                Assert.Equal(0, Conta(Onde))
+                Assert.Equal(0, r.Pendentes)
+            End Sub, "CST0203")
     End Sub
 
     <Fact>
