@@ -90,10 +90,11 @@ Namespace CRToolBar80
             Return mStatus(pBotao - 1) = crEnumTBBotaoStatus.crTBBotaoEnabled
         End Function
 
-        ''' <summary>Runs the button's action from code, whatever its state (the screens reset themselves by a disabled or
-        ''' hidden Cancelar), but not while its own Clicado still runs.</summary>
+        ''' <summary>Presses the button from code, as a click would: not when it is hidden or disabled, nor while its own Clicado
+        ''' still runs. Cancelar is the exception: the screens press it from code to return to their idle toolbar while it is
+        ''' still off (Histórico Disciplinar after listing the person picked), so it runs whatever its state.</summary>
         Public Sub CR_ClicaBotao(ByVal pBotao As crEnumTBBotoes)
-            If pBotao <> 6 OrElse mPermiteSelecao Then Clica(pBotao - 1)
+            If (CR_BotaoAtivo(pBotao) OrElse pBotao = 5) AndAlso (pBotao <> 6 OrElse mPermiteSelecao) Then Clica(pBotao - 1)
         End Sub
 
         Private Sub Clica(ByVal i As Integer)
