@@ -188,17 +188,61 @@ Public Class RegLegaisTests
         End Try
     End Sub
 
-    ''' <summary>A person's rows in the tables a movement writes: kept aside (repoe False), or put back as they were.</summary>
-    Private Shared Sub Guarda(ByVal pessoa As Integer, ByVal repoe As Boolean)
+    ''' <summary>The persons' rows (a list: "1, 4") in the tables a movement writes: kept aside (repoe False), or put back as they were.</summary>
+    Private Shared Sub Guarda(ByVal pessoa As String, ByVal repoe As Boolean)
         For Each t In {"MATRICULA_EXTERNA mte", "PESSOA_PESS pes", "PESSOA_FUNC pfu", "PESSOA_FIS_FUNC pff", "HIST_MOVIMENTACAO hmv", "HIST_COD_GFIP hcg", "HIST_LOTACAO hlt"}
             Dim p = Split(t)
             If repoe Then
-                Ambiente.Executa("DELETE FROM " & p(0) & " WHERE " & p(1) & "CodPessoa = " & pessoa)
+                Ambiente.Executa("DELETE FROM " & p(0) & " WHERE " & p(1) & "CodPessoa IN (" & pessoa & ")")
                 Ambiente.Executa("INSERT INTO " & p(0) & " SELECT * FROM GUARDA_" & p(0))
                 Ambiente.Executa("DROP TABLE GUARDA_" & p(0))
             Else
-                Ambiente.Executa("CREATE TABLE GUARDA_" & p(0) & " AS SELECT * FROM " & p(0) & " WHERE " & p(1) & "CodPessoa = " & pessoa)
+                Ambiente.Executa("CREATE TABLE GUARDA_" & p(0) & " AS SELECT * FROM " & p(0) & " WHERE " & p(1) & "CodPessoa IN (" & pessoa & ")")
             End If
         Next
+    End Sub
+
+    ''' <summary>Movimentação Coletiva: MARIA (4), then in a second Processa of the same session JOSE (1), picked by
+    ''' Executa Seleção, move to the second branch, lotação 02, with their histories; the progress window closes.</summary>
+    <Fact>
+    Public Sub MovimentacaoColetiva_ProcessaDuasVezesComHistoricos()
+        Ambiente.AbreSessao()
+        Guarda("1, 4", False)
+        ' Executa Seleção lists the registrations of the person type's grouping (01), which the seed's leave blank.
+        Ambiente.Executa("UPDATE MATRICULA_EXTERNA SET mteCodAgrupMatr = '01' WHERE mteCodPessoa IN (1, 4)")
+        Try
+            Ambiente.NaTela(Of f76TransfColab)(Function(m) m.mnuRLegOpc_002,
+                Sub(t)
+                    Dim r = New Respondedor().Quando(Respondedor.Janela("Empresas"), Escolhe("001")).Quando(Respondedor.Janela("Filiais"), Escolhe("2")) _
+                        .Quando(Respondedor.Janela("Lotação"), Escolhe("02")).Quando(Respondedor.Janela("Tipos de Movimentação"), Escolhe(Nothing)).Quando(Respondedor.Janela("Tipos de Movimentação"), Escolhe(Nothing))
+                    For Each i As Short In {1, 2, 11, 3, 4}
+                        ' The movement types' buttons are on the tab Transferência (3).
+                        If i = 3 Then t.SSTab1.Tab = 3
+                        t.cmdPList(i).PerformClick()
+                    Next
+                    t.txeDtMovOrigem.Text = "31/08/2025" : t.txeDtMovDestino.Text = "01/09/2025"
+                    t.chkGeraHist.Value = 1
+                    For Each pessoa In {4, 1}
+                        t.cmdExecSelec.PerformClick()
+                        t.List1.Selected(Enumerable.Range(0, t.List1.ListCount).Single(Function(i) t.List1.ItemData(i) = pessoa)) = True
+                        t.opAltMatr(0).Value = True : t.opAltNroReg(0).Value = True
+                        ' Schedule, GPS and union kept (Confirmação); the expired exams' warnings go on (AVISO).
+                        For Each titulo In {"Confirmação", "Confirmação", "Confirmação", "AVISO", "AVISO"}
+                            r.Quando(Respondedor.Mensagem(titulo), Respondedor.Clica(""))
+                        Next
+                        t.cmdPrograma.PerformClick()
+                        Assert.True(r.Pendentes = 0, String.Join(", ", r.Vistos))
+                        Assert.False(CR77Lib.oProgresso.Visible, "O progresso ficou aberto")
+                        For Each onde In {"PESSOA_PESS WHERE pesCodPessoa = # AND pesNroFilial = 2", "PESSOA_FUNC WHERE pfuCodPessoa = # AND pfuCodLotacao = '02'",
+                                          "PESSOA_FIS_FUNC WHERE pffCodPessoa = # AND pffNroRegistro = #", "HIST_MOVIMENTACAO WHERE hmvCodPessoa = # AND hmvDataMovimentacao = '2025-09-01' AND hmvNroFilial = 2",
+                                          "HIST_LOTACAO WHERE hltCodPessoa = # AND hltDataEntrada = '2025-09-01' AND hltCodLotacao = '02'", "HIST_COD_GFIP WHERE hcgCodPessoa = # AND hcgDataCodigo = '2025-09-01' AND hcgNroFilial = 2"}
+                            Assert.True(Conta(Replace(onde, "#", pessoa)) = 1, onde & " (" & pessoa & ")")
+                        Next
+                    Next
+                End Sub)
+        Finally
+            Ambiente.AbreSessao()
+            Guarda("1, 4", True)
+        End Try
     End Sub
 End Class
