@@ -245,4 +245,26 @@ Public Class RegLegaisTests
             Guarda("1, 4", True)
         End Try
     End Sub
+
+    ''' <summary>Substituto Função de Confiança (CST0139): JOSE (1) holds G1 with MARIA (4) as open substitute; a past
+    ''' substitution of hers is included, saved and deleted.</summary>
+    <Fact>
+    Public Sub SubstitutoFuncaoDeConfianca_IncluiEExcluiUmaSubstituicao()
+        Const Onde = "HIST_FUNCAO_CONFIANCA WHERE CodPessoaTitular = 1 AND CodPessoaSubstituto = 4 AND DataDesignacao = '2024-06-01'"
+        Ambiente.NaTela(Of F77Substitutos)(Function(m) m.mnuRLegOpc_009,
+            Sub(t)
+                t.CRMATR1.CR_SetPessoa(1)
+                ' The open substitution's row, then Cancela, turn Inclui on.
+                Ambiente.ClicaLinha(t.gridHist, 6, "10/01/2025")
+                Ambiente.Aperta(t.CRTBAR1, "CANCELA")
+                Ambiente.Aperta(t.CRTBAR1, "INCLUI")
+                t.CRMATR2.CR_SetPessoa(4)
+                t.mskDtDesignacao.Text = "01/06/2024" : t.mskDtDispensa.Text = "31/12/2024" : t.txCodAtoDesig.Text = "PORT-02/2024"
+                Ambiente.Aperta(t.CRTBAR1, "SALVA")
+                Assert.Equal(1, Conta(Onde & " AND DataDispensa = '2024-12-31' AND CodAtoDesignacao = 'PORT-02/2024' AND CodGratificacaoTit = 'G1'"))
+                Ambiente.ClicaLinha(t.gridHist, 6, "01/06/2024")
+                Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
+                Assert.Equal(0, Conta(Onde))
+            End Sub, "CST0139")
+    End Sub
 End Class
