@@ -265,9 +265,9 @@ CRMATR1_Resposta_Error:
                             oAudit.CR_Registra("Cad. Baixada/Edita/Matricula: " & CRMATR1.CR_oMatricula & " " & CRMATR1.CR_oNomePessoa)
                         End If
 
-                        ' This clear runs with fLoading False, so the Change handlers fire while
-                        ' the fields empty.
-                        Call sLimpaTela()
+                        ' The saved record is shown again (its clear runs under fLoading), so the toolbar
+                        ' has SALVA off and the Programação Individual gets the saved working days.
+                        Call sMostraTela()
 
                         CRTBar1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.TBBotaoAtualizar)
                     End If

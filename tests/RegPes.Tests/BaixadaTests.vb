@@ -19,6 +19,41 @@ Public Class BaixadaTests
         Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Todos(x)))
     End Function
 
+    ''' <summary>Baixadas of JOSE (his seed row taken away first): INCLUI and SALVA; EDITA, Verifica takes the value
+    ''' of his city (SAO PAULO, 250), SALVA; closing the Programação Individual that SALVA opens asks nothing.
+    ''' (EXCLUI is refused by the screen's own check on BXD_BAIXADA itself, first-commit code left as it is, so SQL
+    ''' puts the seed row back.)</summary>
+    <Fact>
+    Public Sub Baixadas_IncluiEEditaComOValorDaCidade()
+        Const Onde = "BXD_BAIXADA WHERE CodPessoa = 1"
+        Ambiente.AbreSessao()
+        Ambiente.Executa("DELETE FROM " & Onde)
+        Try
+            Ambiente.NaTela(Of f77Baixada)(Function(m) m.mnuCadOpcBxd_000,
+                Sub(t)
+                    t.CRMATR1.CR_SetPessoa(1)
+                    Ambiente.Aperta(t.CRTBAR1, "INCLUI")
+                    t.MskInicBenef.Text = "02/01/2024" : t.TxIntervalo.Text = "90" : t.MskDireito.Text = "01/04/2024"
+                    t.TxCodBenef.Text = "1" : t.TxDiasUteis.Text = "5" : t.TxValor.Text = "100"
+                    Ambiente.Aperta(t.CRTBAR1, "SALVA")
+                    ' SALVA shows the saved row again and opens the Programação Individual.
+                    VBLibrary.VB6Methods.Unload6(Application.OpenForms.OfType(Of f77BaixadaDet)().Single())
+                    Assert.Equal(1, Conta(Onde & " AND Valor = 100 AND Intervalo = 90 AND TpBenef = '1' AND DATE(DtInicBenef) = '2024-01-02'"))
+                    Ambiente.Aperta(t.CRTBAR1, "EDITA")
+                    t.TxIntervalo.Text = "60" : t.TxValor.Text = ""
+                    t.CmdVerifica.PerformClick()
+                    Assert.Equal("250,00", t.TxValor.Text)
+                    Ambiente.Aperta(t.CRTBAR1, "SALVA")
+                    VBLibrary.VB6Methods.Unload6(Application.OpenForms.OfType(Of f77BaixadaDet)().Single())
+                    Assert.Equal(1, Conta(Onde & " AND Intervalo = 60 AND Valor = 250"))
+                End Sub)
+        Finally
+            Ambiente.AbreSessao()
+            Ambiente.Executa("DELETE FROM " & Onde)
+            Ambiente.Executa("INSERT INTO BXD_BAIXADA (CodPessoa, Baixadas, DiasUteis, DtInicBenef, DtInicDireito, Intervalo, TpBenef, Valor) VALUES (1, 1, 5, '2024-01-02', '2024-04-01', 90, '1', 250)")
+        End Try
+    End Sub
+
     ''' <summary>Histórico of JOSE: a period typed in and saved lands in BXD_HIST_BAIXADA and shows in the grid;
     ''' picked there, EXCLUI takes it away.</summary>
     <Fact>
