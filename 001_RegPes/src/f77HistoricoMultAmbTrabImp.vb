@@ -8,22 +8,4 @@ Friend Class f77HistoricoMultAmbTrabImp
         mTitulo = "Histórico de Multiambientes de Trabalho"
         mCampoData = "{HIST_MULT_AMB_TRAB.HistDtInicio}"
     End Sub
-
-    Public WriteOnly Property CR_CodPessoa() As Integer
-        Set(ByVal value As Integer)
-            mNroMatr = IIf(value > 0, CR77Lib.oModObj.CR_fGetMatrExterna(value), 0)
-        End Set
-    End Property
-
-    Public WriteOnly Property CR_NroFilial() As Short
-        Set(ByVal value As Short)
-            mNroFilial = value
-        End Set
-    End Property
-
-    Public WriteOnly Property CR_CodAgrupamento() As String
-        Set(ByVal value As String)
-            mCodAgrupMatr = value
-        End Set
-    End Property
 End Class

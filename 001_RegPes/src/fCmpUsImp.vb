@@ -23,12 +23,6 @@ Friend Class fCmpUsImp
         End Set
     End Property
 
-    Public WriteOnly Property CR_NroFilial() As Short
-        Set(ByVal value As Short)
-            mNroFilial = value
-        End Set
-    End Property
-
     Public WriteOnly Property CR_Candidato() As Short
         Set(ByVal value As Short)
             mCandidato = value

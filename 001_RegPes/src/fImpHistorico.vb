@@ -23,6 +23,25 @@ Partial Friend Class fImpHistorico
     Protected mCandidato As Short
     Protected mSeleExtra As String = ""
 
+    ''' <summary>The worker (registration of CR_CodPessoa), branch and grouping a history screen hands over before Show.</summary>
+    Public WriteOnly Property CR_CodPessoa() As Integer
+        Set(ByVal value As Integer)
+            mNroMatr = IIf(value > 0, CR77Lib.oModObj.CR_fGetMatrExterna(value), 0)
+        End Set
+    End Property
+
+    Public WriteOnly Property CR_NroFilial() As Short
+        Set(ByVal value As Short)
+            mNroFilial = value
+        End Set
+    End Property
+
+    Public WriteOnly Property CR_CodAgrupamento() As String
+        Set(ByVal value As String)
+            mCodAgrupMatr = value
+        End Set
+    End Property
+
     ''' <summary>Copies the worker chosen on the history screen into mNroMatr etc. before the options are set.</summary>
     Protected Overridable Sub sLeColaborador()
     End Sub
