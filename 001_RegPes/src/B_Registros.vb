@@ -1,7 +1,7 @@
 ''' <summary>
-''' Values for parameterised SQL (dates, numbers) and the grid filling, shared by the
-''' record and history screens that have no data class of their own (f76HorarioGrupo,
-''' f76HorarioCadastro, f76HistoricoAfastamentosNv, f76CadDependentes, ...).
+''' Values for parameterised SQL (dates, numbers), the grid filling and the steps their forms share
+''' (opening, worker selector, grid clicks, edit frame, printing), for the record and history screens
+''' (f76HorarioGrupo, f76HorarioCadastro, f76HistoricoAfastamentosNv, f76CadDependentes, ...).
 ''' </summary>
 Module B_Registros
 
@@ -62,5 +62,60 @@ Module B_Registros
         pRs.Close()
         Return iLin - 1
     End Function
+
+    ''' <summary>What a record or history screen's Load sets first: icon, place, toolbar title and its report's preview title.</summary>
+    Public Sub sAbreTela(ByVal pForm As VBLibrary.VB6Form, ByVal pBarra As CRToolBar80.CRTBAR, Optional ByVal pReport As CRRelMgr80.CRGerenciadorRelatorios = Nothing)
+        pForm.Icon = CR77LibView.FMDI.Icon
+        pForm.Top = 45
+        pForm.Left = 45
+        pBarra.CR_MostraTitulo(CR77LibLogin.HSIS.MostraTituloTBar)
+        If pReport IsNot Nothing Then Call CR77LibRelats.CR_s77SetRPreviewDim(pReport, pForm.Caption)
+    End Sub
+
+    ''' <summary>Starts a history screen's worker selector on the active staff; False when it can't.</summary>
+    Public Function fIniciaMATRIC(ByVal pMatr As CRSelMat80.CRMATR) As Boolean
+        With MATRIC
+            .Cadastro = crTFAtivos
+            .Pessoa = crTPColaborador
+            .Situacao = crSitNaoDefinido
+            .Candidato = 0
+            .PermiteSelecao = True
+        End With
+        Return CR_fStartMATRIC(pMatr)
+    End Function
+
+    ''' <summary>A click on a record screen's grid: on the blank row the toolbar cancels and it gives True.</summary>
+    Public Function fLinhaVazia(ByVal pGrid As VBLibrary.VB6MSFlexGrid, ByVal pBarra As CRToolBar80.CRTBAR) As Boolean
+        If Trim(pGrid.TextMatrix(pGrid.Row, 0)) <> "" Then Return False
+        pBarra.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
+        Return True
+    End Function
+
+    ''' <summary>A double click on a record screen's grid, after its click: a row with data is edited.</summary>
+    Public Sub sEditaLinha(ByVal pGrid As VBLibrary.VB6MSFlexGrid, ByVal pBarra As CRToolBar80.CRTBAR)
+        If Trim(pGrid.TextMatrix(pGrid.Row, 0)) <> "" Then pBarra.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBEdita)
+    End Sub
+
+    ''' <summary>
+    ''' Opens a record screen's edit frame for pModo (1 Inclusão, 0 Edição) or, with pModo -1, closes it;
+    ''' the grid and the worker selector (pMatr, on the history screens) wait while it is open.
+    ''' </summary>
+    Public Sub sMostraEdicao(ByVal pFrame As VBLibrary.VB6Frame, ByVal pGrid As VBLibrary.VB6MSFlexGrid, ByVal pModo As Short, Optional ByVal pMatr As CRSelMat80.CRMATR = Nothing)
+        If pModo >= 0 Then pFrame.Text = IIf(pModo = 1, "Inclusão", "Edição")
+        pFrame.Visible = (pModo >= 0)
+        pGrid.Enabled = (pModo < 0)
+        If pMatr IsNot Nothing Then pMatr.CR_iBloqueado = (pModo >= 0)
+    End Sub
+
+    ''' <summary>A record or history screen's IMPRIME: with the print privilege pPriv, pRelatorio for the records of pSelecao (the caller resets the pointer).</summary>
+    Public Sub sImprimeRegistros(ByVal pForm As VBLibrary.VB6Form, ByVal pReport As CRRelMgr80.CRGerenciadorRelatorios, ByVal pPriv As String, ByVal pSelecao As String, ByVal pRelatorio As String)
+        If Not CR77Lib.CR_f76ChecaUsrPriv(pPriv, CRSegMgr80.crEnumPrivilegios.Impressao, 0) Then Exit Sub
+        pForm.MousePointer = VBRUN.MousePointerConstants.vbHourglass
+        pReport.LogOnServer(CR77Lib.CR_oRegConexao.FonteDados, CR77Lib.CR_oRegConexao.UserID, CR77Lib.CR_oRegConexao.UserPWD)
+        pReport.SelectionFormula = pSelecao
+        pReport.SetFormula("NomEmpr = '" & CR77LibLogin.HSIS.NomeEmpresa & "'", 1)
+        pReport.ReportFileName = CR77Lib.CR_f76MontaNomeExterno(pRelatorio, False, 0)
+        If Not pReport.Action(1) Then CR77Lib.oErr.CR_ExibeErros(pReport.CodErro, pReport.MsgErro, vbCritical, "Impressão", 0)
+    End Sub
 
 End Module

@@ -16,26 +16,14 @@ Partial Friend Class f76HistoricoAfastamentosNv
 
     Private Sub Form_Load() Handles MyBase.Load
         CR77Lib.setaHelpContextID(Me)
-        Me.Icon = CR77LibView.FMDI.Icon
-        Me.Top = 45
-        Me.Left = 45
+        sAbreTela(Me, CRTBAR1, Report1)
         lsUsrPrivInd = A_ADM.A_Priv.RLAfast
-        Report1 = New CRRelMgr80.CRGerenciadorRelatorios
-        Call CR77LibRelats.CR_s77SetRPreviewDim(Report1, Me.Caption)
-        CRTBAR1.CR_MostraTitulo(CR77LibLogin.HSIS.MostraTituloTBar)
         CRTBAR1.CR_SetBarra("2222202")
         PL1.DBClasse = CR77LibLogin.HSIS.BDClasse
         PL1.DBConexao = CR77LibLogin.HSIS.BDConexao
         sPreparaGrid(grCot, {"Tipo", "Denominação", "Início", "Retorno", "Motivo", "Observação"}, {600, 3000, 1100, 1100, 800, 3600})
         A_ADM.P_hafCodPessoa = -1
-        With MATRIC
-            .Cadastro = crTFAtivos
-            .Pessoa = crTPColaborador
-            .Situacao = crSitNaoDefinido
-            .Candidato = 0
-            .PermiteSelecao = True
-        End With
-        If CR_fStartMATRIC(CRMATR1) = False Then VB6Methods.Unload6(Me)
+        If fIniciaMATRIC(CRMATR1) = False Then VB6Methods.Unload6(Me)
     End Sub
 
     Private Sub CRMATR1_Erro(ByVal CodErro As Integer, ByVal Descricao As String, ByVal Onde As String, ByVal Tipo As Short) Handles CRMATR1.Erro
@@ -66,18 +54,15 @@ Partial Friend Class f76HistoricoAfastamentosNv
     End Sub
 
     Private Sub grCot_Click() Handles grCot.Click
-        If Trim(grCot.TextMatrix(grCot.Row, 0)) = "" Then
-            CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
-        Else
-            A_ADM.P_hafCodStr1 = grCot.TextMatrix(grCot.Row, 0)
-            A_ADM.P_hafData = grCot.TextMatrix(grCot.Row, 2)
-            CRTBAR1.CR_SetBarra("1112101")
-        End If
+        If fLinhaVazia(grCot, CRTBAR1) Then Exit Sub
+        A_ADM.P_hafCodStr1 = grCot.TextMatrix(grCot.Row, 0)
+        A_ADM.P_hafData = grCot.TextMatrix(grCot.Row, 2)
+        CRTBAR1.CR_SetBarra("1112101")
     End Sub
 
     Private Sub grCot_DblClick() Handles grCot.DblClick
         grCot_Click()
-        If Trim(grCot.TextMatrix(grCot.Row, 0)) <> "" Then CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBEdita)
+        sEditaLinha(grCot, CRTBAR1)
     End Sub
 
     Private Sub cmdPLst_Click(ByRef Index As Short)
@@ -142,10 +127,7 @@ Partial Friend Class f76HistoricoAfastamentosNv
                     End If
                     rs.Close()
                 End If
-                frEdicao.Text = IIf(liModoEdicao = 1, "Inclusão", "Edição")
-                frEdicao.Visible = True
-                grCot.Enabled = False
-                CRMATR1.CR_iBloqueado = True
+                sMostraEdicao(frEdicao, grCot, liModoEdicao, CRMATR1)
                 CRTBAR1.CR_SetBarra("2221101")
             Case "EXCLUI"
                 If Not CR77Lib.CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.Exclusao, 0) Then Exit Sub
@@ -192,19 +174,11 @@ Partial Friend Class f76HistoricoAfastamentosNv
                 CR77Lib.oAudit.CR_Registra("Hist. Afastamentos/" & IIf(liModoEdicao = 1, "Inclui", "Edita") & "/Matr.: " & A_ADM.P_hafMatricula & " - " & txeDataInicio.FormattedText)
                 CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
             Case "CANCELA"
-                frEdicao.Visible = False
-                grCot.Enabled = True
-                CRMATR1.CR_iBloqueado = False
+                sMostraEdicao(frEdicao, grCot, -1, CRMATR1)
                 liModoEdicao = 0
                 If A_ADM.P_hafCodPessoa > 0 Then sMostraGrid()
             Case "IMPRIME"
-                If Not CR77Lib.CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.Impressao, 0) Then Exit Sub
-                MousePointer = VBRUN.MousePointerConstants.vbHourglass
-                Report1.LogOnServer(CR77Lib.CR_oRegConexao.FonteDados, CR77Lib.CR_oRegConexao.UserID, CR77Lib.CR_oRegConexao.UserPWD)
-                Report1.SelectionFormula = "{HIST_AFASTAMENTO.hafCodPessoa} = " & A_ADM.P_hafCodPessoa
-                Report1.SetFormula("NomEmpr = '" & CR77LibLogin.HSIS.NomeEmpresa & "'", 1)
-                Report1.ReportFileName = CR77Lib.CR_f76MontaNomeExterno("rahsaf", False, 0)
-                If Not Report1.Action(1) Then CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, vbCritical, "Impressão", 0)
+                sImprimeRegistros(Me, Report1, lsUsrPrivInd, "{HIST_AFASTAMENTO.hafCodPessoa} = " & A_ADM.P_hafCodPessoa, "rahsaf")
         End Select
 Fim:
         MousePointer = VBRUN.MousePointerConstants.vbDefault

@@ -27,24 +27,12 @@ Partial Friend Class f76HistoricoCodGfip
     Public Property Privilegios() As String = ""
 
     Private Sub Form_Load() Handles MyBase.Load
-        Me.Icon = CR77LibView.FMDI.Icon
-        Me.Top = 45
-        Me.Left = 45
-        CRTBAR1.CR_MostraTitulo(CR77LibLogin.HSIS.MostraTituloTBar)
+        sAbreTela(Me, CRTBAR1, Report1)
         CRTBAR1.CR_SetBarra("2222202")
-        Report1 = New CRRelMgr80.CRGerenciadorRelatorios
-        Call CR77LibRelats.CR_s77SetRPreviewDim(Report1, Me.Caption)
         oHstGfip.BD = CR77LibLogin.HSIS.BDConexao
         oHstGfip.TipoBanco = CR77LibLogin.HSIS.BDClasse
         sPreparaGrid(grCot, {"Data", "Categoria", "Classe Contrib.", "Ocorrência", "Categ. eSocial", "Grau Exp."}, {1200, 900, 1200, 1000, 1200, 900})
-        With MATRIC
-            .Cadastro = crTFAtivos
-            .Pessoa = crTPColaborador
-            .Situacao = crSitNaoDefinido
-            .Candidato = 0
-            .PermiteSelecao = True
-        End With
-        If CR_fStartMATRIC(CRMATR1) = False Then VB6Methods.Unload6(Me)
+        If fIniciaMATRIC(CRMATR1) = False Then VB6Methods.Unload6(Me)
     End Sub
 
     Private Sub CRMATR1_Erro(ByVal CodErro As Integer, ByVal Descricao As String, ByVal Onde As String, ByVal Tipo As Short) Handles CRMATR1.Erro
@@ -91,17 +79,14 @@ Partial Friend Class f76HistoricoCodGfip
     End Sub
 
     Private Sub grCot_Click() Handles grCot.Click
-        If Trim(grCot.TextMatrix(grCot.Row, 0)) = "" Then
-            CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
-        Else
-            A_ADM.P_hdcData = grCot.TextMatrix(grCot.Row, 0)
-            CRTBAR1.CR_SetBarra("1112101")
-        End If
+        If fLinhaVazia(grCot, CRTBAR1) Then Exit Sub
+        A_ADM.P_hdcData = grCot.TextMatrix(grCot.Row, 0)
+        CRTBAR1.CR_SetBarra("1112101")
     End Sub
 
     Private Sub grCot_DblClick() Handles grCot.DblClick
         grCot_Click()
-        If Trim(grCot.TextMatrix(grCot.Row, 0)) <> "" Then CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBEdita)
+        sEditaLinha(grCot, CRTBAR1)
     End Sub
 
     Private Sub CRTBAR1_Clicado(ByVal Button As VB6Button) Handles CRTBAR1.Clicado
@@ -130,10 +115,7 @@ Partial Friend Class f76HistoricoCodGfip
                     End With
                 End If
                 txeData.Enabled = (liModoEdicao = 1)
-                frEdicao.Text = IIf(liModoEdicao = 1, "Inclusão", "Edição")
-                frEdicao.Visible = True
-                grCot.Enabled = False
-                CRMATR1.CR_iBloqueado = True
+                sMostraEdicao(frEdicao, grCot, liModoEdicao, CRMATR1)
                 CRTBAR1.CR_SetBarra("2221101")
             Case "EXCLUI"
                 If Not CR77Lib.CR_f76ChecaUsrPriv(Privilegios, CRSegMgr80.crEnumPrivilegios.Exclusao, 0) Then Exit Sub
@@ -179,19 +161,11 @@ Partial Friend Class f76HistoricoCodGfip
                     End If
                 End With
             Case "CANCELA"
-                frEdicao.Visible = False
-                grCot.Enabled = True
-                CRMATR1.CR_iBloqueado = False
+                sMostraEdicao(frEdicao, grCot, -1, CRMATR1)
                 liModoEdicao = 0
                 If lCodPessoa > 0 Then sMostraGrid()
             Case "IMPRIME"
-                If Not CR77Lib.CR_f76ChecaUsrPriv(Privilegios, CRSegMgr80.crEnumPrivilegios.Impressao, 0) Then Exit Sub
-                MousePointer = VBRUN.MousePointerConstants.vbHourglass
-                Report1.LogOnServer(CR77Lib.CR_oRegConexao.FonteDados, CR77Lib.CR_oRegConexao.UserID, CR77Lib.CR_oRegConexao.UserPWD)
-                Report1.SelectionFormula = "{HIST_COD_GFIP.hcgCodPessoa} = " & lCodPessoa
-                Report1.SetFormula("NomEmpr = '" & CR77LibLogin.HSIS.NomeEmpresa & "'", 1)
-                Report1.ReportFileName = CR77Lib.CR_f76MontaNomeExterno("rahsgf", False, 0)
-                If Not Report1.Action(1) Then CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, vbCritical, "Impressão", 0)
+                sImprimeRegistros(Me, Report1, Privilegios, "{HIST_COD_GFIP.hcgCodPessoa} = " & lCodPessoa, "rahsgf")
         End Select
 Fim:
         MousePointer = VBRUN.MousePointerConstants.vbDefault

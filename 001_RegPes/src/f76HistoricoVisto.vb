@@ -14,23 +14,13 @@ Partial Friend Class f76HistoricoVisto
 
     Private Sub Form_Load() Handles MyBase.Load
         CR77Lib.setaHelpContextID(Me)
-        Me.Icon = CR77LibView.FMDI.Icon
-        Me.Top = 45
-        Me.Left = 45
-        CRTBAR1.CR_MostraTitulo(CR77LibLogin.HSIS.MostraTituloTBar)
+        sAbreTela(Me, CRTBAR1)
         CRTBAR1.CR_SetBarra("2222200")
         oVisto.BDConexao = CR77LibLogin.HSIS.BDConexao
         oVisto.BDClasse = CR77LibLogin.HSIS.BDClasse
         sPreparaGrid(grCot, {"Vencimento", "Tipo", "Número do Visto"}, {1300, 1500, 3000})
         A_ADM.P_ohsCodPessoa = -1
-        With MATRIC
-            .Cadastro = crTFAtivos
-            .Pessoa = crTPColaborador
-            .Situacao = crSitNaoDefinido
-            .Candidato = 0
-            .PermiteSelecao = True
-        End With
-        If CR_fStartMATRIC(CRMATR1) = False Then VB6Methods.Unload6(Me)
+        If fIniciaMATRIC(CRMATR1) = False Then VB6Methods.Unload6(Me)
     End Sub
 
     Private Sub CRMATR1_Erro(ByVal CodErro As Integer, ByVal Descricao As String, ByVal Onde As String, ByVal Tipo As Short) Handles CRMATR1.Erro
@@ -73,18 +63,15 @@ Partial Friend Class f76HistoricoVisto
     End Sub
 
     Private Sub grCot_Click() Handles grCot.Click
-        If Trim(grCot.TextMatrix(grCot.Row, 0)) = "" Then
-            CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
-        Else
-            A_ADM.P_ohsDataCodigo = grCot.TextMatrix(grCot.Row, 0)
-            A_ADM.P_ohsTpVisto = IIf(grCot.TextMatrix(grCot.Row, 1) = "Permanente", 1, 2)
-            CRTBAR1.CR_SetBarra("1112100")
-        End If
+        If fLinhaVazia(grCot, CRTBAR1) Then Exit Sub
+        A_ADM.P_ohsDataCodigo = grCot.TextMatrix(grCot.Row, 0)
+        A_ADM.P_ohsTpVisto = IIf(grCot.TextMatrix(grCot.Row, 1) = "Permanente", 1, 2)
+        CRTBAR1.CR_SetBarra("1112100")
     End Sub
 
     Private Sub grCot_DblClick() Handles grCot.DblClick
         grCot_Click()
-        If Trim(grCot.TextMatrix(grCot.Row, 0)) <> "" Then CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBEdita)
+        sEditaLinha(grCot, CRTBAR1)
     End Sub
 
     Private Sub CRTBAR1_Clicado(ByVal Button As VB6Button) Handles CRTBAR1.Clicado
@@ -106,10 +93,7 @@ Partial Friend Class f76HistoricoVisto
                 End If
                 ' The expiry and type are the visa's key.
                 txeVencto.Enabled = (liModoEdicao = 1)
-                frEdicao.Text = IIf(liModoEdicao = 1, "Inclusão", "Edição")
-                frEdicao.Visible = True
-                grCot.Enabled = False
-                CRMATR1.CR_iBloqueado = True
+                sMostraEdicao(frEdicao, grCot, liModoEdicao, CRMATR1)
                 CRTBAR1.CR_SetBarra("2221100")
             Case "EXCLUI"
                 If CR77Lib.oErr.CR_ExibeErros(12, "", vbQuestion + vbYesNo + vbDefaultButton2, "Confirmação", 1) = vbNo Then Exit Sub
@@ -147,9 +131,7 @@ Partial Friend Class f76HistoricoVisto
                     End If
                 End With
             Case "CANCELA"
-                frEdicao.Visible = False
-                grCot.Enabled = True
-                CRMATR1.CR_iBloqueado = False
+                sMostraEdicao(frEdicao, grCot, -1, CRMATR1)
                 liModoEdicao = 0
                 If A_ADM.P_ohsCodPessoa > 0 Then sMostraGrid()
         End Select
