@@ -16,13 +16,8 @@ Partial Friend Class f76HorarioCadastro
 
     Private Sub Form_Load() Handles MyBase.Load
         CR77Lib.setaHelpContextID(Me)
-        Me.Icon = CR77LibView.FMDI.Icon
-        Me.Top = 45
-        Me.Left = 45
+        sAbreTela(Me, CRTBAR1, Report1)
         lsUsrPrivInd = A_ADM.A_Priv.CadHorario
-        Report1 = New CRRelMgr80.CRGerenciadorRelatorios
-        Call CR77LibRelats.CR_s77SetRPreviewDim(Report1, Me.Caption)
-        CRTBAR1.CR_MostraTitulo(CR77LibLogin.HSIS.MostraTituloTBar)
         sPreparaGrid(grCot, {"Código", "Descrição", "Grupo", "C.H. Semanal", "C.H. Mensal", "Habilitado"}, {1000, 3000, 900, 1100, 1100, 900})
         sMostraGrid()
     End Sub
@@ -34,17 +29,14 @@ Partial Friend Class f76HorarioCadastro
     End Sub
 
     Private Sub grCot_Click() Handles grCot.Click
-        If Trim(grCot.TextMatrix(grCot.Row, 0)) = "" Then
-            CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
-        Else
-            A_ADM.P_horCodHorario = grCot.TextMatrix(grCot.Row, 0)
-            CRTBAR1.CR_SetBarra("1112101")
-        End If
+        If fLinhaVazia(grCot, CRTBAR1) Then Exit Sub
+        A_ADM.P_horCodHorario = grCot.TextMatrix(grCot.Row, 0)
+        CRTBAR1.CR_SetBarra("1112101")
     End Sub
 
     Private Sub grCot_DblClick() Handles grCot.DblClick
         grCot_Click()
-        If Trim(grCot.TextMatrix(grCot.Row, 0)) <> "" Then CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBEdita)
+        sEditaLinha(grCot, CRTBAR1)
     End Sub
 
     ''' <summary>"0800" (hhmm) as minutes of the day; blank: -1.</summary>
@@ -115,9 +107,7 @@ Partial Friend Class f76HorarioCadastro
                     rs.Close()
                 End If
                 txCodHorario.Enabled = (liModoEdicao = 1)
-                frEdicao.Text = IIf(liModoEdicao = 1, "Inclusão", "Edição")
-                frEdicao.Visible = True
-                grCot.Enabled = False
+                sMostraEdicao(frEdicao, grCot, liModoEdicao)
                 CRTBAR1.CR_SetBarra("2221101")
             Case "EXCLUI"
                 If Not CR77Lib.CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.Exclusao, 0) Then Exit Sub
@@ -177,18 +167,11 @@ Partial Friend Class f76HorarioCadastro
                 CR77Lib.oAudit.CR_Registra("Horários/" & IIf(liModoEdicao = 1, "Inclui", "Edita") & "/Horário: " & A_ADM.P_horCodHorario)
                 CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
             Case "CANCELA"
-                frEdicao.Visible = False
-                grCot.Enabled = True
+                sMostraEdicao(frEdicao, grCot, -1)
                 liModoEdicao = 0
                 sMostraGrid()
             Case "IMPRIME"
-                If Not CR77Lib.CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.Impressao, 0) Then Exit Sub
-                MousePointer = VBRUN.MousePointerConstants.vbHourglass
-                Report1.LogOnServer(CR77Lib.CR_oRegConexao.FonteDados, CR77Lib.CR_oRegConexao.UserID, CR77Lib.CR_oRegConexao.UserPWD)
-                Report1.SelectionFormula = "{RGL_HORARIO.CodEmpresa} = '" & CR77Lib.P_EmpHorar & "'"
-                Report1.SetFormula("NomEmpr = '" & CR77LibLogin.HSIS.NomeEmpresa & "'", 1)
-                Report1.ReportFileName = CR77Lib.CR_f76MontaNomeExterno("racdhr", False, 0)
-                If Not Report1.Action(1) Then CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, vbCritical, "Impressão", 0)
+                sImprimeRegistros(Me, Report1, lsUsrPrivInd, "{RGL_HORARIO.CodEmpresa} = '" & CR77Lib.P_EmpHorar & "'", "racdhr")
         End Select
 Fim:
         MousePointer = VBRUN.MousePointerConstants.vbDefault
