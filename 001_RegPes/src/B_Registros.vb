@@ -118,4 +118,11 @@ Module B_Registros
         If Not pReport.Action(1) Then CR77Lib.oErr.CR_ExibeErros(pReport.CodErro, pReport.MsgErro, vbCritical, "Impressão", 0)
     End Sub
 
+    ''' <summary>True, after pMensagem, when the COUNT(*) of pSql (values pValores) finds records: the one being saved is already there or overlaps.</summary>
+    Public Function fJaExiste(ByVal pMensagem As String, ByVal pSql As String, ByVal ParamArray pValores() As Object) As Boolean
+        Dim rs As ADODB.Recordset = CR77Lib.CR_fConsulta(pSql, pValores)
+        If rs.Fields(0).Value > 0 Then VB6Methods.MsgBox6(pMensagem, MsgBoxStyle.Critical, "Crítica")
+        Return rs.Fields(0).Value > 0
+    End Function
+
 End Module

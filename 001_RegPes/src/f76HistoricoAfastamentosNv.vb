@@ -153,14 +153,10 @@ Partial Friend Class f76HistoricoAfastamentosNv
                     Exit Sub
                 End If
                 ' No other leave of the worker (an open one runs on) may share a day with this one.
-                Dim rsSobre As ADODB.Recordset = CR77Lib.CR_fConsulta("SELECT COUNT(*) FROM HIST_AFASTAMENTO WHERE hafCodPessoa = ?" &
+                If fJaExiste("Período sobreposto a outro afastamento do colaborador!", "SELECT COUNT(*) FROM HIST_AFASTAMENTO WHERE hafCodPessoa = ?" &
                     " AND NOT (hafDataInicioAfast = ? AND hafTipoAfastamento = ? AND ? = 0)" &
                     " AND hafDataInicioAfast <= COALESCE(?, '9999-12-31') AND (hafDataRetorno IS NULL OR hafDataRetorno >= ?)",
-                    A_ADM.P_hafCodPessoa, fDataSql(A_ADM.P_hafData), A_ADM.P_hafCodStr1, liModoEdicao, dRetorno, dInicio)
-                If rsSobre.Fields(0).Value > 0 Then
-                    VB6Methods.MsgBox6("Período sobreposto a outro afastamento do colaborador!", MsgBoxStyle.Critical, "Crítica")
-                    Exit Sub
-                End If
+                    A_ADM.P_hafCodPessoa, fDataSql(A_ADM.P_hafData), A_ADM.P_hafCodStr1, liModoEdicao, dRetorno, dInicio) Then Exit Sub
                 If liModoEdicao = 0 Then
                     CR77Lib.CR_fConsulta("DELETE FROM HIST_AFASTAMENTO WHERE hafCodPessoa = ? AND hafDataInicioAfast = ? AND hafTipoAfastamento = ?", A_ADM.P_hafCodPessoa, fDataSql(A_ADM.P_hafData), A_ADM.P_hafCodStr1)
                 End If

@@ -143,13 +143,7 @@ Partial Friend Class f76HorarioCadastro
                     vHoras(d) = If(chkDescanso(d).Value = 0, (fIntervalo(vMin(0), vMin(1)) + fIntervalo(vMin(2), vMin(3))) / 60.0, 0)
                     nSemanal = nSemanal + vHoras(d)
                 Next d
-                If liModoEdicao = 1 Then
-                    rs = CR77Lib.CR_fConsulta("SELECT COUNT(*) FROM RGL_HORARIO WHERE CodEmpresa = ? AND CodHorario = ?", CR77Lib.P_EmpHorar, Trim(txCodHorario.Text))
-                    If rs.Fields(0).Value > 0 Then
-                        VB6Methods.MsgBox6("Horário já cadastrado!", MsgBoxStyle.Critical, "Crítica")
-                        Exit Sub
-                    End If
-                End If
+                If liModoEdicao = 1 AndAlso fJaExiste("Horário já cadastrado!", "SELECT COUNT(*) FROM RGL_HORARIO WHERE CodEmpresa = ? AND CodHorario = ?", CR77Lib.P_EmpHorar, Trim(txCodHorario.Text)) Then Exit Sub
                 Me.MousePointer = VBRUN.MousePointerConstants.vbHourglass
                 A_ADM.P_horCodHorario = Trim(txCodHorario.Text)
                 CR77Lib.CR_fConsulta("DELETE FROM RGL_HORARIO WHERE CodEmpresa = ? AND CodHorario = ?", CR77Lib.P_EmpHorar, A_ADM.P_horCodHorario)

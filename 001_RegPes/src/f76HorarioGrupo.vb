@@ -91,11 +91,7 @@ Partial Friend Class f76HorarioGrupo
                     Exit Sub
                 End If
                 If liModoEdicao = 1 Then
-                    rs = CR77Lib.CR_fConsulta("SELECT COUNT(*) FROM RGL_GRUPO_HORARIO WHERE CodEmpresa = ? AND CodGrupo = ?", CR77Lib.P_EmpHorar, Trim(txCodGrupo.Text))
-                    If rs.Fields(0).Value > 0 Then
-                        VB6Methods.MsgBox6("Grupo de horários já cadastrado!", MsgBoxStyle.Critical, "Crítica")
-                        Exit Sub
-                    End If
+                    If fJaExiste("Grupo de horários já cadastrado!", "SELECT COUNT(*) FROM RGL_GRUPO_HORARIO WHERE CodEmpresa = ? AND CodGrupo = ?", CR77Lib.P_EmpHorar, Trim(txCodGrupo.Text)) Then Exit Sub
                     CR77Lib.CR_fConsulta("INSERT INTO RGL_GRUPO_HORARIO (CodEmpresa, CodGrupo, Descricao, HorasDiaPadrao) VALUES (?, ?, ?, ?)", CR77Lib.P_EmpHorar, Trim(txCodGrupo.Text), Trim(txDescricao.Text), fNumero(txHorasDia.Text))
                 Else
                     CR77Lib.CR_fConsulta("UPDATE RGL_GRUPO_HORARIO SET Descricao = ?, HorasDiaPadrao = ? WHERE CodEmpresa = ? AND CodGrupo = ?", Trim(txDescricao.Text), fNumero(txHorasDia.Text), CR77Lib.P_EmpHorar, Trim(txCodGrupo.Text))
