@@ -1,8 +1,7 @@
-' Stand-in for the VB6 compatibility library's Shape (VBLibrary can't be had): a rectangle drawn on its container.
+' Stand-in for the VB6 compatibility library's Shape (VBLibrary can't be had): a rectangle drawn on its container, placed in twips as every VB6Control.
 Namespace VBLibrary
     Public Class VB6Shape
-        Inherits Control
-        Implements System.ComponentModel.ISupportInitialize
+        Inherits VB6Control
 
         Private mContainer As Control
 
@@ -28,56 +27,15 @@ Namespace VBLibrary
             End Set
         End Property
 
-        ' VB6 places a shape in twips.
-        Public Shadows Property Left() As Single
-            Get
-                Return VB6Support.PixelsToTwips(MyBase.Left)
-            End Get
-            Set(ByVal value As Single)
-                MyBase.Left = VB6Support.TwipsToPixels(value)
-            End Set
-        End Property
-
-        Public Shadows Property Top() As Single
-            Get
-                Return VB6Support.PixelsToTwips(MyBase.Top)
-            End Get
-            Set(ByVal value As Single)
-                MyBase.Top = VB6Support.TwipsToPixels(value)
-            End Set
-        End Property
-
-        Public Shadows Property Width() As Single
-            Get
-                Return VB6Support.PixelsToTwips(MyBase.Width)
-            End Get
-            Set(ByVal value As Single)
-                MyBase.Width = VB6Support.TwipsToPixels(value)
-            End Set
-        End Property
-
-        Public Shadows Property Height() As Single
-            Get
-                Return VB6Support.PixelsToTwips(MyBase.Height)
-            End Get
-            Set(ByVal value As Single)
-                MyBase.Height = VB6Support.TwipsToPixels(value)
-            End Set
-        End Property
-
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
             MyBase.OnPaint(e)
             Using pen As New Pen(ForeColor)
-                e.Graphics.DrawRectangle(pen, 0, 0, MyBase.Width - 1, MyBase.Height - 1)
+                e.Graphics.DrawRectangle(pen, 0, 0, Size.Width - 1, Size.Height - 1)
             End Using
         End Sub
 
-        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
-            SuspendLayout()
-        End Sub
-
-        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
-            ResumeLayout(False)
+        Public Overrides Sub EndInit()
+            MyBase.EndInit()
             SendToBack()
         End Sub
     End Class
