@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Values for parameterised SQL (dates, numbers), the grid filling and the steps their forms share
-''' (opening, worker selector, grid clicks, edit frame, printing), for the record and history screens
+''' (opening, worker selector, picklists, grid clicks, edit frame, printing), for the record and history screens
 ''' (f76HorarioGrupo, f76HorarioCadastro, f76HistoricoAfastamentosNv, f76CadDependentes, ...).
 ''' </summary>
 Module B_Registros
@@ -72,10 +72,10 @@ Module B_Registros
         If pReport IsNot Nothing Then Call CR77LibRelats.CR_s77SetRPreviewDim(pReport, pForm.Caption)
     End Sub
 
-    ''' <summary>Starts a history screen's worker selector on the active staff; False when it can't.</summary>
-    Public Function fIniciaMATRIC(ByVal pMatr As CRSelMat80.CRMATR) As Boolean
+    ''' <summary>Starts a history screen's worker selector on the active staff (or pCadastro); False when it can't.</summary>
+    Public Function fIniciaMATRIC(ByVal pMatr As CRSelMat80.CRMATR, Optional ByVal pCadastro As CRSelMat80.crEnumTipoCadastro = crTFAtivos) As Boolean
         With MATRIC
-            .Cadastro = crTFAtivos
+            .Cadastro = pCadastro
             .Pessoa = crTPColaborador
             .Situacao = crSitNaoDefinido
             .Candidato = 0
@@ -83,6 +83,41 @@ Module B_Registros
         End With
         Return CR_fStartMATRIC(pMatr)
     End Function
+
+    ''' <summary>The worker selector chose no one on a history screen: the grid is emptied, the toolbar set to pSetBarra and the selector started again.</summary>
+    Public Sub sReiniciaMATRIC(ByVal pMatr As CRSelMat80.CRMATR, ByVal pGrid As VBLibrary.VB6MSFlexGrid, ByVal pBarra As CRToolBar80.CRTBAR, ByVal pSetBarra As String)
+        pGrid.Rows = 1
+        pGrid.Rows = 2
+        pBarra.CR_SetBarra(pSetBarra)
+        MATRIC.Candidato = 0
+        CR_fStartMATRIC(pMatr)
+    End Sub
+
+    ''' <summary>
+    ''' Opens a screen's picklist pPL for its field pIndice: the rows of table pSql by code pCampo1 and
+    ''' name pCampo2 or, without them, the characteristic group pSql.
+    ''' </summary>
+    Public Sub sAtivaPicklist(ByVal pPL As CRPLst80.PL, ByVal pIndice As Short, ByVal pTitulo As String, ByVal pSql As String, Optional ByVal pCampo1 As String = "", Optional ByVal pCampo2 As String = "")
+        pPL.Indice = pIndice
+        pPL.Titulo = pTitulo
+        pPL.Sql = pSql
+        If pCampo1 = "" Then
+            pPL.Tipo = CRPLst80.crEnumTipoPickList.crPkListPadrao
+        Else
+            pPL.Tipo = 0
+            pPL.Campo1 = pCampo1
+            pPL.Campo2 = pCampo2
+            pPL.SqlOrdCod = "ORDER BY " & pCampo1
+            pPL.SqlOrdAlfa = "ORDER BY " & pCampo2
+        End If
+        pPL.Ativa()
+    End Sub
+
+    ''' <summary>A picklist's choice into the screen's code box and the name beside it.</summary>
+    Public Sub sRecebePicklist(ByVal pPL As CRPLst80.PL, ByVal pCodigo As VBLibrary.VB6TextBox, ByVal pNome As VBLibrary.VB6Label)
+        pCodigo.Text = pPL.Retorno1
+        pNome.Caption = pPL.Retorno2
+    End Sub
 
     ''' <summary>A click on a record screen's grid: on the blank row the toolbar cancels and it gives True.</summary>
     Public Function fLinhaVazia(ByVal pGrid As VBLibrary.VB6MSFlexGrid, ByVal pBarra As CRToolBar80.CRTBAR) As Boolean

@@ -15,21 +15,11 @@ Partial Friend Class F77GerFotos
 
     Private Sub Form_Load() Handles MyBase.Load
         CR77Lib.setaHelpContextID(Me)
-        Me.Icon = CR77LibView.FMDI.Icon
-        Me.Top = 45
-        Me.Left = 45
-        CRTBAR1.CR_MostraTitulo(CR77LibLogin.HSIS.MostraTituloTBar)
+        sAbreTela(Me, CRTBAR1)
         CRTBAR1.CR_SetBarra("0000000")
         cmdCarrega.Enabled = False
         cmdRemove.Enabled = False
-        With MATRIC
-            .Cadastro = CRSelMat80.crEnumTipoCadastro.CRCAD_TODOS
-            .Pessoa = crTPColaborador
-            .Situacao = crSitNaoDefinido
-            .Candidato = 0
-            .PermiteSelecao = True
-        End With
-        If CR_fStartMATRIC(CRMATR1) = False Then
+        If fIniciaMATRIC(CRMATR1, CRSelMat80.crEnumTipoCadastro.CRCAD_TODOS) = False Then
             VB6Methods.Unload6(Me)
         ElseIf CodPessoaFt > 0 Then
             sMostraFoto(CodPessoaFt)

@@ -11,42 +11,12 @@ Imports VBLibrary
 Partial Friend Class f76CadDependEdita
     Inherits VB6Form
 
-    Private mCodPessoa As Integer
-    Private mMatricula As Integer
-    Private mNomePessoa As String = ""
-    Private mNroDependente As Integer
-    Private mModoEdicao As Short = 1
+    Public Property CR_CodPessoa() As Integer
+    Public Property CR_Matricula() As Integer
+    Public Property CR_NomePessoa() As String = ""
+    Public Property CR_NroDependente() As Integer
+    Public Property CR_ModoEdicao() As Short = 1
     Private mSalvou As Boolean
-
-    Public WriteOnly Property CR_CodPessoa() As Integer
-        Set(ByVal value As Integer)
-            mCodPessoa = value
-        End Set
-    End Property
-
-    Public WriteOnly Property CR_Matricula() As Integer
-        Set(ByVal value As Integer)
-            mMatricula = value
-        End Set
-    End Property
-
-    Public WriteOnly Property CR_NomePessoa() As String
-        Set(ByVal value As String)
-            mNomePessoa = value
-        End Set
-    End Property
-
-    Public WriteOnly Property CR_NroDependente() As Integer
-        Set(ByVal value As Integer)
-            mNroDependente = value
-        End Set
-    End Property
-
-    Public WriteOnly Property CR_ModoEdicao() As Short
-        Set(ByVal value As Short)
-            mModoEdicao = value
-        End Set
-    End Property
 
     Private Sub Form_Load() Handles MyBase.Load
         CR77Lib.setaHelpContextID(Me)
@@ -63,12 +33,12 @@ Partial Friend Class f76CadDependEdita
         Dim rs As ADODB.Recordset
         On Error GoTo Erro_Exibe
         VB6Methods.Load6(Me)
-        lblPessoa.Caption = mMatricula & " - " & mNomePessoa
-        Me.Caption = IIf(mModoEdicao = 0, "Edita Dependente", "Inclui Dependente")
-        cmdIncluiProximo.Visible = (mModoEdicao <> 0)
-        If mModoEdicao = 0 Then
+        lblPessoa.Caption = CR_Matricula & " - " & CR_NomePessoa
+        Me.Caption = IIf(CR_ModoEdicao = 0, "Edita Dependente", "Inclui Dependente")
+        cmdIncluiProximo.Visible = (CR_ModoEdicao <> 0)
+        If CR_ModoEdicao = 0 Then
             rs = CR77Lib.CR_fConsulta("SELECT depNomeDepend, depNomeMae, depTipoDepend, depEstadoCivil, depDataNascDep, depSexoDepend, depCPFNumeroDigito, depBeneficiario" &
-                             " FROM DEPENDENTE WHERE depCodPessoa = ? AND depNroDepend = ?", mCodPessoa, mNroDependente)
+                             " FROM DEPENDENTE WHERE depCodPessoa = ? AND depNroDepend = ?", CR_CodPessoa, CR_NroDependente)
             If Not rs.EOF Then
                 txNomeDP.Text = fTextoCampo(rs.Fields(0).Value)
                 txNomeMae.Text = fTextoCampo(rs.Fields(1).Value)
@@ -98,32 +68,16 @@ Erro_Exibe:
     End Function
 
     Private Sub cmdPLst_Click(ByRef Index As Short)
-        PL1.Indice = Index
         If Index = 0 Then
-            PL1.Tipo = 0
-            PL1.Titulo = "Tipos de Dependente"
-            PL1.Campo1 = "tdpTipoDepend"
-            PL1.Campo2 = "tdpDescTpDepend"
-            PL1.Sql = "TIPO_DEPEND"
-            PL1.SqlOrdCod = "ORDER BY tdpTipoDepend"
-            PL1.SqlOrdAlfa = "ORDER BY tdpDescTpDepend"
+            sAtivaPicklist(PL1, Index, "Tipos de Dependente", "TIPO_DEPEND", "tdpTipoDepend", "tdpDescTpDepend")
         Else
-            PL1.Tipo = CRPLst80.crEnumTipoPickList.crPkListPadrao
-            PL1.Titulo = "Estado Civil"
-            PL1.Sql = "ESTCIVIL"
+            sAtivaPicklist(PL1, Index, "Estado Civil", "ESTCIVIL")
         End If
-        PL1.Ativa()
     End Sub
 
     Private Sub PL1_Change(ByVal Indice As Short, ByVal Status As Boolean) Handles PL1.Change
         If Not Status Then Exit Sub
-        If Indice = 0 Then
-            txTipoDepend.Text = PL1.Retorno1
-            lblTipoDepend.Caption = PL1.Retorno2
-        Else
-            txEstadoCivil.Text = PL1.Retorno1
-            lblEstadoCivil.Caption = PL1.Retorno2
-        End If
+        If Indice = 0 Then sRecebePicklist(PL1, txTipoDepend, lblTipoDepend) Else sRecebePicklist(PL1, txEstadoCivil, lblEstadoCivil)
     End Sub
 
     Private Sub PL1_TrapError(ByVal Tipo As Short, ByVal CodErro As Integer, ByVal Descricao As String, ByVal OndeOcorreu As String) Handles PL1.TrapError
@@ -149,19 +103,19 @@ Erro_Exibe:
             txeDataNascDep.SetFocus()
             Return False
         End If
-        If mModoEdicao = 0 Then
+        If CR_ModoEdicao = 0 Then
             CR77Lib.CR_fConsulta("UPDATE DEPENDENTE SET depNomeDepend = ?, depNomeMae = ?, depTipoDepend = ?, depEstadoCivil = ?, depDataNascDep = ?, depSexoDepend = ?, depCPFNumeroDigito = ?, depBeneficiario = ?" &
                         " WHERE depCodPessoa = ? AND depNroDepend = ?", Trim(txNomeDP.Text), Trim(txNomeMae.Text), Trim(txTipoDepend.Text), Trim(txEstadoCivil.Text), dNasc,
-                        IIf(opSexo(0).Value, 0, 1), Trim(txCPF.Text), chkBeneficiario.Value, mCodPessoa, mNroDependente)
+                        IIf(opSexo(0).Value, 0, 1), Trim(txCPF.Text), chkBeneficiario.Value, CR_CodPessoa, CR_NroDependente)
         Else
-            rs = CR77Lib.CR_fConsulta("SELECT COALESCE(MAX(depNroDepend), 0) + 1 FROM DEPENDENTE WHERE depCodPessoa = ?", mCodPessoa)
-            mNroDependente = CInt(rs.Fields(0).Value)
+            rs = CR77Lib.CR_fConsulta("SELECT COALESCE(MAX(depNroDepend), 0) + 1 FROM DEPENDENTE WHERE depCodPessoa = ?", CR_CodPessoa)
+            CR_NroDependente = CInt(rs.Fields(0).Value)
             rs.Close()
             CR77Lib.CR_fConsulta("INSERT INTO DEPENDENTE (depCodPessoa, depNroDepend, depNomeDepend, depNomeMae, depTipoDepend, depEstadoCivil, depDataNascDep, depSexoDepend, depCPFNumeroDigito, depBeneficiario)" &
-                        " VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", mCodPessoa, mNroDependente, Trim(txNomeDP.Text), Trim(txNomeMae.Text), Trim(txTipoDepend.Text), Trim(txEstadoCivil.Text), dNasc,
+                        " VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", CR_CodPessoa, CR_NroDependente, Trim(txNomeDP.Text), Trim(txNomeMae.Text), Trim(txTipoDepend.Text), Trim(txEstadoCivil.Text), dNasc,
                         IIf(opSexo(0).Value, 0, 1), Trim(txCPF.Text), chkBeneficiario.Value)
         End If
-        CR77Lib.oAudit.CR_Registra("Dependentes/" & IIf(mModoEdicao = 0, "Edita", "Inclui") & "/Matr.: " & mMatricula & " - Dep.: " & mNroDependente)
+        CR77Lib.oAudit.CR_Registra("Dependentes/" & IIf(CR_ModoEdicao = 0, "Edita", "Inclui") & "/Matr.: " & CR_Matricula & " - Dep.: " & CR_NroDependente)
         mSalvou = True
         Return True
     End Function
@@ -173,7 +127,7 @@ Erro_Exibe:
         txEstadoCivil.Text = "" : lblEstadoCivil.Caption = "" : txeDataNascDep.Text = "" : txCPF.Text = ""
         chkBeneficiario.Value = 0
         opSexo(0).Value = True
-        mModoEdicao = 1
+        CR_ModoEdicao = 1
         txNomeDP.SetFocus()
         Exit Sub
 Trata_Erro:

@@ -9,28 +9,10 @@ Imports VBLibrary
 Partial Friend Class f76CadDependentes
     Inherits VB6Form
 
-    Private mCodPessoa As Integer
-    Private mMatricula As Integer
-    Private mNomePessoa As String = ""
+    Public Property CR_CodPessoa() As Integer
+    Public Property CR_Matricula() As Integer
+    Public Property CR_NomePessoa() As String = ""
     Private lsUsrPrivInd As String = ""
-
-    Public WriteOnly Property CR_CodPessoa() As Integer
-        Set(ByVal value As Integer)
-            mCodPessoa = value
-        End Set
-    End Property
-
-    Public WriteOnly Property CR_Matricula() As Integer
-        Set(ByVal value As Integer)
-            mMatricula = value
-        End Set
-    End Property
-
-    Public WriteOnly Property CR_NomePessoa() As String
-        Set(ByVal value As String)
-            mNomePessoa = value
-        End Set
-    End Property
 
     ''' <summary>Every change is written when its dependant is saved, so the form may always close.</summary>
     Public Sub CR_Unload(ByRef Autorizado As Boolean)
@@ -45,7 +27,7 @@ Partial Friend Class f76CadDependentes
     ''' <summary>Lists the person's dependants and shows the form; False when it can't.</summary>
     Public Function CR_Exibe() As Boolean
         On Error GoTo Erro_Exibe
-        lblPessoa.Caption = mMatricula & " - " & mNomePessoa
+        lblPessoa.Caption = CR_Matricula & " - " & CR_NomePessoa
         sMostraGrid()
         Show()
         Return True
@@ -56,18 +38,15 @@ Erro_Exibe:
 
     Private Sub Form_Load() Handles MyBase.Load
         CR77Lib.setaHelpContextID(Me)
-        Me.Icon = CR77LibView.FMDI.Icon
-        Me.Top = 45
-        Me.Left = 45
+        sAbreTela(Me, CRTBAR1)
         lsUsrPrivInd = If(A_ADM.A_Rec Is Nothing, "", A_ADM.A_Rec(1).Privilegio) ' COLAB
-        CRTBAR1.CR_MostraTitulo(CR77LibLogin.HSIS.MostraTituloTBar)
         sPreparaGrid(grCot, {"Nro.", "Nome", "Tipo", "Nascimento", "Sexo", "Beneficiário"}, {500, 3400, 1600, 1100, 600, 1000})
     End Sub
 
     Private Sub sMostraGrid()
         fMostraRegistros(grCot, CR77Lib.CR_fConsulta("SELECT D.depNroDepend, D.depNomeDepend, T.tdpDescTpDepend, D.depDataNascDep," &
                                             " CASE WHEN D.depSexoDepend = '0' THEN 'Masc.' ELSE 'Fem.' END, CASE WHEN D.depBeneficiario = 1 THEN 'Sim' ELSE 'Não' END" &
-                                            " FROM DEPENDENTE D LEFT JOIN TIPO_DEPEND T ON T.tdpTipoDepend = D.depTipoDepend WHERE D.depCodPessoa = ? ORDER BY D.depNroDepend", mCodPessoa))
+                                            " FROM DEPENDENTE D LEFT JOIN TIPO_DEPEND T ON T.tdpTipoDepend = D.depTipoDepend WHERE D.depCodPessoa = ? ORDER BY D.depNroDepend", CR_CodPessoa))
         CRTBAR1.CR_SetBarra("1220000")
     End Sub
 
@@ -76,7 +55,7 @@ Erro_Exibe:
     End Sub
 
     Private Sub grCot_DblClick() Handles grCot.DblClick
-        If Trim(grCot.TextMatrix(grCot.Row, 0)) <> "" Then CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBEdita)
+        sEditaLinha(grCot, CRTBAR1)
     End Sub
 
     Private Sub CRTBAR1_Clicado(ByVal Button As VB6Button) Handles CRTBAR1.Clicado
@@ -89,9 +68,9 @@ Erro_Exibe:
                 If Button.Key = "EDITA" And Trim(grCot.TextMatrix(grCot.Row, 0)) = "" Then Exit Sub
                 VB6Methods.Load6(f76CadDependEdita)
                 With f76CadDependEdita
-                    .CR_CodPessoa = mCodPessoa
-                    .CR_Matricula = mMatricula
-                    .CR_NomePessoa = mNomePessoa
+                    .CR_CodPessoa = CR_CodPessoa
+                    .CR_Matricula = CR_Matricula
+                    .CR_NomePessoa = CR_NomePessoa
                     .CR_ModoEdicao = IIf(Button.Key = "INCLUI", 1, 0)
                     .CR_NroDependente = CInt(Val(grCot.TextMatrix(grCot.Row, 0)))
                     If .CR_Exibe() Then sMostraGrid()
@@ -100,8 +79,8 @@ Erro_Exibe:
                 If Not CR77Lib.CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.Exclusao, 0) Then Exit Sub
                 If Trim(grCot.TextMatrix(grCot.Row, 0)) = "" Then Exit Sub
                 If CR77Lib.oErr.CR_ExibeErros(12, "", vbQuestion + vbYesNo + vbDefaultButton2, "Confirmação", 1) = vbNo Then Exit Sub
-                CR77Lib.CR_fConsulta("DELETE FROM DEPENDENTE WHERE depCodPessoa = ? AND depNroDepend = ?", mCodPessoa, CInt(Val(grCot.TextMatrix(grCot.Row, 0))))
-                CR77Lib.oAudit.CR_Registra("Dependentes/Exclui/Matr.: " & mMatricula & " - Dep.: " & grCot.TextMatrix(grCot.Row, 0))
+                CR77Lib.CR_fConsulta("DELETE FROM DEPENDENTE WHERE depCodPessoa = ? AND depNroDepend = ?", CR_CodPessoa, CInt(Val(grCot.TextMatrix(grCot.Row, 0))))
+                CR77Lib.oAudit.CR_Registra("Dependentes/Exclui/Matr.: " & CR_Matricula & " - Dep.: " & grCot.TextMatrix(grCot.Row, 0))
                 sMostraGrid()
         End Select
         Exit Sub

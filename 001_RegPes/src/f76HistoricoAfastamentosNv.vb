@@ -39,10 +39,7 @@ Partial Friend Class f76HistoricoAfastamentosNv
             sMostraGrid()
         Else
             A_ADM.P_hafCodPessoa = -1
-            sPreparaGrid(grCot, {"Tipo", "Denominação", "Início", "Retorno", "Motivo", "Observação"}, {600, 3000, 1100, 1100, 800, 3600})
-            CRTBAR1.CR_SetBarra("2222202")
-            MATRIC.Candidato = 0
-            CR_fStartMATRIC(CRMATR1)
+            sReiniciaMATRIC(CRMATR1, grCot, CRTBAR1, "2222202")
         End If
     End Sub
 
@@ -66,32 +63,16 @@ Partial Friend Class f76HistoricoAfastamentosNv
     End Sub
 
     Private Sub cmdPLst_Click(ByRef Index As Short)
-        PL1.Indice = Index
-        PL1.Tipo = 0
         If Index = 0 Then
-            PL1.Titulo = "Tipos de Afastamento"
-            PL1.Campo1 = "tafTipoAfastamento"
-            PL1.Campo2 = "tafDenominacao"
-            PL1.Sql = "TIPO_AFASTAMENTO"
-            PL1.SqlOrdCod = "ORDER BY tafTipoAfastamento"
-            PL1.SqlOrdAlfa = "ORDER BY tafDenominacao"
+            sAtivaPicklist(PL1, Index, "Tipos de Afastamento", "TIPO_AFASTAMENTO", "tafTipoAfastamento", "tafDenominacao")
         Else
-            PL1.Tipo = CRPLst80.crEnumTipoPickList.crPkListPadrao
-            PL1.Titulo = "Motivos de Afastamento eSocial"
-            PL1.Sql = "MOTAFAES"
+            sAtivaPicklist(PL1, Index, "Motivos de Afastamento eSocial", "MOTAFAES")
         End If
-        PL1.Ativa()
     End Sub
 
     Private Sub PL1_Change(ByVal Indice As Short, ByVal Status As Boolean) Handles PL1.Change
         If Not Status Then Exit Sub
-        If Indice = 0 Then
-            txTipoAfast.Text = PL1.Retorno1
-            lblTipoAfast.Caption = PL1.Retorno2
-        Else
-            txMotivo.Text = PL1.Retorno1
-            lblMotivo.Caption = PL1.Retorno2
-        End If
+        If Indice = 0 Then sRecebePicklist(PL1, txTipoAfast, lblTipoAfast) Else sRecebePicklist(PL1, txMotivo, lblMotivo)
     End Sub
 
     Private Sub PL1_TrapError(ByVal Tipo As Short, ByVal CodErro As Integer, ByVal Descricao As String, ByVal OndeOcorreu As String) Handles PL1.TrapError

@@ -48,10 +48,7 @@ Partial Friend Class f76HistoricoCodGfip
             sMostraGrid()
         Else
             lCodPessoa = -1
-            sPreparaGrid(grCot, {"Data", "Categoria", "Classe Contrib.", "Ocorrência", "Categ. eSocial", "Grau Exp."}, {1200, 900, 1200, 1000, 1200, 900})
-            CRTBAR1.CR_SetBarra("2222202")
-            MATRIC.Candidato = 0
-            CR_fStartMATRIC(CRMATR1)
+            sReiniciaMATRIC(CRMATR1, grCot, CRTBAR1, "2222202")
         End If
     End Sub
 

@@ -36,16 +36,14 @@ Partial Friend Class f76HistoricoVisto
             sMostraGrid()
         Else
             A_ADM.P_ohsCodPessoa = -1
-            sPreparaGrid(grCot, {"Vencimento", "Tipo", "Número do Visto"}, {1300, 1500, 3000})
-            CRTBAR1.CR_SetBarra("2222200")
-            MATRIC.Candidato = 0
-            CR_fStartMATRIC(CRMATR1)
+            sReiniciaMATRIC(CRMATR1, grCot, CRTBAR1, "2222200")
         End If
     End Sub
 
     Private Sub sMostraGrid()
         Dim iLin As Integer = 1
-        sPreparaGrid(grCot, {"Vencimento", "Tipo", "Número do Visto"}, {1300, 1500, 3000})
+        grCot.Rows = 1
+        grCot.Rows = 2
         With oVisto
             .CodPessoa = A_ADM.P_ohsCodPessoa
             .TotalSet = True

@@ -44,10 +44,7 @@ Partial Friend Class f77HistoricoSalarial
             sMostraGrid()
         Else
             lCodPessoa = -1
-            sPreparaGrid(grCot, {"Data", "Motivo", "Cargo", "Salário", "Variação %"}, {1200, 800, 3600, 1300, 1000})
-            CRTBAR1.CR_SetBarra("2222202")
-            MATRIC.Candidato = 0
-            CR_fStartMATRIC(CRMATR1)
+            sReiniciaMATRIC(CRMATR1, grCot, CRTBAR1, "2222202")
         End If
     End Sub
 
@@ -88,32 +85,16 @@ Partial Friend Class f77HistoricoSalarial
     End Sub
 
     Private Sub cmdPLst_Click(ByRef Index As Short)
-        PL1.Indice = Index
         If Index = 0 Then
-            PL1.Tipo = CRPLst80.crEnumTipoPickList.crPkListPadrao
-            PL1.Titulo = "Motivos de Alteração Salarial"
-            PL1.Sql = "HSTSALAR"
+            sAtivaPicklist(PL1, Index, "Motivos de Alteração Salarial", "HSTSALAR")
         Else
-            PL1.Tipo = 0
-            PL1.Titulo = "Cargos"
-            PL1.Campo1 = "CodCargo"
-            PL1.Campo2 = "Denominacao"
-            PL1.Sql = "CES_CARGO WHERE CodEmpresa='" & Replace(CR77Lib.P_EmpCargo, "'", "''") & "' AND (Habilitado = 0 OR Habilitado IS NULL)"
-            PL1.SqlOrdCod = "ORDER BY CodCargo"
-            PL1.SqlOrdAlfa = "ORDER BY Denominacao"
+            sAtivaPicklist(PL1, Index, "Cargos", "CES_CARGO WHERE CodEmpresa='" & Replace(CR77Lib.P_EmpCargo, "'", "''") & "' AND (Habilitado = 0 OR Habilitado IS NULL)", "CodCargo", "Denominacao")
         End If
-        PL1.Ativa()
     End Sub
 
     Private Sub PL1_Change(ByVal Indice As Short, ByVal Status As Boolean) Handles PL1.Change
         If Not Status Then Exit Sub
-        If Indice = 0 Then
-            txMotivo.Text = PL1.Retorno1
-            lblMotivo.Caption = PL1.Retorno2
-        Else
-            txCargo.Text = PL1.Retorno1
-            lblCargo.Caption = PL1.Retorno2
-        End If
+        If Indice = 0 Then sRecebePicklist(PL1, txMotivo, lblMotivo) Else sRecebePicklist(PL1, txCargo, lblCargo)
     End Sub
 
     Private Sub PL1_TrapError(ByVal Tipo As Short, ByVal CodErro As Integer, ByVal Descricao As String, ByVal OndeOcorreu As String) Handles PL1.TrapError
