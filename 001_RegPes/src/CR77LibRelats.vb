@@ -9,4 +9,30 @@ Public Module CR77LibRelats
         pRelatorio.WindowTitle = pTitulo
     End Sub
 
+    ''' <summary>Readies a report dialog as it loads: help, icon, top-left place, its toolbar (pBotoes) and a fresh report titled pTitulo.</summary>
+    Public Function CR_fIniciaDialogo(ByVal pForm As VB6Form, ByVal pBarra As CRTBAR, ByVal pBotoes As String, ByVal pTitulo As String) As CRRelMgr80.CRGerenciadorRelatorios
+        CR77Lib.setaHelpContextID(pForm)
+        pForm.Icon = CR77LibView.FMDI.Icon
+        pForm.Top = 45
+        pForm.Left = 45
+        Call pBarra.CR_MostraTitulo(CR77LibLogin.HSIS.MostraTituloTBar)
+        Call pBarra.CR_SetBarra(pBotoes)
+        CR_fIniciaDialogo = New CRRelMgr80.CRGerenciadorRelatorios
+        Call CR_s77SetRPreviewDim(CR_fIniciaDialogo, pTitulo)
+    End Function
+
+    ''' <summary>The part of a selection that keeps the user to the branches and lotações he may see.</summary>
+    Public Function CR_fRestricao() As String
+        Return CR77Lib.CR_GetSqlRelRestricao(CR77LibLogin.HSIS.CodEmpresa, "{MATRICULA_EXTERNA.mteNroFilial}", "{PESSOA_FUNC.pfuCodLotacao}", CType(CR77Lib.oModObj.CR_TipoRestricao, crEnumTipoRestricao))
+    End Function
+
+    ''' <summary>Runs report file pArquivo on the module's connection with selection pSele; False, the report manager's error shown, when it fails.</summary>
+    Public Function CR_fImprime(ByVal pRelatorio As CRRelMgr80.CRGerenciadorRelatorios, ByVal pSele As String, ByVal pArquivo As String) As Boolean
+        pRelatorio.LogOnServer(CR77Lib.CR_oRegConexao.FonteDados, CR77Lib.CR_oRegConexao.UserID, CR77Lib.CR_oRegConexao.UserPWD)
+        pRelatorio.SelectionFormula = pSele
+        pRelatorio.ReportFileName = pArquivo
+        CR_fImprime = pRelatorio.Action(1)
+        If Not CR_fImprime Then Call CR77Lib.oErr.CR_ExibeErros(pRelatorio.CodErro, pRelatorio.MsgErro, 16, "Impressão", 0)
+    End Function
+
 End Module

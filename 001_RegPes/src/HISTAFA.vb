@@ -3,78 +3,12 @@
 ''' trimmed, C001 the first. They are variable-length, as the import's length checks need them.
 ''' </summary>
 Public Structure HISTAFA
-    Public C001 As String
-    Public C002 As String
-    Public C003 As String
-    Public C004 As String
-    Public C005 As String
-    Public C006 As String
-    Public C007 As String
-    Public C008 As String
-    Public C009 As String
-    Public C010 As String
-    Public C011 As String
-    Public C012 As String
-    Public C013 As String
-    Public C014 As String
-    Public C015 As String
-    Public C016 As String
-    Public C017 As String
-    Public C018 As String
-    Public C019 As String
-    Public C020 As String
-    Public C021 As String
-    Public C022 As String
-    Public C023 As String
-    Public C024 As String
-    Public C025 As String
-    Public C026 As String
-    Public C027 As String
-    Public C028 As String
-    Public C029 As String
-    Public C030 As String
-    Public C031 As String
-    Public C032 As String
-    Public C033 As String
-    Public C034 As String
-    Public C035 As String
-    Public C036 As String
-    Public C037 As String
-    Public C038 As String
-    Public C039 As String
-    Public C040 As String
-    Public C041 As String
-    Public C042 As String
-    Public C043 As String
-    Public C044 As String
-    Public C045 As String
-    Public C046 As String
-    Public C047 As String
-    Public C048 As String
-    Public C049 As String
-    Public C050 As String
-    Public C051 As String
-    Public C052 As String
-    Public C053 As String
-    Public C054 As String
-    Public C055 As String
-    Public C056 As String
-    Public C057 As String
-    Public C058 As String
-    Public C059 As String
-    Public C060 As String
-    Public C061 As String
-    Public C062 As String
-    Public C063 As String
-    Public C064 As String
-    Public C065 As String
-    Public C066 As String
-    Public C067 As String
-    Public C068 As String
-    Public C069 As String
-    Public C070 As String
-    Public C071 As String
-    Public C072 As String
-    Public C073 As String
-    Public C074 As String
+    Public C001, C002, C003, C004, C005, C006, C007, C008, C009, C010 As String
+    Public C011, C012, C013, C014, C015, C016, C017, C018, C019, C020 As String
+    Public C021, C022, C023, C024, C025, C026, C027, C028, C029, C030 As String
+    Public C031, C032, C033, C034, C035, C036, C037, C038, C039, C040 As String
+    Public C041, C042, C043, C044, C045, C046, C047, C048, C049, C050 As String
+    Public C051, C052, C053, C054, C055, C056, C057, C058, C059, C060 As String
+    Public C061, C062, C063, C064, C065, C066, C067, C068, C069, C070 As String
+    Public C071, C072, C073, C074 As String
 End Structure

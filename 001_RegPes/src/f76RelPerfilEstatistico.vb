@@ -13,14 +13,7 @@ Partial Friend Class f76RelPerfilEstatistico
 
     Private Sub Form_Load() Handles MyBase.Load
         Dim i As Short
-        CR77Lib.setaHelpContextID(Me)
-        Me.Icon = CR77LibView.FMDI.Icon
-        Me.Top = 45
-        Me.Left = 45
-        Call CRTBAR1.CR_MostraTitulo(CR77LibLogin.HSIS.MostraTituloTBar)
-        Call CRTBAR1.CR_SetBarra("0000001")
-        Report1 = New CRRelMgr80.CRGerenciadorRelatorios
-        Call CR77LibRelats.CR_s77SetRPreviewDim(Report1, Me.Caption)
+        Report1 = CR77LibRelats.CR_fIniciaDialogo(Me, CRTBAR1, "0000001", Me.Caption)
         ' "TODAS" first: the whole company.
         CR77Lib.oModObj.CR_sCarregaFiliais(cbFilial, 1)
         cbFilial.ListIndex = 0
@@ -55,19 +48,14 @@ Partial Friend Class f76RelPerfilEstatistico
         sSele = sSele & " AND {PESSOA_FUNC.pfuDtInicioContrato} <= Date(" & dRef.Year & "," & dRef.Month & "," & dRef.Day & ")"
         sSele = sSele & " AND (IsNull({PESSOA_FIS_FUNC.pffDtRescisao}) OR {PESSOA_FIS_FUNC.pffDtRescisao} > Date(" & dRef.Year & "," & dRef.Month & "," & dRef.Day & "))"
         If cbFilial.ListIndex > 0 Then sSele = sSele & " AND {MATRICULA_EXTERNA.mteNroFilial} = " & Val(cbFilial.Text)
-        sSele = sSele & CR77Lib.CR_GetSqlRelRestricao(CR77LibLogin.HSIS.CodEmpresa, "{MATRICULA_EXTERNA.mteNroFilial}", "{PESSOA_FUNC.pfuCodLotacao}", CType(CR77Lib.oModObj.CR_TipoRestricao, crEnumTipoRestricao))
-        Report1.LogOnServer(CR77Lib.CR_oRegConexao.FonteDados, CR77Lib.CR_oRegConexao.UserID, CR77Lib.CR_oRegConexao.UserPWD)
-        Report1.SelectionFormula = sSele
+        sSele = sSele & CR77LibRelats.CR_fRestricao()
         Report1.SetFormula("NomEmpr = '" & CR77LibLogin.HSIS.NomeEmpresa & "'", 0)
         Report1.SetFormula("DataReferencia = Date(" & dRef.Year & "," & dRef.Month & "," & dRef.Day & ")", 1)
         Report1.SetFormula("QbrLot = " & chkQbrLot.Value, 2)
         For i = 0 To 5
             Report1.SetFormula(vNomes(i) & " = " & chkDist(i).Value, 3 + i)
         Next i
-        Report1.ReportFileName = CR77Lib.CR_f76MontaNomeExterno("rapfes", False, 0)
-        If Not Report1.Action(1) Then
-            Call CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
-        End If
+        Call CR77LibRelats.CR_fImprime(Report1, sSele, CR77Lib.CR_f76MontaNomeExterno("rapfes", False, 0))
 Fim_Imprime:
         MousePointer = VBRUN.MousePointerConstants.vbDefault
         Exit Sub

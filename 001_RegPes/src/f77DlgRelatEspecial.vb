@@ -12,14 +12,7 @@ Partial Friend Class f77DlgRelatEspecial
     Private sDirEspeciais As String = ""
 
     Private Sub Form_Load() Handles MyBase.Load
-        CR77Lib.setaHelpContextID(Me)
-        Me.Icon = CR77LibView.FMDI.Icon
-        Me.Top = 45
-        Me.Left = 45
-        Call CRTBAR1.CR_MostraTitulo(CR77LibLogin.HSIS.MostraTituloTBar)
-        Call CRTBAR1.CR_SetBarra("0000001")
-        Report1 = New CRRelMgr80.CRGerenciadorRelatorios
-        Call CR77LibRelats.CR_s77SetRPreviewDim(Report1, Me.Caption)
+        Report1 = CR77LibRelats.CR_fIniciaDialogo(Me, CRTBAR1, "0000001", Me.Caption)
         CR77Lib.oModObj.CR_sCarregaFiliais(cbFilial, 1)
         cbFilial.ListIndex = 0
         ' The folder of the module's reports, less the file name, then Especiais.
@@ -55,15 +48,10 @@ Partial Friend Class f77DlgRelatEspecial
         sSele = "{MATRICULA_EXTERNA.mteCodEmpresa} = '" & CR77LibLogin.HSIS.CodEmpresa & "' AND {MATRICULA_EXTERNA.mteCandidato} = 0"
         If cbFilial.ListIndex > 0 Then sSele = sSele & " AND {MATRICULA_EXTERNA.mteNroFilial} = " & Val(cbFilial.Text)
         If chkInclRes.Value = 0 Then sSele = sSele & " AND {MATRICULA_EXTERNA.mteUltSituacao} <> '3'"
-        sSele = sSele & CR77Lib.CR_GetSqlRelRestricao(CR77LibLogin.HSIS.CodEmpresa, "{MATRICULA_EXTERNA.mteNroFilial}", "{PESSOA_FUNC.pfuCodLotacao}", CType(CR77Lib.oModObj.CR_TipoRestricao, crEnumTipoRestricao))
-        Report1.LogOnServer(CR77Lib.CR_oRegConexao.FonteDados, CR77Lib.CR_oRegConexao.UserID, CR77Lib.CR_oRegConexao.UserPWD)
-        Report1.SelectionFormula = sSele
+        sSele = sSele & CR77LibRelats.CR_fRestricao()
         Report1.SetFormula("NomEmpr = '" & CR77LibLogin.HSIS.NomeEmpresa & "'", 0)
         Report1.WindowTitle = lstRelat.Text
-        Report1.ReportFileName = IO.Path.Combine(sDirEspeciais, lstRelat.Text & ".rpt")
-        If Not Report1.Action(1) Then
-            Call CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
-        End If
+        Call CR77LibRelats.CR_fImprime(Report1, sSele, IO.Path.Combine(sDirEspeciais, lstRelat.Text & ".rpt"))
 Fim_Imprime:
         MousePointer = VBRUN.MousePointerConstants.vbDefault
         Exit Sub

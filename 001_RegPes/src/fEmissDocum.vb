@@ -22,14 +22,7 @@ Partial Friend Class fEmissDocum
 
     Private Sub Form_Load() Handles MyBase.Load
         Dim i As Short
-        CR77Lib.setaHelpContextID(Me)
-        Me.Icon = CR77LibView.FMDI.Icon
-        Me.Top = 45
-        Me.Left = 45
-        Call CRTBAR1.CR_MostraTitulo(CR77LibLogin.HSIS.MostraTituloTBar)
-        Call CRTBAR1.CR_SetBarra("0000002")
-        Report1 = New CRRelMgr80.CRGerenciadorRelatorios
-        Call CR77LibRelats.CR_s77SetRPreviewDim(Report1, Me.Caption)
+        Report1 = CR77LibRelats.CR_fIniciaDialogo(Me, CRTBAR1, "0000002", Me.Caption)
         lstDocumento.Clear()
         For i = 0 To vDocumentos.GetUpperBound(0)
             lstDocumento.AddItem(vDocumentos(i, 0))
@@ -78,16 +71,11 @@ Partial Friend Class fEmissDocum
         End If
         dDoc = CDate(txeDataDoc.FormattedText)
         MousePointer = VBRUN.MousePointerConstants.vbHourglass
-        Report1.LogOnServer(CR77Lib.CR_oRegConexao.FonteDados, CR77Lib.CR_oRegConexao.UserID, CR77Lib.CR_oRegConexao.UserPWD)
-        Report1.SelectionFormula = "{MATRICULA_EXTERNA.mteCodPessoa} = " & lCodPessoa & " AND {MATRICULA_EXTERNA.mteCodEmpresa} = '" & CR77LibLogin.HSIS.CodEmpresa & "'"
         Report1.SetFormula("NomEmpr = '" & CR77LibLogin.HSIS.NomeEmpresa & "'", 0)
         Report1.SetFormula("DataDocumento = Date(" & dDoc.Year & "," & dDoc.Month & "," & dDoc.Day & ")", 1)
         Report1.WindowTitle = lstDocumento.Text
-        Report1.ReportFileName = CR77Lib.CR_f76MontaNomeExterno(vDocumentos(lstDocumento.ListIndex, 1), False, 0)
-        If Report1.Action(1) Then
+        If CR77LibRelats.CR_fImprime(Report1, "{MATRICULA_EXTERNA.mteCodPessoa} = " & lCodPessoa & " AND {MATRICULA_EXTERNA.mteCodEmpresa} = '" & CR77LibLogin.HSIS.CodEmpresa & "'", CR77Lib.CR_f76MontaNomeExterno(vDocumentos(lstDocumento.ListIndex, 1), False, 0)) Then
             CR77Lib.oAudit.CR_Registra("Emissão de Documentos/" & lstDocumento.Text & "/Matr.: " & CRMATR1.CR_oMatricula)
-        Else
-            Call CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
         End If
 Fim_Imprime:
         MousePointer = VBRUN.MousePointerConstants.vbDefault

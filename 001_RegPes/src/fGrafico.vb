@@ -17,16 +17,9 @@ Partial Friend Class fGrafico
     Protected mCampoTipo As String = ""
 
     Private Sub Form_Load() Handles MyBase.Load
-        CR77Lib.setaHelpContextID(Me)
-        Me.Icon = CR77LibView.FMDI.Icon
-        Me.Top = 45
-        Me.Left = 45
         Me.Caption = mTitulo
         Label96.Caption = "Gráfico: " & mTitulo
-        Call CRTBAR1.CR_MostraTitulo(CR77LibLogin.HSIS.MostraTituloTBar)
-        Call CRTBAR1.CR_SetBarra("0000001")
-        Report1 = New CRRelMgr80.CRGerenciadorRelatorios
-        Call CR77LibRelats.CR_s77SetRPreviewDim(Report1, mTitulo)
+        Report1 = CR77LibRelats.CR_fIniciaDialogo(Me, CRTBAR1, "0000001", mTitulo)
         ' The current year up to today.
         txeDataInicio.Text = "0101" & Year(Today)
         txeDataFinal.Text = Format(Today, "ddMMyyyy")
@@ -63,18 +56,13 @@ Partial Friend Class fGrafico
         sSele = "{MATRICULA_EXTERNA.mteCodEmpresa} = '" & CR77LibLogin.HSIS.CodEmpresa & "' AND {MATRICULA_EXTERNA.mteCandidato} = 0"
         sSele = sSele & " AND " & mCampoData & " In Date(" & dIni.Year & "," & dIni.Month & "," & dIni.Day & ") To Date(" & dFim.Year & "," & dFim.Month & "," & dFim.Day & ")"
         If chkInclRes.Value = 0 Then sSele = sSele & " AND {MATRICULA_EXTERNA.mteUltSituacao} <> '3'"
-        sSele = sSele & CR77Lib.CR_GetSqlRelRestricao(CR77LibLogin.HSIS.CodEmpresa, "{MATRICULA_EXTERNA.mteNroFilial}", "{PESSOA_FUNC.pfuCodLotacao}", CType(CR77Lib.oModObj.CR_TipoRestricao, crEnumTipoRestricao))
-        Report1.LogOnServer(CR77Lib.CR_oRegConexao.FonteDados, CR77Lib.CR_oRegConexao.UserID, CR77Lib.CR_oRegConexao.UserPWD)
-        Report1.SelectionFormula = sSele
+        sSele = sSele & CR77LibRelats.CR_fRestricao()
         Report1.SetFormula("Titulo = '" & mTitulo & "'", 0)
         Report1.SetFormula("Periodo = '" & txeDataInicio.FormattedText & " a " & txeDataFinal.FormattedText & "'", 1)
         ' The field the chart groups by, and its form (1 bars, 2 pie).
         Report1.SetFormula("Agrupamento = " & Choose(iAgrup + 1, mCampoTipo, "{PESSOA_FUNC.pfuCodLotacao}", "Month(" & mCampoData & ")"), 2)
         Report1.SetFormula("TipoGrafico = " & IIf(optTipo(0).Value, 1, 2), 3)
-        Report1.ReportFileName = CR77Lib.CR_f76MontaNomeExterno(mRelatorio, False, 0)
-        If Not Report1.Action(1) Then
-            Call CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
-        End If
+        Call CR77LibRelats.CR_fImprime(Report1, sSele, CR77Lib.CR_f76MontaNomeExterno(mRelatorio, False, 0))
 Fim_Imprime:
         MousePointer = VBRUN.MousePointerConstants.vbDefault
         Exit Sub

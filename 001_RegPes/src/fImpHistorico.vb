@@ -47,13 +47,8 @@ Partial Friend Class fImpHistorico
     End Sub
 
     Private Sub Form_Load() Handles MyBase.Load
-        CR77Lib.setaHelpContextID(Me)
-        Me.Icon = CR77LibView.FMDI.Icon
+        Report1 = CR77LibRelats.CR_fIniciaDialogo(Me, CRTBAR1, "0000001", mTitulo)
         Call CR77LibView.CR_s76CenterForm(Me)
-        Call CRTBAR1.CR_MostraTitulo(CR77LibLogin.HSIS.MostraTituloTBar)
-        Call CRTBAR1.CR_SetBarra("0000001")
-        Report1 = New CRRelMgr80.CRGerenciadorRelatorios
-        Call CR77LibRelats.CR_s77SetRPreviewDim(Report1, mTitulo)
         sLeColaborador()
         sAjustaOpcoes()
     End Sub
@@ -97,15 +92,10 @@ Partial Friend Class fImpHistorico
             Dim dIni As Date = CDate(txeDataInicio.FormattedText), dFim As Date = CDate(txeDataFinal.FormattedText)
             sSele = sSele & " AND " & mCampoData & " In Date(" & dIni.Year & "," & dIni.Month & "," & dIni.Day & ") To Date(" & dFim.Year & "," & dFim.Month & "," & dFim.Day & ")"
         End If
-        sSele = sSele & CR77Lib.CR_GetSqlRelRestricao(CR77LibLogin.HSIS.CodEmpresa, "{MATRICULA_EXTERNA.mteNroFilial}", "{PESSOA_FUNC.pfuCodLotacao}", CType(CR77Lib.oModObj.CR_TipoRestricao, crEnumTipoRestricao))
-        Report1.LogOnServer(CR77Lib.CR_oRegConexao.FonteDados, CR77Lib.CR_oRegConexao.UserID, CR77Lib.CR_oRegConexao.UserPWD)
-        Report1.SelectionFormula = sSele
+        sSele = sSele & CR77LibRelats.CR_fRestricao()
         Report1.SetFormula("Titulo = '" & mTitulo & "'", 0)
         Report1.SetFormula("NomEmpr = '" & CR77LibLogin.HSIS.NomeEmpresa & "'", 1)
-        Report1.ReportFileName = CR77Lib.CR_f76MontaNomeExterno(mRelatorio, False, 0)
-        If Not Report1.Action(1) Then
-            Call CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
-        End If
+        Call CR77LibRelats.CR_fImprime(Report1, sSele, CR77Lib.CR_f76MontaNomeExterno(mRelatorio, False, 0))
 Fim_Imprime:
         MousePointer = VBRUN.MousePointerConstants.vbDefault
         Exit Sub
