@@ -35,4 +35,27 @@ Public Module CR77LibRelats
         If Not CR_fImprime Then Call CR77Lib.oErr.CR_ExibeErros(pRelatorio.CodErro, pRelatorio.MsgErro, 16, "Impressão", 0)
     End Function
 
+    ''' <summary>
+    ''' The branch, lotação, cargo and GPS lists of a report screen follow the ticked companies and the
+    ''' "Visualiza ... Desabilitadas" boxes (pHabilitado): leaving the company tab after a click on it
+    ''' (pSelEmpresa 1) reloads them all, and a list whose box changed since it was loaded (pHabCarregado)
+    ''' is reloaded by pListas (lotação, cargo, GPS) when another tab comes to the front.
+    ''' </summary>
+    Public Sub CR_sSegueAbas(ByVal PreviousTab As Short, ByRef pSelEmpresa As Short, ByVal pHabCarregado() As Short, ByVal pHabilitado As VB6ControlArray(Of VB6CheckBox), ByVal pListaFilial As Action, ByVal ParamArray pListas() As Action(Of Short))
+        Dim n As Short
+        If PreviousTab = 0 And pSelEmpresa = 1 Then
+            pSelEmpresa = 0
+            pListaFilial()
+            For n = 0 To 2
+                pHabCarregado(n) = -1
+            Next n
+        End If
+        For n = 0 To 2
+            If pHabCarregado(n) <> pHabilitado(n).Value Then
+                pHabCarregado(n) = pHabilitado(n).Value
+                pListas(n)(pHabCarregado(n))
+            End If
+        Next n
+    End Sub
+
 End Module

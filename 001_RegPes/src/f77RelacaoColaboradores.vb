@@ -820,31 +820,9 @@ L1:
         chkQbrLot.Text = "Quebra por Time"
   End Sub
 
-    ''' <summary>
-    ''' The branch, lotação, cargo and GPS lists follow the ticked companies and the "Visualiza ...
-    ''' Desabilitadas" boxes: leaving the company tab after a click on it reloads them all, and a
-    ''' list whose box changed since it was loaded is reloaded when another tab comes to the front.
-    ''' Joined by the AddHandler in the designer.
-    ''' </summary>
+    ''' <summary>The lists follow the companies and boxes (CR77LibRelats.CR_sSegueAbas). Joined by the AddHandler in the designer.</summary>
     Private Sub SSTab1_Click(ByRef PreviousTab As Short)
-        Dim n As Short
-        If PreviousTab = 0 And iSelEmpresa = 1 Then
-            iSelEmpresa = 0
-            sListaFilial()
-            For n = 0 To 2
-                iHabCarregado(n) = -1
-            Next n
-        End If
-        For n = 0 To 2
-            If iHabCarregado(n) <> ChkHabilitado(n).Value Then
-                iHabCarregado(n) = ChkHabilitado(n).Value
-                Select Case n
-                    Case 0 : sListaLotacao(iHabCarregado(n))
-                    Case 1 : sListaCargo(iHabCarregado(n))
-                    Case 2 : sListaGPS(iHabCarregado(n))
-                End Select
-            End If
-        Next n
+        CR77LibRelats.CR_sSegueAbas(PreviousTab, iSelEmpresa, iHabCarregado, ChkHabilitado, AddressOf sListaFilial, Sub(h) sListaLotacao(h), Sub(h) sListaCargo(h), Sub(h) sListaGPS(h))
     End Sub
 
     ''' <summary>The box values the lotação, cargo and GPS lists were last loaded with (Form_Load loads them with 0).</summary>
