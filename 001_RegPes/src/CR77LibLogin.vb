@@ -272,14 +272,15 @@ Public Module CR77LibLogin
 
     Private ReadOnly mCustomizacoes As New List(Of Process)
 
-    ''' <summary>Starts the program of a customisation (SIS_CUSTOMIZACAO.Comando) with the session's command line.</summary>
+    ''' <summary>Starts the program of a customisation (SIS_CUSTOMIZACAO.Comando) with the session's line as one quoted argument
+    ''' (unquoted, Mono's argument parsing drops its backslashes).</summary>
     Public Sub CR_s77ExecutaCustomizacao(ByVal pNroModulo As Short, ByVal pChave As String)
         Dim sComando As String = CR77Lib.CR_fValor("SELECT Comando FROM SIS_CUSTOMIZACAO WHERE NroModulo = ? AND Chave = ?", pNroModulo, pChave) & ""
         If sComando = "" Then
             MsgBox("A customização " & pChave & " não tem programa registrado.", MsgBoxStyle.Exclamation, "Customização")
             Exit Sub
         End If
-        mCustomizacoes.Add(Process.Start(New ProcessStartInfo(sComando, "\" & CR77Lib.CR_oRegConexao.FonteDados & "\" & HSIS.NroEstacao & "\" & HSIS.UsrNome & "\" & HSIS.UsrNivel) With {.UseShellExecute = False}))
+        mCustomizacoes.Add(Process.Start(New ProcessStartInfo(sComando, """\" & CR77Lib.CR_oRegConexao.FonteDados & "\" & HSIS.NroEstacao & "\" & HSIS.UsrNome & "\" & HSIS.UsrNivel & """") With {.UseShellExecute = False}))
         CR77Lib.oAudit.CR_Registra("Customização " & pChave)
     End Sub
 

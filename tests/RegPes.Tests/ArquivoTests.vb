@@ -325,7 +325,7 @@ Public Class ArquivoTests
                         Threading.Thread.Sleep(50)
                     Loop
                 End Sub)
-            Assert.Contains("ADMIN", IO.File.ReadAllText(saida))
+            Assert.EndsWith("\ADMIN\0", IO.File.ReadAllText(saida))
         Finally
             AbreSessao()
             Executa("DELETE FROM SIS_CUSTOMIZACAO WHERE Chave = 'TESTE'")
