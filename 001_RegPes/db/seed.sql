@@ -53,7 +53,7 @@ INSERT INTO PESSOA_PESS (pesCodPessoa, pesCandidato, pesNomeExtenso, pesNomeRedu
   pesEndRua, pesEndNumero, pesEndBairro, pesEndCidade, pesEndEstado, pesEndCEP)
 VALUES (1, 0, 'JOSE DA SILVA', 'JOSE', 1, 1, '01', 'RUA DAS PALMEIRAS', '25', 'CENTRO', 'SAO PAULO', 'SP', '01001000');
 INSERT INTO MATRICULA_EXTERNA (mteCodPessoa, mteCandidato, mteCodAgrupMatr, mteCodEmpresa, mteNomeExtenso, mteNroFilial, mteNroFilialChave, mteNroMatrExterno, mteUltSituacao)
-VALUES (1, 0, '', '001', 'JOSE DA SILVA', 1, 0, 1, '1');
+VALUES (1, 0, '01', '001', 'JOSE DA SILVA', 1, 0, 1, '1');
 INSERT INTO PESSOA_FISICA (pfiCodPessoa, pfiDataNascim, pfiSexo, pfiEstadoCivil, pfiNomeMae) VALUES (1, '1980-05-10', '1', '1', 'MARIA DA SILVA');
 INSERT INTO PESSOA_FUNC (pfuCodPessoa, pfuDataAdmissao, pfuCodLotacao) VALUES (1, '2020-01-02', '');
 INSERT INTO PESSOA_FIS_FUNC (pffCodPessoa, pffNroRegistro, pffValorSalario) VALUES (1, 1, 3000);
@@ -142,7 +142,7 @@ VALUES (1, 1, 4, 1, '2025-05-02', '2025-05-05', '001', 1, '01', '001', 'REFORCO 
 INSERT INTO PESSOA_PESS (pesCodPessoa, pesCandidato, pesNomeExtenso, pesNomeReduzido, pesNroFilial, pesMatrExterna, pesTipoPessoa)
 VALUES (4, 0, 'MARIA OLIVEIRA', 'MARIA', 1, 4, '01');
 INSERT INTO MATRICULA_EXTERNA (mteCodPessoa, mteCandidato, mteCodAgrupMatr, mteCodEmpresa, mteNomeExtenso, mteNroFilial, mteNroFilialChave, mteNroMatrExterno, mteUltSituacao)
-VALUES (4, 0, '', '001', 'MARIA OLIVEIRA', 1, 0, 4, '1');
+VALUES (4, 0, '01', '001', 'MARIA OLIVEIRA', 1, 0, 4, '1');
 INSERT INTO PESSOA_FISICA (pfiCodPessoa, pfiDataNascim, pfiSexo, pfiEstadoCivil) VALUES (4, '1985-09-15', '0', '1');
 INSERT INTO PESSOA_FUNC (pfuCodPessoa, pfuDataAdmissao, pfuDtInicioContrato, pfuCodLotacao) VALUES (4, '2021-03-01', '2021-03-01', '01');
 INSERT INTO PESSOA_FIS_FUNC (pffCodPessoa, pffNroRegistro, pffValorSalario, pffCodCargo, pffCodHorario, pffCodSindicato) VALUES (4, 4, 2800, '01', '001', '01');
@@ -182,7 +182,7 @@ UPDATE PESSOA_FUNC SET pfuMotivoContrato = '01', pfuDtInicioContrato = '2020-01-
 INSERT INTO PESSOA_PESS (pesCodPessoa, pesCandidato, pesNomeExtenso, pesNomeReduzido, pesNroFilial, pesMatrExterna, pesTipoPessoa)
 VALUES (3, 0, 'PEDRO SANTOS', 'PEDRO', 1, 3, '01');
 INSERT INTO MATRICULA_EXTERNA (mteCodPessoa, mteCandidato, mteCodAgrupMatr, mteCodEmpresa, mteNomeExtenso, mteNroFilial, mteNroFilialChave, mteNroMatrExterno, mteUltSituacao)
-VALUES (3, 0, '', '001', 'PEDRO SANTOS', 1, 0, 3, '3');
+VALUES (3, 0, '01', '001', 'PEDRO SANTOS', 1, 0, 3, '3');
 INSERT INTO PESSOA_FISICA (pfiCodPessoa, pfiDataNascim, pfiSexo, pfiEstadoCivil) VALUES (3, '1975-02-20', '1', '1');
 INSERT INTO PESSOA_FUNC (pfuCodPessoa, pfuDataAdmissao, pfuDtInicioContrato, pfuCodLotacao) VALUES (3, '2015-04-01', '2015-04-01', '01');
 INSERT INTO PESSOA_FIS_FUNC (pffCodPessoa, pffNroRegistro, pffValorSalario, pffCodCargo, pffDtRescisao, pffCodMotivoSaida) VALUES (3, 3, 2500, '01', '2019-12-20', '01');
@@ -217,7 +217,7 @@ INSERT INTO TIPO_PESSOA (tppCodTipoPessoa, tppDenominacao, tppTipoFisJur, tppPes
 INSERT INTO PESSOA_PESS (pesCodPessoa, pesCandidato, pesNomeExtenso, pesNomeReduzido, pesNroFilial, pesMatrExterna, pesTipoPessoa)
 VALUES (2, 0, 'CONSULTORIA SILVA LTDA', 'CONSULTORIA', 1, 2, '02');
 INSERT INTO MATRICULA_EXTERNA (mteCodPessoa, mteCandidato, mteCodAgrupMatr, mteCodEmpresa, mteNomeExtenso, mteNroFilial, mteNroFilialChave, mteNroMatrExterno, mteUltSituacao)
-VALUES (2, 0, '', '001', 'CONSULTORIA SILVA LTDA', 1, 0, 2, '1');
+VALUES (2, 0, '01', '001', 'CONSULTORIA SILVA LTDA', 1, 0, 2, '1');
 INSERT INTO PESSOA_JURIDICA (pjuCodPessoa, pjuCGCCompleto, pjuNomeContato) VALUES (2, '12345678000190', 'JOAO SILVA');
 INSERT INTO PESSOA_FUNC (pfuCodPessoa, pfuDataAdmissao, pfuCodLotacao) VALUES (2, '2023-01-02', '01');
 INSERT INTO HIST_PER_DESC_PJUR (hdJCodPessoa, hdJCodEmpresa, hdJNroFilial, hdJCodLotacao, hdJNroPeriodo, hdJDataIniPA, hdJDataFimPA, hdJDataIniPDesc, hdJDataFimPDesc, hdJSaldo, hdJObservacao1)

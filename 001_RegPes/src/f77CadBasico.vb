@@ -191,7 +191,9 @@ Trata_Erro:
                         .CR_iPessoaFisica = rs.EOF OrElse Val(fTextoCampo(rs.Fields(1).Value)) <> 2
                         rs.Close()
                         .CR_EEMNroFilial = CShort(Val(cbFilial.Text))
-                        ' Numbered per company when registrations are not per branch, as f77RotCopCadInd does.
+                        ' The installation's numbering space (global, per branch, per grouping), as f77RotCopCadInd sets it.
+                        .CR_iMatriculasGlobais = CR77Lib.P_InsControleMatricula = 2
+                        .CR_iMatricPorAgrupamento = CR77Lib.P_InsMatriculaPorAgrupamento < 2
                         .CR_EEMNroFilialChave = If(CR77Lib.P_InsNumMatr = 1, 0, .CR_EEMNroFilial)
                         .CR_EEMCandidato = 0
                         .CR_EEMUltimaSituacao = "1"

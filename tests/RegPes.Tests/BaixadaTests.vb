@@ -118,9 +118,7 @@ Public Class BaixadaTests
         Dim arq = Pasta & "CAD_INICIAL.txt"
         IO.Directory.CreateDirectory(Pasta)
         IO.File.WriteAllLines(arq, {"001;1;01;4;1;15/03/2025;15/06/2025;180;90;0;IMPORTADA"})
-        ' The import finds the registration under its type's grouping (01), as Cadastro de Pessoal writes it; the seed's is empty.
         Ambiente.AbreSessao()
-        Ambiente.Executa("UPDATE MATRICULA_EXTERNA SET mteCodAgrupMatr = '01' WHERE mteCodPessoa = 4")
         Try
             Ambiente.NaTela(Of f77BaixadaImporta)(Function(m) m.mnuCadOpcBxd_003,
                 Sub(t)
@@ -136,7 +134,6 @@ Public Class BaixadaTests
         Finally
             Ambiente.AbreSessao()
             Ambiente.Executa("DELETE FROM BXD_BAIXADA WHERE CodPessoa IN (0, 4)")
-            Ambiente.Executa("UPDATE MATRICULA_EXTERNA SET mteCodAgrupMatr = '' WHERE mteCodPessoa = 4")
             IO.File.Delete(arq)
         End Try
     End Sub

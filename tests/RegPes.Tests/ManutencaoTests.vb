@@ -40,9 +40,9 @@ Public Class ManutencaoTests
 
     <Fact>
     Public Sub TiposDePessoaDoColaborador_GravaONovoTipo()
-        ' A third type of natural persons, of the same registration space as MARIA's (none).
+        ' A third type of natural persons, of the same registration space as MARIA's (01).
         Ambiente.AbreSessao()
-        Ambiente.Executa("INSERT INTO TIPO_PESSOA (tppCodTipoPessoa, tppDenominacao, tppPesFisCad, tppTipoFisJur, tppHabilitado) VALUES ('03', 'ESTAGIARIO', 1, 1, 0)")
+        Ambiente.Executa("INSERT INTO TIPO_PESSOA (tppCodTipoPessoa, tppDenominacao, tppPesFisCad, tppTipoFisJur, tppHabilitado, tppCodAgrupMatr) VALUES ('03', 'ESTAGIARIO', 1, 1, 0, '01')")
         Try
             Ambiente.NaTela(Of f76AlteraTipoPessoa)(Function(m) m.mnuManutOpc_000,
                 Sub(t)

@@ -208,8 +208,6 @@ Public Class RegLegaisTests
     Public Sub MovimentacaoColetiva_ProcessaDuasVezesComHistoricos()
         Ambiente.AbreSessao()
         Guarda("1, 4", False)
-        ' Executa Seleção lists the registrations of the person type's grouping (01), which the seed's leave blank.
-        Ambiente.Executa("UPDATE MATRICULA_EXTERNA SET mteCodAgrupMatr = '01' WHERE mteCodPessoa IN (1, 4)")
         Try
             Ambiente.NaTela(Of f76TransfColab)(Function(m) m.mnuRLegOpc_002,
                 Sub(t)
