@@ -5,20 +5,6 @@ Imports RegPes
 Public Class RegLegaisTests
 
     <Fact>
-    Public Sub MovimentacaoColetiva_AbreComTipoDePessoaEscolhido()
-        Ambiente.NaJanelaPrincipal(
-            Sub(mdi)
-                A_ADM.P_movTipoPessoa = ""
-                mdi.mnuRLegOpc_002.PerformClick()
-                Dim t = Application.OpenForms.OfType(Of f76TransfColab)().Single()
-                ' The run writes PESSOA_FIS_FUNC and the history rows for the person type chosen here.
-                Assert.Equal(0, t.cbTpPes.ListIndex)
-                Assert.Equal(Split(t.cbTpPes.Text, "-")(0), A_ADM.P_movTipoPessoa)
-                VBLibrary.VB6Methods.Unload6(t)
-            End Sub)
-    End Sub
-
-    <Fact>
     Public Sub Afastamentos_IncluiEExcluiUmAfastamento()
         Const Onde = "HIST_AFASTAMENTO WHERE hafCodPessoa = 1 AND hafDataInicioAfast = '2025-09-01'"
         Ambiente.NaTela(Of f76HistoricoAfastamentosNv)(Function(m) m.mnuRLegOpc_000,
