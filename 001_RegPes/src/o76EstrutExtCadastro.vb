@@ -62,19 +62,10 @@ Friend Class o76EstrutExtCadastro
         GetProximoCampo = Val(CR77Lib.CR_fConsulta("SELECT MAX(ecuUsuNroSeql) FROM ESTRUT_CAMPO_USUARIO").Fields(0).Value & "") + 1
     End Function
 
-    Public Sub Salva(ByVal pModo As Short)
-        Grava(pModo)
-    End Sub
-
     ''' <summary>Deletes the field and its enumerated values.</summary>
-    Public Sub Exclui()
-        Try
-            CR77Lib.CR_fConsulta("DELETE FROM ESTRUT_CAMPO_USUARIO_ENUM WHERE eceUsuNroSeql = ?", UsuNroSeql)
-        Catch ex As Exception
-            Falha("Exclui")
-            Exit Sub
-        End Try
-        Apaga()
+    Public Overrides Sub Exclui()
+        Executa("Exclui", "DELETE FROM ESTRUT_CAMPO_USUARIO_ENUM WHERE eceUsuNroSeql = ?", UsuNroSeql)
+        If mvarRetorno = 0 Then Apaga()
     End Sub
 
     ' ---- Enumerated values of a field
@@ -220,12 +211,7 @@ Friend Class o76EstrutExtCadastro
     End Sub
 
     Public Sub ExcluiCmpUsr(ByVal pCodPessoa As Integer, ByVal pNroSeql As Short)
-        Try
-            CR77Lib.CR_fConsulta("DELETE FROM CAMPO_USUARIO WHERE cusCodPessoa = ? AND cusUsuNroSeql = ?", pCodPessoa, pNroSeql)
-            mvarRetorno = 0
-        Catch ex As Exception
-            Falha("ExcluiCmpUsr")
-        End Try
+        Executa("ExcluiCmpUsr", "DELETE FROM CAMPO_USUARIO WHERE cusCodPessoa = ? AND cusUsuNroSeql = ?", pCodPessoa, pNroSeql)
     End Sub
 
 End Class

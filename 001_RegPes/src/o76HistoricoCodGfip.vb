@@ -37,17 +37,4 @@ Friend Class o76HistoricoCodGfip
         End If
     End Sub
 
-    ''' <summary>Loads the row of CodPessoa and DataCodigo if there is one; True when there is.</summary>
-    Public Function BuscaChave() As Boolean
-        BuscaChave = LeChave()
-    End Function
-
-    Public Sub Salva(ByVal pModo As Short)
-        Grava(pModo)
-    End Sub
-
-    Public Sub Exclui()
-        Apaga()
-    End Sub
-
 End Class

@@ -61,12 +61,4 @@ Friend Class o76HistoricoLotacao
         CalcNroRegistros = CR77Lib.CR_fConsulta("SELECT COUNT(*) FROM HIST_LOTACAO WHERE " & Onde("CodPessoa"), Valores("CodPessoa")).Fields(0).Value
     End Function
 
-    Public Sub Salva(ByVal pModo As Short)
-        Grava(pModo)
-    End Sub
-
-    Public Sub Exclui()
-        Apaga()
-    End Sub
-
 End Class

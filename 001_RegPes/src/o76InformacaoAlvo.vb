@@ -100,13 +100,8 @@ Friend Class o76InformacaoAlvo
 
     ''' <summary>Adds segment NroSegmento of clause CodClausula with the text pTexto.</summary>
     Public Sub fSalvaClausulaCons(ByVal pTexto As String)
-        Try
-            CR77Lib.CR_fConsulta("INSERT INTO GRL_INFOR_ALVO_CLAUSULA (gicCodInfAlvo, gicTipoBanco, gicPropSentenca, gicCodClausula, gicNroSegmento, gicTextoSegmento)" &
+        Executa("fSalvaClausulaCons", "INSERT INTO GRL_INFOR_ALVO_CLAUSULA (gicCodInfAlvo, gicTipoBanco, gicPropSentenca, gicCodClausula, gicNroSegmento, gicTextoSegmento)" &
                     " VALUES (?, ?, ?, ?, ?, ?)", CodInfAlvo, mTipoInfo, mPropSentenca, mCodClausula, mNroSegmento, pTexto)
-            mvarRetorno = 0
-        Catch ex As Exception
-            Falha("fSalvaClausulaCons")
-        End Try
     End Sub
 
     ''' <summary>
@@ -144,23 +139,14 @@ Friend Class o76InformacaoAlvo
 
     ''' <summary>Deletes the query's clauses.</summary>
     Public Sub ExcluiClausula()
-        Try
-            CR77Lib.CR_fConsulta("DELETE FROM GRL_INFOR_ALVO_CLAUSULA WHERE gicCodInfAlvo = ? AND gicTipoBanco = ?", CodInfAlvo, mTipoInfo)
-            mvarRetorno = 0
-        Catch ex As Exception
-            Falha("ExcluiClausula")
-        End Try
+        Executa("ExcluiClausula", "DELETE FROM GRL_INFOR_ALVO_CLAUSULA WHERE gicCodInfAlvo = ? AND gicTipoBanco = ?", CodInfAlvo, mTipoInfo)
     End Sub
 
     ''' <summary>Deletes the query and its clauses.</summary>
-    Public Sub Exclui()
+    Public Overrides Sub Exclui()
         ExcluiClausula()
         If mvarRetorno <> 0 Then Exit Sub
-        Try
-            CR77Lib.CR_fConsulta("DELETE FROM GRL_INFOR_ALVO_N WHERE griCodInfAlvo = ? AND griTipoBanco = ?", CodInfAlvo, mTipoInfo)
-        Catch ex As Exception
-            Falha("Exclui")
-        End Try
+        Executa("Exclui", "DELETE FROM GRL_INFOR_ALVO_N WHERE griCodInfAlvo = ? AND griTipoBanco = ?", CodInfAlvo, mTipoInfo)
     End Sub
 
 End Class

@@ -65,22 +65,17 @@ Friend Class o76Movimento
         Abre(sWhere, "vbmTipoFolhaSecund, vbmDataCompetencia, vbmCodVerba", v.ToArray())
     End Sub
 
-    Public Sub Exclui()
+    Public Overrides Sub Exclui()
         If Not mLoteSet Then
             ApagaCopia()
             Exit Sub
         End If
-        Try
-            Dim v As New List(Of Object)
-            Dim sWhere As String = Filtro(v)
-            CR77Lib.CR_fConsulta("DELETE FROM TAB_VERBASMOV WHERE " & sWhere, v.ToArray())
-            mvarRetorno = 0
-        Catch ex As Exception
-            Falha("Exclui")
-        End Try
+        Dim v As New List(Of Object)
+        Dim sWhere As String = Filtro(v)
+        Executa("Exclui", "DELETE FROM TAB_VERBASMOV WHERE " & sWhere, v.ToArray())
     End Sub
 
-    Public Sub Salva()
+    Public Overloads Sub Salva()
         InsereCopia()
     End Sub
 

@@ -32,7 +32,7 @@ Friend Class o77EstrutChefias
         Apaga()
     End Sub
 
-    Public Sub Salva()
+    Public Overloads Sub Salva()
         Grava(1)
     End Sub
 

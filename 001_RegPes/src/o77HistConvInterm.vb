@@ -67,18 +67,10 @@ Friend Class o77HistConvInterm
         If mIdExCampoDtPrevPgto AndAlso Not IsDBNull(rs.Fields("DtPrevPgto").Value) Then mDtPrevPgto = rs.Fields("DtPrevPgto").Value
     End Sub
 
-    Public Sub Salva(ByVal pModo As Short)
+    Public Overrides Sub Salva(ByVal pModo As Short)
         Grava(pModo)
         If mvarRetorno <> 0 Or Not mIdExCampoDtPrevPgto Then Exit Sub
-        Try
-            CR77Lib.CR_fConsulta("UPDATE RGL_HIST_CONV_INTERM SET DtPrevPgto = ? WHERE " & Onde("CodPessoa", "CodConv"), DataBanco(mDtPrevPgto), CodPessoa, CodConv)
-        Catch ex As Exception
-            Falha("Salva")
-        End Try
-    End Sub
-
-    Public Sub Exclui()
-        Apaga()
+        Executa("Salva", "UPDATE RGL_HIST_CONV_INTERM SET DtPrevPgto = ? WHERE " & Onde("CodPessoa", "CodConv"), DataBanco(mDtPrevPgto), CodPessoa, CodConv)
     End Sub
 
 End Class

@@ -61,19 +61,11 @@ Friend Class o77LicPremioProgramacao
         BuscaNroSeq = Val(CR77Lib.CR_fConsulta("SELECT MAX(lppNroSeq) FROM LIC_PREMIO_PROGRAMACAO WHERE lppCodPessoa = ? AND lppCompetLP = ?", CodPessoa, pCompetLP).Fields(0).Value & "")
     End Function
 
-    Public Sub Salva(ByVal pModo As Short)
-        Grava(pModo)
-    End Sub
-
     ''' <summary>Deletes every period of leave NroSeq of competence CompetLP of the person (and with Historico its history).</summary>
-    Public Sub Exclui()
+    Public Overrides Sub Exclui()
         If Historico Then
-            Try
-                CR77Lib.CR_fConsulta("DELETE FROM HIST_LIC_PREMIO_GOZO WHERE hlgCodPessoa = ? AND hlgCompetPagamento = ? AND hlgNroSeq = ?", CodPessoa, CompetLP, NroSeq)
-            Catch ex As Exception
-                Falha("Exclui")
-                Exit Sub
-            End Try
+            Executa("Exclui", "DELETE FROM HIST_LIC_PREMIO_GOZO WHERE hlgCodPessoa = ? AND hlgCompetPagamento = ? AND hlgNroSeq = ?", CodPessoa, CompetLP, NroSeq)
+            If mvarRetorno <> 0 Then Exit Sub
         End If
         Apaga("CodPessoa", "CompetLP", "NroSeq")
     End Sub

@@ -36,7 +36,7 @@ Friend Class o77PontoMovel
     End Sub
 
     ''' <summary>With TotalSet: whether the person has any record; otherwise whether the record of the key exists.</summary>
-    Public Function BuscaChave() As Boolean
+    Public Overrides Function BuscaChave() As Boolean
         Try
             If mvarTotalSet Then
                 BuscaChave = Not CR77Lib.CR_fConsulta("SELECT 1 FROM PONTO_MOVEL WHERE " & Onde("codPes"), Valores("codPes")).EOF
@@ -48,10 +48,5 @@ Friend Class o77PontoMovel
             Falha("BuscaChave")
         End Try
     End Function
-
-    ''' <summary>pModo 1 inserts the record, any other value updates it.</summary>
-    Public Sub Salva(ByVal pModo As Short)
-        Grava(pModo)
-    End Sub
 
 End Class

@@ -75,12 +75,4 @@ Friend Class o77TipoPessoa
             " HAVING COUNT(DISTINCT COALESCE(tppDVAtivo, 0)) > 1").EOF
     End Function
 
-    Public Sub Salva(ByVal pModo As Short)
-        Grava(pModo)
-    End Sub
-
-    Public Sub Exclui()
-        Apaga()
-    End Sub
-
 End Class

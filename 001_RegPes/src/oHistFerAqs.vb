@@ -33,12 +33,4 @@ Friend Class oHistFerAqs
         End If
     End Sub
 
-    Public Sub Salva(ByVal pModo As Short)
-        Grava(pModo)
-    End Sub
-
-    Public Sub Exclui()
-        Apaga()
-    End Sub
-
 End Class

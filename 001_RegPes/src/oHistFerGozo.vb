@@ -33,11 +33,7 @@ Friend Class oHistFerGozo
         End If
     End Sub
 
-    Public Sub Salva(ByVal pModo As Short)
-        Grava(pModo)
-    End Sub
-
-    Public Sub Exclui()
+    Public Overrides Sub Exclui()
         If mvarTotalSet Then Apaga("CodPessoa", "InicPerAquisitivo") Else Apaga()
     End Sub
 

@@ -47,7 +47,7 @@ Friend Class oHistLicPremioGozo
     End Property
 
     ''' <summary>Writes the period: inserted when new, otherwise updated (an edit saves its periods again).</summary>
-    Public Sub Salva(ByVal pModo As Short)
+    Public Overrides Sub Salva(ByVal pModo As Short)
         Try
             GravaSempre(Not ExisteChave())
         Catch ex As Exception

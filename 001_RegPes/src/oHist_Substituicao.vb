@@ -27,10 +27,6 @@ Friend Class oHist_Substituicao
         Grava(0)
     End Sub
 
-    Public Sub Exclui()
-        Apaga()
-    End Sub
-
     ''' <summary>True when pCodPessoa replaced pCodPessoaDemitido; asked for a pair the other way round, it tells that the chain loops.</summary>
     Public Function VerificaReferenciaCircular(ByVal pCodPessoa As Integer, ByVal pCodPessoaDemitido As Integer) As Boolean
         VerificaReferenciaCircular = Not CR77Lib.CR_fConsulta("SELECT 1 FROM HIST_SUBSTITUICAO WHERE CodPessoa = ? AND CodPessoaDemitido = ?", pCodPessoa, pCodPessoaDemitido).EOF

@@ -24,16 +24,16 @@ Public MustInherit Class oLinhasPessoa
         MontaSet()
     End Sub
 
-    Public Function BuscaChave() As Boolean
+    Public Overrides Function BuscaChave() As Boolean
         BuscaChave = ExisteCopia()
     End Function
 
     ''' <summary>Inserts the current row as CodPessoa's (pModo 1, the only one the copy uses).</summary>
-    Public Sub Salva(ByVal pModo As Short)
+    Public Overrides Sub Salva(ByVal pModo As Short)
         InsereCopia()
     End Sub
 
-    Public Sub Exclui()
+    Public Overrides Sub Exclui()
         ApagaCopia()
     End Sub
 

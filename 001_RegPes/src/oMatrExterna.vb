@@ -11,8 +11,4 @@ Friend Class oMatrExterna
         MyBase.New("MATRICULA_EXTERNA", "mte", "CodPessoa")
     End Sub
 
-    Public Sub Exclui()
-        Apaga()
-    End Sub
-
 End Class

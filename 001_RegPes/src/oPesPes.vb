@@ -19,9 +19,4 @@ Friend Class oPesPes
         AbreChave()
     End Sub
 
-    ''' <summary>pModo 1 inserts; any other value writes these columns back to the person's row.</summary>
-    Public Sub Salva(ByVal pModo As Short)
-        Grava(pModo)
-    End Sub
-
 End Class

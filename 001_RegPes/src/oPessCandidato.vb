@@ -42,17 +42,4 @@ Friend Class oPessCandidato
         End If
     End Sub
 
-    ''' <summary>Loads the person's row if there is one; True when there is.</summary>
-    Public Function BuscaChave() As Boolean
-        BuscaChave = LeChave()
-    End Function
-
-    Public Sub Salva(ByVal pModo As Short)
-        Grava(pModo)
-    End Sub
-
-    Public Sub Exclui()
-        Apaga()
-    End Sub
-
 End Class

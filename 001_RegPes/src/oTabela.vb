@@ -141,8 +141,8 @@ Public MustInherit Class oTabela
         Abre(Onde(mChave), "", Valores(mChave))
     End Sub
 
-    ''' <summary>Loads the row of the key, if there is one, leaving the rows MontaSet opened as they are.</summary>
-    Protected Function LeChave() As Boolean
+    ''' <summary>Loads the row of the key, if there is one, leaving the rows MontaSet opened as they are; True when there is.</summary>
+    Public Overridable Function BuscaChave() As Boolean
         Try
             Dim rs As ADODB.Recordset = CR77Lib.CR_fConsulta("SELECT * FROM " & mTabela & " WHERE " & Onde(mChave), Valores(mChave))
             mvarRetorno = 1
@@ -215,6 +215,10 @@ Public MustInherit Class oTabela
         End Try
     End Sub
 
+    Public Overridable Sub Salva(ByVal pModo As Short)
+        Grava(pModo)
+    End Sub
+
     ''' <summary>Inserts the row of the fields (pInclui) or updates the row of the key with them.</summary>
     Protected Sub GravaSempre(ByVal pInclui As Boolean)
         Dim cols As New List(Of String), vals As New List(Of Object)
@@ -242,6 +246,10 @@ Public MustInherit Class oTabela
         Catch ex As Exception
             Falha("Exclui")
         End Try
+    End Sub
+
+    Public Overridable Sub Exclui()
+        Apaga()
     End Sub
 
     ''' <summary>
@@ -313,6 +321,16 @@ Public MustInherit Class oTabela
             mvarRetorno = 0
         Catch ex As Exception
             Falha("Salva")
+        End Try
+    End Sub
+
+    ''' <summary>Runs SQL of the class's own with its values: Retorno 0, or the error shown as pMetodo's.</summary>
+    Protected Sub Executa(ByVal pMetodo As String, ByVal pSQL As String, ByVal ParamArray pValores() As Object)
+        Try
+            CR77Lib.CR_fConsulta(pSQL, pValores)
+            mvarRetorno = 0
+        Catch ex As Exception
+            Falha(pMetodo)
         End Try
     End Sub
 

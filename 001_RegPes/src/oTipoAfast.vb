@@ -71,12 +71,4 @@ Friend Class oTipoAfast
         If mvarTotalSet Then Abre("", "tafTipoAfastamento") Else AbreChave()
     End Sub
 
-    Public Sub Salva(ByVal pModo As Short)
-        Grava(pModo)
-    End Sub
-
-    Public Sub Exclui()
-        Apaga()
-    End Sub
-
 End Class

@@ -27,19 +27,9 @@ Friend Class oTransfPFU
         AbreChave()
     End Sub
 
-    ''' <summary>pModo 1 inserts; any other value writes these columns back to the person's row.</summary>
-    Public Sub Salva(ByVal pModo As Short)
-        Grava(pModo)
-    End Sub
-
     ''' <summary>Sets only the admission date of the person's row.</summary>
     Public Sub AjustaDtAdmissao()
-        Try
-            CR77Lib.CR_fConsulta("UPDATE PESSOA_FUNC SET pfuDataAdmissao = ? WHERE " & Onde("CodPessoa"), DataBanco(DataAdmissao), CodPessoa)
-            mvarRetorno = 0
-        Catch ex As Exception
-            Falha("AjustaDtAdmissao")
-        End Try
+        Executa("AjustaDtAdmissao", "UPDATE PESSOA_FUNC SET pfuDataAdmissao = ? WHERE " & Onde("CodPessoa"), DataBanco(DataAdmissao), CodPessoa)
     End Sub
 
 End Class

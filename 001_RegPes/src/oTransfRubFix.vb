@@ -24,13 +24,8 @@ Friend Class oTransfRubFix
     End Sub
 
     ''' <summary>Inserts the item read last, at the company and branch the fields now give.</summary>
-    Public Sub Salva()
+    Public Overloads Sub Salva()
         InsereCopia()
-    End Sub
-
-    ''' <summary>Deletes every item of the person at the company and branch.</summary>
-    Public Sub Exclui()
-        Apaga()
     End Sub
 
 End Class
