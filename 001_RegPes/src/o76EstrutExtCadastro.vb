@@ -32,7 +32,7 @@ Friend Class o76EstrutExtCadastro
     End Sub
 
     Public Sub MontaSet()
-        If mvarTotalSet Then Abre("", Coluna("UsuNroSeql")) Else AbreChave()
+        AbreSet(Coluna("UsuNroSeql"))
     End Sub
 
     ''' <summary>Loads field pNroSeql.</summary>

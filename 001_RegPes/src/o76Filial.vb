@@ -23,7 +23,7 @@ Friend Class o76Filial
     End Sub
 
     Public Sub MontaSet()
-        If mvarTotalSet Then Abre(Onde("CodEmpresa"), "filNroFilial", Valores("CodEmpresa")) Else AbreChave()
+        AbreSet("filNroFilial", "CodEmpresa")
     End Sub
 
 End Class

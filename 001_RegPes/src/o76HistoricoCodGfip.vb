@@ -30,11 +30,7 @@ Friend Class o76HistoricoCodGfip
     End Sub
 
     Public Sub MontaSet()
-        If mvarTotalSet Then
-            Abre(Onde("CodPessoa"), Coluna("DataCodigo") & If(mvarOrdemSet = 9, "", " DESC"), Valores("CodPessoa"))
-        Else
-            AbreChave()
-        End If
+        AbreSet(Coluna("DataCodigo") & If(mvarOrdemSet = 9, "", " DESC"), "CodPessoa")
     End Sub
 
 End Class

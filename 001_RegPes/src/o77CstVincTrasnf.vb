@@ -21,7 +21,7 @@ Friend Class o77CstVincTrasnf
     End Sub
 
     Public Sub MontaSet()
-        If mvarTotalSet Then Abre("", "CodEmpresaOrigem, NroFilialOrigem, CodLotacaoOrigem") Else AbreChave()
+        AbreSet("CodEmpresaOrigem, NroFilialOrigem, CodLotacaoOrigem")
     End Sub
 
 End Class

@@ -58,7 +58,7 @@ Friend Class o77HistConvInterm
     End Property
 
     Public Sub MontaSet()
-        If mvarTotalSet Then Abre(Onde("CodPessoa"), "DataInicio", Valores("CodPessoa")) Else AbreChave()
+        AbreSet("DataInicio", "CodPessoa")
     End Sub
 
     Protected Overrides Sub MoveDados(ByVal rs As ADODB.Recordset)

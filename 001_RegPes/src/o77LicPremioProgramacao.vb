@@ -44,7 +44,7 @@ Friend Class o77LicPremioProgramacao
             If CompetLP > 0 Then campos.Add("CompetLP")
             If Trim(InicPerAquisitivo & "") <> "" Then campos.Add("InicPerAquisitivo")
         End If
-        Abre(Onde(campos.ToArray()), Coluna("InicPerAquisitivo"), Valores(campos.ToArray()))
+        AbreCampos(Coluna("InicPerAquisitivo"), campos.ToArray())
     End Sub
 
     ''' <summary>The competence of the programme that has the person's period InicPerAquisitivo (of leave pNroSeq when above 0); 0 when none.</summary>

@@ -52,7 +52,7 @@ Friend Class o77TipoPessoa
     End Property
 
     Public Sub MontaSet()
-        If mvarTotalSet Then Abre("", Coluna("CodTipoPessoa")) Else AbreChave()
+        AbreSet(Coluna("CodTipoPessoa"))
     End Sub
 
     ''' <summary>Writes only the special registration grouping of the type; 45 when the type does not exist.</summary>

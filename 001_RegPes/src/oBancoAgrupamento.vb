@@ -17,7 +17,7 @@ Friend Class oBancoAgrupamento
     End Sub
 
     Public Sub MontaSet()
-        If mvarTotalSet Then Abre("", "bcaCodAgrup") Else AbreChave()
+        AbreSet("bcaCodAgrup")
     End Sub
 
 End Class

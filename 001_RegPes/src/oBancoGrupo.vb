@@ -14,7 +14,7 @@ Friend Class oBancoGrupo
 
     ''' <summary>The banks of grouping bcgCodAgrup (with TotalSet, of every grouping).</summary>
     Public Sub MontaSet()
-        If mvarTotalSet Then Abre("", "bcgCodAgrup, bcgCodBancoAgencia") Else Abre(Onde("bcgCodAgrup"), "bcgCodBancoAgencia", Valores("bcgCodAgrup"))
+        If mvarTotalSet Then Abre("", "bcgCodAgrup, bcgCodBancoAgencia") Else AbreCampos("bcgCodBancoAgencia", "bcgCodAgrup")
     End Sub
 
 End Class

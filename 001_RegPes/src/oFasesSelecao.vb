@@ -17,11 +17,7 @@ Friend Class oFasesSelecao
 
     ''' <summary>The phases of the candidate in process CodProcSeletivo (with TotalSet) or phase CodFase.</summary>
     Public Sub MontaSet()
-        If mvarTotalSet Then
-            Abre(Onde("CodProcSeletivo", "CodPessoa"), Coluna("CodFase"), Valores("CodProcSeletivo", "CodPessoa"))
-        Else
-            AbreChave()
-        End If
+        AbreSet(Coluna("CodFase"), "CodProcSeletivo", "CodPessoa")
     End Sub
 
 End Class

@@ -26,11 +26,7 @@ Friend Class oHistFerAqs
     End Sub
 
     Public Sub MontaSet()
-        If mvarTotalSet Then
-            Abre(Onde("CodPessoa"), Coluna("InicPerAquisitivo"), Valores("CodPessoa"))
-        Else
-            AbreChave()
-        End If
+        AbreSet(Coluna("InicPerAquisitivo"), "CodPessoa")
     End Sub
 
 End Class

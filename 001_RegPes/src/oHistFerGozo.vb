@@ -26,11 +26,7 @@ Friend Class oHistFerGozo
     End Sub
 
     Public Sub MontaSet()
-        If mvarTotalSet Then
-            Abre(Onde("CodPessoa", "InicPerAquisitivo"), Coluna("NroPeriodoGozo"), Valores("CodPessoa", "InicPerAquisitivo"))
-        Else
-            AbreChave()
-        End If
+        AbreSet(Coluna("NroPeriodoGozo"), "CodPessoa", "InicPerAquisitivo")
     End Sub
 
     Public Overrides Sub Exclui()

@@ -31,11 +31,7 @@ Friend Class oHistLicPremioGozo
     End Sub
 
     Public Sub MontaSet()
-        If mvarTotalSet Then
-            Abre(Onde("CodPessoa"), Coluna("InicPerAquisitivo"), Valores("CodPessoa"))
-        Else
-            AbreChave()
-        End If
+        AbreSet(Coluna("InicPerAquisitivo"), "CodPessoa")
     End Sub
 
     ''' <summary>The start of the person's first acquisition period; "" when there is none.</summary>

@@ -16,7 +16,7 @@ Friend Class oHist_Substituicao
     End Sub
 
     Public Sub MontaSet()
-        If mvarTotalSet Then Abre("", "CodPessoa") Else AbreChave()
+        AbreSet("CodPessoa")
     End Sub
 
     Public Sub Inclui()

@@ -16,7 +16,7 @@ Public MustInherit Class oLinhasPessoa
     End Sub
 
     Public Sub MontaSet()
-        Abre(Onde("CodPessoa"), "", Valores("CodPessoa"))
+        AbreCampos("", "CodPessoa")
     End Sub
 
     ''' <summary>The name f77RotCopCadInd gives MontaSet for some of these tables.</summary>

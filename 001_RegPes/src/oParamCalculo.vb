@@ -22,7 +22,7 @@ Friend Class oParamCalculo
     End Sub
 
     Public Sub MontaSet()
-        Abre(Onde("CodEmpresa", "DataCompetencia", "ValidFolha"), "pcaCodFolha, pcaDtInicVigencia", Valores("CodEmpresa", "DataCompetencia", "ValidFolha"))
+        AbreCampos("pcaCodFolha, pcaDtInicVigencia", "CodEmpresa", "DataCompetencia", "ValidFolha")
     End Sub
 
 End Class

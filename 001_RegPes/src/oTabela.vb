@@ -136,9 +136,19 @@ Public MustInherit Class oTabela
         End Try
     End Sub
 
+    ''' <summary>Opens the rows whose pCampos equal the fields, in pOrdem.</summary>
+    Protected Sub AbreCampos(ByVal pOrdem As String, ByVal ParamArray pCampos() As String)
+        Abre(Onde(pCampos), pOrdem, Valores(pCampos))
+    End Sub
+
     ''' <summary>Opens the row of the key.</summary>
     Protected Sub AbreChave()
-        Abre(Onde(mChave), "", Valores(mChave))
+        AbreCampos("", mChave)
+    End Sub
+
+    ''' <summary>MontaSet's rows: with TotalSet those whose pCampos equal the fields (all when none are named), in pOrdem; otherwise the row of the key.</summary>
+    Protected Sub AbreSet(ByVal pOrdem As String, ByVal ParamArray pCampos() As String)
+        If mvarTotalSet Then AbreCampos(pOrdem, pCampos) Else AbreChave()
     End Sub
 
     ''' <summary>Loads the row of the key, if there is one, leaving the rows MontaSet opened as they are; True when there is.</summary>

@@ -68,7 +68,7 @@ Friend Class oTipoAfast
     End Property
 
     Public Sub MontaSet()
-        If mvarTotalSet Then Abre("", "tafTipoAfastamento") Else AbreChave()
+        AbreSet("tafTipoAfastamento")
     End Sub
 
 End Class

@@ -20,7 +20,7 @@ Friend Class oTransfRubFix
     End Sub
 
     Public Sub MontaSet()
-        Abre(Onde("CodEmpresa", "CriCodEmpresa", "CriNroFilial", "CriCodPessoa"), Coluna("CodRubrica"), Valores("CodEmpresa", "CriCodEmpresa", "CriNroFilial", "CriCodPessoa"))
+        AbreCampos(Coluna("CodRubrica"), "CodEmpresa", "CriCodEmpresa", "CriNroFilial", "CriCodPessoa")
     End Sub
 
     ''' <summary>Inserts the item read last, at the company and branch the fields now give.</summary>
