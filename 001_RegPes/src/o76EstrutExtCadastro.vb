@@ -59,7 +59,7 @@ Friend Class o76EstrutExtCadastro
 
     ''' <summary>The number after the highest field number.</summary>
     Public Function GetProximoCampo() As Short
-        GetProximoCampo = Val(CR77Lib.CR_fConsulta("SELECT MAX(ecuUsuNroSeql) FROM ESTRUT_CAMPO_USUARIO").Fields(0).Value & "") + 1
+        GetProximoCampo = Val(CR77Lib.CR_fValor("SELECT MAX(ecuUsuNroSeql) FROM ESTRUT_CAMPO_USUARIO")) + 1
     End Function
 
     ''' <summary>Deletes the field and its enumerated values.</summary>

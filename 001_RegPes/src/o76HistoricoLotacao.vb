@@ -58,7 +58,7 @@ Friend Class o76HistoricoLotacao
 
     ''' <summary>How many lotação rows the person has.</summary>
     Public Function CalcNroRegistros() As Integer
-        CalcNroRegistros = CR77Lib.CR_fConsulta("SELECT COUNT(*) FROM HIST_LOTACAO WHERE " & Onde("CodPessoa"), Valores("CodPessoa")).Fields(0).Value
+        CalcNroRegistros = CR77Lib.CR_fValor("SELECT COUNT(*) FROM HIST_LOTACAO WHERE " & Onde("CodPessoa"), Valores("CodPessoa"))
     End Function
 
 End Class

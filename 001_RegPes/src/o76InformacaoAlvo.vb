@@ -74,8 +74,7 @@ Friend Class o76InformacaoAlvo
 
     ''' <summary>The code after the highest numeric code of the kind.</summary>
     Public Function ConsultaProxIncl() As String
-        Dim v As Object = CR77Lib.CR_fConsulta("SELECT MAX(CAST(griCodInfAlvo AS DECIMAL(18, 0))) FROM GRL_INFOR_ALVO_N WHERE griTipoBanco = ?", mTipoInfo).Fields(0).Value
-        ConsultaProxIncl = CStr(Val(v & "") + 1)
+        ConsultaProxIncl = CStr(Val(CR77Lib.CR_fValor("SELECT MAX(CAST(griCodInfAlvo AS DECIMAL(18, 0))) FROM GRL_INFOR_ALVO_N WHERE griTipoBanco = ?", mTipoInfo)) + 1)
     End Function
 
     ''' <summary>pInclusao 1 inserts the query's header, any other value renames it.</summary>

@@ -24,8 +24,7 @@ Friend Class o77EstrutChefias
 
     ''' <summary>The supervisor of pCodPessoa; 0 when there is none.</summary>
     Public Function BuscaSupervisor(ByVal pCodPessoa As Integer) As Integer
-        Dim rs As ADODB.Recordset = CR77Lib.CR_fConsulta("SELECT pfuCodPessoaSuperv FROM PESSOA_FUNC WHERE pfuCodPessoa = ?", pCodPessoa)
-        If Not rs.EOF Then BuscaSupervisor = Val(rs.Fields(0).Value & "")
+        BuscaSupervisor = Val(CR77Lib.CR_fValor("SELECT pfuCodPessoaSuperv FROM PESSOA_FUNC WHERE pfuCodPessoa = ?", pCodPessoa))
     End Function
 
     Public Sub ExcluiPessoa()

@@ -53,12 +53,12 @@ Friend Class o77LicPremioProgramacao
         If pNroSeq > 0 Then campos.Add("NroSeq")
         Dim v() As Object = Valores(campos.ToArray())
         If pNroSeq > 0 Then v(2) = pNroSeq
-        BuscaCompetencia = Val(CR77Lib.CR_fConsulta("SELECT MAX(lppCompetLP) FROM LIC_PREMIO_PROGRAMACAO WHERE " & Onde(campos.ToArray()), v).Fields(0).Value & "")
+        BuscaCompetencia = Val(CR77Lib.CR_fValor("SELECT MAX(lppCompetLP) FROM LIC_PREMIO_PROGRAMACAO WHERE " & Onde(campos.ToArray()), v))
     End Function
 
     ''' <summary>The highest leave number of the person in competence pCompetLP; 0 when none.</summary>
     Public Function BuscaNroSeq(ByVal pCompetLP As Integer) As Short
-        BuscaNroSeq = Val(CR77Lib.CR_fConsulta("SELECT MAX(lppNroSeq) FROM LIC_PREMIO_PROGRAMACAO WHERE lppCodPessoa = ? AND lppCompetLP = ?", CodPessoa, pCompetLP).Fields(0).Value & "")
+        BuscaNroSeq = Val(CR77Lib.CR_fValor("SELECT MAX(lppNroSeq) FROM LIC_PREMIO_PROGRAMACAO WHERE lppCodPessoa = ? AND lppCompetLP = ?", CodPessoa, pCompetLP))
     End Function
 
     ''' <summary>Deletes every period of leave NroSeq of competence CompetLP of the person (and with Historico its history).</summary>
