@@ -146,7 +146,7 @@ Public MustInherit Class oTabela
         AbreCampos("", mChave)
     End Sub
 
-    ''' <summary>MontaSet's rows: with TotalSet those whose pCampos equal the fields (all when none are named), in pOrdem; otherwise the row of the key.</summary>
+    ''' <summary>With TotalSet the rows whose pCampos (none: every row) equal the fields, in pOrdem; else the row of the key.</summary>
     Protected Sub AbreSet(ByVal pOrdem As String, ByVal ParamArray pCampos() As String)
         If mvarTotalSet Then AbreCampos(pOrdem, pCampos) Else AbreChave()
     End Sub
