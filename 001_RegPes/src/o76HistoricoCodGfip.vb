@@ -30,24 +30,7 @@ Friend Class o76HistoricoCodGfip
     End Sub
 
     Public Sub MontaSet()
-        If mvarTotalSet Then
-            Abre(Onde("CodPessoa"), Coluna("DataCodigo") & If(mvarOrdemSet = 9, "", " DESC"), Valores("CodPessoa"))
-        Else
-            AbreChave()
-        End If
-    End Sub
-
-    ''' <summary>Loads the row of CodPessoa and DataCodigo if there is one; True when there is.</summary>
-    Public Function BuscaChave() As Boolean
-        BuscaChave = LeChave()
-    End Function
-
-    Public Sub Salva(ByVal pModo As Short)
-        Grava(pModo)
-    End Sub
-
-    Public Sub Exclui()
-        Apaga()
+        AbreSet(Coluna("DataCodigo") & If(mvarOrdemSet = 9, "", " DESC"), "CodPessoa")
     End Sub
 
 End Class

@@ -74,8 +74,7 @@ Friend Class o76InformacaoAlvo
 
     ''' <summary>The code after the highest numeric code of the kind.</summary>
     Public Function ConsultaProxIncl() As String
-        Dim v As Object = CR77Lib.CR_fConsulta("SELECT MAX(CAST(griCodInfAlvo AS DECIMAL(18, 0))) FROM GRL_INFOR_ALVO_N WHERE griTipoBanco = ?", mTipoInfo).Fields(0).Value
-        ConsultaProxIncl = CStr(Val(v & "") + 1)
+        ConsultaProxIncl = CStr(Val(CR77Lib.CR_fValor("SELECT MAX(CAST(griCodInfAlvo AS DECIMAL(18, 0))) FROM GRL_INFOR_ALVO_N WHERE griTipoBanco = ?", mTipoInfo)) + 1)
     End Function
 
     ''' <summary>pInclusao 1 inserts the query's header, any other value renames it.</summary>
@@ -100,13 +99,8 @@ Friend Class o76InformacaoAlvo
 
     ''' <summary>Adds segment NroSegmento of clause CodClausula with the text pTexto.</summary>
     Public Sub fSalvaClausulaCons(ByVal pTexto As String)
-        Try
-            CR77Lib.CR_fConsulta("INSERT INTO GRL_INFOR_ALVO_CLAUSULA (gicCodInfAlvo, gicTipoBanco, gicPropSentenca, gicCodClausula, gicNroSegmento, gicTextoSegmento)" &
+        Executa("fSalvaClausulaCons", "INSERT INTO GRL_INFOR_ALVO_CLAUSULA (gicCodInfAlvo, gicTipoBanco, gicPropSentenca, gicCodClausula, gicNroSegmento, gicTextoSegmento)" &
                     " VALUES (?, ?, ?, ?, ?, ?)", CodInfAlvo, mTipoInfo, mPropSentenca, mCodClausula, mNroSegmento, pTexto)
-            mvarRetorno = 0
-        Catch ex As Exception
-            Falha("fSalvaClausulaCons")
-        End Try
     End Sub
 
     ''' <summary>
@@ -144,23 +138,14 @@ Friend Class o76InformacaoAlvo
 
     ''' <summary>Deletes the query's clauses.</summary>
     Public Sub ExcluiClausula()
-        Try
-            CR77Lib.CR_fConsulta("DELETE FROM GRL_INFOR_ALVO_CLAUSULA WHERE gicCodInfAlvo = ? AND gicTipoBanco = ?", CodInfAlvo, mTipoInfo)
-            mvarRetorno = 0
-        Catch ex As Exception
-            Falha("ExcluiClausula")
-        End Try
+        Executa("ExcluiClausula", "DELETE FROM GRL_INFOR_ALVO_CLAUSULA WHERE gicCodInfAlvo = ? AND gicTipoBanco = ?", CodInfAlvo, mTipoInfo)
     End Sub
 
     ''' <summary>Deletes the query and its clauses.</summary>
-    Public Sub Exclui()
+    Public Overrides Sub Exclui()
         ExcluiClausula()
         If mvarRetorno <> 0 Then Exit Sub
-        Try
-            CR77Lib.CR_fConsulta("DELETE FROM GRL_INFOR_ALVO_N WHERE griCodInfAlvo = ? AND griTipoBanco = ?", CodInfAlvo, mTipoInfo)
-        Catch ex As Exception
-            Falha("Exclui")
-        End Try
+        Executa("Exclui", "DELETE FROM GRL_INFOR_ALVO_N WHERE griCodInfAlvo = ? AND griTipoBanco = ?", CodInfAlvo, mTipoInfo)
     End Sub
 
 End Class

@@ -44,7 +44,7 @@ Friend Class o77LicPremioProgramacao
             If CompetLP > 0 Then campos.Add("CompetLP")
             If Trim(InicPerAquisitivo & "") <> "" Then campos.Add("InicPerAquisitivo")
         End If
-        Abre(Onde(campos.ToArray()), Coluna("InicPerAquisitivo"), Valores(campos.ToArray()))
+        AbreCampos(Coluna("InicPerAquisitivo"), campos.ToArray())
     End Sub
 
     ''' <summary>The competence of the programme that has the person's period InicPerAquisitivo (of leave pNroSeq when above 0); 0 when none.</summary>
@@ -53,27 +53,19 @@ Friend Class o77LicPremioProgramacao
         If pNroSeq > 0 Then campos.Add("NroSeq")
         Dim v() As Object = Valores(campos.ToArray())
         If pNroSeq > 0 Then v(2) = pNroSeq
-        BuscaCompetencia = Val(CR77Lib.CR_fConsulta("SELECT MAX(lppCompetLP) FROM LIC_PREMIO_PROGRAMACAO WHERE " & Onde(campos.ToArray()), v).Fields(0).Value & "")
+        BuscaCompetencia = Val(CR77Lib.CR_fValor("SELECT MAX(lppCompetLP) FROM LIC_PREMIO_PROGRAMACAO WHERE " & Onde(campos.ToArray()), v))
     End Function
 
     ''' <summary>The highest leave number of the person in competence pCompetLP; 0 when none.</summary>
     Public Function BuscaNroSeq(ByVal pCompetLP As Integer) As Short
-        BuscaNroSeq = Val(CR77Lib.CR_fConsulta("SELECT MAX(lppNroSeq) FROM LIC_PREMIO_PROGRAMACAO WHERE lppCodPessoa = ? AND lppCompetLP = ?", CodPessoa, pCompetLP).Fields(0).Value & "")
+        BuscaNroSeq = Val(CR77Lib.CR_fValor("SELECT MAX(lppNroSeq) FROM LIC_PREMIO_PROGRAMACAO WHERE lppCodPessoa = ? AND lppCompetLP = ?", CodPessoa, pCompetLP))
     End Function
 
-    Public Sub Salva(ByVal pModo As Short)
-        Grava(pModo)
-    End Sub
-
     ''' <summary>Deletes every period of leave NroSeq of competence CompetLP of the person (and with Historico its history).</summary>
-    Public Sub Exclui()
+    Public Overrides Sub Exclui()
         If Historico Then
-            Try
-                CR77Lib.CR_fConsulta("DELETE FROM HIST_LIC_PREMIO_GOZO WHERE hlgCodPessoa = ? AND hlgCompetPagamento = ? AND hlgNroSeq = ?", CodPessoa, CompetLP, NroSeq)
-            Catch ex As Exception
-                Falha("Exclui")
-                Exit Sub
-            End Try
+            Executa("Exclui", "DELETE FROM HIST_LIC_PREMIO_GOZO WHERE hlgCodPessoa = ? AND hlgCompetPagamento = ? AND hlgNroSeq = ?", CodPessoa, CompetLP, NroSeq)
+            If mvarRetorno <> 0 Then Exit Sub
         End If
         Apaga("CodPessoa", "CompetLP", "NroSeq")
     End Sub

@@ -52,7 +52,7 @@ Friend Class o77TipoPessoa
     End Property
 
     Public Sub MontaSet()
-        If mvarTotalSet Then Abre("", Coluna("CodTipoPessoa")) Else AbreChave()
+        AbreSet(Coluna("CodTipoPessoa"))
     End Sub
 
     ''' <summary>Writes only the special registration grouping of the type; 45 when the type does not exist.</summary>
@@ -74,13 +74,5 @@ Friend Class o77TipoPessoa
         VerificaAgrupamentoDV = CR77Lib.CR_fConsulta("SELECT tppCodAgrupMatr FROM TIPO_PESSOA GROUP BY tppCodAgrupMatr" &
             " HAVING COUNT(DISTINCT COALESCE(tppDVAtivo, 0)) > 1").EOF
     End Function
-
-    Public Sub Salva(ByVal pModo As Short)
-        Grava(pModo)
-    End Sub
-
-    Public Sub Exclui()
-        Apaga()
-    End Sub
 
 End Class

@@ -26,19 +26,7 @@ Friend Class oHistFerAqs
     End Sub
 
     Public Sub MontaSet()
-        If mvarTotalSet Then
-            Abre(Onde("CodPessoa"), Coluna("InicPerAquisitivo"), Valores("CodPessoa"))
-        Else
-            AbreChave()
-        End If
-    End Sub
-
-    Public Sub Salva(ByVal pModo As Short)
-        Grava(pModo)
-    End Sub
-
-    Public Sub Exclui()
-        Apaga()
+        AbreSet(Coluna("InicPerAquisitivo"), "CodPessoa")
     End Sub
 
 End Class

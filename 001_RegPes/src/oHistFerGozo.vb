@@ -26,18 +26,10 @@ Friend Class oHistFerGozo
     End Sub
 
     Public Sub MontaSet()
-        If mvarTotalSet Then
-            Abre(Onde("CodPessoa", "InicPerAquisitivo"), Coluna("NroPeriodoGozo"), Valores("CodPessoa", "InicPerAquisitivo"))
-        Else
-            AbreChave()
-        End If
+        AbreSet(Coluna("NroPeriodoGozo"), "CodPessoa", "InicPerAquisitivo")
     End Sub
 
-    Public Sub Salva(ByVal pModo As Short)
-        Grava(pModo)
-    End Sub
-
-    Public Sub Exclui()
+    Public Overrides Sub Exclui()
         If mvarTotalSet Then Apaga("CodPessoa", "InicPerAquisitivo") Else Apaga()
     End Sub
 

@@ -31,11 +31,7 @@ Friend Class oHistLicPremioGozo
     End Sub
 
     Public Sub MontaSet()
-        If mvarTotalSet Then
-            Abre(Onde("CodPessoa"), Coluna("InicPerAquisitivo"), Valores("CodPessoa"))
-        Else
-            AbreChave()
-        End If
+        AbreSet(Coluna("InicPerAquisitivo"), "CodPessoa")
     End Sub
 
     ''' <summary>The start of the person's first acquisition period; "" when there is none.</summary>
@@ -47,7 +43,7 @@ Friend Class oHistLicPremioGozo
     End Property
 
     ''' <summary>Writes the period: inserted when new, otherwise updated (an edit saves its periods again).</summary>
-    Public Sub Salva(ByVal pModo As Short)
+    Public Overrides Sub Salva(ByVal pModo As Short)
         Try
             GravaSempre(Not ExisteChave())
         Catch ex As Exception

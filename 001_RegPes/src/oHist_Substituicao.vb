@@ -16,7 +16,7 @@ Friend Class oHist_Substituicao
     End Sub
 
     Public Sub MontaSet()
-        If mvarTotalSet Then Abre("", "CodPessoa") Else AbreChave()
+        AbreSet("CodPessoa")
     End Sub
 
     Public Sub Inclui()
@@ -25,10 +25,6 @@ Friend Class oHist_Substituicao
 
     Public Sub Edita()
         Grava(0)
-    End Sub
-
-    Public Sub Exclui()
-        Apaga()
     End Sub
 
     ''' <summary>True when pCodPessoa replaced pCodPessoaDemitido; asked for a pair the other way round, it tells that the chain loops.</summary>

@@ -68,15 +68,7 @@ Friend Class oTipoAfast
     End Property
 
     Public Sub MontaSet()
-        If mvarTotalSet Then Abre("", "tafTipoAfastamento") Else AbreChave()
-    End Sub
-
-    Public Sub Salva(ByVal pModo As Short)
-        Grava(pModo)
-    End Sub
-
-    Public Sub Exclui()
-        Apaga()
+        AbreSet("tafTipoAfastamento")
     End Sub
 
 End Class
