@@ -169,6 +169,49 @@ Friend Module Ambiente
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grade, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>Presses the bar's button (INCLUI, EDITA); the editor window of type E it opens is filled by preenche
+    ''' and saved.</summary>
+    Sub Edita(Of E As Form)(ByVal barra As CRToolBar80.CRTBAR, ByVal botao As String, ByVal preenche As Action(Of E))
+        Dim r = New Respondedor().Quando(Function(f) TypeOf f Is E,
+            Sub(f)
+                preenche(DirectCast(f, E))
+                Aperta(Controle(f, "CRTBAR1"), "SALVA")
+            End Sub)
+        Aperta(barra, botao)
+        Assert.True(r.Pendentes = 0, "Sem a janela " & GetType(E).Name)
+    End Sub
+
+    ''' <summary>The window's control of that name (its toolbar CRTBAR1, its grid grCot...).</summary>
+    Function Controle(ByVal f As Form, ByVal nome As String) As Control
+        Return f.Controls.Find(nome, True).First()
+    End Function
+
+    ''' <summary>Presses the bar's Excluir (on the row picked) and answers its question, titled pergunta, Yes.</summary>
+    Sub Exclui(ByVal barra As CRToolBar80.CRTBAR, ByVal pergunta As String)
+        Dim r = New Respondedor().Quando(Respondedor.Mensagem(pergunta), Respondedor.Clica(""))
+        Aperta(barra, "EXCLUI")
+        Assert.True(r.Pendentes = 0, "Sem a pergunta " & pergunta)
+    End Sub
+
+    ''' <summary>A test's clean-up: runs the statements on the session, opened again if Sair closed it.</summary>
+    Sub Limpa(ByVal ParamArray sqls As String())
+        AbreSessao()
+        For Each s In sqls
+            Executa(s)
+        Next
+    End Sub
+
+    ''' <summary>Runs NaTela's step (it fills the screen and prints) and returns what the report stand-in wrote for
+    ''' report relatorio (its file, &lt;temp dir&gt;/relatorio.txt, taken away after).</summary>
+    Function Imprime(Of T As Form)(ByVal item As Func(Of MDIRegPes, VBLibrary.VB6Menu), ByVal relatorio As String, ByVal passo As Action(Of T), Optional ByVal customID As String = Nothing) As String
+        Dim arq = IO.Path.Combine(IO.Path.GetTempPath(), relatorio & ".txt")
+        IO.File.Delete(arq)
+        NaTela(item, passo, customID)
+        Assert.True(IO.File.Exists(arq), "Sem relatório " & relatorio)
+        Imprime = IO.File.ReadAllText(arq)
+        IO.File.Delete(arq)
+    End Function
+
 End Module
 
 ''' <summary>Answers the dialogs of a path in order: each step waits for its window, then acts on it.</summary>

@@ -4,177 +4,132 @@ Imports RegPes
 ''' <summary>Reg. Legais ▸ Históricos: each history's entry for a person, through its screen as the menu opens it.</summary>
 Public Class HistoricosTests
 
+    ''' <summary>An entry through the screen the menu item opens: picks person pessoa, presses Incluir, preenche fills the
+    ''' screen (or, with E, the editor window Incluir opens) and it is saved; salvo checks the row saved. Then the row of
+    ''' grCot whose column col reads linha is picked (none when Nothing) and Excluir's question, pergunta, answered Yes.</summary>
+    Private Shared Sub IncluiEExclui(Of T As Form, E As Form)(ByVal item As Func(Of MDIRegPes, VBLibrary.VB6Menu), ByVal pessoa As Integer, ByVal preenche As Action(Of E),
+                                                              ByVal salvo As Action, ByVal col As Integer, ByVal linha As String, ByVal pergunta As String, Optional ByVal customID As String = Nothing)
+        Ambiente.NaTela(Of T)(item,
+            Sub(tela)
+                Dim barra = Ambiente.Controle(tela, "CRTBAR1")
+                DirectCast(Ambiente.Controle(tela, "CRMATR1"), CRSelMat80.CRMATR).CR_SetPessoa(pessoa)
+                If TypeOf tela Is E Then
+                    Ambiente.Aperta(barra, "INCLUI")
+                    preenche(CObj(tela))
+                    Ambiente.Aperta(barra, "SALVA")
+                Else
+                    Ambiente.Edita(barra, "INCLUI", preenche)
+                End If
+                salvo()
+                If linha IsNot Nothing Then Ambiente.ClicaLinha(Ambiente.Controle(tela, "grCot"), col, linha)
+                Ambiente.Exclui(barra, pergunta)
+            End Sub, customID)
+    End Sub
+
+    Private Shared Sub IncluiEExclui(Of T As Form)(ByVal item As Func(Of MDIRegPes, VBLibrary.VB6Menu), ByVal pessoa As Integer, ByVal preenche As Action(Of T),
+                                                   ByVal salvo As Action, ByVal col As Integer, ByVal linha As String, ByVal pergunta As String, Optional ByVal customID As String = Nothing)
+        IncluiEExclui(Of T, T)(item, pessoa, preenche, salvo, col, linha, pergunta, customID)
+    End Sub
+
     <Fact>
     Public Sub Movimentacao_IncluiEExcluiUmaMovimentacaoDaPessoa()
         Const Onde = "HIST_MOVIMENTACAO WHERE hmvCodPessoa = 1 AND hmvDataMovimentacao = '2025-07-15'"
-        Ambiente.NaTela(Of fHstMov)(Function(m) m.mnuRLegHst_000,
-            Sub(t)
-                Dim r As New Respondedor
-                r.Quando(Respondedor.Janela("Inclui Histórico Movimentação"),
-                         Sub(f)
-                             Dim ed = DirectCast(f, fEdHstMov)
-                             ed.txTipoMovimentacao.Text = "01" : ed.txeData.Text = "15/07/2025"
-                             Ambiente.Aperta(ed.CRTBAR1, "SALVA")
-                         End Sub) _
-                 .Quando(Respondedor.Mensagem("Exclusão"), Respondedor.Clica(""))
-                t.CRMATR1.CR_SetPessoa(1)
-                Ambiente.Aperta(t.CRTBAR1, "INCLUI")
-                Assert.Equal(1, Conta(Onde & " AND hmvTipoMovimentacao = '01' AND hmvCodEmpresa = '001' AND hmvNroRegistro = 1"))
-                Ambiente.ClicaLinha(t.grCot, 2, "15/07/2025")
-                Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
-                Assert.Equal(0, Conta(Onde))
-                Assert.Equal(0, r.Pendentes)
-            End Sub)
+        IncluiEExclui(Of fHstMov, fEdHstMov)(Function(m) m.mnuRLegHst_000, 1,
+            Sub(ed)
+                ed.txTipoMovimentacao.Text = "01" : ed.txeData.Text = "15/07/2025"
+            End Sub,
+            Sub() Assert.Equal(1, Conta(Onde & " AND hmvTipoMovimentacao = '01' AND hmvCodEmpresa = '001' AND hmvNroRegistro = 1")), 2, "15/07/2025", "Exclusão")
+        Assert.Equal(0, Conta(Onde))
     End Sub
 
     <Fact>
     Public Sub Salarial_IncluiEExcluiUmaAlteracaoDeSalario()
         Const Onde = "RGL_HISTORICO_SALARIAL WHERE CodPessoa = 1 AND DataAlteracao = '2025-07-15'"
-        Ambiente.NaTela(Of f77HistoricoSalarial)(Function(m) m.mnuRLegHst_001,
+        ' A reason of the reasons' register (HSTSALAR).
+        Dim motivo = CStr(Ambiente.Valor("SELECT MIN(cadCodDetAssunto) FROM HSTSALAR") & "")
+        IncluiEExclui(Of f77HistoricoSalarial)(Function(m) m.mnuRLegHst_001, 1,
             Sub(t)
-                ' A reason of the reasons' register (HSTSALAR).
-                Dim motivo = CStr(Ambiente.Valor("SELECT MIN(cadCodDetAssunto) FROM HSTSALAR") & "")
-                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Confirmação"), Respondedor.Clica(""))
-                t.CRMATR1.CR_SetPessoa(1)
-                Ambiente.Aperta(t.CRTBAR1, "INCLUI")
                 t.txeData.Text = "15/07/2025" : t.txMotivo.Text = motivo : t.txCargo.Text = "01" : t.txSalario.Text = "3.300,00"
-                Ambiente.Aperta(t.CRTBAR1, "SALVA")
-                Assert.Equal(1, Conta(Onde & " AND ValorSalario = 3300 AND CodMotivo = '" & motivo & "' AND NroRegistro = 1"))
-                Ambiente.ClicaLinha(t.grCot, 0, "15/07/2025")
-                Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
-                Assert.Equal(0, Conta(Onde))
-                Assert.Equal(0, r.Pendentes)
-            End Sub)
+            End Sub,
+            Sub() Assert.Equal(1, Conta(Onde & " AND ValorSalario = 3300 AND CodMotivo = '" & motivo & "' AND NroRegistro = 1")), 0, "15/07/2025", "Confirmação")
+        Assert.Equal(0, Conta(Onde))
     End Sub
 
     <Fact>
     Public Sub Ferias_IncluiEExcluiUmPeriodoAquisitivo()
         Const Onde = "HIST_FERIAS_AQS WHERE hfaCodPessoa = 1 AND hFAInicPerAquisitivo = '2021-01-02'"
-        Ambiente.NaTela(Of fFeriasHistPerAqs)(Function(m) m.mnuRLegHst_002,
-            Sub(t)
-                Dim r As New Respondedor
-                r.Quando(Respondedor.Janela("Inclui Histórico de Período Aquisitivo"),
-                         Sub(f)
-                             Dim ed = DirectCast(f, fFeriasHistPerAqsEdita)
-                             ed.txeData.Text = "02/01/2021" : ed.txeData1.Text = "01/01/2022"
-                             Ambiente.Aperta(ed.CRTBAR1, "SALVA")
-                         End Sub) _
-                 .Quando(Respondedor.Mensagem("Exclusão"), Respondedor.Clica(""))
-                t.CRMATR1.CR_SetPessoa(1)
-                Ambiente.Aperta(t.CRTBAR1, "INCLUI")
-                Assert.Equal(1, Conta(Onde & " AND hfaFimPerAquisitivo = '2022-01-01' AND hfaQtdeDiasDireito = 30 AND hfaCodEmpresa = '001'"))
-                Ambiente.ClicaLinha(t.grCot, 0, "02/01/2021")
-                Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
-                Assert.Equal(0, Conta(Onde))
-                Assert.Equal(0, r.Pendentes)
-            End Sub)
+        IncluiEExclui(Of fFeriasHistPerAqs, fFeriasHistPerAqsEdita)(Function(m) m.mnuRLegHst_002, 1,
+            Sub(ed)
+                ed.txeData.Text = "02/01/2021" : ed.txeData1.Text = "01/01/2022"
+            End Sub,
+            Sub() Assert.Equal(1, Conta(Onde & " AND hfaFimPerAquisitivo = '2022-01-01' AND hfaQtdeDiasDireito = 30 AND hfaCodEmpresa = '001'")), 0, "02/01/2021", "Exclusão")
+        Assert.Equal(0, Conta(Onde))
     End Sub
 
     <Fact>
     Public Sub Disciplinar_IncluiEExcluiUmaOcorrencia()
         Const Onde = "RGL_HISTORICO_DISCIPLINAR WHERE hdcCodPessoa = 1 AND hdcDataOcorrencia = '2025-03-10'"
-        Ambiente.NaTela(Of f76HistoricoDisciplinar)(Function(m) m.mnuRLegHst_005,
+        IncluiEExclui(Of f76HistoricoDisciplinar)(Function(m) m.mnuRLegHst_005, 1,
             Sub(t)
-                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Confirmação"), Respondedor.Clica(""))
-                t.CRMATR1.CR_SetPessoa(1)
-                Ambiente.Aperta(t.CRTBAR1, "INCLUI")
                 t.txeDataOcorrencia.Text = "10/03/2025" : t.txTipo.Text = "01" : t.txMotivo.Text = "01" : t.txObservacao.Text = "SAIU SEM AVISAR"
-                Ambiente.Aperta(t.CRTBAR1, "SALVA")
-                Assert.Equal(1, Conta(Onde & " AND hdcCodTipo = '01' AND hdcCodMotivo = '01' AND hdcObservacao = 'SAIU SEM AVISAR'"))
-                Ambiente.ClicaLinha(t.grCot, 0, "10/03/2025")
-                Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
-                Assert.Equal(0, Conta(Onde))
-                Assert.Equal(0, r.Pendentes)
-            End Sub)
+            End Sub,
+            Sub() Assert.Equal(1, Conta(Onde & " AND hdcCodTipo = '01' AND hdcCodMotivo = '01' AND hdcObservacao = 'SAIU SEM AVISAR'")), 0, "10/03/2025", "Confirmação")
+        Assert.Equal(0, Conta(Onde))
     End Sub
 
     <Fact>
     Public Sub CodigosGfip_IncluiEExcluiUmCodigo()
         Const Onde = "HIST_COD_GFIP WHERE hcgCodPessoa = 1 AND hcgDataCodigo = '2025-02-01'"
-        Ambiente.NaTela(Of f76HistoricoCodGfip)(Function(m) m.mnuRLegHst_004,
+        IncluiEExclui(Of f76HistoricoCodGfip)(Function(m) m.mnuRLegHst_004, 1,
             Sub(t)
-                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Confirmação"), Respondedor.Clica(""))
-                t.CRMATR1.CR_SetPessoa(1)
-                Ambiente.Aperta(t.CRTBAR1, "INCLUI")
                 t.txeData.Text = "01/02/2025" : t.txCategTrab.Text = "01" : t.txOcorrencia.Text = "00" : t.txESCodCateg.Text = "103"
-                Ambiente.Aperta(t.CRTBAR1, "SALVA")
-                Assert.Equal(1, Conta(Onde & " AND hcgCategTrab = '01' AND hcgESCodCateg = '103' AND hcgCodEmpresa = '001' AND hcgNroRegistro = 1"))
-                Ambiente.ClicaLinha(t.grCot, 0, "01/02/2025")
-                Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
-                Assert.Equal(0, Conta(Onde))
-                Assert.Equal(0, r.Pendentes)
-            End Sub)
+            End Sub,
+            Sub() Assert.Equal(1, Conta(Onde & " AND hcgCategTrab = '01' AND hcgESCodCateg = '103' AND hcgCodEmpresa = '001' AND hcgNroRegistro = 1")), 0, "01/02/2025", "Confirmação")
+        Assert.Equal(0, Conta(Onde))
     End Sub
 
     <Fact>
     Public Sub Vistos_IncluiEExcluiUmVisto()
         Const Onde = "CST_ORC_HISTORICO WHERE ohsCodPessoa = 1 AND ohsVectoVisto = '2027-12-31'"
-        Ambiente.NaTela(Of f76HistoricoVisto)(Function(m) m.mnuRLegHst_006,
+        IncluiEExclui(Of f76HistoricoVisto)(Function(m) m.mnuRLegHst_006, 1,
             Sub(t)
-                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Confirmação"), Respondedor.Clica(""))
-                t.CRMATR1.CR_SetPessoa(1)
-                Ambiente.Aperta(t.CRTBAR1, "INCLUI")
                 t.txeVencto.Text = "31/12/2027" : t.txNroVisto.Text = "V999" : t.opTpVisto(0).Value = True
-                Ambiente.Aperta(t.CRTBAR1, "SALVA")
-                Assert.Equal(1, Conta(Onde & " AND ohsTpVisto = 1 AND ohsNroVisto = 'V999'"))
-                Ambiente.ClicaLinha(t.grCot, 0, "31/12/2027")
-                Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
-                Assert.Equal(0, Conta(Onde))
-                Assert.Equal(0, r.Pendentes)
-            End Sub, "CST0034")
+            End Sub,
+            Sub() Assert.Equal(1, Conta(Onde & " AND ohsTpVisto = 1 AND ohsNroVisto = 'V999'")), 0, "31/12/2027", "Confirmação", "CST0034")
+        Assert.Equal(0, Conta(Onde))
     End Sub
 
     <Fact>
     Public Sub Substituicao_LigaEDesligaOSubstituidoDaPessoa()
         Const Onde = "HIST_SUBSTITUICAO WHERE CodPessoa = 4"
-        Ambiente.NaTela(Of f76HistoricoSubstituicao)(Function(m) m.mnuRLegHst_007,
-            Sub(t)
-                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Confirmação"), Respondedor.Clica(""))
-                ' MARIA (4) was admitted in place of PEDRO (3), dismissed.
-                t.CRMATR1.CR_SetPessoa(4)
-                Ambiente.Aperta(t.CRTBAR1, "INCLUI")
-                t.CRMATR2.CR_SetPessoa(3)
-                Ambiente.Aperta(t.CRTBAR1, "SALVA")
-                Assert.Equal(1, Conta(Onde & " AND CodPessoaDemitido = 3"))
-                Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
-                Assert.Equal(0, Conta(Onde))
-                Assert.Equal(0, r.Pendentes)
-            End Sub, "CST0046")
+        ' MARIA (4) was admitted in place of PEDRO (3), dismissed; Excluir takes the person's one row.
+        IncluiEExclui(Of f76HistoricoSubstituicao)(Function(m) m.mnuRLegHst_007, 4,
+            Sub(t) t.CRMATR2.CR_SetPessoa(3),
+            Sub() Assert.Equal(1, Conta(Onde & " AND CodPessoaDemitido = 3")), 0, Nothing, "Confirmação", "CST0046")
+        Assert.Equal(0, Conta(Onde))
     End Sub
 
     <Fact>
     Public Sub LicencaPremio_IncluiEExcluiUmPeriodo()
         Const Onde = " WHERE hlgCodPessoa = 1 AND hlgInicPerAquisitivo = '2025-01-02'"
-        Ambiente.NaTela(Of f77LicPremioHistPerAqs)(Function(m) m.mnuRLegHst_008,
-            Sub(t)
-                Dim r As New Respondedor
-                r.Quando(Respondedor.Janela("Inclui Histórico de Período Aquisitivo"),
-                         Sub(f)
-                             Dim ed = DirectCast(f, f77LicPremioHistPerAqsEdita)
-                             ed.txeDtIniAqs.Text = "02/01/2025" : ed.txeDtFimAqs.Text = "01/01/2026"
-                             ed.txeDtIniUsu.Text = "01/03/2026" : ed.txeCompetPagto.Text = "2026/03"
-                             ed.cmdVerifica.PerformClick()
-                             Ambiente.Aperta(ed.CRTBAR1, "SALVA")
-                         End Sub) _
-                 .Quando(Respondedor.Mensagem("Exclusão"), Respondedor.Clica(""))
-                t.CRMATR1.CR_SetPessoa(1)
-                Ambiente.Aperta(t.CRTBAR1, "INCLUI")
+        IncluiEExclui(Of f77LicPremioHistPerAqs, f77LicPremioHistPerAqsEdita)(Function(m) m.mnuRLegHst_008, 1,
+            Sub(ed)
+                ed.txeDtIniAqs.Text = "02/01/2025" : ed.txeDtFimAqs.Text = "01/01/2026"
+                ed.txeDtIniUsu.Text = "01/03/2026" : ed.txeCompetPagto.Text = "2026/03"
+                ed.cmdVerifica.PerformClick()
+            End Sub,
+            Sub()
                 ' One year of acquisition gives one period of 6 days, from 01/03/2026.
                 Assert.Equal(1, Conta("HIST_LIC_PREMIO_GOZO" & Onde & " AND hlgFimPerAquisitivo = '2026-01-01' AND hlgNroDias = 6 AND hlgInicUsofruicao = '2026-03-01'"))
                 Assert.Equal(1, Conta("LIC_PREMIO_PROGRAMACAO WHERE lppCodPessoa = 1 AND lppInicPerAquisitivo = '2025-01-02' AND lppCompetLP = 202603"))
-                Ambiente.ClicaLinha(t.grCot, 0, "02/01/2025")
-                Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
-                Assert.Equal(0, Conta("HIST_LIC_PREMIO_GOZO" & Onde))
-                Assert.Equal(0, Conta("LIC_PREMIO_PROGRAMACAO WHERE lppCodPessoa = 1 AND lppInicPerAquisitivo = '2025-01-02'"))
-                Assert.Equal(0, r.Pendentes)
-            End Sub, "CST0139")
+            End Sub, 0, "02/01/2025", "Exclusão", "CST0139")
+        Assert.Equal(0, Conta("HIST_LIC_PREMIO_GOZO" & Onde))
+        Assert.Equal(0, Conta("LIC_PREMIO_PROGRAMACAO WHERE lppCodPessoa = 1 AND lppInicPerAquisitivo = '2025-01-02'"))
     End Sub
 
     <Fact>
     Public Sub ContribuicaoSindical_MostraOsMesesEImprimeOsDaPessoa()
-        Dim arquivo = IO.Path.Combine(IO.Path.GetTempPath(), "rahscs.txt")
-        IO.File.Delete(arquivo)
-        Ambiente.NaTela(Of fHstContSind)(Function(m) m.mnuRLegHst_009,
+        Dim texto = Ambiente.Imprime(Of fHstContSind)(Function(m) m.mnuRLegHst_009, "rahscs",
             Sub(t)
                 t.CRMATR1.CR_SetPessoa(1)
                 ' March 2025: 100,00 to union 01 (group 5 of module option 4/2).
@@ -186,8 +141,6 @@ Public Class HistoricosTests
                 Ambiente.Aperta(imp.CRTBAR1, "IMPRIME")
                 VBLibrary.VB6Methods.Unload6(imp)
             End Sub)
-        Dim texto = IO.File.ReadAllText(arquivo)
-        IO.File.Delete(arquivo)
         Assert.Contains("{GRUPAMENTO_RUBRICA.grrCodGrupo} = 5 AND {FICHAFINANC_HEADER.fihDataCompet} >= 202501 AND {FICHAFINANC_HEADER.fihDataCompet} <= 202503", texto)
         Assert.Contains("{MATRICULA_EXTERNA.mteNroMatrExterno} = 1", texto)
     End Sub
@@ -195,65 +148,42 @@ Public Class HistoricosTests
     <Fact>
     Public Sub Multiambientes_IncluiEExcluiUmPeriodo()
         Const Onde = "HIST_MULT_AMB_TRAB WHERE CodPessoa = 1 AND HistDtInicio = '2025-01-01'"
-        Ambiente.NaTela(Of f77HistoricoMultAmbTrab)(Function(m) m.mnuRLegHst_011,
+        IncluiEExclui(Of f77HistoricoMultAmbTrab)(Function(m) m.mnuRLegHst_011, 1,
             Sub(t)
-                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Exclusão"), Respondedor.Clica(""))
-                t.CRMATR1.CR_SetPessoa(1)
-                Ambiente.Aperta(t.CRTBAR1, "INCLUI")
                 t.txeDataInicio.Text = "01/01/2025" : t.txeDataFim.Text = "30/06/2025"
                 t.txNroFilial(0).Text = "1" : t.txcodGPS(0).Text = "1" : t.txCodLotac(0).Text = "01"
-                Ambiente.Aperta(t.CRTBAR1, "SALVA")
-                Assert.Equal(1, Conta(Onde & " AND HistDtFim = '2025-06-30' AND CodEmpresa = '001' AND NroFilial = 1 AND CodLotacao = '01' AND CodGPS = 1"))
-                Ambiente.ClicaLinha(t.grCot, 4, "01/01/2025")
-                Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
-                Assert.Equal(0, Conta(Onde))
-                Assert.Equal(0, r.Pendentes)
-            End Sub)
+            End Sub,
+            Sub() Assert.Equal(1, Conta(Onde & " AND HistDtFim = '2025-06-30' AND CodEmpresa = '001' AND NroFilial = 1 AND CodLotacao = '01' AND CodGPS = 1")), 4, "01/01/2025", "Exclusão")
+        Assert.Equal(0, Conta(Onde))
     End Sub
 
     <Fact>
     Public Sub DescansoPJ_IncluiEExcluiUmDescanso()
         Const Onde = "HIST_PER_DESC_PJUR WHERE hdJCodPessoa = 2 AND hdJDataIniPA = '2023-01-02' AND hdJNroPeriodo = 2"
-        Ambiente.NaTela(Of f77HistPerDescPJur)(Function(m) m.mnuRLegHst_012,
+        ' The legal person 2: its period 2023-2024 had 15 days left; a second rest of 5 days.
+        IncluiEExclui(Of f77HistPerDescPJur)(Function(m) m.mnuRLegHst_012, 2,
             Sub(t)
-                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Confirmação"), Respondedor.Clica(""))
-                ' The legal person 2: its period 2023-2024 had 15 days left; a second rest of 5 days.
-                t.CRMATR1.CR_SetPessoa(2)
-                Ambiente.Aperta(t.CRTBAR1, "INCLUI")
                 t.txeDataIniPDesc.Text = "01/03/2024" : t.txeDataFimPDesc.Text = "05/03/2024"
-                Ambiente.Aperta(t.CRTBAR1, "SALVA")
-                Assert.Equal(1, Conta(Onde & " AND hdJDataIniPDesc = '2024-03-01' AND hdJDataFimPDesc = '2024-03-05' AND hdJSaldo = 10 AND hdJCodLotacao = '01'"))
-                Ambiente.ClicaLinha(t.grCot, 2, "2")
-                Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
-                Assert.Equal(0, Conta(Onde))
-                Assert.Equal(0, r.Pendentes)
-            End Sub, "CST0203")
+            End Sub,
+            Sub() Assert.Equal(1, Conta(Onde & " AND hdJDataIniPDesc = '2024-03-01' AND hdJDataFimPDesc = '2024-03-05' AND hdJSaldo = 10 AND hdJCodLotacao = '01'")), 2, "2", "Confirmação", "CST0203")
+        Assert.Equal(0, Conta(Onde))
     End Sub
 
     <Fact>
     Public Sub Lotacao_IncluiSemDataDeDocumentoEExclui()
         Const Onde = "HIST_LOTACAO WHERE hltCodPessoa = 1 AND hltDataEntrada = '2025-07-15'"
-        Ambiente.NaTela(Of f76HistoricoLotacao)(Function(m) m.mnuRLegHst_003,
+        ' The document's date is left as its empty mask.
+        IncluiEExclui(Of f76HistoricoLotacao)(Function(m) m.mnuRLegHst_003, 1,
             Sub(t)
-                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Exclusão"), Respondedor.Clica(""))
-                t.CRMATR1.CR_SetPessoa(1)
-                Ambiente.Aperta(t.CRTBAR1, "INCLUI")
-                ' The document's date is left as its empty mask.
                 t.txeData.Text = "15/07/2025" : t.txCodLotacao.Text = "01"
-                Ambiente.Aperta(t.CRTBAR1, "SALVA")
-                Assert.Equal(1, Conta(Onde & " AND hltCodLotacao = '01' AND hltDataDocumento IS NULL AND hltCodEmpresa = '001' AND hltNroRegistro = 1"))
-                Ambiente.ClicaLinha(t.grCot, 0, "15/07/2025")
-                Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
-                Assert.Equal(0, Conta(Onde))
-                Assert.Equal(0, r.Pendentes)
-            End Sub)
+            End Sub,
+            Sub() Assert.Equal(1, Conta(Onde & " AND hltCodLotacao = '01' AND hltDataDocumento IS NULL AND hltCodEmpresa = '001' AND hltNroRegistro = 1")), 0, "15/07/2025", "Exclusão")
+        Assert.Equal(0, Conta(Onde))
     End Sub
 
     <Fact>
     Public Sub ConvocacoesTrabInterm_ImprimeAsDaPessoa()
-        Dim arquivo = IO.Path.Combine(IO.Path.GetTempPath(), "rahcti.txt")
-        IO.File.Delete(arquivo)
-        Ambiente.NaTela(Of f77HistoricoConvTrabInterm)(Function(m) m.mnuRLegHst_010,
+        Dim texto = Ambiente.Imprime(Of f77HistoricoConvTrabInterm)(Function(m) m.mnuRLegHst_010, "rahcti",
             Sub(t)
                 t.CRMATR1.CR_SetPessoa(1)
                 Ambiente.Aperta(t.CRTBAR1, "IMPRIME")
@@ -262,8 +192,6 @@ Public Class HistoricosTests
                 Ambiente.Aperta(imp.CRTBAR1, "IMPRIME")
                 VBLibrary.VB6Methods.Unload6(imp)
             End Sub)
-        Dim texto = IO.File.ReadAllText(arquivo)
-        IO.File.Delete(arquivo)
         Assert.Contains("{MATRICULA_EXTERNA.mteNroMatrExterno} = 1", texto)
         Assert.Contains("{RGL_HIST_CONV_INTERM.DataInicio} In Date(2025,1,1) To Date(2025,12,31)", texto)
     End Sub
@@ -271,18 +199,11 @@ Public Class HistoricosTests
     <Fact>
     Public Sub ConvocacoesTrabInterm_IncluiEExcluiUmaConvocacao()
         Const Onde = "RGL_HIST_CONV_INTERM WHERE CodPessoa = 1 AND CodConv = 'C99'"
-        Ambiente.NaTela(Of f77HistoricoConvTrabInterm)(Function(m) m.mnuRLegHst_010,
+        IncluiEExclui(Of f77HistoricoConvTrabInterm)(Function(m) m.mnuRLegHst_010, 1,
             Sub(t)
-                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Confirmação"), Respondedor.Clica(""))
-                t.CRMATR1.CR_SetPessoa(1)
-                Ambiente.Aperta(t.CRTBAR1, "INCLUI")
                 t.txCodConv.Text = "C99" : t.txeDataInicio.Text = "01/03/2025" : t.txeDataFim.Text = "31/03/2025"
-                Ambiente.Aperta(t.CRTBAR1, "SALVA")
-                Assert.Equal(1, Conta(Onde & " AND DataInicio = '2025-03-01' AND DataFinal = '2025-03-31' AND CodEmpresa = '001'"))
-                Ambiente.ClicaLinha(t.grCot, 0, "C99")
-                Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
-                Assert.Equal(0, Conta(Onde))
-                Assert.Equal(0, r.Pendentes)
-            End Sub)
+            End Sub,
+            Sub() Assert.Equal(1, Conta(Onde & " AND DataInicio = '2025-03-01' AND DataFinal = '2025-03-31' AND CodEmpresa = '001'")), 0, "C99", "Confirmação")
+        Assert.Equal(0, Conta(Onde))
     End Sub
 End Class

@@ -4,16 +4,6 @@ Imports RegPes
 ''' <summary>Relatórios (Exportação included): each job through its screen as the menu opens it.</summary>
 Public Class RelatoriosTests
 
-    ''' <summary>Runs the step on the screen the menu item opens (it fills the screen and prints) and returns what
-    ''' the report stand-in wrote for report relatorio (its file, &lt;temp dir&gt;/relatorio.txt).</summary>
-    Private Shared Function Imprime(Of T As Form)(ByVal item As Func(Of MDIRegPes, VBLibrary.VB6Menu), ByVal relatorio As String, ByVal passo As Action(Of T), Optional ByVal customID As String = Nothing) As String
-        Dim arq = IO.Path.Combine(IO.Path.GetTempPath(), relatorio & ".txt")
-        IO.File.Delete(arq)
-        Ambiente.NaTela(item, passo, customID)
-        Assert.True(IO.File.Exists(arq), "Sem relatório " & relatorio)
-        Return IO.File.ReadAllText(arq)
-    End Function
-
     ''' <summary>Selects the items of a list box whose text begins with codigo, as a user ticks them.</summary>
     Private Shared Sub Marca(ByVal lista As Object, ByVal codigo As String)
         For i = 0 To lista.ListCount - 1
@@ -156,8 +146,7 @@ Public Class RelatoriosTests
                 End Sub)
             Assert.Contains("{MATRICULA_EXTERNA.mteCodPessoa} = 1", r)
         Finally
-            Ambiente.AbreSessao()
-            Ambiente.Executa("DELETE FROM REL_SAL_CONTRIB WHERE rscCodPessoa = 1")
+            Ambiente.Limpa("DELETE FROM REL_SAL_CONTRIB WHERE rscCodPessoa = 1")
         End Try
     End Sub
 
@@ -212,13 +201,10 @@ Public Class RelatoriosTests
     <Fact>
     Public Sub MobilityBranch_FiltraAFilialEscolhida()
         For Each f In IO.Directory.GetFiles(IO.Path.GetTempPath(), "racmob*.txt") : IO.File.Delete(f) : Next
-        Ambiente.NaJanelaPrincipal(
-            Sub(mdi)
-                mdi.mnuRelOpc_018.PerformClick()
-                Dim t = Application.OpenForms.OfType(Of f77MobilityBranch)().Single()
+        Ambiente.NaTela(Of f77MobilityBranch)(Function(m) m.mnuRelOpc_018,
+            Sub(t)
                 t.cbFilial.SelectedIndex = 1
                 t.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBImprime)
-                VBLibrary.VB6Methods.Unload6(t)
             End Sub)
         Dim arq = IO.Directory.GetFiles(IO.Path.GetTempPath(), "racmob*.txt").Single()
         Assert.Contains("{MATRICULA_EXTERNA.mteNroFilial} = 1", IO.File.ReadAllText(arq))
@@ -226,16 +212,13 @@ Public Class RelatoriosTests
 
     <Fact>
     Public Sub ExportacaoColaboradores_OrdemAlternativaOfereceOsMesmosCampos()
-        Ambiente.NaJanelaPrincipal(
-            Sub(mdi)
-                mdi.mnuRelExpOpc_000.PerformClick()
-                Dim t = Application.OpenForms.OfType(Of f77ExpColaboradores)().Single()
+        Ambiente.NaTela(Of f77ExpColaboradores)(Function(m) m.mnuRelExpOpc_000,
+            Sub(t)
                 Dim nomes = Function() Enumerable.Range(0, t.lstCampos(0).ListCount).Select(Function(i) Mid(t.lstCampos(0).List(i), 7)).OrderBy(Function(s) s).ToList()
                 Dim naOrdem = nomes()
                 t.chkOrdemAlternativa.Value = VBLibrary.VBRUN.CheckBoxConstants.vbChecked
                 ' The alternative order changes the order of the fields offered, not which they are.
                 Assert.Equal(naOrdem, nomes())
-                VBLibrary.VB6Methods.Unload6(t)
             End Sub)
     End Sub
 
@@ -286,16 +269,10 @@ Public Class RelatoriosTests
     ''' <summary>Relação dos Salários de Contribuição: the required competência is on top, not under the frame Shape2.</summary>
     <Fact>
     Public Sub RelacaoSalariosContribuicao_CompetenciaVisivel()
-        Ambiente.NaJanelaPrincipal(
-            Sub(mdi)
-                mdi.mnuRelOpc_006.PerformClick()
-                Dim f = RegPes.My.MyProject.Forms.fRelSalCtbrImp
-                Try
-                    Dim b = f.txeCompet.Bounds
-                    Assert.Same(f.txeCompet, f.GetChildAtPoint(New Drawing.Point(b.X + b.Width \ 2, b.Y + b.Height \ 2)))
-                Finally
-                    VBLibrary.VB6Methods.Unload6(f)
-                End Try
+        Ambiente.NaTela(Of fRelSalCtbrImp)(Function(m) m.mnuRelOpc_006,
+            Sub(f)
+                Dim b = f.txeCompet.Bounds
+                Assert.Same(f.txeCompet, f.GetChildAtPoint(New Drawing.Point(b.X + b.Width \ 2, b.Y + b.Height \ 2)))
             End Sub)
     End Sub
 End Class
