@@ -13,7 +13,7 @@ Public Class CadastrosTests
                 t.TxNroFilial.Text = "1" : t.TxCodMunicipio.Text = "3304557" : t.TxCodBenef.Text = "1" : t.TxValor.Text = "12,50"
                 Ambiente.Aperta(t.CRTBAR1, "SALVA")
                 ' The value goes to the SQL as "#12,5" (pt-BR), which the translator turns into a number.
-                Dim salvas = CInt(Ambiente.Valor("SELECT COUNT(*) FROM " & Onde & " AND Valor = 12.5"))
+                Dim salvas = Conta(Onde & " AND Valor = 12.5")
                 Ambiente.Executa("DELETE FROM " & Onde)
                 Assert.Equal(1, salvas)
             End Sub)
@@ -46,23 +46,17 @@ Public Class CadastrosTests
         Const Onde = "TIPO_AFASTAMENTO WHERE tafTipoAfastamento = '60'"
         Ambiente.NaTela(Of fTpAfast)(Function(m) m.mnuCadOpc_008,
             Sub(t)
-                Dim r As New Respondedor
-                r.Quando(Respondedor.Janela("Inclui Tipos de Afastamento"),
-                         Sub(f)
-                             Dim ed = DirectCast(f, fEdTpAfast)
-                             ed.txTipMovim.Text = "60" : ed.txDenominacao.Text = "LICENCA D'AGUA"
-                             ed.chkIntegraESocial.Value = VBLibrary.VBRUN.CheckBoxConstants.vbChecked : ed.txCodESocial.Text = "21"
-                             ed.chkSuspContrFerias.Value = VBLibrary.VBRUN.CheckBoxConstants.vbChecked
-                             Ambiente.Aperta(ed.CRTBAR1, "SALVA")
-                         End Sub) _
-                 .Quando(Respondedor.Mensagem("Exclusão"), Respondedor.Clica(""))
-                Ambiente.Aperta(t.CRTBAR1, "INCLUI")
+                Ambiente.Edita(Of fEdTpAfast)(t.CRTBAR1, "INCLUI",
+                    Sub(ed)
+                        ed.txTipMovim.Text = "60" : ed.txDenominacao.Text = "LICENCA D'AGUA"
+                        ed.chkIntegraESocial.Value = VBLibrary.VBRUN.CheckBoxConstants.vbChecked : ed.txCodESocial.Text = "21"
+                        ed.chkSuspContrFerias.Value = VBLibrary.VBRUN.CheckBoxConstants.vbChecked
+                    End Sub)
                 Assert.Equal(1, Conta(Onde & " AND tafDenominacao = 'LICENCA D''AGUA' AND tafESIntegraESocial = 1 AND tafESCodESocial = '21' AND tafESContemplaCAT = 0 AND tafIndEstabilidade = 9"))
                 Ambiente.ClicaLinha(t.grCot, 0, "60")
                 Assert.Equal("S", Trim(t.grCot.TextMatrix(t.grCot.Row, 7)))
-                Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
+                Ambiente.Exclui(t.CRTBAR1, "Exclusão")
                 Assert.Equal(0, Conta(Onde))
-                Assert.Equal(0, r.Pendentes)
             End Sub)
     End Sub
 
@@ -181,11 +175,6 @@ Public Class CadastrosTests
         Return Function(f) TypeOf f Is T
     End Function
 
-    ''' <summary>A user's click on a control (a grid row once Row is set).</summary>
-    Private Shared Sub Clique(ByVal c As Control)
-        c.GetType().InvokeMember("OnClick", Reflection.BindingFlags.InvokeMethod Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, c, {EventArgs.Empty})
-    End Sub
-
     ''' <summary>Types a registration number in a person selector and presses Enter.</summary>
     Private Shared Sub Matricula(ByVal m As CRSelMat80.CRMATR, ByVal numero As Integer)
         Dim tx = m.Controls(0).Controls.OfType(Of TextBox)().ElementAt(2)
@@ -196,99 +185,75 @@ Public Class CadastrosTests
     <Fact>
     Public Sub TiposDeDependentes_IncluiEExclui()
         Executa("DELETE FROM TIPO_DEPEND WHERE tdpTipoDepend = 'T9'")
-        NaJanelaPrincipal(
-            Sub(mdi)
-                mdi.mnuCadOpc_006.PerformClick()
-                Dim f = Tela(Of fTpDepen)()
-                Dim r As New Respondedor
-                r.Quando(Eh(Of fEdTpDepen)(), Sub(e)
-                                                 Dim ed = DirectCast(e, fEdTpDepen)
-                                                 ed.txTipMovim.Text = "T9" : ed.txDenominacao.Text = "Teste"
-                                                 Aperta(ed.CRTBAR1, "SALVA")
-                                             End Sub)
-                Aperta(f.CRTBAR1, "INCLUI")
+        NaTela(Of fTpDepen)(Function(m) m.mnuCadOpc_006,
+            Sub(f)
+                Edita(Of fEdTpDepen)(f.CRTBAR1, "INCLUI",
+                    Sub(ed)
+                        ed.txTipMovim.Text = "T9" : ed.txDenominacao.Text = "Teste"
+                    End Sub)
                 Assert.Equal("Teste", Valor("SELECT tdpDescTpDepend FROM TIPO_DEPEND WHERE tdpTipoDepend = 'T9'"))
-                r.Quando(Respondedor.Mensagem("Exclusão"), Respondedor.Clica(""))
                 ClicaLinha(f.grCot, 0, "T9")
-                Aperta(f.CRTBAR1, "EXCLUI")
+                Exclui(f.CRTBAR1, "Exclusão")
                 Assert.Null(Valor("SELECT tdpDescTpDepend FROM TIPO_DEPEND WHERE tdpTipoDepend = 'T9'"))
-                VBLibrary.VB6Methods.Unload6(f)
             End Sub)
     End Sub
 
     ''' <summary>Inserts a movement type through fTpMovim's INCLUI and its editor; the step then answers what the save shows.</summary>
     Private Shared Sub IncluiTipoMovim(ByVal f As fTpMovim, ByVal codigo As String, ByVal nome As String)
-        Dim r As New Respondedor
-        r.Quando(Eh(Of fEdTpMovim)(), Sub(e)
-                                          Dim ed = DirectCast(e, fEdTpMovim)
-                                          ed.txTipMovim.Text = codigo : ed.txDenominacao.Text = nome
-                                          Aperta(ed.CRTBAR1, "SALVA")
-                                      End Sub)
-        Aperta(f.CRTBAR1, "INCLUI")
+        Edita(Of fEdTpMovim)(f.CRTBAR1, "INCLUI",
+            Sub(ed)
+                ed.txTipMovim.Text = codigo : ed.txDenominacao.Text = nome
+            End Sub)
     End Sub
 
     <Fact>
     Public Sub TiposDeMovimentacao_IncluiEExclui()
         Executa("DELETE FROM TIPO_MOVIMENTACAO WHERE tpmCodTipMovim = 'T9'")
-        NaJanelaPrincipal(
-            Sub(mdi)
-                mdi.mnuCadOpc_007.PerformClick()
-                Dim f = Tela(Of fTpMovim)()
+        NaTela(Of fTpMovim)(Function(m) m.mnuCadOpc_007,
+            Sub(f)
                 IncluiTipoMovim(f, "T9", "Teste")
                 Assert.Equal("Teste", Valor("SELECT tpmDenominacao FROM TIPO_MOVIMENTACAO WHERE tpmCodTipMovim = 'T9'"))
-                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Exclusão"), Respondedor.Clica(""))
                 ClicaLinha(f.grCot, 0, "T9")
-                Aperta(f.CRTBAR1, "EXCLUI")
+                Exclui(f.CRTBAR1, "Exclusão")
                 Assert.Null(Valor("SELECT tpmDenominacao FROM TIPO_MOVIMENTACAO WHERE tpmCodTipMovim = 'T9'"))
-                VBLibrary.VB6Methods.Unload6(f)
             End Sub)
     End Sub
 
     <Fact>
     Public Sub MotivosDeOcorrenciasDisciplinares_IncluiEExclui()
         Executa("DELETE FROM RGL_MOTIVO_PUNICAO WHERE mpdCodMotivo = 'T9'")
-        NaJanelaPrincipal(
-            Sub(mdi)
-                mdi.mnuCadOpc_014.PerformClick()
-                Dim f = Tela(Of f76DisciplinaMotPunicao)()
+        NaTela(Of f76DisciplinaMotPunicao)(Function(m) m.mnuCadOpc_014,
+            Sub(f)
                 Aperta(f.CRTBAR1, "INCLUI")
                 f.txMotivo.Text = "T9" : f.txDenom.Text = "Teste" : f.txNroPontos.Text = "3"
                 Aperta(f.CRTBAR1, "SALVA")
                 Assert.Equal(3, CInt(Valor("SELECT mpdNroPontos FROM RGL_MOTIVO_PUNICAO WHERE mpdCodMotivo = 'T9'")))
-                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Confirmação"), Respondedor.Clica(""))
                 ClicaLinha(f.grMot, 0, "T9")
-                Aperta(f.CRTBAR1, "EXCLUI")
+                Exclui(f.CRTBAR1, "Confirmação")
                 Assert.Null(Valor("SELECT mpdDescricao FROM RGL_MOTIVO_PUNICAO WHERE mpdCodMotivo = 'T9'"))
-                VBLibrary.VB6Methods.Unload6(f)
             End Sub)
     End Sub
 
     <Fact>
     Public Sub TiposDePessoa_IncluiEExclui()
         Executa("DELETE FROM TIPO_PESSOA WHERE tppCodTipoPessoa = 'T9'")
-        NaJanelaPrincipal(
-            Sub(mdi)
-                mdi.mnuCadOpc_009.PerformClick()
-                Dim f = Tela(Of f77TipoPessoa)()
+        NaTela(Of f77TipoPessoa)(Function(m) m.mnuCadOpc_009,
+            Sub(f)
                 Aperta(f.CRTBAR1, "INCLUI")
                 f.txTipoPessoa.Text = "T9" : f.txDenominacao.Text = "Teste"
                 Aperta(f.CRTBAR1, "SALVA")
                 Assert.Equal("Teste", Valor("SELECT tppDenominacao FROM TIPO_PESSOA WHERE tppCodTipoPessoa = 'T9'"))
-                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Confirmação"), Respondedor.Clica(""))
                 ClicaLinha(f.grCot, 0, "T9")
-                Aperta(f.CRTBAR1, "EXCLUI")
+                Exclui(f.CRTBAR1, "Confirmação")
                 Assert.Null(Valor("SELECT tppDenominacao FROM TIPO_PESSOA WHERE tppCodTipoPessoa = 'T9'"))
-                VBLibrary.VB6Methods.Unload6(f)
             End Sub)
     End Sub
 
     <Fact>
     Public Sub DirigentesSindicais_IncluiEExclui()
         Executa("DELETE FROM DIR_SINDICAL WHERE disCodPessoa = 4")
-        NaJanelaPrincipal(
-            Sub(mdi)
-                mdi.mnuCadOpc_012.PerformClick()
-                Dim f = Tela(Of fDirSind)()
+        NaTela(Of fDirSind)(Function(m) m.mnuCadOpc_012,
+            Sub(f)
                 Dim r As New Respondedor
                 r.Quando(Eh(Of fDirSindGr)(), Sub(e)
                                                   Dim ed = DirectCast(e, fDirSindGr)
@@ -303,21 +268,17 @@ Public Class CadastrosTests
                 Assert.Equal(New Date(2027, 1, 31), CDate(rs.Fields(0).Value))
                 ' Estabilidade comes from the union's months (12) after the mandate's end.
                 Assert.Equal(New Date(2028, 1, 31), CDate(rs.Fields(1).Value))
-                r.Quando(Respondedor.Mensagem("Exclusão"), Respondedor.Clica(""))
                 ClicaLinha(f.GrDirSind, 3, "01/02/2025")
-                Aperta(f.CRTBAR1, "EXCLUI")
+                Exclui(f.CRTBAR1, "Exclusão")
                 Assert.Null(Valor("SELECT disCodPessoa FROM DIR_SINDICAL WHERE disCodPessoa = 4"))
-                VBLibrary.VB6Methods.Unload6(f)
             End Sub)
     End Sub
 
     <Fact>
     Public Sub Regra_CampoObrigatorioVazio_NaoGrava()
-        NaJanelaPrincipal(
-            Sub(mdi)
-                Dim antes = Valor("SELECT COUNT(*) FROM TIPO_MOVIMENTACAO")
-                mdi.mnuCadOpc_007.PerformClick()
-                Dim f = Tela(Of fTpMovim)()
+        Dim antes = Conta("TIPO_MOVIMENTACAO")
+        NaTela(Of fTpMovim)(Function(m) m.mnuCadOpc_007,
+            Sub(f)
                 ' The code left empty: the editor says so and stays open; the user then cancels. (A dialog that a
                 ' step opens is answered by another Respondedor: Mono does not tick a timer again inside its own tick.)
                 Dim critica = New Respondedor().Quando(Respondedor.Mensagem("Crítica"), Respondedor.Clica(""))
@@ -330,38 +291,29 @@ Public Class CadastrosTests
                                               End Sub)
                 Aperta(f.CRTBAR1, "INCLUI")
                 Assert.Equal(0, r.Pendentes + critica.Pendentes)
-                Assert.Equal(antes, Valor("SELECT COUNT(*) FROM TIPO_MOVIMENTACAO"))
-                VBLibrary.VB6Methods.Unload6(f)
+                Assert.Equal(antes, Conta("TIPO_MOVIMENTACAO"))
             End Sub)
     End Sub
 
     <Fact>
     Public Sub Regra_ChaveDuplicada_Recusada()
-        NaJanelaPrincipal(
-            Sub(mdi)
-                mdi.mnuCadOpc_007.PerformClick()
-                Dim f = Tela(Of fTpMovim)()
+        NaTela(Of fTpMovim)(Function(m) m.mnuCadOpc_007,
+            Sub(f)
                 Dim r = New Respondedor().Quando(Respondedor.Mensagem("Salva"), Respondedor.Clica(""))
                 IncluiTipoMovim(f, "01", "Outro nome")
                 Assert.Equal(0, r.Pendentes)
                 Assert.Equal("TRANSFERENCIA DE SETOR", Valor("SELECT tpmDenominacao FROM TIPO_MOVIMENTACAO WHERE tpmCodTipMovim = '01'"))
-                VBLibrary.VB6Methods.Unload6(f)
             End Sub)
     End Sub
 
     <Fact>
     Public Sub Regra_ExclusaoComLinhasDependentes_Recusada()
         ' The seed's movement history uses type 01.
-        NaJanelaPrincipal(
-            Sub(mdi)
-                mdi.mnuCadOpc_007.PerformClick()
-                Dim f = Tela(Of fTpMovim)()
-                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Exclusão"), Respondedor.Clica(""))
+        NaTela(Of fTpMovim)(Function(m) m.mnuCadOpc_007,
+            Sub(f)
                 ClicaLinha(f.grCot, 0, "01")
-                Aperta(f.CRTBAR1, "EXCLUI")
-                Assert.Equal(0, r.Pendentes)
+                Exclui(f.CRTBAR1, "Exclusão")
                 Assert.Equal("TRANSFERENCIA DE SETOR", Valor("SELECT tpmDenominacao FROM TIPO_MOVIMENTACAO WHERE tpmCodTipMovim = '01'"))
-                VBLibrary.VB6Methods.Unload6(f)
             End Sub)
     End Sub
 
@@ -372,28 +324,21 @@ Public Class CadastrosTests
             Ambiente.NaTela(Of f76EstrutExtCadastro)(Function(m) m.mnuCadOpc_001,
                 Sub(t)
                     ' The editor proposes the next number (3); a text field of 20 positions.
-                    Dim r = New Respondedor().Quando(Respondedor.Janela("Campos de Extensão do Cadastro"),
-                        Sub(f)
-                            Dim ed = DirectCast(f, f76EstrutExtCadEdita)
+                    Ambiente.Edita(Of f76EstrutExtCadEdita)(t.CRTBAR1, "INCLUI",
+                        Sub(ed)
                             ed.txDenom.Text = "NUMERO DO CRACHA" : ed.cbTipoCampo.ListIndex = 1 : ed.txQtdePos.Text = "20"
-                            Ambiente.Aperta(ed.CRTBAR1, "SALVA")
                         End Sub)
-                    Ambiente.Aperta(t.CRTBAR1, "INCLUI")
-                    Assert.Equal(0, r.Pendentes)
                 End Sub)
             Assert.Equal("NUMERO DO CRACHA|1|20|0", Valor("SELECT CONCAT_WS('|', ecuUsuNomeCampo, ecuUsuTipoCampo, ecuUsuTamanhoCampo, ecuUsuDecimais) FROM " & Onde))
             ' The list is read again when the screen opens (INCLUI's refresh is a click on CANCELA, which the bar has off).
             Ambiente.NaTela(Of f76EstrutExtCadastro)(Function(m) m.mnuCadOpc_001,
                 Sub(t)
-                    Dim r = New Respondedor().Quando(Respondedor.Mensagem("Exclusão"), Respondedor.Clica(""))
                     Ambiente.ClicaLinha(t.grCot, 0, "3")
-                    Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
+                    Ambiente.Exclui(t.CRTBAR1, "Exclusão")
                     Assert.Equal(0, Conta(Onde))
-                    Assert.Equal(0, r.Pendentes)
                 End Sub)
         Finally
-            Ambiente.AbreSessao()
-            Ambiente.Executa("DELETE FROM " & Onde)
+            Ambiente.Limpa("DELETE FROM " & Onde)
         End Try
     End Sub
 
@@ -407,15 +352,12 @@ Public Class CadastrosTests
                     t.txCodGrupo.Text = "90" : t.txDescricao.Text = "PLANTAO" : t.txHorasDia.Text = "12"
                     Ambiente.Aperta(t.CRTBAR1, "SALVA")
                     Assert.Equal("PLANTAO|12", Valor("SELECT CONCAT_WS('|', Descricao, HorasDiaPadrao) FROM " & Onde))
-                    Dim r = New Respondedor().Quando(Respondedor.Mensagem("Confirmação"), Respondedor.Clica(""))
                     Ambiente.ClicaLinha(t.grCot, 0, "90")
-                    Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
+                    Ambiente.Exclui(t.CRTBAR1, "Confirmação")
                     Assert.Equal(0, Conta(Onde))
-                    Assert.Equal(0, r.Pendentes)
                 End Sub)
         Finally
-            Ambiente.AbreSessao()
-            Ambiente.Executa("DELETE FROM " & Onde)
+            Ambiente.Limpa("DELETE FROM " & Onde)
         End Try
     End Sub
 
@@ -435,16 +377,12 @@ Public Class CadastrosTests
                     Ambiente.Aperta(t.CRTBAR1, "SALVA")
                     Assert.Equal("MEIO PERIODO|01|30|150", Valor("SELECT CONCAT_WS('|', Descricao, CodGrupo, CHSemanal, CHMensal) FROM " & Onde))
                     Assert.Equal("7|5|1500", Valor("SELECT CONCAT_WS('|', COUNT(*), SUM(HorasDia = 6), MAX(HoraFimTurno2)) FROM RGL_HORARIO_DIA WHERE CodHorario = '090'"))
-                    Dim r = New Respondedor().Quando(Respondedor.Mensagem("Confirmação"), Respondedor.Clica(""))
                     Ambiente.ClicaLinha(t.grCot, 0, "090")
-                    Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
+                    Ambiente.Exclui(t.CRTBAR1, "Confirmação")
                     Assert.Equal(0, Conta(Onde) + Conta("RGL_HORARIO_DIA WHERE CodHorario = '090'"))
-                    Assert.Equal(0, r.Pendentes)
                 End Sub)
         Finally
-            Ambiente.AbreSessao()
-            Ambiente.Executa("DELETE FROM " & Onde)
-            Ambiente.Executa("DELETE FROM RGL_HORARIO_DIA WHERE CodHorario = '090'")
+            Ambiente.Limpa("DELETE FROM " & Onde, "DELETE FROM RGL_HORARIO_DIA WHERE CodHorario = '090'")
         End Try
     End Sub
 
@@ -466,15 +404,12 @@ Public Class CadastrosTests
                     Ambiente.Aperta(ed.CRTBAR1, "SALVA")
                     Ambiente.Aperta(ed.CRTBAR1, "SAI")
                     Assert.Equal("CASA DO RIO|1|6|6|0", Valor("SELECT CONCAT_WS('|', alcRazaoSocial, alcTipoEmpresa, alcNroVagas, alcNroVagasDisp, alcVagasOcup) FROM " & Onde))
-                    Dim r = New Respondedor().Quando(Respondedor.Mensagem("Exclusão"), Respondedor.Clica(""))
                     ClicaAlojamento(t, "90")
-                    Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
+                    Ambiente.Exclui(t.CRTBAR1, "Exclusão")
                     Assert.Equal(0, Conta(Onde))
-                    Assert.Equal(0, r.Pendentes)
                 End Sub)
         Finally
-            Ambiente.AbreSessao()
-            Ambiente.Executa("DELETE FROM " & Onde)
+            Ambiente.Limpa("DELETE FROM " & Onde)
         End Try
     End Sub
 
@@ -494,19 +429,16 @@ Public Class CadastrosTests
                 End Sub)
             Assert.Equal("ALOJAMENTO CENTRAL|CAMPINAS|SP|12|12", Valor("SELECT CONCAT_WS('|', alcRazaoSocial, alcEndCidade, alcEndEstado, alcNroVagas, alcNroVagasDisp) FROM " & Onde))
         Finally
-            Ambiente.AbreSessao()
-            Ambiente.Executa("UPDATE ALJ_CAD_ALOJAMENTO SET alcEndCidade = 'SAO PAULO', alcNroVagas = 10, alcNroVagasDisp = 10 WHERE alcCodEmpresa = '001' AND alcCodAlojamento = '01'")
+            Ambiente.Limpa("UPDATE ALJ_CAD_ALOJAMENTO SET alcEndCidade = 'SAO PAULO', alcNroVagas = 10, alcNroVagasDisp = 10 WHERE alcCodEmpresa = '001' AND alcCodAlojamento = '01'")
         End Try
     End Sub
 
     <Fact>
     Public Sub Alojamentos_ImprimeOControleMensalDoAlojamentoEscolhido()
-        Dim arquivo = IO.Path.Combine(IO.Path.GetTempPath(), "ractra.txt")
-        IO.File.Delete(arquivo)
         ' Person 1 lodged from 10 to 20 March 2025.
         Ambiente.Executa("INSERT INTO ALJ_VINC_ALOJAMENTO (alvCodAlojamento, alvCodEmpresa, alvCodPessoa, alvDataEntrada, alvDataSaida) VALUES ('01', '001', 1, '2025-03-10', '2025-03-20')")
         Try
-            Ambiente.NaTela(Of F77AlojamentoCadastro)(Function(m) m.mnuCadOpc_016,
+            Dim texto = Ambiente.Imprime(Of F77AlojamentoCadastro)(Function(m) m.mnuCadOpc_016, "ractra",
                 Sub(t)
                     ClicaAlojamento(t, "01")
                     Ambiente.Aperta(t.CRTBAR1, "IMPRIME")
@@ -517,11 +449,9 @@ Public Class CadastrosTests
                 End Sub)
             Assert.Equal("31|1|1|0|1|0", Valor("SELECT CONCAT_WS('|', COUNT(*), SUM(Entrada * (Dia = 10)), SUM(Saida * (Dia = 20)), SUM(Antigo * (Dia = 10)), SUM(Antigo * (Dia = 20)), SUM(Antigo * (Dia = 21)))" &
                                                " FROM ALJ_CTRL_ALOJAMENTO WHERE CodEmpresa = '001' AND CodAlojamento = '01'"))
-            Assert.Matches("\{ALJ_CTRL_ALOJAMENTO.CodEmpresa} = '001' AND \{ALJ_CTRL_ALOJAMENTO.NroEstacao} = \d+ AND \{ALJ_CTRL_ALOJAMENTO.CodAlojamento} = '01'", IO.File.ReadAllText(arquivo))
+            Assert.Matches("\{ALJ_CTRL_ALOJAMENTO.CodEmpresa} = '001' AND \{ALJ_CTRL_ALOJAMENTO.NroEstacao} = \d+ AND \{ALJ_CTRL_ALOJAMENTO.CodAlojamento} = '01'", texto)
         Finally
-            Ambiente.AbreSessao()
-            Ambiente.Executa("DELETE FROM ALJ_VINC_ALOJAMENTO WHERE alvCodAlojamento = '01' AND alvCodPessoa = 1")
-            Ambiente.Executa("DELETE FROM ALJ_CTRL_ALOJAMENTO WHERE CodEmpresa = '001'")
+            Ambiente.Limpa("DELETE FROM ALJ_VINC_ALOJAMENTO WHERE alvCodAlojamento = '01' AND alvCodPessoa = 1", "DELETE FROM ALJ_CTRL_ALOJAMENTO WHERE CodEmpresa = '001'")
         End Try
     End Sub
 
@@ -540,9 +470,8 @@ Public Class CadastrosTests
             Assert.Equal("PEDRO DA SILVA|MARIA SOUZA|3|2020-07-10|1", Valor("SELECT CONCAT_WS('|', depNomeDepend, depNomeMae, depTipoDepend, DATE(depDataNascDep), depSexoDepend) FROM DEPENDENTE WHERE depCodPessoa = 1 AND depNroDepend = 2"))
             Assert.Equal("1", Valor("SELECT Status FROM SOLICITACAO_DEPEND WHERE CodEmpresa = '001' AND NroSolicitacao = 2"))
         Finally
-            Ambiente.AbreSessao()
-            Ambiente.Executa("DELETE FROM DEPENDENTE WHERE depCodPessoa = 1 AND depNroDepend > 1")
-            Ambiente.Executa("UPDATE SOLICITACAO_DEPEND SET Status = 0, CodAprovador = NULL WHERE CodEmpresa = '001' AND NroSolicitacao = 2")
+            Ambiente.Limpa("DELETE FROM DEPENDENTE WHERE depCodPessoa = 1 AND depNroDepend > 1",
+                           "UPDATE SOLICITACAO_DEPEND SET Status = 0, CodAprovador = NULL WHERE CodEmpresa = '001' AND NroSolicitacao = 2")
         End Try
     End Sub
 End Class
