@@ -26,8 +26,7 @@ Public Class BaixadaTests
     <Fact>
     Public Sub Baixadas_IncluiEEditaComOValorDaCidade()
         Const Onde = "BXD_BAIXADA WHERE CodPessoa = 1"
-        Ambiente.AbreSessao()
-        Ambiente.Executa("DELETE FROM " & Onde)
+        Ambiente.Limpa("DELETE FROM " & Onde)
         Try
             Ambiente.NaTela(Of f77Baixada)(Function(m) m.mnuCadOpcBxd_000,
                 Sub(t)
@@ -48,9 +47,8 @@ Public Class BaixadaTests
                     Assert.Equal(1, Conta(Onde & " AND Intervalo = 60 AND Valor = 250"))
                 End Sub)
         Finally
-            Ambiente.AbreSessao()
-            Ambiente.Executa("DELETE FROM " & Onde)
-            Ambiente.Executa("INSERT INTO BXD_BAIXADA (CodPessoa, Baixadas, DiasUteis, DtInicBenef, DtInicDireito, Intervalo, TpBenef, Valor) VALUES (1, 1, 5, '2024-01-02', '2024-04-01', 90, '1', 250)")
+            Ambiente.Limpa("DELETE FROM " & Onde,
+                           "INSERT INTO BXD_BAIXADA (CodPessoa, Baixadas, DiasUteis, DtInicBenef, DtInicDireito, Intervalo, TpBenef, Valor) VALUES (1, 1, 5, '2024-01-02', '2024-04-01', 90, '1', 250)")
         End Try
     End Sub
 
@@ -71,16 +69,13 @@ Public Class BaixadaTests
                     Ambiente.Aperta(t.CRTBAR1, "SALVA")
                     Assert.Equal(1, Conta(Onde & " AND Status = 1 AND Baixadas = 2 AND Valor = 250 AND DATE(DtRetorno) = '2025-02-10'"))
                     t.CRMATR1.CR_SetPessoa(1)
-                    Dim r = New Respondedor().Quando(Respondedor.Mensagem("Exclusão"), Respondedor.Clica(""))
                     Ambiente.ClicaLinha(t.grCot, 0, "03/02/2025")
-                    Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
-                    Assert.Equal(0, r.Pendentes)
+                    Ambiente.Exclui(t.CRTBAR1, "Exclusão")
                     Assert.Equal(0, Conta(Onde))
                     Assert.Equal(1, Conta("BXD_HIST_BAIXADA WHERE CodPessoa = 1"))
                 End Sub)
         Finally
-            Ambiente.AbreSessao()
-            Ambiente.Executa("DELETE FROM " & Onde)
+            Ambiente.Limpa("DELETE FROM " & Onde)
         End Try
     End Sub
 
@@ -104,8 +99,7 @@ Public Class BaixadaTests
                     Assert.Equal(1, Conta(Onde & " AND Valor = 75"))
                 End Sub)
         Finally
-            Ambiente.AbreSessao()
-            Ambiente.Executa("DELETE FROM " & Onde)
+            Ambiente.Limpa("DELETE FROM " & Onde)
             IO.File.Delete(arq)
         End Try
     End Sub
@@ -130,13 +124,10 @@ Public Class BaixadaTests
                     t.cmdImporta.PerformClick()
                     Assert.Equal(0, r.Pendentes)
                 End Sub)
-            Ambiente.AbreSessao()
             Assert.Equal(1, Conta(Onde & " AND TpBenef = '1' AND DATE(DtInicBenef) = '2025-03-15' AND DATE(DtInicDireito) = '2025-06-15'" &
                                   " AND Valor = 180 AND Intervalo = 90 AND Observacao1 = 'IMPORTADA'"))
         Finally
-            Ambiente.AbreSessao()
-            Ambiente.Executa("DELETE FROM BXD_BAIXADA WHERE CodPessoa IN (0, 4)")
-            Ambiente.Executa("UPDATE MATRICULA_EXTERNA SET mteCodAgrupMatr = '' WHERE mteCodPessoa = 4")
+            Ambiente.Limpa("DELETE FROM BXD_BAIXADA WHERE CodPessoa IN (0, 4)", "UPDATE MATRICULA_EXTERNA SET mteCodAgrupMatr = '' WHERE mteCodPessoa = 4")
             IO.File.Delete(arq)
         End Try
     End Sub
@@ -144,16 +135,11 @@ Public Class BaixadaTests
     ''' <summary>Relatórios ▸ Imprimir: the Programação report, broken by branch, goes to the report stand-in.</summary>
     <Fact>
     Public Sub Relatorios_ImprimeAProgramacaoPorFilial()
-        Dim arq = IO.Path.Combine(IO.Path.GetTempPath(), "rabxdp.txt")
-        IO.File.Delete(arq)
-        Ambiente.NaTela(Of f77BaixadaRelatorio)(Function(m) m.mnuCadOpcBxd_004,
+        Dim r = Ambiente.Imprime(Of f77BaixadaRelatorio)(Function(m) m.mnuCadOpcBxd_004, "rabxdp",
             Sub(t)
                 t.optRel(1).Value = True : t.optQuebra(2).Value = True
                 Ambiente.Aperta(t.CRTBAR1, "IMPRIME")
             End Sub)
-        Assert.True(IO.File.Exists(arq), "Sem relatório rabxdp")
-        Dim r = IO.File.ReadAllText(arq)
-        IO.File.Delete(arq)
         Assert.Contains("OptQbr=2", r)
     End Sub
 

@@ -30,7 +30,7 @@ Public Class ManutencaoTests
                     ' A number typed by hand: a second save of the same copy would stop at "already exists" (Mensagem 15).
                     t.chkAutomatica.Value = VBLibrary.VBRUN.CheckBoxConstants.vbUnchecked : t.txtMatricula.Text = "990001"
                     Ambiente.Aperta(t.CRTBAR1, "SALVA")
-                    Assert.Equal(1, CInt(Ambiente.Valor("SELECT COUNT(*) FROM MATRICULA_EXTERNA WHERE mteCodPessoa > " & ultima & " AND mteNomeExtenso = 'PEDRO SANTOS' AND mteNroMatrExterno = 990001")))
+                    Assert.Equal(1, Conta("MATRICULA_EXTERNA WHERE mteCodPessoa > " & ultima & " AND mteNomeExtenso = 'PEDRO SANTOS' AND mteNroMatrExterno = 990001"))
                 End Sub)
         Finally
             Ambiente.AbreSessao()
@@ -54,10 +54,8 @@ Public Class ManutencaoTests
                     Assert.Equal("03", Ambiente.Valor("SELECT pesTipoPessoa FROM PESSOA_PESS WHERE pesCodPessoa = 4"))
                 End Sub)
         Finally
-            Ambiente.AbreSessao()
-            Ambiente.Executa("UPDATE PESSOA_PESS SET pesTipoPessoa = '01' WHERE pesCodPessoa = 4")
-            Ambiente.Executa("UPDATE MATRICULA_EXTERNA SET mteNroFilialChave = 0 WHERE mteCodPessoa = 4")
-            Ambiente.Executa("DELETE FROM TIPO_PESSOA WHERE tppCodTipoPessoa = '03'")
+            Ambiente.Limpa("UPDATE PESSOA_PESS SET pesTipoPessoa = '01' WHERE pesCodPessoa = 4", "UPDATE MATRICULA_EXTERNA SET mteNroFilialChave = 0 WHERE mteCodPessoa = 4",
+                           "DELETE FROM TIPO_PESSOA WHERE tppCodTipoPessoa = '03'")
         End Try
     End Sub
 
@@ -67,36 +65,24 @@ Public Class ManutencaoTests
             Ambiente.NaTela(Of f77VinculacaoProjetos)(Function(m) m.mnuManutOpc_001,
                 Sub(t)
                     t.CRMATR1.CR_SetPessoa(3)
-                    Dim r As New Respondedor
-                    r.Quando(Function(f) TypeOf f Is f77VinculacaoProjetoEdita,
-                        Sub(f)
-                            Dim ed = DirectCast(f, f77VinculacaoProjetoEdita)
+                    Ambiente.Edita(Of f77VinculacaoProjetoEdita)(t.CRTBAR1, "INCLUI",
+                        Sub(ed)
                             ed.txCodProjeto.Text = "P01" : ed.txeCompetInicial.Text = "2025/03" : ed.txParticipacao.Text = "100"
                             ed.chkProjetoPreponderante.Value = 1
-                            Ambiente.Aperta(ed.CRTBAR1, "SALVA")
                         End Sub)
-                    Ambiente.Aperta(t.CRTBAR1, "INCLUI")
-                    Assert.Equal(1, CInt(Ambiente.Valor("SELECT COUNT(*) FROM PROJETO_PESSOA WHERE pjpCodPessoa = 3 AND pjpCodProjeto = 'P01' AND pjpCompetInicial = 202503")))
+                    Assert.Equal(1, Conta("PROJETO_PESSOA WHERE pjpCodPessoa = 3 AND pjpCodProjeto = 'P01' AND pjpCompetInicial = 202503"))
                     ' The grid shows the saved link once the person is picked again.
                     t.CRMATR1.CR_SetPessoa(3)
                     Ambiente.ClicaLinha(t.grCot, 2, "2025/03")
-                    r.Quando(Function(f) TypeOf f Is f77VinculacaoProjetoEdita,
-                        Sub(f)
-                            Dim ed = DirectCast(f, f77VinculacaoProjetoEdita)
-                            ed.txParticipacao.Text = "60"
-                            Ambiente.Aperta(ed.CRTBAR1, "SALVA")
-                        End Sub)
-                    Ambiente.Aperta(t.CRTBAR1, "EDITA")
+                    Ambiente.Edita(Of f77VinculacaoProjetoEdita)(t.CRTBAR1, "EDITA", Sub(ed) ed.txParticipacao.Text = "60")
                     Assert.Equal(60.0, CDbl(Ambiente.Valor("SELECT pjpParticipacao FROM PROJETO_PESSOA WHERE pjpCodPessoa = 3 AND pjpCompetInicial = 202503")))
                     t.CRMATR1.CR_SetPessoa(3)
                     Ambiente.ClicaLinha(t.grCot, 2, "2025/03")
-                    r.Quando(Respondedor.Mensagem("Exclusão"), Respondedor.Clica(""))
-                    Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
-                    Assert.Equal(0, CInt(Ambiente.Valor("SELECT COUNT(*) FROM PROJETO_PESSOA WHERE pjpCodPessoa = 3")))
+                    Ambiente.Exclui(t.CRTBAR1, "Exclusão")
+                    Assert.Equal(0, Conta("PROJETO_PESSOA WHERE pjpCodPessoa = 3"))
                 End Sub)
         Finally
-            Ambiente.AbreSessao()
-            Ambiente.Executa("DELETE FROM PROJETO_PESSOA WHERE pjpCodPessoa = 3")
+            Ambiente.Limpa("DELETE FROM PROJETO_PESSOA WHERE pjpCodPessoa = 3")
         End Try
     End Sub
 
@@ -112,8 +98,7 @@ Public Class ManutencaoTests
                     Assert.Equal(175.0, CDbl(Ambiente.Valor("SELECT cusValorDbl FROM CAMPO_USUARIO WHERE cusCodPessoa = 1 AND cusUsuNroSeql = 2")))
                 End Sub)
         Finally
-            Ambiente.AbreSessao()
-            Ambiente.Executa("UPDATE CAMPO_USUARIO SET cusValorDbl = 150 WHERE cusCodPessoa = 1 AND cusUsuNroSeql = 2")
+            Ambiente.Limpa("UPDATE CAMPO_USUARIO SET cusValorDbl = 150 WHERE cusCodPessoa = 1 AND cusUsuNroSeql = 2")
         End Try
     End Sub
 
@@ -128,8 +113,7 @@ Public Class ManutencaoTests
                     Assert.Equal(#3/15/2021#, CDate(Ambiente.Valor("SELECT pfuDataAdmissao FROM PESSOA_FUNC WHERE pfuCodPessoa = 4")))
                 End Sub, "DMS0000")
         Finally
-            Ambiente.AbreSessao()
-            Ambiente.Executa("UPDATE PESSOA_FUNC SET pfuDataAdmissao = '2021-03-01' WHERE pfuCodPessoa = 4")
+            Ambiente.Limpa("UPDATE PESSOA_FUNC SET pfuDataAdmissao = '2021-03-01' WHERE pfuCodPessoa = 4")
         End Try
     End Sub
 
@@ -147,8 +131,7 @@ Public Class ManutencaoTests
                     Assert.Equal("G", Ambiente.Valor("SELECT cusString FROM CAMPO_USUARIO WHERE cusCodPessoa = 1 AND cusUsuNroSeql = 1"))
                 End Sub)
         Finally
-            Ambiente.AbreSessao()
-            Ambiente.Executa("UPDATE CAMPO_USUARIO SET cusString = 'M', cusData = NULL, cusValorDbl = NULL, cusValorInt = NULL WHERE cusCodPessoa = 1 AND cusUsuNroSeql = 1")
+            Ambiente.Limpa("UPDATE CAMPO_USUARIO SET cusString = 'M', cusData = NULL, cusValorDbl = NULL, cusValorInt = NULL WHERE cusCodPessoa = 1 AND cusUsuNroSeql = 1")
         End Try
     End Sub
 End Class
