@@ -193,6 +193,34 @@ Friend Module Ambiente
         Assert.True(r.Pendentes = 0, "Sem a pergunta " & pergunta)
     End Sub
 
+    ''' <summary>An entry through the screen the menu item opens: picks person pessoa (none when 0), presses Incluir,
+    ''' preenche fills the screen (or, with E, the editor window Incluir opens) and it is saved; salvo checks the row
+    ''' saved. Then the row of grCot whose column col reads linha is picked (none when Nothing) and Excluir's question,
+    ''' pergunta, answered Yes.</summary>
+    Sub IncluiEExclui(Of T As Form, E As Form)(ByVal item As Func(Of MDIRegPes, VBLibrary.VB6Menu), ByVal pessoa As Integer, ByVal preenche As Action(Of E),
+                                               ByVal salvo As Action, ByVal col As Integer, ByVal linha As String, ByVal pergunta As String, Optional ByVal customID As String = Nothing)
+        NaTela(Of T)(item,
+            Sub(tela)
+                Dim barra = Controle(tela, "CRTBAR1")
+                If pessoa <> 0 Then DirectCast(Controle(tela, "CRMATR1"), CRSelMat80.CRMATR).CR_SetPessoa(pessoa)
+                If TypeOf tela Is E Then
+                    Aperta(barra, "INCLUI")
+                    preenche(CObj(tela))
+                    Aperta(barra, "SALVA")
+                Else
+                    Edita(barra, "INCLUI", preenche)
+                End If
+                salvo()
+                If linha IsNot Nothing Then ClicaLinha(Controle(tela, "grCot"), col, linha)
+                Exclui(barra, pergunta)
+            End Sub, customID)
+    End Sub
+
+    Sub IncluiEExclui(Of T As Form)(ByVal item As Func(Of MDIRegPes, VBLibrary.VB6Menu), ByVal pessoa As Integer, ByVal preenche As Action(Of T),
+                                    ByVal salvo As Action, ByVal col As Integer, ByVal linha As String, ByVal pergunta As String, Optional ByVal customID As String = Nothing)
+        IncluiEExclui(Of T, T)(item, pessoa, preenche, salvo, col, linha, pergunta, customID)
+    End Sub
+
     ''' <summary>A test's clean-up: runs the statements on the session, opened again if Sair closed it.</summary>
     Sub Limpa(ByVal ParamArray sqls As String())
         AbreSessao()

@@ -185,38 +185,23 @@ Public Class CadastrosTests
     <Fact>
     Public Sub TiposDeDependentes_IncluiEExclui()
         Executa("DELETE FROM TIPO_DEPEND WHERE tdpTipoDepend = 'T9'")
-        NaTela(Of fTpDepen)(Function(m) m.mnuCadOpc_006,
-            Sub(f)
-                Edita(Of fEdTpDepen)(f.CRTBAR1, "INCLUI",
-                    Sub(ed)
-                        ed.txTipMovim.Text = "T9" : ed.txDenominacao.Text = "Teste"
-                    End Sub)
-                Assert.Equal("Teste", Valor("SELECT tdpDescTpDepend FROM TIPO_DEPEND WHERE tdpTipoDepend = 'T9'"))
-                ClicaLinha(f.grCot, 0, "T9")
-                Exclui(f.CRTBAR1, "Exclusão")
-                Assert.Null(Valor("SELECT tdpDescTpDepend FROM TIPO_DEPEND WHERE tdpTipoDepend = 'T9'"))
-            End Sub)
-    End Sub
-
-    ''' <summary>Inserts a movement type through fTpMovim's INCLUI and its editor; the step then answers what the save shows.</summary>
-    Private Shared Sub IncluiTipoMovim(ByVal f As fTpMovim, ByVal codigo As String, ByVal nome As String)
-        Edita(Of fEdTpMovim)(f.CRTBAR1, "INCLUI",
+        IncluiEExclui(Of fTpDepen, fEdTpDepen)(Function(m) m.mnuCadOpc_006, 0,
             Sub(ed)
-                ed.txTipMovim.Text = codigo : ed.txDenominacao.Text = nome
-            End Sub)
+                ed.txTipMovim.Text = "T9" : ed.txDenominacao.Text = "Teste"
+            End Sub,
+            Sub() Assert.Equal("Teste", Valor("SELECT tdpDescTpDepend FROM TIPO_DEPEND WHERE tdpTipoDepend = 'T9'")), 0, "T9", "Exclusão")
+        Assert.Null(Valor("SELECT tdpDescTpDepend FROM TIPO_DEPEND WHERE tdpTipoDepend = 'T9'"))
     End Sub
 
     <Fact>
     Public Sub TiposDeMovimentacao_IncluiEExclui()
         Executa("DELETE FROM TIPO_MOVIMENTACAO WHERE tpmCodTipMovim = 'T9'")
-        NaTela(Of fTpMovim)(Function(m) m.mnuCadOpc_007,
-            Sub(f)
-                IncluiTipoMovim(f, "T9", "Teste")
-                Assert.Equal("Teste", Valor("SELECT tpmDenominacao FROM TIPO_MOVIMENTACAO WHERE tpmCodTipMovim = 'T9'"))
-                ClicaLinha(f.grCot, 0, "T9")
-                Exclui(f.CRTBAR1, "Exclusão")
-                Assert.Null(Valor("SELECT tpmDenominacao FROM TIPO_MOVIMENTACAO WHERE tpmCodTipMovim = 'T9'"))
-            End Sub)
+        IncluiEExclui(Of fTpMovim, fEdTpMovim)(Function(m) m.mnuCadOpc_007, 0,
+            Sub(ed)
+                ed.txTipMovim.Text = "T9" : ed.txDenominacao.Text = "Teste"
+            End Sub,
+            Sub() Assert.Equal("Teste", Valor("SELECT tpmDenominacao FROM TIPO_MOVIMENTACAO WHERE tpmCodTipMovim = 'T9'")), 0, "T9", "Exclusão")
+        Assert.Null(Valor("SELECT tpmDenominacao FROM TIPO_MOVIMENTACAO WHERE tpmCodTipMovim = 'T9'"))
     End Sub
 
     <Fact>
@@ -237,16 +222,12 @@ Public Class CadastrosTests
     <Fact>
     Public Sub TiposDePessoa_IncluiEExclui()
         Executa("DELETE FROM TIPO_PESSOA WHERE tppCodTipoPessoa = 'T9'")
-        NaTela(Of f77TipoPessoa)(Function(m) m.mnuCadOpc_009,
+        IncluiEExclui(Of f77TipoPessoa)(Function(m) m.mnuCadOpc_009, 0,
             Sub(f)
-                Aperta(f.CRTBAR1, "INCLUI")
                 f.txTipoPessoa.Text = "T9" : f.txDenominacao.Text = "Teste"
-                Aperta(f.CRTBAR1, "SALVA")
-                Assert.Equal("Teste", Valor("SELECT tppDenominacao FROM TIPO_PESSOA WHERE tppCodTipoPessoa = 'T9'"))
-                ClicaLinha(f.grCot, 0, "T9")
-                Exclui(f.CRTBAR1, "Confirmação")
-                Assert.Null(Valor("SELECT tppDenominacao FROM TIPO_PESSOA WHERE tppCodTipoPessoa = 'T9'"))
-            End Sub)
+            End Sub,
+            Sub() Assert.Equal("Teste", Valor("SELECT tppDenominacao FROM TIPO_PESSOA WHERE tppCodTipoPessoa = 'T9'")), 0, "T9", "Confirmação")
+        Assert.Null(Valor("SELECT tppDenominacao FROM TIPO_PESSOA WHERE tppCodTipoPessoa = 'T9'"))
     End Sub
 
     <Fact>
@@ -300,7 +281,10 @@ Public Class CadastrosTests
         NaTela(Of fTpMovim)(Function(m) m.mnuCadOpc_007,
             Sub(f)
                 Dim r = New Respondedor().Quando(Respondedor.Mensagem("Salva"), Respondedor.Clica(""))
-                IncluiTipoMovim(f, "01", "Outro nome")
+                Edita(Of fEdTpMovim)(f.CRTBAR1, "INCLUI",
+                    Sub(ed)
+                        ed.txTipMovim.Text = "01" : ed.txDenominacao.Text = "Outro nome"
+                    End Sub)
                 Assert.Equal(0, r.Pendentes)
                 Assert.Equal("TRANSFERENCIA DE SETOR", Valor("SELECT tpmDenominacao FROM TIPO_MOVIMENTACAO WHERE tpmCodTipMovim = '01'"))
             End Sub)
@@ -346,16 +330,12 @@ Public Class CadastrosTests
     Public Sub GruposDeHorarios_IncluiEExclui()
         Const Onde = "RGL_GRUPO_HORARIO WHERE CodEmpresa = '001' AND CodGrupo = '90'"
         Try
-            Ambiente.NaTela(Of f76HorarioGrupo)(Function(m) m.mnuCadOpc_003,
+            IncluiEExclui(Of f76HorarioGrupo)(Function(m) m.mnuCadOpc_003, 0,
                 Sub(t)
-                    Ambiente.Aperta(t.CRTBAR1, "INCLUI")
                     t.txCodGrupo.Text = "90" : t.txDescricao.Text = "PLANTAO" : t.txHorasDia.Text = "12"
-                    Ambiente.Aperta(t.CRTBAR1, "SALVA")
-                    Assert.Equal("PLANTAO|12", Valor("SELECT CONCAT_WS('|', Descricao, HorasDiaPadrao) FROM " & Onde))
-                    Ambiente.ClicaLinha(t.grCot, 0, "90")
-                    Ambiente.Exclui(t.CRTBAR1, "Confirmação")
-                    Assert.Equal(0, Conta(Onde))
-                End Sub)
+                End Sub,
+                Sub() Assert.Equal("PLANTAO|12", Valor("SELECT CONCAT_WS('|', Descricao, HorasDiaPadrao) FROM " & Onde)), 0, "90", "Confirmação")
+            Assert.Equal(0, Conta(Onde))
         Finally
             Ambiente.Limpa("DELETE FROM " & Onde)
         End Try
@@ -365,22 +345,20 @@ Public Class CadastrosTests
     Public Sub Horarios_IncluiASemanaComSuasCargasEExclui()
         Const Onde = "RGL_HORARIO WHERE CodEmpresa = '001' AND CodHorario = '090'"
         Try
-            Ambiente.NaTela(Of f76HorarioCadastro)(Function(m) m.mnuCadOpc_004,
+            IncluiEExclui(Of f76HorarioCadastro)(Function(m) m.mnuCadOpc_004, 0,
                 Sub(t)
-                    Ambiente.Aperta(t.CRTBAR1, "INCLUI")
                     t.txCodHorario.Text = "090" : t.txDescricao.Text = "MEIO PERIODO" : t.cbGrupo.ListIndex = 0
                     ' Monday to Friday 08:00-12:00 and 13:00-15:00 (6 h); Sunday rests as proposed, Saturday too.
                     For d As Short = 1 To 5
                         t.txEnt1(d).Text = "0800" : t.txSai1(d).Text = "1200" : t.txEnt2(d).Text = "1300" : t.txSai2(d).Text = "1500"
                     Next
                     t.chkDescanso(6).Value = 1
-                    Ambiente.Aperta(t.CRTBAR1, "SALVA")
+                End Sub,
+                Sub()
                     Assert.Equal("MEIO PERIODO|01|30|150", Valor("SELECT CONCAT_WS('|', Descricao, CodGrupo, CHSemanal, CHMensal) FROM " & Onde))
                     Assert.Equal("7|5|1500", Valor("SELECT CONCAT_WS('|', COUNT(*), SUM(HorasDia = 6), MAX(HoraFimTurno2)) FROM RGL_HORARIO_DIA WHERE CodHorario = '090'"))
-                    Ambiente.ClicaLinha(t.grCot, 0, "090")
-                    Ambiente.Exclui(t.CRTBAR1, "Confirmação")
-                    Assert.Equal(0, Conta(Onde) + Conta("RGL_HORARIO_DIA WHERE CodHorario = '090'"))
-                End Sub)
+                End Sub, 0, "090", "Confirmação")
+            Assert.Equal(0, Conta(Onde) + Conta("RGL_HORARIO_DIA WHERE CodHorario = '090'"))
         Finally
             Ambiente.Limpa("DELETE FROM " & Onde, "DELETE FROM RGL_HORARIO_DIA WHERE CodHorario = '090'")
         End Try

@@ -4,33 +4,6 @@ Imports RegPes
 ''' <summary>Reg. Legais ▸ Históricos: each history's entry for a person, through its screen as the menu opens it.</summary>
 Public Class HistoricosTests
 
-    ''' <summary>An entry through the screen the menu item opens: picks person pessoa, presses Incluir, preenche fills the
-    ''' screen (or, with E, the editor window Incluir opens) and it is saved; salvo checks the row saved. Then the row of
-    ''' grCot whose column col reads linha is picked (none when Nothing) and Excluir's question, pergunta, answered Yes.</summary>
-    Private Shared Sub IncluiEExclui(Of T As Form, E As Form)(ByVal item As Func(Of MDIRegPes, VBLibrary.VB6Menu), ByVal pessoa As Integer, ByVal preenche As Action(Of E),
-                                                              ByVal salvo As Action, ByVal col As Integer, ByVal linha As String, ByVal pergunta As String, Optional ByVal customID As String = Nothing)
-        Ambiente.NaTela(Of T)(item,
-            Sub(tela)
-                Dim barra = Ambiente.Controle(tela, "CRTBAR1")
-                DirectCast(Ambiente.Controle(tela, "CRMATR1"), CRSelMat80.CRMATR).CR_SetPessoa(pessoa)
-                If TypeOf tela Is E Then
-                    Ambiente.Aperta(barra, "INCLUI")
-                    preenche(CObj(tela))
-                    Ambiente.Aperta(barra, "SALVA")
-                Else
-                    Ambiente.Edita(barra, "INCLUI", preenche)
-                End If
-                salvo()
-                If linha IsNot Nothing Then Ambiente.ClicaLinha(Ambiente.Controle(tela, "grCot"), col, linha)
-                Ambiente.Exclui(barra, pergunta)
-            End Sub, customID)
-    End Sub
-
-    Private Shared Sub IncluiEExclui(Of T As Form)(ByVal item As Func(Of MDIRegPes, VBLibrary.VB6Menu), ByVal pessoa As Integer, ByVal preenche As Action(Of T),
-                                                   ByVal salvo As Action, ByVal col As Integer, ByVal linha As String, ByVal pergunta As String, Optional ByVal customID As String = Nothing)
-        IncluiEExclui(Of T, T)(item, pessoa, preenche, salvo, col, linha, pergunta, customID)
-    End Sub
-
     <Fact>
     Public Sub Movimentacao_IncluiEExcluiUmaMovimentacaoDaPessoa()
         Const Onde = "HIST_MOVIMENTACAO WHERE hmvCodPessoa = 1 AND hmvDataMovimentacao = '2025-07-15'"
