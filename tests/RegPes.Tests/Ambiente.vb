@@ -170,12 +170,13 @@ Friend Module Ambiente
     End Sub
 
     ''' <summary>Presses the bar's button (INCLUI, EDITA); the editor window of type E it opens is filled by preenche
-    ''' and saved.</summary>
-    Sub Edita(Of E As Form)(ByVal barra As CRToolBar80.CRTBAR, ByVal botao As String, ByVal preenche As Action(Of E))
+    ''' and saved, then, with sai, that button of it (SAI, CANCELA) is pressed.</summary>
+    Sub Edita(Of E As Form)(ByVal barra As CRToolBar80.CRTBAR, ByVal botao As String, ByVal preenche As Action(Of E), Optional ByVal sai As String = Nothing)
         Dim r = New Respondedor().Quando(Function(f) TypeOf f Is E,
             Sub(f)
                 preenche(DirectCast(f, E))
                 Aperta(Controle(f, "CRTBAR1"), "SALVA")
+                If sai IsNot Nothing Then Aperta(Controle(f, "CRTBAR1"), sai)
             End Sub)
         Aperta(barra, botao)
         Assert.True(r.Pendentes = 0, "Sem a janela " & GetType(E).Name)

@@ -170,11 +170,6 @@ Public Class CadastrosTests
         Return Application.OpenForms.OfType(Of T)().First()
     End Function
 
-    ''' <summary>Respondedor's condition for a screen of that class.</summary>
-    Private Shared Function Eh(Of T As Form)() As Func(Of Form, Boolean)
-        Return Function(f) TypeOf f Is T
-    End Function
-
     ''' <summary>Types a registration number in a person selector and presses Enter.</summary>
     Private Shared Sub Matricula(ByVal m As CRSelMat80.CRMATR, ByVal numero As Integer)
         Dim tx = m.Controls(0).Controls.OfType(Of TextBox)().ElementAt(2)
@@ -235,16 +230,12 @@ Public Class CadastrosTests
         Executa("DELETE FROM DIR_SINDICAL WHERE disCodPessoa = 4")
         NaTela(Of fDirSind)(Function(m) m.mnuCadOpc_012,
             Sub(f)
-                Dim r As New Respondedor
-                r.Quando(Eh(Of fDirSindGr)(), Sub(e)
-                                                  Dim ed = DirectCast(e, fDirSindGr)
-                                                  Matricula(ed.CRMATR1, 4)
-                                                  ed.txsindicato.Text = "01" : ed.txcargo.Text = "1"
-                                                  ed.txeDataInicio.Text = "01/02/2025" : ed.txeDataFim.Text = "31/01/2027"
-                                                  Aperta(ed.CRTBAR1, "SALVA")
-                                                  Aperta(ed.CRTBAR1, "SAI")
-                                              End Sub)
-                Aperta(f.CRTBAR1, "INCLUI")
+                Edita(Of fDirSindGr)(f.CRTBAR1, "INCLUI",
+                    Sub(ed)
+                        Matricula(ed.CRMATR1, 4)
+                        ed.txsindicato.Text = "01" : ed.txcargo.Text = "1"
+                        ed.txeDataInicio.Text = "01/02/2025" : ed.txeDataFim.Text = "31/01/2027"
+                    End Sub, "SAI")
                 Dim rs = Executa("SELECT disDtFimMandato, disDtFimEstabilidade FROM DIR_SINDICAL WHERE disCodPessoa = 4 AND disCodSindicato = '01' AND disDtInicioMandato = '2025-02-01'")
                 Assert.Equal(New Date(2027, 1, 31), CDate(rs.Fields(0).Value))
                 ' Estabilidade comes from the union's months (12) after the mandate's end.
@@ -263,15 +254,8 @@ Public Class CadastrosTests
                 ' The code left empty: the editor says so and stays open; the user then cancels. (A dialog that a
                 ' step opens is answered by another Respondedor: Mono does not tick a timer again inside its own tick.)
                 Dim critica = New Respondedor().Quando(Respondedor.Mensagem("Crítica"), Respondedor.Clica(""))
-                Dim r As New Respondedor
-                r.Quando(Eh(Of fEdTpMovim)(), Sub(e)
-                                                  Dim ed = DirectCast(e, fEdTpMovim)
-                                                  ed.txDenominacao.Text = "Sem codigo"
-                                                  Aperta(ed.CRTBAR1, "SALVA")
-                                                  Aperta(ed.CRTBAR1, "CANCELA")
-                                              End Sub)
-                Aperta(f.CRTBAR1, "INCLUI")
-                Assert.Equal(0, r.Pendentes + critica.Pendentes)
+                Edita(Of fEdTpMovim)(f.CRTBAR1, "INCLUI", Sub(ed) ed.txDenominacao.Text = "Sem codigo", "CANCELA")
+                Assert.Equal(0, critica.Pendentes)
                 Assert.Equal(antes, Conta("TIPO_MOVIMENTACAO"))
             End Sub)
     End Sub
