@@ -217,6 +217,7 @@ Friend Module Ambiente
             End Sub, customID)
     End Sub
 
+    ''' <summary>The same, preenche filling the screen itself.</summary>
     Sub IncluiEExclui(Of T As Form)(ByVal item As Func(Of MDIRegPes, VBLibrary.VB6Menu), ByVal pessoa As Integer, ByVal preenche As Action(Of T),
                                     ByVal salvo As Action, ByVal col As Integer, ByVal linha As String, ByVal pergunta As String, Optional ByVal customID As String = Nothing)
         IncluiEExclui(Of T, T)(item, pessoa, preenche, salvo, col, linha, pergunta, customID)
