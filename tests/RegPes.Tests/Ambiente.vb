@@ -169,6 +169,79 @@ Friend Module Ambiente
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grade, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>Presses the bar's button (INCLUI, EDITA); the editor window of type E it opens is filled by preenche
+    ''' and saved, then, with sai, that button of it (SAI, CANCELA) is pressed.</summary>
+    Sub Edita(Of E As Form)(ByVal barra As CRToolBar80.CRTBAR, ByVal botao As String, ByVal preenche As Action(Of E), Optional ByVal sai As String = Nothing)
+        Dim r = New Respondedor().Quando(Function(f) TypeOf f Is E,
+            Sub(f)
+                preenche(DirectCast(f, E))
+                Aperta(Controle(f, "CRTBAR1"), "SALVA")
+                If sai IsNot Nothing Then Aperta(Controle(f, "CRTBAR1"), sai)
+            End Sub)
+        Aperta(barra, botao)
+        Assert.True(r.Pendentes = 0, "Sem a janela " & GetType(E).Name)
+    End Sub
+
+    ''' <summary>The window's control of that name (its toolbar CRTBAR1, its grid grCot...).</summary>
+    Function Controle(ByVal f As Form, ByVal nome As String) As Control
+        Return f.Controls.Find(nome, True).First()
+    End Function
+
+    ''' <summary>Presses the bar's Excluir (on the row picked) and answers its question, titled pergunta, Yes.</summary>
+    Sub Exclui(ByVal barra As CRToolBar80.CRTBAR, ByVal pergunta As String)
+        Dim r = New Respondedor().Quando(Respondedor.Mensagem(pergunta), Respondedor.Clica(""))
+        Aperta(barra, "EXCLUI")
+        Assert.True(r.Pendentes = 0, "Sem a pergunta " & pergunta)
+    End Sub
+
+    ''' <summary>An entry through the screen the menu item opens: picks person pessoa (none when 0), presses Incluir,
+    ''' preenche fills the screen (or, with E, the editor window Incluir opens) and it is saved; salvo checks the row
+    ''' saved. Then the row of grCot whose column col reads linha is picked (none when Nothing) and Excluir's question,
+    ''' pergunta, answered Yes.</summary>
+    Sub IncluiEExclui(Of T As Form, E As Form)(ByVal item As Func(Of MDIRegPes, VBLibrary.VB6Menu), ByVal pessoa As Integer, ByVal preenche As Action(Of E),
+                                               ByVal salvo As Action, ByVal col As Integer, ByVal linha As String, ByVal pergunta As String, Optional ByVal customID As String = Nothing)
+        NaTela(Of T)(item,
+            Sub(tela)
+                Dim barra = Controle(tela, "CRTBAR1")
+                If pessoa <> 0 Then DirectCast(Controle(tela, "CRMATR1"), CRSelMat80.CRMATR).CR_SetPessoa(pessoa)
+                If TypeOf tela Is E Then
+                    Aperta(barra, "INCLUI")
+                    preenche(CObj(tela))
+                    Aperta(barra, "SALVA")
+                Else
+                    Edita(barra, "INCLUI", preenche)
+                End If
+                salvo()
+                If linha IsNot Nothing Then ClicaLinha(Controle(tela, "grCot"), col, linha)
+                Exclui(barra, pergunta)
+            End Sub, customID)
+    End Sub
+
+    ''' <summary>The same, preenche filling the screen itself.</summary>
+    Sub IncluiEExclui(Of T As Form)(ByVal item As Func(Of MDIRegPes, VBLibrary.VB6Menu), ByVal pessoa As Integer, ByVal preenche As Action(Of T),
+                                    ByVal salvo As Action, ByVal col As Integer, ByVal linha As String, ByVal pergunta As String, Optional ByVal customID As String = Nothing)
+        IncluiEExclui(Of T, T)(item, pessoa, preenche, salvo, col, linha, pergunta, customID)
+    End Sub
+
+    ''' <summary>A test's clean-up: runs the statements on the session, opened again if Sair closed it.</summary>
+    Sub Limpa(ByVal ParamArray sqls As String())
+        AbreSessao()
+        For Each s In sqls
+            Executa(s)
+        Next
+    End Sub
+
+    ''' <summary>Runs NaTela's step (it fills the screen and prints) and returns what the report stand-in wrote for
+    ''' report relatorio (its file, &lt;temp dir&gt;/relatorio.txt, taken away after).</summary>
+    Function Imprime(Of T As Form)(ByVal item As Func(Of MDIRegPes, VBLibrary.VB6Menu), ByVal relatorio As String, ByVal passo As Action(Of T), Optional ByVal customID As String = Nothing) As String
+        Dim arq = IO.Path.Combine(IO.Path.GetTempPath(), relatorio & ".txt")
+        IO.File.Delete(arq)
+        NaTela(item, passo, customID)
+        Assert.True(IO.File.Exists(arq), "Sem relatório " & relatorio)
+        Imprime = IO.File.ReadAllText(arq)
+        IO.File.Delete(arq)
+    End Function
+
 End Module
 
 ''' <summary>Answers the dialogs of a path in order: each step waits for its window, then acts on it.</summary>
