@@ -132,8 +132,7 @@ Public Class BaixadaTests
             Assert.Equal(1, Conta(Onde & " AND TpBenef = '1' AND DATE(DtInicBenef) = '2025-03-15' AND DATE(DtInicDireito) = '2025-06-15'" &
                                   " AND Valor = 180 AND Intervalo = 90 AND Observacao1 = 'IMPORTADA'"))
         Finally
-            Ambiente.AbreSessao()
-            Ambiente.Executa("DELETE FROM BXD_BAIXADA WHERE CodPessoa IN (0, 4)")
+            Ambiente.Limpa("DELETE FROM BXD_BAIXADA WHERE CodPessoa IN (0, 4)")
             IO.File.Delete(arq)
         End Try
     End Sub
