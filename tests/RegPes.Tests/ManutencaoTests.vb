@@ -21,6 +21,7 @@ Public Class ManutencaoTests
     Public Sub CopiaDeCadastroIndividual_SalvaUmaCopiaSo()
         Ambiente.AbreSessao()
         Dim ultima = CInt(Ambiente.Valor("SELECT MAX(mteCodPessoa) FROM MATRICULA_EXTERNA"))
+        Dim contador = Ambiente.Valor("SELECT ctlUltColab FROM CONTROLE_GLOBAL")
         Try
             Ambiente.NaTela(Of f77RotCopCadInd)(Function(m) m.mnuManutOpc_005,
                 Sub(t)
@@ -35,6 +36,7 @@ Public Class ManutencaoTests
         Finally
             Ambiente.AbreSessao()
             ApagaPessoasApos(ultima)
+            Ambiente.Executa("UPDATE CONTROLE_GLOBAL SET ctlUltColab = " & contador)
         End Try
     End Sub
 
