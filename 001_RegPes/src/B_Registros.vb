@@ -146,11 +146,8 @@ Module B_Registros
     Public Sub sImprimeRegistros(ByVal pForm As VBLibrary.VB6Form, ByVal pReport As CRRelMgr80.CRGerenciadorRelatorios, ByVal pPriv As String, ByVal pSelecao As String, ByVal pRelatorio As String)
         If Not CR77Lib.CR_f76ChecaUsrPriv(pPriv, CRSegMgr80.crEnumPrivilegios.Impressao, 0) Then Exit Sub
         pForm.MousePointer = VBRUN.MousePointerConstants.vbHourglass
-        pReport.LogOnServer(CR77Lib.CR_oRegConexao.FonteDados, CR77Lib.CR_oRegConexao.UserID, CR77Lib.CR_oRegConexao.UserPWD)
-        pReport.SelectionFormula = pSelecao
         pReport.SetFormula("NomEmpr = '" & CR77LibLogin.HSIS.NomeEmpresa & "'", 1)
-        pReport.ReportFileName = CR77Lib.CR_f76MontaNomeExterno(pRelatorio, False, 0)
-        If Not pReport.Action(1) Then CR77Lib.oErr.CR_ExibeErros(pReport.CodErro, pReport.MsgErro, vbCritical, "Impressão", 0)
+        CR77LibRelats.CR_fImprime(pReport, pSelecao, CR77Lib.CR_f76MontaNomeExterno(pRelatorio, False, 0))
     End Sub
 
     ''' <summary>True, after pMensagem, when the COUNT(*) of pSql (values pValores) finds records: the one being saved is already there or overlaps.</summary>

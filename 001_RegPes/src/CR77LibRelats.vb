@@ -12,10 +12,7 @@ Public Module CR77LibRelats
     ''' <summary>Readies a report dialog as it loads: help, icon, top-left place, its toolbar (pBotoes) and a fresh report titled pTitulo.</summary>
     Public Function CR_fIniciaDialogo(ByVal pForm As VB6Form, ByVal pBarra As CRTBAR, ByVal pBotoes As String, ByVal pTitulo As String) As CRRelMgr80.CRGerenciadorRelatorios
         CR77Lib.setaHelpContextID(pForm)
-        pForm.Icon = CR77LibView.FMDI.Icon
-        pForm.Top = 45
-        pForm.Left = 45
-        Call pBarra.CR_MostraTitulo(CR77LibLogin.HSIS.MostraTituloTBar)
+        sAbreTela(pForm, pBarra)
         Call pBarra.CR_SetBarra(pBotoes)
         CR_fIniciaDialogo = New CRRelMgr80.CRGerenciadorRelatorios
         Call CR_s77SetRPreviewDim(CR_fIniciaDialogo, pTitulo)

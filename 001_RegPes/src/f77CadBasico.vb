@@ -149,13 +149,9 @@ Trata_Erro:
                 If lCodPessoa <= 0 Then Exit Sub
                 If Not CR77Lib.CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.Exclusao, 0) Then Exit Sub
                 ' A person with payroll, movements or salary history is kept.
-                For Each sTabela As String In {"FICHAFINANC_HEADER|fihCodPessoa|Ficha Financeira", "HIST_MOVIMENTACAO|hmvCodPessoa|Histórico de Movimentação",
-                                               "RGL_HISTORICO_SALARIAL|CodPessoa|Histórico Salarial"}
-                    If Not CR77Lib.CR_fConsulta("SELECT " & Split(sTabela, "|")(1) & " FROM " & Split(sTabela, "|")(0) & " WHERE " & Split(sTabela, "|")(1) & " = ?", lCodPessoa).EOF Then
-                        MsgBox("Exclusão não permitida: há registros dependentes em " & Split(sTabela, "|")(2) & ".", MsgBoxStyle.Critical, "Exclusão")
-                        Exit Sub
-                    End If
-                Next
+                If CR77Lib.oModObj.CR_fNaoPodeExcluir("SELECT fihCodPessoa FROM FICHAFINANC_HEADER WHERE fihCodPessoa = ?", "Ficha Financeira", lCodPessoa) Then Exit Sub
+                If CR77Lib.oModObj.CR_fNaoPodeExcluir("SELECT hmvCodPessoa FROM HIST_MOVIMENTACAO WHERE hmvCodPessoa = ?", "Histórico de Movimentação", lCodPessoa) Then Exit Sub
+                If CR77Lib.oModObj.CR_fNaoPodeExcluir("SELECT CodPessoa FROM RGL_HISTORICO_SALARIAL WHERE CodPessoa = ?", "Histórico Salarial", lCodPessoa) Then Exit Sub
                 If CR77Lib.oErr.CR_ExibeErros(12, "", vbQuestion + vbYesNo + vbDefaultButton2, "Confirmação", 1) = vbNo Then Exit Sub
                 For Each sTabela As String In {"DEPENDENTE|depCodPessoa", "CAMPO_USUARIO|cusCodPessoa", "PESSOA_FOTO1|ftoCodPessoa", "PESSOA_CANDIDATO|cndCodPessoa", "PESSOA_FIS_FUNC|pffCodPessoa",
                                                "PESSOA_FUNC|pfuCodPessoa", "PESSOA_FISICA|pfiCodPessoa", "MATRICULA_EXTERNA|mteCodPessoa", "PESSOA_PESS|pesCodPessoa"}

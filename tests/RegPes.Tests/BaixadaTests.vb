@@ -140,16 +140,11 @@ Public Class BaixadaTests
     ''' <summary>Relatórios ▸ Imprimir: the Programação report, broken by branch, goes to the report stand-in.</summary>
     <Fact>
     Public Sub Relatorios_ImprimeAProgramacaoPorFilial()
-        Dim arq = IO.Path.Combine(IO.Path.GetTempPath(), "rabxdp.txt")
-        IO.File.Delete(arq)
-        Ambiente.NaTela(Of f77BaixadaRelatorio)(Function(m) m.mnuCadOpcBxd_004,
+        Dim r = Ambiente.Imprime(Of f77BaixadaRelatorio)(Function(m) m.mnuCadOpcBxd_004, "rabxdp",
             Sub(t)
                 t.optRel(1).Value = True : t.optQuebra(2).Value = True
                 Ambiente.Aperta(t.CRTBAR1, "IMPRIME")
             End Sub)
-        Assert.True(IO.File.Exists(arq), "Sem relatório rabxdp")
-        Dim r = IO.File.ReadAllText(arq)
-        IO.File.Delete(arq)
         Assert.Contains("OptQbr=2", r)
     End Sub
 

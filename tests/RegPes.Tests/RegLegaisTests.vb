@@ -7,21 +7,14 @@ Public Class RegLegaisTests
     <Fact>
     Public Sub Afastamentos_IncluiEExcluiUmAfastamento()
         Const Onde = "HIST_AFASTAMENTO WHERE hafCodPessoa = 1 AND hafDataInicioAfast = '2025-09-01'"
-        Ambiente.NaTela(Of f76HistoricoAfastamentosNv)(Function(m) m.mnuRLegOpc_000,
+        ' An eSocial reason of its register (MOTAFAES).
+        Dim motivo = CStr(Ambiente.Valor("SELECT MIN(cadCodDetAssunto) FROM MOTAFAES") & "")
+        Ambiente.IncluiEExclui(Of f76HistoricoAfastamentosNv)(Function(m) m.mnuRLegOpc_000, 1,
             Sub(t)
-                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Confirmação"), Respondedor.Clica(""))
-                ' An eSocial reason of its register (MOTAFAES).
-                Dim motivo = CStr(Ambiente.Valor("SELECT MIN(cadCodDetAssunto) FROM MOTAFAES") & "")
-                t.CRMATR1.CR_SetPessoa(1)
-                Ambiente.Aperta(t.CRTBAR1, "INCLUI")
                 t.txTipoAfast.Text = "10" : t.txMotivo.Text = motivo : t.txeDataInicio.Text = "01/09/2025" : t.txeDataRetorno.Text = "05/09/2025"
-                Ambiente.Aperta(t.CRTBAR1, "SALVA")
-                Assert.Equal(1, Conta(Onde & " AND hafTipoAfastamento = '10' AND hafDataRetorno = '2025-09-05' AND hafMotivoAfastamento = '" & motivo & "' AND hafNroRegistro = 1"))
-                Ambiente.ClicaLinha(t.grCot, 2, "01/09/2025")
-                Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
-                Assert.Equal(0, Conta(Onde))
-                Assert.Equal(0, r.Pendentes)
-            End Sub)
+            End Sub,
+            Sub() Assert.Equal(1, Conta(Onde & " AND hafTipoAfastamento = '10' AND hafDataRetorno = '2025-09-05' AND hafMotivoAfastamento = '" & motivo & "' AND hafNroRegistro = 1")), 2, "01/09/2025", "Confirmação")
+        Assert.Equal(0, Conta(Onde))
     End Sub
 
     <Fact>
@@ -47,9 +40,7 @@ Public Class RegLegaisTests
 
     <Fact>
     Public Sub FichaDeRegistro_MostraAPessoaEImprimeASuaFicha()
-        Dim arquivo = IO.Path.Combine(IO.Path.GetTempPath(), "rafcad.txt")
-        IO.File.Delete(arquivo)
-        Ambiente.NaTela(Of f76FichaRegistro)(Function(m) m.mnuRLegOpc_006,
+        Dim texto = Ambiente.Imprime(Of f76FichaRegistro)(Function(m) m.mnuRLegOpc_006, "rafcad",
             Sub(t)
                 t.CRMATR1.CR_SetPessoa(4)
                 ' The employer tab and MARIA's admission.
@@ -61,8 +52,6 @@ Public Class RegLegaisTests
                 Ambiente.Aperta(imp.CRTBAR1, "IMPRIME")
                 VBLibrary.VB6Methods.Unload6(imp)
             End Sub)
-        Dim texto = IO.File.ReadAllText(arquivo)
-        IO.File.Delete(arquivo)
         Assert.Contains("{MATRICULA_EXTERNA.mteCodEmpresa} = '001' and {MATRICULA_EXTERNA.mteNroFilialChave} = 0", texto)
         Assert.Contains("{MATRICULA_EXTERNA.mteNroMatrExterno} = 4", texto)
     End Sub
