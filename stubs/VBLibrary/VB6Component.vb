@@ -4,27 +4,17 @@ Namespace VBLibrary
         Inherits System.ComponentModel.Component
         Implements System.ComponentModel.ISupportInitialize
 
-        Private mInitializing As Boolean
-
         Public Property Name() As String
         ''' <summary>The name the component had in the VB6 form.</summary>
         Public Property Name6() As String
         ''' <summary>The form the component sits on.</summary>
         Public Property ParentForm() As Form
 
-        ''' <summary>True between BeginInit and EndInit (while the designer code sets the properties).</summary>
-        Protected ReadOnly Property Initializing() As Boolean
-            Get
-                Return mInitializing
-            End Get
-        End Property
-
-        Public Overridable Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
-            mInitializing = True
+        ''' <summary>The designer code casts the component to ISupportInitialize; it has nothing to hold back meanwhile.</summary>
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
         End Sub
 
-        Public Overridable Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
-            mInitializing = False
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
         End Sub
     End Class
 End Namespace
