@@ -210,26 +210,16 @@ Public Class RelatoriosTests
         Assert.Contains("{MATRICULA_EXTERNA.mteNroFilial} = 1", IO.File.ReadAllText(arq))
     End Sub
 
-    <Fact>
-    Public Sub ExportacaoColaboradores_OrdemAlternativaOfereceOsMesmosCampos()
-        Ambiente.NaTela(Of f77ExpColaboradores)(Function(m) m.mnuRelExpOpc_000,
-            Sub(t)
-                Dim nomes = Function() Enumerable.Range(0, t.lstCampos(0).ListCount).Select(Function(i) Mid(t.lstCampos(0).List(i), 7)).OrderBy(Function(s) s).ToList()
-                Dim naOrdem = nomes()
-                t.chkOrdemAlternativa.Value = VBLibrary.VBRUN.CheckBoxConstants.vbChecked
-                ' The alternative order changes the order of the fields offered, not which they are.
-                Assert.Equal(naOrdem, nomes())
-            End Sub)
-    End Sub
-
     ''' <summary>Exports from the screen the menu item opens: moves the fields whose name holds campo to the chosen
-    ''' list, presses Exporta Dados, answers the Save dialog with a file in the temp dir; returns the file's lines.</summary>
-    Private Shared Function Exporta(Of T As Form)(ByVal item As Func(Of MDIRegPes, VBLibrary.VB6Menu), ByVal campo As String) As String()
+    ''' list (after antes, when given, has set the screen), presses Exporta Dados, answers the Save dialog with a file in
+    ''' the temp dir; returns the file's lines.</summary>
+    Private Shared Function Exporta(Of T As Form)(ByVal item As Func(Of MDIRegPes, VBLibrary.VB6Menu), ByVal campo As String, Optional ByVal antes As Action(Of Object) = Nothing) As String()
         Dim arq = IO.Path.Combine(IO.Path.GetTempPath(), "regpes-exporta.csv")
         IO.File.Delete(arq)
         Ambiente.NaTela(Of T)(item,
             Sub(x)
                 Dim tela As Object = x
+                If antes IsNot Nothing Then antes(tela)
                 For i = 0 To tela.lstCampos(0).ListCount - 1
                     tela.lstCampos(0).Selected(i) = CStr(tela.lstCampos(0).List(i)).Contains(campo)
                 Next
@@ -257,6 +247,20 @@ Public Class RelatoriosTests
         Dim linhas = Exporta(Of f77ExpColaboradores)(Function(m) m.mnuRelExpOpc_000, "Nome")
         Assert.Contains("Nome", linhas(0))
         Assert.Contains(linhas, Function(l) l.Contains("JOSE DA SILVA"))
+    End Sub
+
+    <Fact>
+    Public Sub ExportacaoColaboradores_OrdemAlternativaOfereceEExportaOsCamposPelaOrdemReal()
+        Dim linhas = Exporta(Of f77ExpColaboradores)(Function(m) m.mnuRelExpOpc_000, "Nome",
+            Sub(t)
+                t.chkOrdemAlternativa.Value = VBLibrary.VBRUN.CheckBoxConstants.vbChecked
+                ' Cód. Filial, built seventh, is offered third, before Matricula (third built, fifth in this order).
+                Assert.Equal({"001 - Cód. Empresa", "002 - Nome Empresa", "003 - Cód. Filial", "004 - Nome Filial", "005 - Matricula"},
+                             Enumerable.Range(0, 5).Select(Function(i) CStr(t.lstCampos(0).List(i))))
+            End Sub)
+        ' The full name (built after the parents' names) comes out before them, its value under its own column.
+        Assert.Equal("Nome Empresa;Nome Filial;Nome Completo do Colaborador;Nome Reduzido do Colaborador;Nome Mãe;Nome Pai;Nome do Supervisor;Nome Sindicato Categoria Prof.;Nome Empresa;Nome Fantasia", linhas(0))
+        Assert.StartsWith("EMPRESA MODELO LTDA;MATRIZ;JOSE DA SILVA;JOSE;MARIA DA SILVA;;", linhas(1))
     End Sub
 
     <Fact>
