@@ -36,16 +36,17 @@ Friend Module Ambiente
         Assert.True(CR_f77BootUp())
     End Sub
 
-    ''' <summary>Opens the main window as the start does, chooses the seed's company (which turns the menus on) and
-    ''' runs the step inside its message loop; then Sair. The program loads the main window once; A_ADM's
-    ''' options manager, which its Unload lets go, is made anew as VB6's "As New" did.</summary>
+    ''' <summary>Opens the main window as the start does, chooses the seed's company (which turns the menus on) once
+    ''' the windows the start opens over it are closed, and runs the step inside its message loop; then Sair. The
+    ''' program loads the main window once; A_ADM's options manager, which its Unload lets go, is made anew as VB6's
+    ''' "As New" did.</summary>
     Sub NaJanelaPrincipal(ByVal passo As Action(Of MDIRegPes))
         AbreSessao()
         If A_ADM.oOpcMgr Is Nothing Then A_ADM.oOpcMgr = New CROpcMgr80.CRGerenciadorOpcoes
         Dim mdi = RegPes.My.MyProject.Forms.MDIRegPes
         Dim erro As Exception = Nothing, pendentes As Integer, fecha As Timer = Nothing
         Dim r As New Respondedor
-        r.Quando(Function(f) f Is mdi AndAlso mdi.cbEmpresa.Items.Count > 0,
+        r.Quando(Function(f) f Is mdi AndAlso mdi.cbEmpresa.Items.Count > 0 AndAlso Application.OpenForms.Cast(Of Form)().All(Function(x) x Is mdi OrElse Not x.Visible),
                  Sub(f)
                      Try
                          Assert.Contains("001-EMPRESA MODELO LTDA", mdi.cbEmpresa.Items.Cast(Of Object)().Select(Function(x) CStr(x)))

@@ -1,6 +1,6 @@
 Imports RegPes
 
-''' <summary>RegPes's start as a user runs it (A_Main): the login and the licence check.</summary>
+''' <summary>RegPes's start as a user runs it (A_Main): the login and the licence check; and the import the main window starts.</summary>
 Public Class InicioTests
 
     Private Sub PreparaInicio()
@@ -42,6 +42,39 @@ Public Class InicioTests
         Assert.Equal("", gVersaoLicenca)
         ' The customer's key is refused the same way; the main window ignores the answer.
         Assert.False(fBuscaChaveClienteNaMitadex())
+    End Sub
+
+    <Fact>
+    Public Sub ImportacaoAutomatica_CST0003_ImportaOsAfastamentosDaPasta1150()
+        ' HISTAFA.TXT, 74 fields a line: company, branch, registration, person type, start, ..., leave type, return, ..., note.
+        Dim pasta = IO.Path.Combine(IO.Path.GetTempPath(), "regpes-tests", "importa")
+        IO.Directory.CreateDirectory(pasta)
+        IO.File.WriteAllLines(IO.Path.Combine(pasta, "HISTAFA.TXT"), {
+            "001;1;4;01;01/02/2022;001;1;4;04;31/05/2022;;;;;NASCIMENTO" & New String(";"c, 59),
+            "001;1;4;01;05/02/2024;001;1;4;04;03/06/2024;;;;;NASCIMENTO" & New String(";"c, 59)})
+        Ambiente.Limpa("UPDATE INSTALACAO SET insCustomID = 'CST0003'",
+                       "INSERT INTO SIS_PARAMETRO_GEF (Nivel, CodEmpresa, NroFilial, NroParametro, Valor) VALUES (0, '', 0, 1150, '" & pasta & "')")
+        Dim antes = HSIS.CustomID, mdi = RegPes.My.MyProject.Forms.MDIRegPes, sobreAPrincipal As Boolean
+        Try
+            ' The login's boot-up reads the installation.
+            Assert.True(CR_f77BootUp())
+            Dim r As New Respondedor
+            r.Quando(Function(f) Respondedor.Mensagem("Crítica")(f) AndAlso Respondedor.Texto(f).StartsWith("Há afastamentos"),
+                     Sub(f)
+                         sobreAPrincipal = mdi.Visible AndAlso Application.OpenForms.OfType(Of fImporta)().Any()
+                         Respondedor.Clica("")(f)
+                     End Sub) _
+             .Quando(Respondedor.Mensagem("Importação"), Respondedor.Clica(""))
+            Ambiente.NaJanelaPrincipal(Sub(m) Assert.Equal({"Crítica", "Importação"}, r.Vistos))
+            Assert.True(sobreAPrincipal, "A importação não veio sobre a janela principal")
+            Assert.Equal(2, Ambiente.Conta("HIST_AFASTAMENTO WHERE hafCodPessoa = 4 AND hafTipoAfastamento = '04' AND hafDataInicioAfast IN ('2022-02-01', '2024-02-05')"))
+        Finally
+            Ambiente.Limpa("UPDATE INSTALACAO SET insCustomID = ''", "DELETE FROM SIS_PARAMETRO_GEF WHERE NroParametro = 1150",
+                           "DELETE FROM HIST_AFASTAMENTO WHERE hafCodPessoa = 4 AND hafDataInicioAfast IN ('2022-02-01', '2024-02-05')",
+                           "DELETE FROM SITUACAO_PESSOA WHERE sitCodPessoa = 4 AND sitDataInicio IN ('2022-02-01', '2024-02-05')")
+            HSIS.CustomID = antes
+            IO.Directory.Delete(pasta, True)
+        End Try
     End Sub
 
 End Class
