@@ -9,6 +9,8 @@ exe="$root/001_RegPes/src/bin/Debug/net48/RegPes.exe"
 
 # The program is written for a Brazilian Portuguese locale (dd/mm/yyyy dates).
 export LANG=pt_BR.UTF-8 MONO_IOMAP=all MONO_REGISTRY_PATH="$root/.registry"
+# The stand-ins for the Windows programs the toolbar starts (calc.exe, psr.exe).
+export PATH="$root/stubs/Windows:$PATH"
 mkdir -p "$MONO_REGISTRY_PATH"
 # The installer's settings, written only where they are missing: HKLM\SOFTWARE\Mitadex\8.0\Aplicativo
 # and ...\8.0\Conexao, with the connection to the project's database beside DefaultUserID and DSNRelatorios.

@@ -4,6 +4,8 @@ set -e
 root=$(cd "$(dirname "$0")" && pwd); cd "$root"
 # The program is written for a Brazilian Portuguese locale (dd/mm/yyyy dates, comma decimals).
 export LANG=pt_BR.UTF-8 MONO_IOMAP=all MONO_REGISTRY_PATH="$root/.out/registry"
+# The stand-ins for the Windows programs the toolbar starts (calc.exe, psr.exe).
+export PATH="$root/stubs/Windows:$PATH"
 dotnet build tests/RegPes.Tests/RegPes.Tests.vbproj -nologo -v q
 dotnet build tests/DranoBex.Tests/DranoBex.Tests.vbproj -nologo -v q
 001_RegPes/db/db.sh start

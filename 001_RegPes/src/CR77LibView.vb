@@ -81,8 +81,17 @@ Public Module CR77LibView
         End Using
     End Sub
 
-    ''' <summary>Whether a program whose window title holds pTitulo is running.</summary>
+    ''' <summary>Whether a program whose window title holds pTitulo is running. Mono gives processes no window
+    ''' title, so on Linux the X server's window names are read (xwininfo).</summary>
     Public Function CR_f76Executando(ByVal pTitulo As String) As Boolean
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            Using x = Process.Start(New ProcessStartInfo("xwininfo", "-root -tree") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                For Each m As Text.RegularExpressions.Match In Text.RegularExpressions.Regex.Matches(x.StandardOutput.ReadToEnd(), "0x[0-9a-f]+ ""(.*)"":")
+                    If InStr(m.Groups(1).Value, pTitulo, CompareMethod.Text) > 0 Then Return True
+                Next
+            End Using
+            Return False
+        End If
         For Each p As Process In Process.GetProcesses()
             Try
                 If p.MainWindowTitle <> "" AndAlso InStr(p.MainWindowTitle, pTitulo, CompareMethod.Text) > 0 Then Return True

@@ -157,7 +157,7 @@ Public Class ArquivoTests
                     mdi.mnuArqOpc_004.PerformClick()
                     Assert.True(mdi.mnuArqOpc_004.Checked AndAlso HSIS.MostraTituloTBar)
                 End Sub)
-            ' Issue 21.12: the module's end writes it back where the start reads it.
+            ' The module's end writes it back where the start reads it.
             Using k = Registry.LocalMachine.OpenSubKey("SOFTWARE\Mitadex\8.0\Aplicativo")
                 Assert.Equal("1", CStr(k.GetValue("MostraTituloToolbar")))
             End Using
@@ -199,11 +199,15 @@ Public Class ArquivoTests
     Public Sub AjudaProcurar_PedeOArquivoDeAjudaDoModulo()
         NaJanelaPrincipal(
             Sub(mdi)
-                ' The help viewer is a stand-in that opens nothing: the module names its file, and no error or window comes.
-                Dim antes = Application.OpenForms.Count
+                ' The help viewer's stand-in says which file it was asked for.
+                Dim texto As String = ""
+                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Ajuda"),
+                    Sub(f)
+                        texto = Respondedor.Texto(f)
+                        Respondedor.Nao(f)
+                    End Sub)
                 mdi.mnuAjuOpc_000.PerformClick()
-                Assert.EndsWith("CRPes77.chm", VisualBasic6_Support.App6.HelpFile)
-                Assert.Equal(antes, Application.OpenForms.Count)
+                Assert.Contains("CRPes77.chm", texto)
             End Sub)
     End Sub
 
@@ -211,21 +215,18 @@ Public Class ArquivoTests
     Public Sub AjudaSobre_MostraASessao()
         NaJanelaPrincipal(
             Sub(mdi)
-                Dim texto As String = ""
+                Dim linhas As New List(Of String)
                 Dim r = New Respondedor().Quando(Function(f) TypeOf f Is f77InfoSessao,
                     Sub(f)
-                        texto = String.Join(" ", f.Controls.Cast(Of Control)().SelectMany(Function(c) Todos(c)).Select(Function(c) c.Text))
+                        Dim l = DirectCast(f, f77InfoSessao).lstInfo
+                        linhas.AddRange(Enumerable.Range(0, l.ListCount).Select(Function(i) l.List(i)))
                         VBLibrary.VB6Methods.Unload6(f)
                     End Sub)
                 mdi.mnuAjuOpc_002.PerformClick()
                 Assert.Equal(0, r.Pendentes)
-                Assert.Contains("Registros de Pessoal", texto)
+                Assert.Contains(linhas, Function(l) l.StartsWith("Usuário: ADMIN"))
             End Sub)
     End Sub
-
-    Private Shared Function Todos(ByVal c As Control) As IEnumerable(Of Control)
-        Return {c}.Concat(c.Controls.Cast(Of Control)().SelectMany(Function(x) Todos(x)))
-    End Function
 
     <Fact>
     Public Sub Calendario_DevolveADataEscolhida()
@@ -241,17 +242,38 @@ Public Class ArquivoTests
             End Sub)
     End Sub
 
-    ''' <summary>CALC and GRAVATELA start Windows programs (calc.exe, psr.exe): GRAVATELA shows its error; CALC's
-    ''' handler has none, so Shell's error reaches the caller.</summary>
+    ''' <summary>CALC and GRAVATELA start their programs (calc.exe, psr.exe: stand-ins on the PATH); a second CALC
+    ''' starts none while the calculator is open.</summary>
     <Fact>
-    Public Sub CalculadoraEGravadorDeTelas_ProgramasDoWindows()
-        NaJanelaPrincipal(
-            Sub(mdi)
-                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Gravador de telas"), Respondedor.Clica(""))
-                Toolbar(mdi, "GRAVATELA")
-                Assert.Equal(0, r.Pendentes)
-                Assert.Throws(Of IO.FileNotFoundException)(Sub() Toolbar(mdi, "CALC"))
-            End Sub)
+    Public Sub CalculadoraEGravadorDeTelas_AbremSeusProgramas()
+        Dim antes = Process.GetProcesses().Select(Function(p) p.Id).ToArray()
+        Dim novos As String() = {}
+        Try
+            NaJanelaPrincipal(
+                Sub(mdi)
+                    Toolbar(mdi, "CALC")
+                    Espera("Calculadora")
+                    Toolbar(mdi, "CALC")
+                    Toolbar(mdi, "GRAVATELA")
+                    Espera("Gravador de telas")
+                End Sub)
+        Finally
+            Dim programas = Process.GetProcesses().Where(Function(p) Not antes.Contains(p.Id) AndAlso
+                {"xcalc", "xmessage"}.Contains(IO.Path.GetFileName(p.ProcessName))).ToArray()
+            novos = programas.Select(Function(p) IO.Path.GetFileName(p.ProcessName)).OrderBy(Function(n) n).ToArray()
+            For Each p In programas
+                p.Kill()
+            Next
+        End Try
+        Assert.Equal({"xcalc", "xmessage"}, novos)
+    End Sub
+
+    ''' <summary>Waits until a window titled so is on screen (10 s at most).</summary>
+    Private Shared Sub Espera(ByVal titulo As String)
+        Dim fim = Now.AddSeconds(10)
+        Do Until CR77LibView.CR_f76Executando(titulo) OrElse Now > fim
+            Threading.Thread.Sleep(100)
+        Loop
     End Sub
 
     <Fact>

@@ -108,7 +108,6 @@ Public Class MenuTests
                                Dim viu = Clica(DirectCast(CallByName(mdi, nome, CallType.Get), VBLibrary.VB6Menu))
                                If viu <> esperado OrElse Not feito() Then faltas.Add(nome & ": abriu [" & viu & "]")
                            End Sub
-                acao("mnuAjuOpc_000", "", Function() True)
                 Dim titulos = mdi.mnuArqOpc_004.Checked
                 acao("mnuArqOpc_004", "", Function() mdi.mnuArqOpc_004.Checked <> titulos AndAlso HSIS.MostraTituloTBar = mdi.mnuArqOpc_004.Checked)
                 acao("mnuArqOpc_003", "", Function() Not mdi.mnuCadastros.Enabled AndAlso Not mdi.mnuRelat.Enabled)
