@@ -1483,7 +1483,7 @@ CREATE TABLE RGL_HISTORICO_HORARIO (
   CodPessoa INT,
   DataAlteracao DATETIME,
   DataDocumento DATETIME,
-  NroDocumento INT,
+  NroDocumento VARCHAR(255),
   Observacao VARCHAR(255),
   ObservacaoDocumento VARCHAR(255),
   TipoDocumento VARCHAR(255)

@@ -47,7 +47,7 @@ Namespace CRSelMat80
 
     ''' <summary>
     ''' Company, branch and registration number, the name found and a button that lists the persons to choose by name.
-    ''' Resposta(True) when a person is selected, (False) when the number typed finds none.
+    ''' Resposta(True) when a person is selected, (False) when the number typed finds none or the selection is cleared.
     ''' </summary>
     Public Class CRMATR
         Inherits CRComum80.CRControle
@@ -152,11 +152,12 @@ Namespace CRSelMat80
             Return mLinha IsNot Nothing
         End Function
 
-        ''' <summary>Clears the selection (no event).</summary>
+        ''' <summary>Clears the selection and raises Resposta(False).</summary>
         Public Sub CR_Reset()
             mLinha = Nothing
             txFilial.Text = "" : txMatricula.Text = ""
             Mostra()
+            RaiseEvent Resposta(False)
         End Sub
 
         ''' <summary>Locks the selection (True) or lets the person be changed (False).</summary>

@@ -113,11 +113,11 @@ Public Class RegLegaisTests
     End Sub
 
     ''' <summary>Picks on Movimentação what a movement needs beyond company, branch and dates: the movement types,
-    ''' schedule, GPS and union (each list's first row) and the lotação; keeps registration and register numbers.</summary>
-    Private Shared Sub Completa(ByVal mov As fMovimento, ByVal lotacao As String)
+    ''' schedule, GPS and union (each list's first row, or that schedule) and the lotação; keeps registration and register numbers.</summary>
+    Private Shared Sub Completa(ByVal mov As fMovimento, ByVal lotacao As String, Optional ByVal horario As String = Nothing)
         Dim r As New Respondedor
         For Each lista In {"Tipos de Movimentação", "Tipos de Movimentação", "Lotação", "Horários", "Cód. GRPS", "Sindicatos"}
-            r.Quando(Respondedor.Janela(lista), Escolhe(If(lista = "Lotação", lotacao, Nothing)))
+            r.Quando(Respondedor.Janela(lista), Escolhe(If(lista = "Lotação", lotacao, If(lista = "Horários", horario, Nothing))))
         Next
         For Each i As Short In {3, 4, 11, 12, 13, 15}
             mov.cmdPList(i).PerformClick()
@@ -135,7 +135,8 @@ Public Class RegLegaisTests
                End Sub
     End Function
 
-    ''' <summary>Movimentação: MARIA (4) moves to the second branch, lotação 02; read back, then put back.</summary>
+    ''' <summary>Movimentação (CST0139): JOSE (1) picked, Incluir, Cancelar leaves Incluir off; then MARIA (4) moves to the
+    ''' second branch, lotação 02 and schedule 002, the Documentos tab left empty; read back, then put back.</summary>
     <Fact>
     Public Sub Movimentacao_MoveAPessoaParaOutraFilialELotacao()
         Ambiente.AbreSessao()
@@ -143,11 +144,16 @@ Public Class RegLegaisTests
         Try
             Ambiente.NaTela(Of fMovimento)(Function(m) m.mnuRLegOpc_001,
                 Sub(t)
+                    t.CRMATR1.CR_SetPessoa(1)
+                    Ambiente.Aperta(t.CRTBAR1, "INCLUI")
+                    Ambiente.Aperta(t.CRTBAR1, "CANCELA")
+                    ' Cancelar forgets the person: Incluir can't be pressed.
+                    Assert.Throws(Of Xunit.Sdk.TrueException)(Sub() Ambiente.Aperta(t.CRTBAR1, "INCLUI"))
                     t.CRMATR1.CR_SetPessoa(4)
                     Ambiente.Aperta(t.CRTBAR1, "INCLUI")
                     Dim r = New Respondedor().Quando(Respondedor.Janela("Empresas"), Escolhe("001")).Quando(Respondedor.Janela("Filiais"), Escolhe("2"))
                     t.cmdPList(1).PerformClick() : t.cmdPList(2).PerformClick()
-                    Completa(t, "02")
+                    Completa(t, "02", "002")
                     t.txeDtMovOrigem.Text = "31/08/2025" : t.txeDtMovDestino.Text = "01/09/2025"
                     r.Quando(Respondedor.Mensagem("AVISO"), Respondedor.Clica(""))
                     Ambiente.Aperta(t.CRTBAR1, "SALVA")
@@ -156,16 +162,21 @@ Public Class RegLegaisTests
                     Assert.Equal(1, Conta("PESSOA_FUNC WHERE pfuCodPessoa = 4 AND pfuCodLotacao = '02'"))
                     Assert.Equal(1, Conta("HIST_MOVIMENTACAO WHERE hmvCodPessoa = 4 AND hmvDataMovimentacao = '2025-09-01' AND hmvNroFilial = 2"))
                     Assert.Equal(1, Conta("HIST_LOTACAO WHERE hltCodPessoa = 4 AND hltCodLotacao = '02'"))
-                End Sub)
+                    Assert.Equal(1, Conta("RGL_HISTORICO_HORARIO WHERE CodPessoa = 4 AND DataAlteracao = '2025-09-01' AND CodHorario = '002'"))
+                End Sub, "CST0139")
         Finally
             Ambiente.AbreSessao()
             Guarda(4, True)
         End Try
     End Sub
 
-    ''' <summary>The persons' rows (a list: "1, 4") in the tables a movement writes: kept aside (repoe False), or put back as they were.</summary>
+    ''' <summary>The persons' rows (a list: "1, 4") in the tables a movement writes: kept aside (repoe False), or put back as they were;
+    ''' meanwhile a second schedule, 002, to move to.</summary>
     Private Shared Sub Guarda(ByVal pessoa As String, ByVal repoe As Boolean)
-        For Each t In {"MATRICULA_EXTERNA mte", "PESSOA_PESS pes", "PESSOA_FUNC pfu", "PESSOA_FIS_FUNC pff", "HIST_MOVIMENTACAO hmv", "HIST_COD_GFIP hcg", "HIST_LOTACAO hlt"}
+        Ambiente.Executa(If(repoe, "DELETE FROM RGL_HORARIO WHERE CodHorario = '002'",
+                            "INSERT INTO RGL_HORARIO (CodEmpresa, CodHorario, Descricao, CodGrupo, Habilitado) VALUES ('001', '002', 'NOTURNO 22-06', '01', '0')"))
+        ' The schedule history's columns have no prefix.
+        For Each t In {"MATRICULA_EXTERNA mte", "PESSOA_PESS pes", "PESSOA_FUNC pfu", "PESSOA_FIS_FUNC pff", "HIST_MOVIMENTACAO hmv", "HIST_COD_GFIP hcg", "HIST_LOTACAO hlt", "RGL_HISTORICO_HORARIO "}
             Dim p = Split(t)
             If repoe Then
                 Ambiente.Executa("DELETE FROM " & p(0) & " WHERE " & p(1) & "CodPessoa IN (" & pessoa & ")")
@@ -177,8 +188,8 @@ Public Class RegLegaisTests
         Next
     End Sub
 
-    ''' <summary>Movimentação Coletiva: MARIA (4), then in a second Processa of the same session JOSE (1), picked by
-    ''' Executa Seleção, move to the second branch, lotação 02, with their histories; the progress window closes.</summary>
+    ''' <summary>Movimentação Coletiva (CST0139): MARIA (4), then in a second Processa of the same session JOSE (1), picked by
+    ''' Executa Seleção, move to the second branch, lotação 02 and schedule 002, with their histories; the progress window closes.</summary>
     <Fact>
     Public Sub MovimentacaoColetiva_ProcessaDuasVezesComHistoricos()
         Ambiente.AbreSessao()
@@ -187,32 +198,36 @@ Public Class RegLegaisTests
             Ambiente.NaTela(Of f76TransfColab)(Function(m) m.mnuRLegOpc_002,
                 Sub(t)
                     Dim r = New Respondedor().Quando(Respondedor.Janela("Empresas"), Escolhe("001")).Quando(Respondedor.Janela("Filiais"), Escolhe("2")) _
-                        .Quando(Respondedor.Janela("Lotação"), Escolhe("02")).Quando(Respondedor.Janela("Tipos de Movimentação"), Escolhe(Nothing)).Quando(Respondedor.Janela("Tipos de Movimentação"), Escolhe(Nothing))
-                    For Each i As Short In {1, 2, 11, 3, 4}
-                        ' The movement types' buttons are on the tab Transferência (3).
+                        .Quando(Respondedor.Janela("Lotação"), Escolhe("02")).Quando(Respondedor.Janela("Tipos de Movimentação"), Escolhe(Nothing)).Quando(Respondedor.Janela("Tipos de Movimentação"), Escolhe(Nothing)) _
+                        .Quando(Respondedor.Janela("Horários"), Escolhe("002"))
+                    For Each i As Short In {1, 2, 11, 3, 4, 12}
+                        ' The movement types' buttons are on the tab Transferência (3), the schedule's on the next.
                         If i = 3 Then t.SSTab1.Tab = 3
+                        If i = 12 Then t.SSTab1.Tab = 4
                         t.cmdPList(i).PerformClick()
                     Next
-                    t.txeDtMovOrigem.Text = "31/08/2025" : t.txeDtMovDestino.Text = "01/09/2025"
+                    ' Before JOSE's function of trust (from 10/01/2025), during which CST0139 doesn't move him.
+                    t.txeDtMovOrigem.Text = "31/12/2024" : t.txeDtMovDestino.Text = "01/01/2025"
                     t.chkGeraHist.Value = 1
                     For Each pessoa In {4, 1}
                         t.cmdExecSelec.PerformClick()
                         t.List1.Selected(Enumerable.Range(0, t.List1.ListCount).Single(Function(i) t.List1.ItemData(i) = pessoa)) = True
                         t.opAltMatr(0).Value = True : t.opAltNroReg(0).Value = True
-                        ' Schedule, GPS and union kept (Confirmação); the expired exams' warnings go on (AVISO).
-                        For Each titulo In {"Confirmação", "Confirmação", "Confirmação", "AVISO", "AVISO"}
+                        ' GPS and union kept (Confirmação); the expired exams' warnings go on (AVISO).
+                        For Each titulo In {"Confirmação", "Confirmação", "AVISO", "AVISO"}
                             r.Quando(Respondedor.Mensagem(titulo), Respondedor.Clica(""))
                         Next
                         t.cmdPrograma.PerformClick()
                         Assert.True(r.Pendentes = 0, String.Join(", ", r.Vistos))
                         Assert.False(CR77Lib.oProgresso.Visible, "O progresso ficou aberto")
                         For Each onde In {"PESSOA_PESS WHERE pesCodPessoa = # AND pesNroFilial = 2", "PESSOA_FUNC WHERE pfuCodPessoa = # AND pfuCodLotacao = '02'",
-                                          "PESSOA_FIS_FUNC WHERE pffCodPessoa = # AND pffNroRegistro = #", "HIST_MOVIMENTACAO WHERE hmvCodPessoa = # AND hmvDataMovimentacao = '2025-09-01' AND hmvNroFilial = 2",
-                                          "HIST_LOTACAO WHERE hltCodPessoa = # AND hltDataEntrada = '2025-09-01' AND hltCodLotacao = '02'", "HIST_COD_GFIP WHERE hcgCodPessoa = # AND hcgDataCodigo = '2025-09-01' AND hcgNroFilial = 2"}
+                                          "PESSOA_FIS_FUNC WHERE pffCodPessoa = # AND pffNroRegistro = #", "HIST_MOVIMENTACAO WHERE hmvCodPessoa = # AND hmvDataMovimentacao = '2025-01-01' AND hmvNroFilial = 2",
+                                          "HIST_LOTACAO WHERE hltCodPessoa = # AND hltDataEntrada = '2025-01-01' AND hltCodLotacao = '02'", "HIST_COD_GFIP WHERE hcgCodPessoa = # AND hcgDataCodigo = '2025-01-01' AND hcgNroFilial = 2",
+                                          "RGL_HISTORICO_HORARIO WHERE CodPessoa = # AND DataAlteracao = '2025-01-01' AND CodHorario = '002'"}
                             Assert.True(Conta(Replace(onde, "#", pessoa)) = 1, onde & " (" & pessoa & ")")
                         Next
                     Next
-                End Sub)
+                End Sub, "CST0139")
         Finally
             Ambiente.AbreSessao()
             Guarda("1, 4", True)
