@@ -190,9 +190,12 @@ INSERT INTO SITUACAO_PESSOA (sitCodPessoa, sitCodSituacao, sitDataInicio) VALUES
 INSERT INTO HIST_SUBSTITUICAO (CodPessoa, CodPessoaDemitido) VALUES (1, 3);
 -- Históricos ▸ Vistos (f76HistoricoVisto).
 INSERT INTO CST_ORC_HISTORICO (ohsCodPessoa, ohsNroVisto, ohsTpVisto, ohsVectoVisto) VALUES (1, 'V123456', 2, '2027-06-30');
--- Históricos ▸ Licença Prêmio (f77LicPremioHistPerAqs): one acquisition period.
-INSERT INTO HIST_LIC_PREMIO_GOZO (hlgCodPessoa, hlgInicPerAquisitivo, hlgFimPerAquisitivo, hlgTipoLicenca, hlgAbonoPecuniario, hlgNroSeq, hlgNroDias, hlgAlteracaoManual, hlgStatus, hlgSituacao)
-VALUES (1, '2020-01-02', '2025-01-01', 1, 0, 1, 90, 0, 1, 0);
+-- Históricos ▸ Licença Prêmio (f77LicPremioHistPerAqs): one acquisition period and its programme (leave 1 of
+-- competence 2021/03, 6 days), shaped as the screen writes them; Editar reads the programme.
+INSERT INTO HIST_LIC_PREMIO_GOZO (hlgCodPessoa, hlgInicPerAquisitivo, hlgFimPerAquisitivo, hlgInicUsofruicao, hlgFimUsofruicao, hlgTipoLicenca, hlgAbonoPecuniario, hlgCompetPagamento, hlgNroSeq, hlgNroDias, hlgAlteracaoManual, hlgStatus, hlgSituacao, hlgObservacao)
+VALUES (1, '2020-01-02', '2021-01-01', '2021-03-01', '2021-03-06', 1, 0, 202103, 1, 6, 1, 1, 0, 'PRIMEIRO PERIODO');
+INSERT INTO LIC_PREMIO_PROGRAMACAO (lppCodPessoa, lppCompetLP, lppNroSeq, lppInicPerAquisitivo, lppFimPerAquisitivo, lppCodEmpresa, lppNroMatrExterno, lppInicUsofruicao, lppFimUsofruicao, lppTipoLicenca, lppAbonoPecuniario, lppCompetPagamento, lppNroDias, lppStatus, lppHistorico, lppSituacao, lppObservacao)
+VALUES (1, 202103, 1, '2020-01-02', '2021-01-01', '001', 1, '2021-03-01', '2021-03-06', 1, 0, 202103, 6, 1, 1, 0, 'PRIMEIRO PERIODO');
 -- Históricos ▸ Contribuição Sindical (fHstContSind): module option 4/2 names the pay-item group 5; one month paid to union 01.
 INSERT INTO SIS_OPCAO_MODULO (NroModulo, NroOpcao, Descricao, Valor) VALUES (4, 2, 'Grupo de rubricas da contribuição sindical', '5');
 INSERT INTO GRUPO (grpCodEmpresa, grpCodGrupo, grpDenominacao) VALUES ('001', '5', 'CONTRIBUICAO SINDICAL');

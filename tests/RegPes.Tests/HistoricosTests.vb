@@ -75,11 +75,21 @@ Public Class HistoricosTests
     <Fact>
     Public Sub Substituicao_LigaEDesligaOSubstituidoDaPessoa()
         Const Onde = "HIST_SUBSTITUICAO WHERE CodPessoa = 4"
-        ' MARIA (4) was admitted in place of PEDRO (3), dismissed; Excluir takes the person's one row.
-        IncluiEExclui(Of f76HistoricoSubstituicao)(Function(m) m.mnuRLegHst_007, 4,
-            Sub(t) t.CRMATR2.CR_SetPessoa(3),
-            Sub() Assert.Equal(1, Conta(Onde & " AND CodPessoaDemitido = 3")), 0, Nothing, "Confirmação", "CST0046")
-        Assert.Equal(0, Conta(Onde))
+        ' MARIA (4) was admitted in place of PEDRO (3), then of JOSE (1): a row each; Excluir takes the row shown (JOSE's).
+        Try
+            NaTela(Of f76HistoricoSubstituicao)(Function(m) m.mnuRLegHst_007,
+                Sub(t)
+                    t.CRMATR1.CR_SetPessoa(4)
+                    For Each demitido In {3, 1}
+                        Aperta(t.CRTBAR1, "INCLUI") : t.CRMATR2.CR_SetPessoa(demitido) : Aperta(t.CRTBAR1, "SALVA")
+                    Next
+                    Assert.Equal(2, Conta(Onde & " AND CodPessoaDemitido IN (1, 3)"))
+                    Exclui(t.CRTBAR1, "Confirmação")
+                    Assert.Equal(1, Conta(Onde & " AND CodPessoaDemitido = 3"))
+                End Sub, "CST0046")
+        Finally
+            Limpa("DELETE FROM " & Onde)
+        End Try
     End Sub
 
     <Fact>
@@ -98,6 +108,25 @@ Public Class HistoricosTests
             End Sub, 0, "02/01/2025", "Exclusão", "CST0139")
         Assert.Equal(0, Conta("HIST_LIC_PREMIO_GOZO" & Onde))
         Assert.Equal(0, Conta("LIC_PREMIO_PROGRAMACAO WHERE lppCodPessoa = 1 AND lppInicPerAquisitivo = '2025-01-02'"))
+        ' Editar on the seeded period shows its programme; its leave moved to 01/04/2021 is saved in both tables.
+        Dim compet As String = Nothing
+        Try
+            NaTela(Of f77LicPremioHistPerAqs)(Function(m) m.mnuRLegHst_008,
+                Sub(t)
+                    t.CRMATR1.CR_SetPessoa(1) : ClicaLinha(t.grCot, 0, "02/01/2020")
+                    Edita(Of f77LicPremioHistPerAqsEdita)(t.CRTBAR1, "EDITA",
+                        Sub(ed)
+                            compet = ed.txeCompetPagto.FormattedText
+                            ed.txeDtIniUsu.Text = "01/04/2021" : ed.cmdVerifica.PerformClick()
+                        End Sub)
+                End Sub, "CST0139")
+            Assert.Equal("2021/03", compet)
+            Assert.Equal(1, Conta("HIST_LIC_PREMIO_GOZO WHERE hlgCodPessoa = 1 AND hlgInicPerAquisitivo = '2020-01-02' AND hlgInicUsofruicao = '2021-04-01' AND hlgFimUsofruicao = '2021-04-06' AND hlgNroDias = 6"))
+            Assert.Equal(1, Conta("LIC_PREMIO_PROGRAMACAO WHERE lppCodPessoa = 1 AND lppCompetLP = 202103 AND lppInicUsofruicao = '2021-04-01' AND lppFimUsofruicao = '2021-04-06'"))
+        Finally
+            Limpa("UPDATE HIST_LIC_PREMIO_GOZO SET hlgInicUsofruicao = '2021-03-01', hlgFimUsofruicao = '2021-03-06' WHERE hlgCodPessoa = 1 AND hlgInicPerAquisitivo = '2020-01-02'",
+                  "UPDATE LIC_PREMIO_PROGRAMACAO SET lppInicUsofruicao = '2021-03-01', lppFimUsofruicao = '2021-03-06', lppCodEmpresa = '001' WHERE lppCodPessoa = 1 AND lppCompetLP = 202103")
+        End Try
     End Sub
 
     <Fact>
