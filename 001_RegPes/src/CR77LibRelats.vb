@@ -4,9 +4,10 @@ Option Explicit On
 ''' <summary>Report helpers of the module.</summary>
 Public Module CR77LibRelats
 
-    ''' <summary>Readies a report's preview window: its title.</summary>
+    ''' <summary>Readies a report's preview window: its title, and the preview as the destination.</summary>
     Public Sub CR_s77SetRPreviewDim(ByVal pRelatorio As CRRelMgr80.CRGerenciadorRelatorios, ByVal pTitulo As String)
         pRelatorio.WindowTitle = pTitulo
+        pRelatorio.Destination = CRRelMgr80.crExpDestinationType.crDestinationPreview
     End Sub
 
     ''' <summary>Readies a report dialog as it loads: help, icon, top-left place, its toolbar (pBotoes) and a fresh report titled pTitulo.</summary>

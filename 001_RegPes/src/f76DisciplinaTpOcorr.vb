@@ -292,7 +292,7 @@ TrataErro:
                     .CodTpOcor = sCodTipo
                     .BD = oTpOcor.BD
 
-                    If CR77Lib.oErr.CR_ExibeErros(1, "", 37, "Confirmação", 1) = MsgBoxResult.No Then Exit Sub
+                    If CR77Lib.oErr.CR_ExibeErros(1, "", 36, "Confirmação", 1) = MsgBoxResult.No Then Exit Sub
 
                     ' The code is cleared before deleting, so later Alterar or Excluir clicks do
                     ' not aim at a removed record.

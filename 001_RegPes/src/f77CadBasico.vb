@@ -161,6 +161,7 @@ Trata_Erro:
                 lCodPessoa = -1
                 sLimpaTela()
                 sModo(-1)
+                CRMATR1.CR_Reset()
                 CR_fStartMATRIC(CRMATR1)
             Case "SALVA"
                 If Trim(txNome.Text) = "" Then
@@ -220,7 +221,7 @@ Trata_Erro:
                     .CR_PESEndBairro = Trim(txEndBairro.Text)
                     .CR_PESEndCidade = Trim(txEndCidade.Text)
                     .CR_PESEndEstado = UCase(Trim(txEndEstado.Text))
-                    .CR_PESEndCEP = txeCEP.FormattedText
+                    .CR_PESEndCEP = If(CRLib80.CRBiblioteca.GetTextBoxValue(txeCEP) = "", "", txeCEP.FormattedText)
                     .CR_PESTelefone = Trim(txTelefone.Text)
                     .CR_PFUDtInicioContrato = txeAdmissao.FormattedText
                     .CR_PFUCodLotacao = Trim(txCodLotacao.Text)

@@ -24,9 +24,11 @@ Public Class CadastrosTests
         Const Onde = "RGL_TIPOOCORR_DISCIPLINAR WHERE todCodTipo = '90'"
         Ambiente.NaTela(Of f76DisciplinaTpOcorr)(Function(m) m.mnuCadOpc_010,
             Sub(t)
-                ' The delete is confirmed; closing after it asks whether to save (Gravar is left on), and No is answered.
-                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Confirmação"), Respondedor.Clica("")) _
-                    .Quando(Respondedor.Mensagem("Confirmação"), Sub(f) f.Controls.OfType(Of Button)().Single(Function(b) {"No", "Não"}.Contains(b.Text.Replace("&", ""))).PerformClick())
+                ' The delete is refused (No, or Cancel), then confirmed; closing after it asks whether to save (Gravar is
+                ' left on), and No is answered.
+                Dim nao As Action(Of Form) = Sub(f) f.Controls.OfType(Of Button)().First(Function(b) {"No", "Não", "Cancel", "Cancelar"}.Contains(b.Text.Replace("&", ""))).PerformClick()
+                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Confirmação"), nao).Quando(Respondedor.Mensagem("Confirmação"), Respondedor.Clica("")) _
+                    .Quando(Respondedor.Mensagem("Confirmação"), nao)
                 Ambiente.Aperta(t.CRTBAR1, "INCLUI")
                 Assert.True(t.txTipo.Enabled, "O código não pode ser digitado")
                 t.txTipo.Text = "90" : t.txDenom.Text = "ATRASO REITERADO"
@@ -34,6 +36,8 @@ Public Class CadastrosTests
                 Assert.Equal(1, Conta(Onde & " AND todDescricao = 'ATRASO REITERADO'"))
                 Assert.Equal(0, Conta("RGL_TIPOOCORR_DISCIPLINAR WHERE todCodTipo = ''"))
                 Ambiente.ClicaLinha(t.grTipo, 0, "90")
+                Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
+                Assert.Equal(1, Conta(Onde))
                 Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
                 Assert.Equal(0, Conta(Onde))
                 VBLibrary.VB6Methods.Unload6(t)
@@ -61,7 +65,8 @@ Public Class CadastrosTests
     End Sub
 
     ''' <summary>Cadastro de Pessoal, after reading JOSE: a new person gets a free registration, its own admission date and
-    ''' none of JOSE's data, the header shows it, its candidate data are saved; deleting it leaves no row of it.</summary>
+    ''' none of JOSE's data (a blank CEP stored empty), the header shows it, its candidate data are saved; deleting it leaves
+    ''' no row of it and the header empty.</summary>
     <Fact>
     Public Sub CadastroDePessoal_NovaPessoa_ComMatriculaLivreEDadosProprios_ExcluidaSemRestos()
         Dim cod As Integer = CInt(CStr(Valor("SELECT ctlUltColab FROM CONTROLE_GLOBAL"))) + 1
@@ -82,7 +87,7 @@ Public Class CadastrosTests
                     Assert.Equal("1", CStr(Valor("SELECT COUNT(*) FROM MATRICULA_EXTERNA WHERE mteCodEmpresa = '001' AND mteNroMatrExterno = " & matr)))
                     Assert.Equal(cod, f.CRMATR1.CR_oCodPessoa)
                     Assert.Equal("2024-03-05", CDate(CStr(Valor("SELECT pfuDataAdmissao FROM PESSOA_FUNC WHERE pfuCodPessoa = " & cod))).ToString("yyyy-MM-dd"))
-                    Assert.Equal("||||0", CStr(Valor("SELECT CONCAT_WS('|', IFNULL(P.pesNomeReduzido, ''), IFNULL(F.pfiNomeMae, ''), IFNULL(F.pfiDataNascim, ''), IFNULL(U.pfuCodGRPS, ''), IFNULL(X.pffNroRegistro, ''))" &
+                    Assert.Equal("|||||0", CStr(Valor("SELECT CONCAT_WS('|', IFNULL(P.pesNomeReduzido, ''), IFNULL(P.pesEndCEP, ''), IFNULL(F.pfiNomeMae, ''), IFNULL(F.pfiDataNascim, ''), IFNULL(U.pfuCodGRPS, ''), IFNULL(X.pffNroRegistro, ''))" &
                                                " FROM PESSOA_PESS P JOIN PESSOA_FISICA F ON F.pfiCodPessoa = P.pesCodPessoa JOIN PESSOA_FUNC U ON U.pfuCodPessoa = P.pesCodPessoa" &
                                                " JOIN PESSOA_FIS_FUNC X ON X.pffCodPessoa = P.pesCodPessoa WHERE P.pesCodPessoa = " & cod)))
 
@@ -104,6 +109,7 @@ Public Class CadastrosTests
 
                     Aperta(f.CRTBAR1, "EXCLUI")
                     Assert.Equal(0, r.Pendentes)
+                    Assert.Equal("", f.CRMATR1.CR_oNomePessoa)
                     Aperta(f.CRTBAR1, "SAI")
                 End Sub)
             For Each t In {"PESSOA_PESS|pesCodPessoa", "MATRICULA_EXTERNA|mteCodPessoa", "PESSOA_FISICA|pfiCodPessoa", "PESSOA_FUNC|pfuCodPessoa",
@@ -399,6 +405,9 @@ Public Class CadastrosTests
     Public Sub Alojamentos_ImprimeOControleMensalDoAlojamentoEscolhido()
         ' Person 1 lodged from 10 to 20 March 2025.
         Ambiente.Executa("INSERT INTO ALJ_VINC_ALOJAMENTO (alvCodAlojamento, alvCodEmpresa, alvCodPessoa, alvDataEntrada, alvDataSaida) VALUES ('01', '001', 1, '2025-03-10', '2025-03-20')")
+        ' The export, first, goes to the file the Save dialog proposes.
+        Dim exportado = IO.Path.Combine(HSIS.DiretorioTemp, "ControleAlojados.txt")
+        IO.File.Delete(exportado)
         Try
             Dim texto = Ambiente.Imprime(Of F77AlojamentoCadastro)(Function(m) m.mnuCadOpc_016, "ractra",
                 Sub(t)
@@ -406,14 +415,22 @@ Public Class CadastrosTests
                     Ambiente.Aperta(t.CRTBAR1, "IMPRIME")
                     Dim imp = Tela(Of f77AlojamentoImprime)()
                     imp.OpRel(2).Value = True : imp.optOpc(1).Value = True : imp.MskCompet.Text = "202503"
+                    Dim r = New Respondedor().Quando(Respondedor.Janela("Salva como"), Sub(f) DirectCast(f.AcceptButton, Button).PerformClick())
+                    imp.ChkExporta.Value = VBLibrary.VBRUN.CheckBoxConstants.vbChecked
+                    Ambiente.Aperta(imp.CRTBAR1, "IMPRIME")
+                    Assert.Equal(0, r.Pendentes)
+                    imp.ChkExporta.Value = VBLibrary.VBRUN.CheckBoxConstants.vbUnchecked
                     Ambiente.Aperta(imp.CRTBAR1, "IMPRIME")
                     VBLibrary.VB6Methods.Unload6(imp)
                 End Sub)
+            Assert.Contains("ractrj", IO.File.ReadAllText(exportado))
+            Assert.Contains("Destino: crDestinationPreview", texto)
             Assert.Equal("31|1|1|0|1|0", Valor("SELECT CONCAT_WS('|', COUNT(*), SUM(Entrada * (Dia = 10)), SUM(Saida * (Dia = 20)), SUM(Antigo * (Dia = 10)), SUM(Antigo * (Dia = 20)), SUM(Antigo * (Dia = 21)))" &
                                                " FROM ALJ_CTRL_ALOJAMENTO WHERE CodEmpresa = '001' AND CodAlojamento = '01'"))
             Assert.Matches("\{ALJ_CTRL_ALOJAMENTO.CodEmpresa} = '001' AND \{ALJ_CTRL_ALOJAMENTO.NroEstacao} = \d+ AND \{ALJ_CTRL_ALOJAMENTO.CodAlojamento} = '01'", texto)
         Finally
             Ambiente.Limpa("DELETE FROM ALJ_VINC_ALOJAMENTO WHERE alvCodAlojamento = '01' AND alvCodPessoa = 1", "DELETE FROM ALJ_CTRL_ALOJAMENTO WHERE CodEmpresa = '001'")
+            IO.File.Delete(exportado)
         End Try
     End Sub
 
