@@ -85,6 +85,25 @@ Namespace CRToolBar80
             Aplica()
         End Sub
 
+        ''' <summary>A bare number is the control's own index of the button, not its place in CR_SetBarra's string:
+        ''' 6 is Salvar (screens that ask to save on closing test it, as TBB6), 7 Cancelar (pressed after saving or
+        ''' deleting, back to the idle bar) and 9 Editar; any other number is the place.</summary>
+        Private Shared Function Posicao(ByVal pIndice As Integer) As crEnumTBBotoes
+            Return If(pIndice = 6, crEnumTBBotoes.crTBSalva, If(pIndice = 7, crEnumTBBotoes.crTBCancela, If(pIndice = 9, crEnumTBBotoes.crTBEdita, pIndice)))
+        End Function
+
+        Public Sub CR_SetBotao(ByVal pIndice As Integer, ByVal pStatus As Integer)
+            CR_SetBotao(Posicao(pIndice), CType(pStatus, crEnumTBBotaoStatus))
+        End Sub
+
+        Public Function CR_BotaoAtivo(ByVal pIndice As Integer) As Boolean
+            Return CR_BotaoAtivo(Posicao(pIndice))
+        End Function
+
+        Public Sub CR_ClicaBotao(ByVal pIndice As Integer)
+            CR_ClicaBotao(Posicao(pIndice))
+        End Sub
+
         ''' <summary>True when the button is shown and enabled.</summary>
         Public Function CR_BotaoAtivo(ByVal pBotao As crEnumTBBotoes) As Boolean
             Return mStatus(pBotao - 1) = crEnumTBBotaoStatus.crTBBotaoEnabled

@@ -19,15 +19,17 @@ Public Class BaixadaTests
         Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Todos(x)))
     End Function
 
-    ''' <summary>Baixadas of JOSE (his seed row taken away first): INCLUI and SALVA; EDITA, Verifica takes the value
+    ''' <summary>Baixadas of JOSE (his seed rows taken away first): INCLUI and SALVA, then a trip INCLUI'd and saved in the
+    ''' Programação Individual SALVA opens; EDITA, Verifica takes the value
     ''' of his city (SAO PAULO, 250), SALVA; closing the Programação Individual that SALVA opens asks nothing.
     ''' (EXCLUI is refused by the screen's own check on BXD_BAIXADA itself, first-commit code left as it is, so SQL
-    ''' puts the seed row back.)</summary>
+    ''' puts the seed rows back.)</summary>
     <Fact>
     Public Sub Baixadas_IncluiEEditaComOValorDaCidade()
         Const Onde = "BXD_BAIXADA WHERE CodPessoa = 1"
         Ambiente.AbreSessao()
         Ambiente.Executa("DELETE FROM " & Onde)
+        Ambiente.Executa("DELETE FROM BXD_BAIXADA_DET WHERE CodPessoa = 1")
         Try
             Ambiente.NaTela(Of f77Baixada)(Function(m) m.mnuCadOpcBxd_000,
                 Sub(t)
@@ -36,8 +38,15 @@ Public Class BaixadaTests
                     t.MskInicBenef.Text = "02/01/2024" : t.TxIntervalo.Text = "90" : t.MskDireito.Text = "01/04/2024"
                     t.TxCodBenef.Text = "1" : t.TxDiasUteis.Text = "5" : t.TxValor.Text = "100"
                     Ambiente.Aperta(t.CRTBAR1, "SALVA")
-                    ' SALVA shows the saved row again and opens the Programação Individual.
-                    VBLibrary.VB6Methods.Unload6(Application.OpenForms.OfType(Of f77BaixadaDet)().Single())
+                    ' SALVA shows the saved row again and opens the Programação Individual, where a trip typed in turns
+                    ' Salvar on and is saved, with its history row.
+                    Dim d = Application.OpenForms.OfType(Of f77BaixadaDet)().Single()
+                    Ambiente.Aperta(d.CRTBAR1, "INCLUI")
+                    d.MskDtCadastro.Text = "25/04/2024" : d.MskDtViagem.Text = "02/05/2024" : d.MskDtRetorno.Text = "09/05/2024" : d.TxValor2.Text = "250"
+                    Ambiente.Aperta(d.CRTBAR1, "SALVA")
+                    VBLibrary.VB6Methods.Unload6(d)
+                    Assert.Equal(1, Conta("BXD_BAIXADA_DET WHERE CodPessoa = 1 AND Status = 0 AND DATE(DtViagem) = '2024-05-02' AND DATE(DtRetorno) = '2024-05-09'"))
+                    Assert.Equal(1, Conta("BXD_HIST_BAIXADA WHERE CodPessoa = 1 AND DATE(DtInicDir) = '2024-04-01' AND DATE(DtViagem) = '2024-05-02'"))
                     Assert.Equal(1, Conta(Onde & " AND Valor = 100 AND Intervalo = 90 AND TpBenef = '1' AND DATE(DtInicBenef) = '2024-01-02'"))
                     Ambiente.Aperta(t.CRTBAR1, "EDITA")
                     t.TxIntervalo.Text = "60" : t.TxValor.Text = ""
@@ -51,6 +60,10 @@ Public Class BaixadaTests
             Ambiente.AbreSessao()
             Ambiente.Executa("DELETE FROM " & Onde)
             Ambiente.Executa("INSERT INTO BXD_BAIXADA (CodPessoa, Baixadas, DiasUteis, DtInicBenef, DtInicDireito, Intervalo, TpBenef, Valor) VALUES (1, 1, 5, '2024-01-02', '2024-04-01', 90, '1', 250)")
+            Ambiente.Executa("DELETE FROM BXD_HIST_BAIXADA WHERE CodPessoa = 1 AND DATE(DtInicDir) = '2024-04-01'")
+            Ambiente.Executa("DELETE FROM BXD_BAIXADA_DET WHERE CodPessoa = 1")
+            Ambiente.Executa("INSERT INTO BXD_BAIXADA_DET (CodPessoa, Compet, InicDireito, DtCadastro, DtViagem, DtRetorno, DtFolga, DtCompensacao, DtDireitoProx, DiasUteis, Status, Valor)" &
+                             " VALUES (1, 202404, '2024-04-01', '2024-03-25', '2024-04-01', '2024-04-08', '2024-04-01', '2024-04-08', '2024-06-30', 5, 1, 250)")
         End Try
     End Sub
 
