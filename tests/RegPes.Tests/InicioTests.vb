@@ -46,12 +46,13 @@ Public Class InicioTests
 
     <Fact>
     Public Sub ImportacaoAutomatica_CST0003_ImportaOsAfastamentosDaPasta1150()
-        ' HISTAFA.TXT, 74 fields a line: company, branch, registration, person type, start, ..., leave type, return, ..., note.
+        ' HISTAFA.TXT, 74 fields a line: company, branch, registration, person type, start, ..., leave type, return, ..., note,
+        ' ..., the last day worked (41, which an illness or accident leave needs).
         Dim pasta = IO.Path.Combine(IO.Path.GetTempPath(), "regpes-tests", "importa")
         IO.Directory.CreateDirectory(pasta)
         IO.File.WriteAllLines(IO.Path.Combine(pasta, "HISTAFA.TXT"), {
             "001;1;4;01;01/02/2022;001;1;4;04;31/05/2022;;;;;NASCIMENTO" & New String(";"c, 59),
-            "001;1;4;01;05/02/2024;001;1;4;04;03/06/2024;;;;;NASCIMENTO" & New String(";"c, 59)})
+            "001;1;4;01;05/02/2024;001;1;4;10;15/02/2024;;;;;DOENCA" & New String(";"c, 26) & "04/02/2024" & New String(";"c, 33)})
         Ambiente.Limpa("UPDATE INSTALACAO SET insCustomID = 'CST0003'",
                        "INSERT INTO SIS_PARAMETRO_GEF (Nivel, CodEmpresa, NroFilial, NroParametro, Valor) VALUES (0, '', 0, 1150, '" & pasta & "')")
         Dim antes = HSIS.CustomID, mdi = RegPes.My.MyProject.Forms.MDIRegPes, sobreAPrincipal As Boolean
@@ -67,10 +68,13 @@ Public Class InicioTests
              .Quando(Respondedor.Mensagem("Importação"), Respondedor.Clica(""))
             Ambiente.NaJanelaPrincipal(Sub(m) Assert.Equal({"Crítica", "Importação"}, r.Vistos))
             Assert.True(sobreAPrincipal, "A importação não veio sobre a janela principal")
-            Assert.Equal(2, Ambiente.Conta("HIST_AFASTAMENTO WHERE hafCodPessoa = 4 AND hafTipoAfastamento = '04' AND hafDataInicioAfast IN ('2022-02-01', '2024-02-05')"))
+            Assert.Equal(2, Ambiente.Conta("HIST_AFASTAMENTO WHERE hafCodPessoa = 4 AND hafTipoAfastamento IN ('04', '10') AND hafDataInicioAfast IN ('2022-02-01', '2024-02-05')"))
+            ' A type 10 leave (an illness) gets its accident record too.
+            Assert.Equal(1, Ambiente.Conta("HIST_ACIDTRAB_DOENCA_OCUP WHERE hacCodPessoa = 4 AND hacTipoAfastamento = '10' AND hacDataInicioAfast = '2024-02-05'"))
         Finally
             Ambiente.Limpa("UPDATE INSTALACAO SET insCustomID = ''", "DELETE FROM SIS_PARAMETRO_GEF WHERE NroParametro = 1150",
                            "DELETE FROM HIST_AFASTAMENTO WHERE hafCodPessoa = 4 AND hafDataInicioAfast IN ('2022-02-01', '2024-02-05')",
+                           "DELETE FROM HIST_ACIDTRAB_DOENCA_OCUP WHERE hacCodPessoa = 4 AND hacDataInicioAfast = '2024-02-05'",
                            "DELETE FROM SITUACAO_PESSOA WHERE sitCodPessoa = 4 AND sitDataInicio IN ('2022-02-01', '2024-02-05')")
             HSIS.CustomID = antes
             IO.Directory.Delete(pasta, True)
