@@ -27,9 +27,7 @@ Public Class BaixadaTests
     <Fact>
     Public Sub Baixadas_IncluiEEditaComOValorDaCidade()
         Const Onde = "BXD_BAIXADA WHERE CodPessoa = 1"
-        Ambiente.AbreSessao()
-        Ambiente.Executa("DELETE FROM " & Onde)
-        Ambiente.Executa("DELETE FROM BXD_BAIXADA_DET WHERE CodPessoa = 1")
+        Ambiente.Limpa("DELETE FROM " & Onde, "DELETE FROM BXD_BAIXADA_DET WHERE CodPessoa = 1")
         Try
             Ambiente.NaTela(Of f77Baixada)(Function(m) m.mnuCadOpcBxd_000,
                 Sub(t)
@@ -57,13 +55,12 @@ Public Class BaixadaTests
                     Assert.Equal(1, Conta(Onde & " AND Intervalo = 60 AND Valor = 250"))
                 End Sub)
         Finally
-            Ambiente.AbreSessao()
-            Ambiente.Executa("DELETE FROM " & Onde)
-            Ambiente.Executa("INSERT INTO BXD_BAIXADA (CodPessoa, Baixadas, DiasUteis, DtInicBenef, DtInicDireito, Intervalo, TpBenef, Valor) VALUES (1, 1, 5, '2024-01-02', '2024-04-01', 90, '1', 250)")
-            Ambiente.Executa("DELETE FROM BXD_HIST_BAIXADA WHERE CodPessoa = 1 AND DATE(DtInicDir) = '2024-04-01'")
-            Ambiente.Executa("DELETE FROM BXD_BAIXADA_DET WHERE CodPessoa = 1")
-            Ambiente.Executa("INSERT INTO BXD_BAIXADA_DET (CodPessoa, Compet, InicDireito, DtCadastro, DtViagem, DtRetorno, DtFolga, DtCompensacao, DtDireitoProx, DiasUteis, Status, Valor)" &
-                             " VALUES (1, 202404, '2024-04-01', '2024-03-25', '2024-04-01', '2024-04-08', '2024-04-01', '2024-04-08', '2024-06-30', 5, 1, 250)")
+            Ambiente.Limpa("DELETE FROM " & Onde,
+                           "INSERT INTO BXD_BAIXADA (CodPessoa, Baixadas, DiasUteis, DtInicBenef, DtInicDireito, Intervalo, TpBenef, Valor) VALUES (1, 1, 5, '2024-01-02', '2024-04-01', 90, '1', 250)",
+                           "DELETE FROM BXD_HIST_BAIXADA WHERE CodPessoa = 1 AND DATE(DtInicDir) = '2024-04-01'",
+                           "DELETE FROM BXD_BAIXADA_DET WHERE CodPessoa = 1",
+                           "INSERT INTO BXD_BAIXADA_DET (CodPessoa, Compet, InicDireito, DtCadastro, DtViagem, DtRetorno, DtFolga, DtCompensacao, DtDireitoProx, DiasUteis, Status, Valor)" &
+                               " VALUES (1, 202404, '2024-04-01', '2024-03-25', '2024-04-01', '2024-04-08', '2024-04-01', '2024-04-08', '2024-06-30', 5, 1, 250)")
         End Try
     End Sub
 
