@@ -82,12 +82,13 @@ Public Module CR77LibView
     End Sub
 
     ''' <summary>Whether a program whose window title holds pTitulo is running. Mono gives processes no window
-    ''' title, so on Linux the X server's window names are read (xwininfo).</summary>
+    ''' title, so on Linux the X server's window names are read (xwininfo), and a window counts only when its whole
+    ''' name is pTitulo (case ignored).</summary>
     Public Function CR_f76Executando(ByVal pTitulo As String) As Boolean
         If Environment.OSVersion.Platform = PlatformID.Unix Then
             Using x = Process.Start(New ProcessStartInfo("xwininfo", "-root -tree") With {.UseShellExecute = False, .RedirectStandardOutput = True})
                 For Each m As Text.RegularExpressions.Match In Text.RegularExpressions.Regex.Matches(x.StandardOutput.ReadToEnd(), "0x[0-9a-f]+ ""(.*)"":")
-                    If InStr(m.Groups(1).Value, pTitulo, CompareMethod.Text) > 0 Then Return True
+                    If String.Equals(m.Groups(1).Value, pTitulo, StringComparison.OrdinalIgnoreCase) Then Return True
                 Next
             End Using
             Return False

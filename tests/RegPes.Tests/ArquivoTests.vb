@@ -243,9 +243,12 @@ Public Class ArquivoTests
     End Sub
 
     ''' <summary>CALC and GRAVATELA start their programs (calc.exe, psr.exe: stand-ins on the PATH); a second CALC
-    ''' starts none while the calculator is open.</summary>
+    ''' starts none while the calculator is open. A window whose name only holds "Calculadora" (as the
+    ''' button's own tooltip) is no calculator.</summary>
     <Fact>
     Public Sub CalculadoraEGravadorDeTelas_AbremSeusProgramas()
+        Dim isca = Process.Start("xmessage", "-title ""Invoca a calculadora do Windows"" isca")
+        Espera("Invoca a calculadora do Windows")
         Dim antes = Process.GetProcesses().Select(Function(p) p.Id).ToArray()
         Dim novos As String() = {}
         Try
@@ -258,6 +261,7 @@ Public Class ArquivoTests
                     Espera("Gravador de telas")
                 End Sub)
         Finally
+            isca.Kill()
             Dim programas = Process.GetProcesses().Where(Function(p) Not antes.Contains(p.Id) AndAlso
                 {"xcalc", "xmessage"}.Contains(IO.Path.GetFileName(p.ProcessName))).ToArray()
             novos = programas.Select(Function(p) IO.Path.GetFileName(p.ProcessName)).OrderBy(Function(n) n).ToArray()
