@@ -872,8 +872,8 @@ CREATE TABLE HIST_SALARIO_GRADE (
 );
 CREATE TABLE HIST_SUBSTITUICAO (
   CodPessoa INT NOT NULL,
-  CodPessoaDemitido INT NOT NULL,
-  PRIMARY KEY (CodPessoa, CodPessoaDemitido)
+  CodPessoaDemitido INT,
+  PRIMARY KEY (CodPessoa)
 );
 CREATE TABLE HIST_SUBSTITUICAO_REL (
   Agrupamento VARCHAR(255),

@@ -2,8 +2,8 @@ Option Strict Off
 Option Explicit On
 
 ''' <summary>
-''' Who replaced whom (HIST_SUBSTITUICAO): one row per admitted person CodPessoa and dismissed
-''' person CodPessoaDemitido it replaced. MontaSet reads the rows of CodPessoa; with TotalSet, every row.
+''' Who replaced whom (HIST_SUBSTITUICAO): per admitted person CodPessoa, the dismissed person
+''' CodPessoaDemitido it replaced. MontaSet with TotalSet lists every row.
 ''' </summary>
 Friend Class oHist_Substituicao
     Inherits oTabela
@@ -12,20 +12,19 @@ Friend Class oHist_Substituicao
     Public CodPessoaDemitido As Integer
 
     Public Sub New()
-        MyBase.New("HIST_SUBSTITUICAO", "", "CodPessoa", "CodPessoaDemitido")
+        MyBase.New("HIST_SUBSTITUICAO", "", "CodPessoa")
     End Sub
 
     Public Sub MontaSet()
-        If mvarTotalSet Then Abre("", "CodPessoa, CodPessoaDemitido") Else AbreCampos("CodPessoaDemitido", "CodPessoa")
+        AbreSet("CodPessoa")
     End Sub
 
     Public Sub Inclui()
         Grava(1)
     End Sub
 
-    ''' <summary>Gives the row MontaSet loaded the dismissed person now in CodPessoaDemitido.</summary>
     Public Sub Edita()
-        Executa("Salva", "UPDATE HIST_SUBSTITUICAO SET CodPessoaDemitido = ? WHERE CodPessoa = ? AND CodPessoaDemitido = ?", CodPessoaDemitido, CodPessoa, mvarDset.Fields("CodPessoaDemitido").Value)
+        Grava(0)
     End Sub
 
     ''' <summary>True when pCodPessoa replaced pCodPessoaDemitido; asked for a pair the other way round, it tells that the chain loops.</summary>

@@ -75,17 +75,18 @@ Public Class HistoricosTests
     <Fact>
     Public Sub Substituicao_LigaEDesligaOSubstituidoDaPessoa()
         Const Onde = "HIST_SUBSTITUICAO WHERE CodPessoa = 4"
-        ' MARIA (4) was admitted in place of PEDRO (3), then of JOSE (1): a row each; Excluir takes the row shown (JOSE's).
+        ' MARIA (4) was admitted in place of PEDRO (3); Editar makes it JOSE (1) in her one row, which a second Incluir leaves as it is.
         Try
             NaTela(Of f76HistoricoSubstituicao)(Function(m) m.mnuRLegHst_007,
                 Sub(t)
                     t.CRMATR1.CR_SetPessoa(4)
-                    For Each demitido In {3, 1}
-                        Aperta(t.CRTBAR1, "INCLUI") : t.CRMATR2.CR_SetPessoa(demitido) : Aperta(t.CRTBAR1, "SALVA")
-                    Next
-                    Assert.Equal(2, Conta(Onde & " AND CodPessoaDemitido IN (1, 3)"))
-                    Exclui(t.CRTBAR1, "Confirmação")
+                    Aperta(t.CRTBAR1, "INCLUI") : t.CRMATR2.CR_SetPessoa(3) : Aperta(t.CRTBAR1, "SALVA")
                     Assert.Equal(1, Conta(Onde & " AND CodPessoaDemitido = 3"))
+                    Aperta(t.CRTBAR1, "EDITA") : t.CRMATR2.CR_SetPessoa(1) : Aperta(t.CRTBAR1, "SALVA")
+                    Aperta(t.CRTBAR1, "INCLUI") : t.CRMATR2.CR_SetPessoa(3) : Aperta(t.CRTBAR1, "SALVA")
+                    Assert.Equal(1, Conta(Onde)) : Assert.Equal(1, Conta(Onde & " AND CodPessoaDemitido = 1"))
+                    Aperta(t.CRTBAR1, "CANCELA") : Exclui(t.CRTBAR1, "Confirmação")
+                    Assert.Equal(0, Conta(Onde))
                 End Sub, "CST0046")
         Finally
             Limpa("DELETE FROM " & Onde)
