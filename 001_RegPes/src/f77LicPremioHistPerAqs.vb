@@ -58,11 +58,13 @@ Partial Friend Class f77LicPremioHistPerAqs
 			P_hlaData = grCot.Text
 			.Col = 1
 			P_hlaData1 = grCot.Text
+			.Col = 11
+			P_hlaNroSeq = CShort(grCot.Text)
 		End With
 		With oProgLP
 			.CodPessoa = P_hlaCodPessoa
 			.InicPerAquisitivo = P_hlaData
-			.CompetLP = CInt(P_hlaCompetPagamento)
+			.CompetLP = .BuscaCompetencia(0)
 			.NroSeq = P_hlaNroSeq
 			.Historico = True
 			.Exclui()

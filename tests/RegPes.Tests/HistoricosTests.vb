@@ -95,37 +95,41 @@ Public Class HistoricosTests
     <Fact>
     Public Sub LicencaPremio_IncluiEExcluiUmPeriodo()
         Const Onde = " WHERE hlgCodPessoa = 1 AND hlgInicPerAquisitivo = '2025-01-02'"
-        IncluiEExclui(Of f77LicPremioHistPerAqs, f77LicPremioHistPerAqsEdita)(Function(m) m.mnuRLegHst_008, 1,
-            Sub(ed)
-                ed.txeDtIniAqs.Text = "02/01/2025" : ed.txeDtFimAqs.Text = "01/01/2026"
-                ed.txeDtIniUsu.Text = "01/03/2026" : ed.txeCompetPagto.Text = "2026/03"
-                ed.cmdVerifica.PerformClick()
-            End Sub,
-            Sub()
-                ' One year of acquisition gives one period of 6 days, from 01/03/2026.
-                Assert.Equal(1, Conta("HIST_LIC_PREMIO_GOZO" & Onde & " AND hlgFimPerAquisitivo = '2026-01-01' AND hlgNroDias = 6 AND hlgInicUsofruicao = '2026-03-01'"))
-                Assert.Equal(1, Conta("LIC_PREMIO_PROGRAMACAO WHERE lppCodPessoa = 1 AND lppInicPerAquisitivo = '2025-01-02' AND lppCompetLP = 202603"))
-            End Sub, 0, "02/01/2025", "Exclusão", "CST0139")
-        Assert.Equal(0, Conta("HIST_LIC_PREMIO_GOZO" & Onde))
-        Assert.Equal(0, Conta("LIC_PREMIO_PROGRAMACAO WHERE lppCodPessoa = 1 AND lppInicPerAquisitivo = '2025-01-02'"))
-        ' Editar on the seeded period shows its programme; its leave moved to 01/04/2021 is saved in both tables.
         Dim compet As String = Nothing
         Try
             NaTela(Of f77LicPremioHistPerAqs)(Function(m) m.mnuRLegHst_008,
                 Sub(t)
-                    t.CRMATR1.CR_SetPessoa(1) : ClicaLinha(t.grCot, 0, "02/01/2020")
+                    t.CRMATR1.CR_SetPessoa(1)
+                    Edita(Of f77LicPremioHistPerAqsEdita)(t.CRTBAR1, "INCLUI",
+                        Sub(ed)
+                            ed.txeDtIniAqs.Text = "02/01/2025" : ed.txeDtFimAqs.Text = "01/01/2026"
+                            ed.txeDtIniUsu.Text = "01/03/2026" : ed.txeCompetPagto.Text = "2026/03"
+                            ed.cmdVerifica.PerformClick()
+                        End Sub)
+                    ' One year of acquisition gives one period of 6 days, from 01/03/2026.
+                    Assert.Equal(1, Conta("HIST_LIC_PREMIO_GOZO" & Onde & " AND hlgFimPerAquisitivo = '2026-01-01' AND hlgNroDias = 6 AND hlgInicUsofruicao = '2026-03-01'"))
+                    Assert.Equal(1, Conta("LIC_PREMIO_PROGRAMACAO WHERE lppCodPessoa = 1 AND lppInicPerAquisitivo = '2025-01-02' AND lppCompetLP = 202603"))
+                    ' Editar on the seeded period shows its programme; its leave moved to 01/04/2021 is saved in both tables.
+                    ClicaLinha(t.grCot, 0, "02/01/2020")
                     Edita(Of f77LicPremioHistPerAqsEdita)(t.CRTBAR1, "EDITA",
                         Sub(ed)
                             compet = ed.txeCompetPagto.FormattedText
                             ed.txeDtIniUsu.Text = "01/04/2021" : ed.cmdVerifica.PerformClick()
                         End Sub)
+                    ' Excluir then deletes the leave of the row selected, not the one edited last.
+                    ClicaLinha(t.grCot, 0, "02/01/2025") : Exclui(t.CRTBAR1, "Exclusão")
                 End Sub, "CST0139")
+            Assert.Equal(0, Conta("HIST_LIC_PREMIO_GOZO" & Onde))
+            Assert.Equal(0, Conta("LIC_PREMIO_PROGRAMACAO WHERE lppCodPessoa = 1 AND lppInicPerAquisitivo = '2025-01-02'"))
             Assert.Equal("2021/03", compet)
             Assert.Equal(1, Conta("HIST_LIC_PREMIO_GOZO WHERE hlgCodPessoa = 1 AND hlgInicPerAquisitivo = '2020-01-02' AND hlgInicUsofruicao = '2021-04-01' AND hlgFimUsofruicao = '2021-04-06' AND hlgNroDias = 6"))
             Assert.Equal(1, Conta("LIC_PREMIO_PROGRAMACAO WHERE lppCodPessoa = 1 AND lppCompetLP = 202103 AND lppInicUsofruicao = '2021-04-01' AND lppFimUsofruicao = '2021-04-06'"))
         Finally
-            Limpa("UPDATE HIST_LIC_PREMIO_GOZO SET hlgInicUsofruicao = '2021-03-01', hlgFimUsofruicao = '2021-03-06' WHERE hlgCodPessoa = 1 AND hlgInicPerAquisitivo = '2020-01-02'",
-                  "UPDATE LIC_PREMIO_PROGRAMACAO SET lppInicUsofruicao = '2021-03-01', lppFimUsofruicao = '2021-03-06', lppCodEmpresa = '001' WHERE lppCodPessoa = 1 AND lppCompetLP = 202103")
+            ' The seeded period is put back as the seed has it, even where a wrong Excluir took it.
+            Limpa("DELETE FROM HIST_LIC_PREMIO_GOZO WHERE hlgCodPessoa = 1 AND hlgInicPerAquisitivo IN ('2020-01-02', '2025-01-02')",
+                  "DELETE FROM LIC_PREMIO_PROGRAMACAO WHERE lppCodPessoa = 1 AND lppInicPerAquisitivo IN ('2020-01-02', '2025-01-02')",
+                  "INSERT INTO HIST_LIC_PREMIO_GOZO VALUES (1, '2020-01-02', '2021-01-01', '2021-03-01', '2021-03-06', 1, 0, 202103, NULL, 1, 6, 1, 1, 0, 'PRIMEIRO PERIODO')",
+                  "INSERT INTO LIC_PREMIO_PROGRAMACAO VALUES (1, 202103, 1, '2020-01-02', '2021-01-01', '001', 1, '2021-03-01', '2021-03-06', 1, 0, NULL, 202103, 6, 1, 1, 0, 'PRIMEIRO PERIODO')")
         End Try
     End Sub
 
