@@ -86,21 +86,25 @@ Namespace CRToolBar80
         End Sub
 
         ''' <summary>A bare number is the control's own index of the button, not its place in CR_SetBarra's string:
-        ''' 6 is Salvar (screens that ask to save on closing test it, as TBB6), 7 Cancelar (pressed after saving or
-        ''' deleting, back to the idle bar) and 9 Editar; any other number is the place.</summary>
-        Private Shared Function Posicao(ByVal pIndice As Integer) As crEnumTBBotoes
-            Return If(pIndice = 6, crEnumTBBotoes.crTBSalva, If(pIndice = 7, crEnumTBBotoes.crTBCancela, If(pIndice = 9, crEnumTBBotoes.crTBEdita, pIndice)))
+        ''' 3 is Incluir, 4 Editar (Programação Individual presses it on a programmed trip), 6 Salvar (screens that ask
+        ''' to save on closing test it, as TBB6), 7 Cancelar (pressed after saving or deleting, back to the idle bar)
+        ''' and 9 Editar; any other number is the place. A named button (of any enum: crTBSalva beside a bare state,
+        ''' fDirSind's cr_exclui) comes here too, and is its place.</summary>
+        Private Shared Function Posicao(ByVal pIndice As Object) As crEnumTBBotoes
+            If TypeOf pIndice Is [Enum] Then Return CInt(pIndice)
+            Return If(pIndice = 3, crEnumTBBotoes.crTBInclui, If(pIndice = 4, crEnumTBBotoes.crTBEdita,
+                   If(pIndice = 6, crEnumTBBotoes.crTBSalva, If(pIndice = 7, crEnumTBBotoes.crTBCancela, If(pIndice = 9, crEnumTBBotoes.crTBEdita, pIndice)))))
         End Function
 
-        Public Sub CR_SetBotao(ByVal pIndice As Integer, ByVal pStatus As Integer)
+        Public Sub CR_SetBotao(ByVal pIndice As Object, ByVal pStatus As Integer)
             CR_SetBotao(Posicao(pIndice), CType(pStatus, crEnumTBBotaoStatus))
         End Sub
 
-        Public Function CR_BotaoAtivo(ByVal pIndice As Integer) As Boolean
+        Public Function CR_BotaoAtivo(ByVal pIndice As Object) As Boolean
             Return CR_BotaoAtivo(Posicao(pIndice))
         End Function
 
-        Public Sub CR_ClicaBotao(ByVal pIndice As Integer)
+        Public Sub CR_ClicaBotao(ByVal pIndice As Object)
             CR_ClicaBotao(Posicao(pIndice))
         End Sub
 

@@ -20,8 +20,9 @@ Public Class BaixadaTests
     End Function
 
     ''' <summary>Baixadas of JOSE (his seed rows taken away first): INCLUI and SALVA, then a trip INCLUI'd and saved in the
-    ''' Programação Individual SALVA opens; EDITA, Verifica takes the value
-    ''' of his city (SAO PAULO, 250), SALVA; closing the Programação Individual that SALVA opens asks nothing.
+    ''' Programação Individual SALVA opens, where Cancelar after typing saves nothing; EDITA, Verifica takes the value
+    ''' of his city (SAO PAULO, 250), SALVA; the Programação Individual that SALVA opens, its trip now executed, offers
+    ''' Incluir but not Editar, and closing it asks nothing.
     ''' (EXCLUI is refused by the screen's own check on BXD_BAIXADA itself, first-commit code left as it is, so SQL
     ''' puts the seed rows back.)</summary>
     <Fact>
@@ -42,6 +43,11 @@ Public Class BaixadaTests
                     Ambiente.Aperta(d.CRTBAR1, "INCLUI")
                     d.MskDtCadastro.Text = "25/04/2024" : d.MskDtViagem.Text = "02/05/2024" : d.MskDtRetorno.Text = "09/05/2024" : d.TxValor2.Text = "250"
                     Ambiente.Aperta(d.CRTBAR1, "SALVA")
+                    ' On the programmed trip, Cancelar after typing puts the stored trip back and saves nothing.
+                    Dim edicoes = Conta("SIS_AUDITORIA WHERE Descricao LIKE 'Cad. Baixada/Edita%'")
+                    d.TxObs.Text = "X"
+                    Ambiente.Aperta(d.CRTBAR1, "CANCELA")
+                    Assert.Equal(edicoes, Conta("SIS_AUDITORIA WHERE Descricao LIKE 'Cad. Baixada/Edita%'"))
                     VBLibrary.VB6Methods.Unload6(d)
                     Assert.Equal(1, Conta("BXD_BAIXADA_DET WHERE CodPessoa = 1 AND Status = 0 AND DATE(DtViagem) = '2024-05-02' AND DATE(DtRetorno) = '2024-05-09'"))
                     Assert.Equal(1, Conta("BXD_HIST_BAIXADA WHERE CodPessoa = 1 AND DATE(DtInicDir) = '2024-04-01' AND DATE(DtViagem) = '2024-05-02'"))
@@ -50,8 +56,13 @@ Public Class BaixadaTests
                     t.TxIntervalo.Text = "60" : t.TxValor.Text = ""
                     t.CmdVerifica.PerformClick()
                     Assert.Equal("250,00", t.TxValor.Text)
+                    Ambiente.Executa("UPDATE BXD_BAIXADA_DET SET Status = 1 WHERE CodPessoa = 1")
                     Ambiente.Aperta(t.CRTBAR1, "SALVA")
-                    VBLibrary.VB6Methods.Unload6(Application.OpenForms.OfType(Of f77BaixadaDet)().Single())
+                    ' The trip, now executed, can't be edited, but a new one can be included.
+                    d = Application.OpenForms.OfType(Of f77BaixadaDet)().Single()
+                    Assert.False(d.CRTBAR1.CR_BotaoAtivo(CRToolBar80.crEnumTBBotoes.crTBEdita), "Editar ligado")
+                    Assert.True(d.CRTBAR1.CR_BotaoAtivo(CRToolBar80.crEnumTBBotoes.crTBInclui), "Incluir desligado")
+                    VBLibrary.VB6Methods.Unload6(d)
                     Assert.Equal(1, Conta(Onde & " AND Intervalo = 60 AND Valor = 250"))
                 End Sub)
         Finally
