@@ -757,7 +757,7 @@ Partial Friend Class f76TransfColab
                         ' If(x, "") turns a Nothing text into an empty string.
                         oHstMov.NroDocumento = If(txNumeroDocumento.Text, "")
                         oHstMov.TipoDocumento = If(txTipoDocumento.Text, "")
-                        oHstMov.DataDocumento = If(CR77Lib.oLib.CR_fFormatData(txeDataDocumento.FormattedText, CR77LibLogin.HSIS.BDClasse), "")
+                        oHstMov.DataDocumento = If(txeDataDocumento.FormattedText, "")
                         oHstMov.ObservacaoDocumento = If(txtObservacaoDoc.Text, "")
                     End If
 
@@ -822,7 +822,7 @@ Partial Friend Class f76TransfColab
                     If CR77LibLogin.HSIS.CustomID = "CST0139" Then
                         oHstMov.NroDocumento = If(txNumeroDocumento.Text, "")
                         oHstMov.TipoDocumento = If(txTipoDocumento.Text, "")
-                        oHstMov.DataDocumento = If(CR77Lib.oLib.CR_fFormatData(txeDataDocumento.FormattedText, CR77LibLogin.HSIS.BDClasse), "")
+                        oHstMov.DataDocumento = If(txeDataDocumento.FormattedText, "")
                         oHstMov.ObservacaoDocumento = If(txtObservacaoDoc.Text, "")
                     End If
 

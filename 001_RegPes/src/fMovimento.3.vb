@@ -601,7 +601,7 @@ Partial Friend Class fMovimento
 12115:                      If CR77LibLogin.HSIS.CustomID = "CST0139" Then
 12120:                          .NroDocumento = txNumeroDocumento.Text
 12125:                          .TipoMovimento = txTipoDocumento.Text
-12130:                          .DataDocumento = txeDataDocumento.Text
+12130:                          .DataDocumento = txeDataDocumento.FormattedText
 12135:                          .ObservacaoDocumento = txtObservacaoDoc.Text
 12140:                      End If
 12145:                      .Salva(1)
@@ -626,7 +626,7 @@ Partial Friend Class fMovimento
 12240:                      If CR77LibLogin.HSIS.CustomID = "CST0139" Then
 12245:                          .NroDocumento = txNumeroDocumento.Text
 12250:                          .TipoDocumento = txTipoDocumento.Text
-12255:                          .DataDocumento = txeDataDocumento.Text
+12255:                          .DataDocumento = txeDataDocumento.FormattedText
 12260:                          .ObservacaoDocumento = txtObservacaoDoc.Text
 12265:                      End If
 12270:                      .Salva(1)

@@ -136,7 +136,7 @@ Public Class RegLegaisTests
     End Function
 
     ''' <summary>Movimentação (CST0139): JOSE (1) picked, Incluir, Cancelar leaves Incluir off; then MARIA (4) moves to the
-    ''' second branch, lotação 02 and schedule 002, the Documentos tab left empty; read back, then put back.</summary>
+    ''' second branch, lotação 02 and schedule 002, with a document date (Documentos) found in each history; read back, then put back.</summary>
     <Fact>
     Public Sub Movimentacao_MoveAPessoaParaOutraFilialELotacao()
         Ambiente.AbreSessao()
@@ -154,15 +154,16 @@ Public Class RegLegaisTests
                     Dim r = New Respondedor().Quando(Respondedor.Janela("Empresas"), Escolhe("001")).Quando(Respondedor.Janela("Filiais"), Escolhe("2"))
                     t.cmdPList(1).PerformClick() : t.cmdPList(2).PerformClick()
                     Completa(t, "02", "002")
-                    t.txeDtMovOrigem.Text = "31/08/2025" : t.txeDtMovDestino.Text = "01/09/2025"
+                    t.txeDtMovOrigem.Text = "31/08/2025" : t.txeDtMovDestino.Text = "01/09/2025" : t.txeDataDocumento.Text = "28/08/2025"
                     r.Quando(Respondedor.Mensagem("AVISO"), Respondedor.Clica(""))
                     Ambiente.Aperta(t.CRTBAR1, "SALVA")
                     Assert.Equal(0, r.Pendentes)
                     Assert.Equal(1, Conta("PESSOA_PESS WHERE pesCodPessoa = 4 AND pesNroFilial = 2"))
                     Assert.Equal(1, Conta("PESSOA_FUNC WHERE pfuCodPessoa = 4 AND pfuCodLotacao = '02'"))
-                    Assert.Equal(1, Conta("HIST_MOVIMENTACAO WHERE hmvCodPessoa = 4 AND hmvDataMovimentacao = '2025-09-01' AND hmvNroFilial = 2"))
-                    Assert.Equal(1, Conta("HIST_LOTACAO WHERE hltCodPessoa = 4 AND hltCodLotacao = '02'"))
-                    Assert.Equal(1, Conta("RGL_HISTORICO_HORARIO WHERE CodPessoa = 4 AND DataAlteracao = '2025-09-01' AND CodHorario = '002'"))
+                    Assert.Equal(1, Conta("HIST_MOVIMENTACAO WHERE hmvCodPessoa = 4 AND hmvDataMovimentacao = '2025-09-01' AND hmvNroFilial = 2 AND hmvDataDocumento = '2025-08-28'"))
+                    Assert.Equal(1, Conta("HIST_COD_GFIP WHERE hcgCodPessoa = 4 AND hcgDataCodigo = '2025-09-01' AND hcgDataDocumento = '2025-08-28'"))
+                    Assert.Equal(1, Conta("HIST_LOTACAO WHERE hltCodPessoa = 4 AND hltCodLotacao = '02' AND hltDataDocumento = '2025-08-28'"))
+                    Assert.Equal(1, Conta("RGL_HISTORICO_HORARIO WHERE CodPessoa = 4 AND DataAlteracao = '2025-09-01' AND CodHorario = '002' AND DataDocumento = '2025-08-28'"))
                 End Sub, "CST0139")
         Finally
             Ambiente.AbreSessao()
@@ -189,7 +190,7 @@ Public Class RegLegaisTests
     End Sub
 
     ''' <summary>Movimentação Coletiva (CST0139): MARIA (4), then in a second Processa of the same session JOSE (1), picked by
-    ''' Executa Seleção, move to the second branch, lotação 02 and schedule 002, with their histories; the progress window closes.</summary>
+    ''' Executa Seleção, move to the second branch, lotação 02 and schedule 002, with their histories and the document date; the progress window closes.</summary>
     <Fact>
     Public Sub MovimentacaoColetiva_ProcessaDuasVezesComHistoricos()
         Ambiente.AbreSessao()
@@ -207,7 +208,7 @@ Public Class RegLegaisTests
                         t.cmdPList(i).PerformClick()
                     Next
                     ' Before JOSE's function of trust (from 10/01/2025), during which CST0139 doesn't move him.
-                    t.txeDtMovOrigem.Text = "31/12/2024" : t.txeDtMovDestino.Text = "01/01/2025"
+                    t.txeDtMovOrigem.Text = "31/12/2024" : t.txeDtMovDestino.Text = "01/01/2025" : t.txeDataDocumento.Text = "20/12/2024"
                     t.chkGeraHist.Value = 1
                     For Each pessoa In {4, 1}
                         t.cmdExecSelec.PerformClick()
@@ -221,7 +222,8 @@ Public Class RegLegaisTests
                         Assert.True(r.Pendentes = 0, String.Join(", ", r.Vistos))
                         Assert.False(CR77Lib.oProgresso.Visible, "O progresso ficou aberto")
                         For Each onde In {"PESSOA_PESS WHERE pesCodPessoa = # AND pesNroFilial = 2", "PESSOA_FUNC WHERE pfuCodPessoa = # AND pfuCodLotacao = '02'",
-                                          "PESSOA_FIS_FUNC WHERE pffCodPessoa = # AND pffNroRegistro = #", "HIST_MOVIMENTACAO WHERE hmvCodPessoa = # AND hmvDataMovimentacao = '2025-01-01' AND hmvNroFilial = 2",
+                                          "PESSOA_FIS_FUNC WHERE pffCodPessoa = # AND pffNroRegistro = #", "HIST_MOVIMENTACAO WHERE hmvCodPessoa = # AND hmvDataMovimentacao = '2025-01-01' AND hmvNroFilial = 2 AND hmvDataDocumento = '2024-12-20'",
+                                          "HIST_MOVIMENTACAO WHERE hmvCodPessoa = # AND hmvDataMovimentacao = '2024-12-31' AND hmvDataDocumento = '2024-12-20'",
                                           "HIST_LOTACAO WHERE hltCodPessoa = # AND hltDataEntrada = '2025-01-01' AND hltCodLotacao = '02'", "HIST_COD_GFIP WHERE hcgCodPessoa = # AND hcgDataCodigo = '2025-01-01' AND hcgNroFilial = 2",
                                           "RGL_HISTORICO_HORARIO WHERE CodPessoa = # AND DataAlteracao = '2025-01-01' AND CodHorario = '002'"}
                             Assert.True(Conta(Replace(onde, "#", pessoa)) = 1, onde & " (" & pessoa & ")")
