@@ -126,11 +126,9 @@ Public Class HistoricosTests
             Assert.Equal(1, Conta("HIST_LIC_PREMIO_GOZO WHERE hlgCodPessoa = 1 AND hlgInicPerAquisitivo = '2020-01-02' AND hlgInicUsofruicao = '2021-04-01' AND hlgFimUsofruicao = '2021-04-06' AND hlgNroDias = 6"))
             Assert.Equal(1, Conta("LIC_PREMIO_PROGRAMACAO WHERE lppCodPessoa = 1 AND lppCompetLP = 202103 AND lppInicUsofruicao = '2021-04-01' AND lppFimUsofruicao = '2021-04-06'"))
         Finally
-            ' The seeded period is put back as the seed has it, even where a wrong Excluir took it.
-            Limpa("DELETE FROM HIST_LIC_PREMIO_GOZO WHERE hlgCodPessoa = 1 AND hlgInicPerAquisitivo IN ('2020-01-02', '2025-01-02')",
-                  "DELETE FROM LIC_PREMIO_PROGRAMACAO WHERE lppCodPessoa = 1 AND lppInicPerAquisitivo IN ('2020-01-02', '2025-01-02')",
-                  "INSERT INTO HIST_LIC_PREMIO_GOZO VALUES (1, '2020-01-02', '2021-01-01', '2021-03-01', '2021-03-06', 1, 0, 202103, NULL, 1, 6, 1, 1, 0, 'PRIMEIRO PERIODO')",
-                  "INSERT INTO LIC_PREMIO_PROGRAMACAO VALUES (1, 202103, 1, '2020-01-02', '2021-01-01', '001', 1, '2021-03-01', '2021-03-06', 1, 0, NULL, 202103, 6, 1, 1, 0, 'PRIMEIRO PERIODO')")
+            Limpa("DELETE FROM HIST_LIC_PREMIO_GOZO" & Onde, "DELETE FROM LIC_PREMIO_PROGRAMACAO WHERE lppCodPessoa = 1 AND lppInicPerAquisitivo = '2025-01-02'",
+                  "UPDATE HIST_LIC_PREMIO_GOZO SET hlgInicUsofruicao = '2021-03-01', hlgFimUsofruicao = '2021-03-06' WHERE hlgCodPessoa = 1 AND hlgInicPerAquisitivo = '2020-01-02'",
+                  "UPDATE LIC_PREMIO_PROGRAMACAO SET lppInicUsofruicao = '2021-03-01', lppFimUsofruicao = '2021-03-06', lppCodEmpresa = '001' WHERE lppCodPessoa = 1 AND lppCompetLP = 202103")
         End Try
     End Sub
 
