@@ -110,6 +110,9 @@ INSERT INTO BXD_BAIXADA_DET (CodPessoa, Compet, InicDireito, DtCadastro, DtViage
 VALUES (1, 202404, '2024-04-01', '2024-03-25', '2024-04-01', '2024-04-08', '2024-04-01', '2024-04-08', '2024-06-30', 5, 1, 250);
 INSERT INTO BXD_HIST_BAIXADA (CodPessoa, Baixadas, DiasUteis, DtCadastro, DtInicDir, DtViagem, DtFolga, DtRetorno, Status, TpBenef, Valor)
 VALUES (1, 1, 5, '2024-03-25', '2024-01-02', '2024-04-01', '2024-04-01', '2024-04-08', 1, '1', 250);
+-- Grupo Bancário of Controle de Baixada ▸ Relatórios (f77BaixadaRelatorio) and Ficha de Salário Maternidade (f77RelSalMat).
+INSERT INTO BANCO_AGRUPAMENTO (bcaCodAgrup, bcaDenominacao, bcaAgenciaEmp, bcaDigAgenEmp, bcaContaEmp, bcaDigContaEmp, bcaNroContrato)
+VALUES ('1', 'BANCOS DA FOLHA', '1234', '5', '12345', '6', '900001'), ('2', 'BANCOS DOS ESTAGIARIOS', '4321', '0', '54321', '9', '900002');
 
 -- Reg. Legais ▸ Afastamentos (f76HistoricoAfastamentosNv): one ended leave of person 1.
 INSERT INTO HIST_AFASTAMENTO (hafCodPessoa, hafTipoAfastamento, hafDataInicioAfast, hafDataRetorno, hafMotivoAfastamento, hafObservacao, hafCodEmpresa, hafNroFilial, hafNroMatrExterno, hafNroRegistro)

@@ -22,7 +22,7 @@ Public Class BaixadaTests
     ''' <summary>Baixadas of JOSE (his seed rows taken away first): INCLUI and SALVA, then a trip INCLUI'd and saved in the
     ''' Programação Individual SALVA opens, where Cancelar after typing saves nothing; EDITA, Verifica takes the value
     ''' of his city (SAO PAULO, 250), SALVA; the Programação Individual that SALVA opens, its trip now executed, offers
-    ''' Incluir but not Editar, and closing it asks nothing.
+    ''' Incluir but not Editar; MARIA's programmed trip, picked next, opens for editing; closing it asks nothing.
     ''' (EXCLUI is refused by the screen's own check on BXD_BAIXADA itself, first-commit code left as it is, so SQL
     ''' puts the seed rows back.)</summary>
     <Fact>
@@ -62,14 +62,18 @@ Public Class BaixadaTests
                     d = Application.OpenForms.OfType(Of f77BaixadaDet)().Single()
                     Assert.False(d.CRTBAR1.CR_BotaoAtivo(CRToolBar80.crEnumTBBotoes.crTBEdita), "Editar ligado")
                     Assert.True(d.CRTBAR1.CR_BotaoAtivo(CRToolBar80.crEnumTBBotoes.crTBInclui), "Incluir desligado")
+                    Ambiente.Executa("INSERT INTO BXD_BAIXADA (CodPessoa, Baixadas, DtInicBenef, DtInicDireito, Intervalo, TpBenef) VALUES (4, 0, '2025-01-02', '2025-04-01', 90, '1')")
+                    Ambiente.Executa("INSERT INTO BXD_BAIXADA_DET (CodPessoa, Compet, InicDireito, DtViagem, DtRetorno, Status) VALUES (4, 202504, '2025-04-01', '2025-04-07', '2025-04-14', 0)")
+                    d.CRMATR1.CR_SetPessoa(4)
+                    Assert.True(d.FrmDados(0).Enabled, "Viagem programada fechada")
                     VBLibrary.VB6Methods.Unload6(d)
                     Assert.Equal(1, Conta(Onde & " AND Intervalo = 60 AND Valor = 250"))
                 End Sub)
         Finally
-            Ambiente.Limpa("DELETE FROM " & Onde,
+            Ambiente.Limpa("DELETE FROM BXD_BAIXADA WHERE CodPessoa IN (1, 4)",
                            "INSERT INTO BXD_BAIXADA (CodPessoa, Baixadas, DiasUteis, DtInicBenef, DtInicDireito, Intervalo, TpBenef, Valor) VALUES (1, 1, 5, '2024-01-02', '2024-04-01', 90, '1', 250)",
                            "DELETE FROM BXD_HIST_BAIXADA WHERE CodPessoa = 1 AND DATE(DtInicDir) = '2024-04-01'",
-                           "DELETE FROM BXD_BAIXADA_DET WHERE CodPessoa = 1",
+                           "DELETE FROM BXD_BAIXADA_DET WHERE CodPessoa IN (1, 4)",
                            "INSERT INTO BXD_BAIXADA_DET (CodPessoa, Compet, InicDireito, DtCadastro, DtViagem, DtRetorno, DtFolga, DtCompensacao, DtDireitoProx, DiasUteis, Status, Valor)" &
                                " VALUES (1, 202404, '2024-04-01', '2024-03-25', '2024-04-01', '2024-04-08', '2024-04-01', '2024-04-08', '2024-06-30', 5, 1, 250)")
         End Try
