@@ -81,6 +81,11 @@ INSERT INTO MOVESOC (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'TRANSFERENC
 INSERT INTO TIPO_AFASTAMENTO (tafTipoAfastamento, tafDenominacao, tafAfetaFerias, tafAfetaRais, tafCodFGTS, tafCodRAIS, tafCodCAGED, tafRetCodFGTS, tafRetCodRAIS, tafRetCodCAGED, tafReserva, tafESIntegraESocial, tafESCodESocial, tafESContemplaCAT, tafIndEstabilidade)
 VALUES ('10', 'DOENCA ATE 15 DIAS', 0, 0, '', '', '', '', '', '', '', 0, '', 0, 0);
 INSERT INTO MOTAFAES (cadCodDetAssunto, cadDenominacao) VALUES ('01', 'ACIDENTE/DOENCA DO TRABALHO'), ('03', 'ACIDENTE/DOENCA NAO RELACIONADA AO TRABALHO');
+-- Cadastros ▸ Tipos de Afastamentos (RAIS, FGTS), Tipos de Pessoa (IRRF retention), Reg. Legais ▸ Solicitação de Movimento (causes of rescission).
+INSERT INTO AFARAIS (cadCodDetAssunto, cadDenominacao) VALUES ('10', 'ACIDENTE DO TRABALHO TIPICO'), ('40', 'DOENCA NAO RELACIONADA AO TRABALHO');
+INSERT INTO AFAREMAG (cadCodDetAssunto, cadDenominacao) VALUES ('O1', 'ACIDENTE DO TRABALHO POR MAIS DE 15 DIAS'), ('P1', 'DOENCA POR MAIS DE 15 DIAS');
+INSERT INTO CDRETIR (cadCodDetAssunto, cadDenominacao) VALUES ('0561', 'RENDIMENTO DO TRABALHO ASSALARIADO'), ('1708', 'SERVICOS PRESTADOS POR PESSOA JURIDICA');
+INSERT INTO CAUSARES (cadCodDetAssunto, cadDenominacao) VALUES ('11', 'SEM JUSTA CAUSA POR INICIATIVA DO EMPREGADOR'), ('21', 'PEDIDO DE DEMISSAO');
 -- Cadastros ▸ Tipos de Ocorrências Disciplinares (f76DisciplinaTpOcorr).
 INSERT INTO RGL_TIPOOCORR_DISCIPLINAR (todCodTipo, todDescricao, todSuspendeAtividade, todESIntegraESocial) VALUES ('01', 'ADVERTENCIA ESCRITA', 0, 0);
 -- Cadastros ▸ Dirigentes Sindicais (fDirSind): person 1 leads union 01.
