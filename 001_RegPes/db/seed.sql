@@ -116,6 +116,8 @@ INSERT INTO HIST_AFASTAMENTO (hafCodPessoa, hafTipoAfastamento, hafDataInicioAfa
 VALUES (1, '10', '2025-03-10', '2025-03-20', '', 'GRIPE', '001', 1, 1, 1);
 -- Reg. Legais ▸ Movimentação (fMovimento, f76TransfColab): global eSocial parameter 1, the kind of eSocial registration number (1 free text, 4 by function).
 INSERT INTO ESO_PARAMETRO (Nivel, CodEmpresa, NroFilial, NroParametro, Valor) VALUES (0, '', 0, 1, '1');
+-- Movimentação, Movimentação Coletiva, Históricos ▸ Movimentação, Lotação, Descanso PJ: Tipos de Motivos de Movimentação (TPMOTMOV).
+INSERT INTO TPMOTMOV (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'SOLICITACAO DO COLABORADOR'), ('2', 'NECESSIDADE DA EMPRESA');
 -- Reg. Legais ▸ Ficha de Registro Eletrônica (f76FichaRegistro), Gerenciador de Fotos (F77GerFotos): the branch's documents
 -- and address, person 1's position, union and schedule, and a photo (a 24x32 PNG).
 UPDATE FILIAL SET filCGCCompleto = '12345678000190', filCodAtivEcon = '4711302', filEndRua = 'AVENIDA PAULISTA', filEndNumero = '1000',

@@ -355,9 +355,7 @@ Friend Class f77HistPerDescPJur
                         txeDataIniPA.Text = Format6(.DataIniPA, "dd/mm/yyyy", 0, 0)
                         txeDataFimPA.Text = Format6(.DataFimPA, "dd/mm/yyyy", 0, 0)
                         txNroPeriodo.Text = .NroPeriodo
-                        ' This is the plain DateDiff between the rest dates, with no +1, while
-                        ' save expects the inclusive count.
-                        txNroDias.Text = DateDiff6("d", .DataIniPDesc, .DataFimPDesc)
+                        txNroDias.Text = DateDiff6("d", .DataIniPDesc, .DataFimPDesc) + 1
                         txDiasSaldo.Text = .Saldo
                         txeDataIniPDesc.Text = Format6(.DataIniPDesc, "dd/mm/yyyy", 0, 0)
                         txeDataFimPDesc.Text = Format6(.DataFimPDesc, "dd/mm/yyyy", 0, 0)

@@ -164,13 +164,21 @@ Public Class HistoricosTests
 
     <Fact>
     Public Sub DescansoPJ_IncluiEExcluiUmDescanso()
-        Const Onde = "HIST_PER_DESC_PJUR WHERE hdJCodPessoa = 2 AND hdJDataIniPA = '2023-01-02' AND hdJNroPeriodo = 2"
-        ' The legal person 2: its period 2023-2024 had 15 days left; a second rest of 5 days.
+        Const Onde = "HIST_PER_DESC_PJUR WHERE hdJCodPessoa = 2 AND hdJDataIniPA = '2022-01-02' AND hdJNroPeriodo = 2"
+        ' The legal person 2: its period 2023-2024 had 15 days left; a rest of 5 days in the year before, saved again
+        ' with only its observation changed (the last period's balance, less its days, is its own).
+        Dim tela As f77HistPerDescPJur = Nothing
         IncluiEExclui(Of f77HistPerDescPJur)(Function(m) m.mnuRLegHst_012, 2,
             Sub(t)
-                t.txeDataIniPDesc.Text = "01/03/2024" : t.txeDataFimPDesc.Text = "05/03/2024"
+                tela = t : t.txeDataIniPA.Text = "02/01/2022" : t.txeDataFimPA.Text = "01/01/2023"
+                t.txeDataIniPDesc.Text = "01/03/2022" : t.txeDataFimPDesc.Text = "05/03/2022"
             End Sub,
-            Sub() Assert.Equal(1, Conta(Onde & " AND hdJDataIniPDesc = '2024-03-01' AND hdJDataFimPDesc = '2024-03-05' AND hdJSaldo = 10 AND hdJCodLotacao = '01'")), 2, "2", "Confirmação", "CST0203")
+            Sub()
+                Assert.Equal(1, Conta(Onde & " AND hdJDataIniPDesc = '2022-03-01' AND hdJDataFimPDesc = '2022-03-05' AND hdJSaldo = 10 AND hdJCodLotacao = '01'"))
+                ClicaLinha(tela.grCot, 2, "2") : Aperta(tela.CRTBAR1, "EDITA")
+                tela.txObservacao.Text = "REVISTO" : Aperta(tela.CRTBAR1, "SALVA")
+                Assert.Equal(1, Conta(Onde & " AND hdJObservacao1 = 'REVISTO' AND hdJSaldo = 10"))
+            End Sub, 2, "2", "Confirmação", "CST0203")
         Assert.Equal(0, Conta(Onde))
     End Sub
 
