@@ -241,6 +241,14 @@ INSERT INTO CAMPO_USUARIO (cusCodPessoa, cusUsuNroSeql, cusString, cusValorDbl) 
 -- GPS 1 of company 001, which persons 1 and 4 pay through.
 INSERT INTO GPRS (grpCodEmpresa, grpCodGRPS, grpDenominacao, grpHabilitado) VALUES ('001', '1', 'GPS PADRAO', 0);
 UPDATE PESSOA_FUNC SET pfuCodGRPS = 1 WHERE pfuCodPessoa IN (1, 4);
+-- Exportação Colaborador/Dependentes and Relação de Colaboradores filters: person 1 holds the first code of each (cost centre through lotação 01).
+INSERT INTO BANCO_AGENCIA (bcoCodBancoAgencia, bcoNomeBanco, bcoTipoBancoAgencia, bcoHabilitado) VALUES ('00100001', 'BANCO DO BRASIL', 1, 0), ('10400001', 'CAIXA ECONOMICA FEDERAL', 1, 0);
+INSERT INTO CENTRO_CUSTO (ccuCodEmpresa, ccuCodCentroCusto, ccuDenominacao, ccuHabilitado) VALUES ('001', '0101', 'ADMINISTRATIVO', 0), ('001', '0102', 'INDUSTRIAL', 0);
+INSERT INTO MAPA_CUSTO (mapCodEmpresa, mapCodlotacao, mapCodCentroCusto) VALUES ('001', '01', '0101');
+INSERT INTO CODRECEB (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'CREDITO EM CONTA'), ('2', 'DINHEIRO');
+INSERT INTO MAOOBRA (cadCodDetAssunto, cadDenominacao) VALUES ('01', 'DIRETA'), ('02', 'INDIRETA');
+INSERT INTO PROJETO_TIME (CodTime, Denominacao, Habilitado) VALUES ('T01', 'TIME DE IMPLANTACAO', '0'), ('T02', 'TIME DE SUPORTE', '0');
+UPDATE PESSOA_FUNC SET pfuCodBancoPgto = '00100001', pfuCodRecebimento = '1', pfuCodMaoObra = '01', pfuCodTime = 'T01' WHERE pfuCodPessoa = 1;
 -- Relatórios ▸ Exportação ▸ Dependentes (f77ExpDependentes): person 1's daughter, a dependant for income tax and family allowance.
 INSERT INTO TIPBENEF (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'DEPENDENTE');
 INSERT INTO ESTCIVIL (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'SOLTEIRO(A)'), ('2', 'CASADO(A)');
