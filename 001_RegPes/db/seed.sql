@@ -212,6 +212,10 @@ VALUES (1, 202503, '1', '0', '2025-03-01', '1', 500, 100), (1, 202503, '1', '0',
 -- Históricos ▸ Convocações Trabalho Intermitente (f77HistoricoConvTrabInterm).
 INSERT INTO RGL_HIST_CONV_INTERM (CodPessoa, CodConv, DataInicio, DataFinal, DtPrevPgto, CodHorContrat, DscJornada1, LocTrabIndLocal, LocTrabDscLograd, LocTrabNrLograd, LocTrabCidade, LocTrabUF, Habilitado, CodEmpresa, NroFilial, NroMatrExterno, NroRegistro)
 VALUES (1, 'CONV001', '2025-04-01', '2025-04-05', '2025-05-05', '01', '08:00 AS 17:00', 1, 'RUA DAS FLORES', '100', 'SAO PAULO', 'SP', 1, '001', 1, 1, 1);
+-- Movimentação Coletiva, Alteração da Data de Admissão, Reajuste de Campos de Extensão and Convocação Intermitente's pick lists.
+INSERT INTO TIPCONTR (cadCodDetAssunto, cadDenominacao) VALUES ('01', 'PRAZO INDETERMINADO'), ('02', 'PRAZO DETERMINADO');
+INSERT INTO TIPOSAL (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'MENSALISTA'), ('2', 'HORISTA');
+INSERT INTO TPLOGRAD (cadCodDetAssunto, cadDenominacao) VALUES ('01', 'RUA'), ('02', 'AVENIDA');
 -- Históricos ▸ Multiambientes de Trabalho (f77HistoricoMultAmbTrab).
 INSERT INTO HIST_MULT_AMB_TRAB (CodEmpresa, NroFilial, CodPessoa, CodLotacao, CodCargo, CodAmbiente, CodGPS, HistDtInicio, HistDtFim)
 VALUES ('001', 1, 1, '01', '', '', 0, '2024-01-01', '2024-12-31');
