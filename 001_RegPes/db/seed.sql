@@ -216,6 +216,8 @@ VALUES (1, 'CONV001', '2025-04-01', '2025-04-05', '2025-05-05', '01', '08:00 AS 
 INSERT INTO TIPCONTR (cadCodDetAssunto, cadDenominacao) VALUES ('01', 'PRAZO INDETERMINADO'), ('02', 'PRAZO DETERMINADO');
 INSERT INTO TIPOSAL (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'MENSALISTA'), ('2', 'HORISTA');
 INSERT INTO TPLOGRAD (cadCodDetAssunto, cadDenominacao) VALUES ('01', 'RUA'), ('02', 'AVENIDA');
+-- Person 1 carries the first contract and salary type, which Movimentação Coletiva and Reajuste de Campos de Extensão filter on.
+UPDATE PESSOA_FUNC SET pfuTipoContrato = '01', pfuTipoSalario = '1' WHERE pfuCodPessoa = 1;
 -- Históricos ▸ Multiambientes de Trabalho (f77HistoricoMultAmbTrab).
 INSERT INTO HIST_MULT_AMB_TRAB (CodEmpresa, NroFilial, CodPessoa, CodLotacao, CodCargo, CodAmbiente, CodGPS, HistDtInicio, HistDtFim)
 VALUES ('001', 1, 1, '01', '', '', 0, '2024-01-01', '2024-12-31');
