@@ -226,8 +226,6 @@ VALUES (1, 'CONV001', '2025-04-01', '2025-04-05', '2025-05-05', '01', '08:00 AS 
 INSERT INTO TIPCONTR (cadCodDetAssunto, cadDenominacao) VALUES ('01', 'PRAZO INDETERMINADO'), ('02', 'PRAZO DETERMINADO');
 INSERT INTO TIPOSAL (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'MENSALISTA'), ('2', 'HORISTA');
 INSERT INTO TPLOGRAD (cadCodDetAssunto, cadDenominacao) VALUES ('01', 'RUA'), ('02', 'AVENIDA');
--- Person 1 carries the first contract and salary type, which Movimentação Coletiva and Reajuste de Campos de Extensão filter on.
-UPDATE PESSOA_FUNC SET pfuTipoContrato = '01', pfuTipoSalario = '1' WHERE pfuCodPessoa = 1;
 -- Históricos ▸ Multiambientes de Trabalho (f77HistoricoMultAmbTrab).
 INSERT INTO HIST_MULT_AMB_TRAB (CodEmpresa, NroFilial, CodPessoa, CodLotacao, CodCargo, CodAmbiente, CodGPS, HistDtInicio, HistDtFim)
 VALUES ('001', 1, 1, '01', '', '', 0, '2024-01-01', '2024-12-31');
@@ -257,14 +255,16 @@ INSERT INTO CAMPO_USUARIO (cusCodPessoa, cusUsuNroSeql, cusString, cusValorDbl) 
 -- GPS 1 of company 001, which persons 1 and 4 pay through.
 INSERT INTO GPRS (grpCodEmpresa, grpCodGRPS, grpDenominacao, grpHabilitado) VALUES ('001', '1', 'GPS PADRAO', 0);
 UPDATE PESSOA_FUNC SET pfuCodGRPS = 1 WHERE pfuCodPessoa IN (1, 4);
--- Exportação Colaborador/Dependentes and Relação de Colaboradores filters: person 1 holds the first code of each (cost centre through lotação 01).
+-- Exportação Colaborador/Dependentes, Relação de Colaboradores, Movimentação Coletiva and Reajuste de Campos de Extensão filters:
+-- person 1 holds the first code of each (cost centre through lotação 01).
 INSERT INTO BANCO_AGENCIA (bcoCodBancoAgencia, bcoNomeBanco, bcoTipoBancoAgencia, bcoHabilitado) VALUES ('00100001', 'BANCO DO BRASIL', 1, 0), ('10400001', 'CAIXA ECONOMICA FEDERAL', 1, 0);
 INSERT INTO CENTRO_CUSTO (ccuCodEmpresa, ccuCodCentroCusto, ccuDenominacao, ccuHabilitado) VALUES ('001', '0101', 'ADMINISTRATIVO', 0), ('001', '0102', 'INDUSTRIAL', 0);
 INSERT INTO MAPA_CUSTO (mapCodEmpresa, mapCodlotacao, mapCodCentroCusto) VALUES ('001', '01', '0101');
 INSERT INTO CODRECEB (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'CREDITO EM CONTA'), ('2', 'DINHEIRO');
 INSERT INTO MAOOBRA (cadCodDetAssunto, cadDenominacao) VALUES ('01', 'DIRETA'), ('02', 'INDIRETA');
 INSERT INTO PROJETO_TIME (CodTime, Denominacao, Habilitado) VALUES ('T01', 'TIME DE IMPLANTACAO', '0'), ('T02', 'TIME DE SUPORTE', '0');
-UPDATE PESSOA_FUNC SET pfuCodBancoPgto = '00100001', pfuCodRecebimento = '1', pfuCodMaoObra = '01', pfuCodTime = 'T01' WHERE pfuCodPessoa = 1;
+UPDATE PESSOA_FUNC SET pfuCodBancoPgto = '00100001', pfuCodRecebimento = '1', pfuCodMaoObra = '01', pfuCodTime = 'T01',
+  pfuTipoContrato = '01', pfuTipoSalario = '1' WHERE pfuCodPessoa = 1;
 -- Relatórios ▸ Exportação ▸ Dependentes (f77ExpDependentes): person 1's daughter, a dependant for income tax and family allowance.
 INSERT INTO TIPBENEF (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'DEPENDENTE');
 INSERT INTO ESTCIVIL (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'SOLTEIRO(A)'), ('2', 'CASADO(A)');

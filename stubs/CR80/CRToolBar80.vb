@@ -106,7 +106,7 @@ Namespace CRToolBar80
 
         ''' <summary>A bare 4 (Programação Individual opening a programmed trip) runs Editar whatever its state, as Cancelar does.</summary>
         Public Sub CR_ClicaBotao(ByVal pIndice As Object)
-            If Not TypeOf pIndice Is [Enum] AndAlso pIndice = 4 Then Clica(1) Else CR_ClicaBotao(Posicao(pIndice))
+            If Not TypeOf pIndice Is [Enum] AndAlso pIndice = 4 Then Clica(crEnumTBBotoes.crTBEdita - 1) Else CR_ClicaBotao(Posicao(pIndice))
         End Sub
 
         ''' <summary>True when the button is shown and enabled.</summary>

@@ -166,7 +166,7 @@ Public Class HistoricosTests
     Public Sub DescansoPJ_IncluiEExcluiUmDescanso()
         Const Onde = "HIST_PER_DESC_PJUR WHERE hdJCodPessoa = 2 AND hdJDataIniPA = '2022-01-02' AND hdJNroPeriodo = 2"
         ' The legal person 2: its period 2023-2024 had 15 days left; a rest of 5 days in the year before, saved again
-        ' with only its observation changed (the last period's balance, less its days, is its own).
+        ' with only its observation changed (Salvar wants the newest period's balance less its days: 15 - 5 = 10, its own).
         Dim tela As f77HistPerDescPJur = Nothing
         IncluiEExclui(Of f77HistPerDescPJur)(Function(m) m.mnuRLegHst_012, 2,
             Sub(t)
