@@ -48,7 +48,9 @@ INSERT INTO MASCARA_EDICAO (mscNroMascara, mscCodEmpresa, mscMascara, mscFormato
   (14, 'global', '###.#####.##-#', '@@@.@@@@@.@@-@');
 
 -- One collaborator (person 1, registration 1 of company 001, branch 1), shared by the screens that show a person's records.
-INSERT INTO TIPO_PESSOA (tppCodTipoPessoa, tppDenominacao, tppTipoFisJur, tppPesFisCad, tppHabilitado, tppCodAgrupMatr) VALUES ('01', 'EMPREGADO', 1, 1, 0, '01');
+INSERT INTO TIPO_PESSOA (tppCodTipoPessoa, tppDenominacao, tppTipoFisJur, tppPesFisCad, tppHabilitado, tppCodAgrupMatr,
+  tppESTipoCategoria, tppESTipoVinculo, tppESTpRegimeTrab, tppESTpRegimePrev, tppESNatAtividade, tppESParticipaESocial)
+VALUES ('01', 'EMPREGADO', 1, 1, 0, '01', 1, 1, 1, 1, 1, 1);
 INSERT INTO PESSOA_PESS (pesCodPessoa, pesCandidato, pesNomeExtenso, pesNomeReduzido, pesNroFilial, pesMatrExterna, pesTipoPessoa,
   pesEndRua, pesEndNumero, pesEndBairro, pesEndCidade, pesEndEstado, pesEndCEP)
 VALUES (1, 0, 'JOSE DA SILVA', 'JOSE', 1, 1, '01', 'RUA DAS PALMEIRAS', '25', 'CENTRO', 'SAO PAULO', 'SP', '01001000');
@@ -72,7 +74,7 @@ VALUES ('3', 'FILHO(A) ATE 21 ANOS', 1, 21, 1, 14, '', '3', '03', '3');
 INSERT INTO TPDPESOC (cadCodDetAssunto, cadDenominacao) VALUES ('03', 'FILHO(A) OU ENTEADO(A)');
 -- Cadastros ▸ Tipos de Movimentação (fTpMovim).
 INSERT INTO TIPO_MOVIMENTACAO (tpmCodTipMovim, tpmDenominacao, tpmFichaRegistro, tpmCodFGTS, tpmCodRAIS, tpmCodCAGED, tpmCodESocial, tpmReserva)
-VALUES ('01', 'TRANSFERENCIA DE SETOR', 1, '', '', '', '', '');
+VALUES ('01', 'TRANSFERENCIA DE SETOR', 1, '', '', '', '', ''), ('02', 'ENTRADA POR TRANSFERENCIA', 1, '', '', '', '', '');
 INSERT INTO MOVREMAG (cadCodDetAssunto, cadDenominacao) VALUES ('N1', 'TRANSFERENCIA PARA OUTRO ESTABELECIMENTO DA MESMA EMPRESA');
 INSERT INTO MOVRAIS (cadCodDetAssunto, cadDenominacao) VALUES ('30', 'TRANSFERENCIA ENTRE ESTABELECIMENTOS COM ONUS');
 INSERT INTO MOVCAGED (cadCodDetAssunto, cadDenominacao) VALUES ('70', 'TRANSFERENCIA DE ENTRADA');
@@ -230,7 +232,9 @@ INSERT INTO TPLOGRAD (cadCodDetAssunto, cadDenominacao) VALUES ('01', 'RUA'), ('
 INSERT INTO HIST_MULT_AMB_TRAB (CodEmpresa, NroFilial, CodPessoa, CodLotacao, CodCargo, CodAmbiente, CodGPS, HistDtInicio, HistDtFim)
 VALUES ('001', 1, 1, '01', '', '', 0, '2024-01-01', '2024-12-31');
 -- Históricos ▸ Descanso Pessoa Jurídica (f77HistPerDescPJur): person 2 is a legal person (registration 2) with one rest period.
-INSERT INTO TIPO_PESSOA (tppCodTipoPessoa, tppDenominacao, tppTipoFisJur, tppPesFisCad, tppHabilitado, tppCodAgrupMatr) VALUES ('02', 'PRESTADOR PJ', 2, 1, 0, '01');
+INSERT INTO TIPO_PESSOA (tppCodTipoPessoa, tppDenominacao, tppTipoFisJur, tppPesFisCad, tppHabilitado, tppCodAgrupMatr,
+  tppESTipoCategoria, tppESTipoVinculo, tppESTpRegimeTrab, tppESTpRegimePrev, tppESNatAtividade, tppESParticipaESocial)
+VALUES ('02', 'PRESTADOR PJ', 2, 1, 0, '01', 10, 9, 9, 9, 1, 0);
 INSERT INTO PESSOA_PESS (pesCodPessoa, pesCandidato, pesNomeExtenso, pesNomeReduzido, pesNroFilial, pesMatrExterna, pesTipoPessoa)
 VALUES (2, 0, 'CONSULTORIA SILVA LTDA', 'CONSULTORIA', 1, 2, '02');
 INSERT INTO MATRICULA_EXTERNA (mteCodPessoa, mteCandidato, mteCodAgrupMatr, mteCodEmpresa, mteNomeExtenso, mteNroFilial, mteNroFilialChave, mteNroMatrExterno, mteUltSituacao)
