@@ -35,7 +35,7 @@ Partial Class f77BaixadaRelatorio
 
         If TxMes.Text <> "" Then
             ' An empty month means no month filter. Otherwise it must be 1 to 12.
-            If Val(TxMes.Text) < 1 Or Val(TxMes.Text) > 12 Then
+            If (optRel(4).Value = True AndAlso Not VBLibrary.VB6Methods.IsNumeric6(TxMes.Text)) OrElse Val(TxMes.Text) < 1 Or Val(TxMes.Text) > 12 Then
                 erro = oErr.CR_Msg(21, 64, "Crítica")
                 TxMes.SetFocus()
 
@@ -193,6 +193,7 @@ Partial Class f77BaixadaRelatorio
         'FROM e WHERE fixos
         sSQL = sSQL & sRelFROM
 
+        myRel.Close()
         myRel = HSIS.BDConexao.Execute(sSQL, , 0)
 
         'Filtro Padrão para os Arquivos
@@ -418,10 +419,9 @@ Partial Class f77BaixadaRelatorio
                         'Relatório de Detalhe
                         sValor = ""
                         If Trim(TxMes.Text) <> "" Then
-                            ' The earlier month check uses Val, which reads only a leading number,
-                            ' so text such as "3x" passes there and is rejected here. This check
-                            ' runs on the first row, after the file is already open and the header
-                            ' written.
+                            ' The earlier month check already rejects text such as "3x" for this
+                            ' report, before the file is opened. This check runs on the first
+                            ' row, after the file is already open and the header written.
                             If Not VBLibrary.VB6Methods.IsNumeric6(TxMes.Text) Then
                                 VBLibrary.VB6Methods.MsgBox6("Mês inválido!", MsgBoxStyle.Critical, "Crítica")
                                 TxMes.SetFocus()
