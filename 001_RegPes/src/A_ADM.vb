@@ -635,6 +635,7 @@ Module A_ADM
         Dim oSis As New CRSegMgr80.RecursoSistema
         Dim Ind As Short
         Dim iFlPonto As Short = 0
+        Dim RecHist As Short
         ' The handler turns every error into a resume at the next statement. There is no path that
         ' reports a failure to the caller.
         On Error GoTo L261
@@ -912,8 +913,8 @@ Module A_ADM
         Rec1 = 0
         For Ind = 0 To 63 'não incluirrecursos com origem Histórico geral
             ' Order matters here. Rec1 is reset by each group parent: CADASTRO (0), REGLEGAL (13),
-            ' MANUT (25) and RELAT (31). Rec2 is reset by HISTORICO (16) and CTRLBAIXA (52). Every
-            ' child reads the flag as the most recent parent left it, so moving an entry in A_Rec
+            ' MANUT (25) and RELAT (31). Rec2 is reset by HISTORICO (16) and CTRLBAIXA (52). Most
+            ' children read the flag as the most recent parent left it, so moving an entry in A_Rec
             ' changes which parent gates it.
             Select Case A_Rec(Ind).CodRecurso
                 Case "CADASTRO"
@@ -966,6 +967,7 @@ Module A_ADM
                     'Liberada: Seleciona Grade do Cadastro quando criado. Quando negado, seleciona Grade de Admissao
                     If CR77Lib.CR_f76ChecaUsrPriv(A_Rec(Ind).Privilegio, CRSegMgr80.crEnumPrivilegios.crACESSO_NEGADO, 1) Then
                         CR77LibView.FMDI.mnuCadOpc_000.Enabled = True
+                        CType(CR77LibView.FMDI, VBLibrary.VB6Form).Controls6("Toolbar").Buttons("COLAB").Enabled = True
                         I_fAprovAdm = True
                     End If
                 Case "EXTCAD"
@@ -1057,21 +1059,21 @@ Module A_ADM
                         End If
                     End If
 
-                ' ALOJAMENTO sits at index 51, so Rec1 here comes from RELAT (31), not from
-                ' CADASTRO.
+                ' ALOJAMENTO sits at index 51, after RELAT (31), so it tests the CADASTRO
+                ' privilege directly instead of Rec1.
                 Case "ALOJAMENTO"
-                    If Rec1 = 0 Then
+                    If CR77Lib.CR_f76ChecaUsrPriv(A_Rec(0).Privilegio, CRSegMgr80.crEnumPrivilegios.crACESSO_NEGADO, 1) Then
                         A_Priv.Alojamento = A_Rec(Ind).Privilegio
                         If Not CR77Lib.CR_f76ChecaUsrPriv(A_Priv.Alojamento, CRSegMgr80.crEnumPrivilegios.crACESSO_NEGADO, 1) Then
                             CR77LibView.FMDI.mnuCadOpc_016.Enabled = False
                         End If
                     End If
 
-                ' CTRLBAIXA is at index 52, so the Rec1 it tests comes from RELAT (31). Its result
-                ' in Rec2 then gates BXDBAIXADA through BXDRELAT (53 to 57) and everything after
-                ' it that reads Rec2.
+                ' CTRLBAIXA is at index 52, after RELAT (31), so it tests the CADASTRO privilege
+                ' directly instead of Rec1. Its result in Rec2 then gates BXDBAIXADA through
+                ' BXDRELAT (53 to 57).
                 Case "CTRLBAIXA"
-                    If Rec1 = 0 Then
+                    If CR77Lib.CR_f76ChecaUsrPriv(A_Rec(0).Privilegio, CRSegMgr80.crEnumPrivilegios.crACESSO_NEGADO, 1) Then
                         If Not CR77Lib.CR_f76ChecaUsrPriv(A_Rec(Ind).Privilegio, CRSegMgr80.crEnumPrivilegios.crACESSO_NEGADO, 1) Then
                             CR77LibView.FMDI.mnuCadOpc_018.Enabled = False
                             Rec2 = 1
@@ -1163,6 +1165,7 @@ Module A_ADM
                     Else
                         Rec2 = 1
                     End If
+                    RecHist = Rec2
 
                 Case "HMOVIM"
                     If Rec2 = 0 Then
@@ -1188,11 +1191,11 @@ Module A_ADM
                         End If
                     End If
 
-                ' Rec2 here is the value left by CTRLBAIXA at index 52. That is the last Rec2
-                ' writer before index 60, not HISTORICO at 16. The same holds for HCTSIND,
+                ' RecHist here is the value left by HISTORICO at 16, since CTRLBAIXA at index 52
+                ' overwrites Rec2 before index 60. The same holds for HCTSIND,
                 ' HCTRAINT and HMLTAMBTR below.
                 Case "HLICPREMIO"
-                    If Rec2 = 0 Then
+                    If RecHist = 0 Then
                         A_Priv.HistLicPremio = A_Rec(Ind).Privilegio
                         If Not CR77Lib.CR_f76ChecaUsrPriv(A_Priv.HistLicPremio, CRSegMgr80.crEnumPrivilegios.crACESSO_NEGADO, 1) Then
                             CR77LibView.FMDI.mnuRLegHst_008.Enabled = False
@@ -1224,7 +1227,7 @@ Module A_ADM
                     End If
 
                 Case "HCTSIND"
-                    If Rec2 = 0 Then
+                    If RecHist = 0 Then
                         A_Priv.HistCtSind = A_Rec(Ind).Privilegio
                         If Not CR77Lib.CR_f76ChecaUsrPriv(A_Priv.HistCtSind, CRSegMgr80.crEnumPrivilegios.crACESSO_NEGADO, 1) Then
                             CR77LibView.FMDI.mnuRLegHst_009.Enabled = False
@@ -1232,7 +1235,7 @@ Module A_ADM
                     End If
 
                 Case "HCTRAINT"
-                    If Rec2 = 0 Then
+                    If RecHist = 0 Then
                         A_Priv.HistCTraInt = A_Rec(Ind).Privilegio
                         If Not CR77Lib.CR_f76ChecaUsrPriv(A_Priv.HistCTraInt, CRSegMgr80.crEnumPrivilegios.crACESSO_NEGADO, 1) Then
                             CType(CR77LibView.FMDI, VBLibrary.VB6Form).Controls6("mnuRLegHst", 10).Enabled = False
@@ -1240,7 +1243,7 @@ Module A_ADM
                     End If
 
                 Case "HMLTAMBTR"
-                    If Rec2 = 0 Then
+                    If RecHist = 0 Then
                         A_Priv.HistMAT = A_Rec(Ind).Privilegio
                         If Not CR77Lib.CR_f76ChecaUsrPriv(A_Priv.HistMAT, CRSegMgr80.crEnumPrivilegios.crACESSO_NEGADO, 1) Then
                             CType(CR77LibView.FMDI, VBLibrary.VB6Form).Controls6("mnuRLegHst", 11).Enabled = False
@@ -1461,11 +1464,12 @@ Module A_ADM
                             CR77LibView.FMDI.mnuRelOpc_020.Enabled = False
                         End If
                     End If
-                ' Index 58 comes after RELAT (31), so Rec1 here is the RELAT result. I_PrivAbaResc
+                ' Index 58 comes after RELAT (31), so the gate tests the CADASTRO privilege instead
+                ' of Rec1. I_PrivAbaResc
                 ' is stored before the gate, so it is set even when the flag below ends up False.
                 Case "ABARESC"
                     I_PrivAbaResc = A_Rec(Ind).Privilegio
-                    If Rec1 = 0 Then
+                    If CR77Lib.CR_f76ChecaUsrPriv(A_Rec(0).Privilegio, CRSegMgr80.crEnumPrivilegios.crACESSO_NEGADO, 1) Then
                         I_fAprovResc = True
                         If Not CR77Lib.CR_f76ChecaUsrPriv(A_Rec(Ind).Privilegio, CRSegMgr80.crEnumPrivilegios.crACESSO_NEGADO, 1) Then
                             I_fAprovResc = False
