@@ -163,12 +163,10 @@ Partial Module B_Filtros
                         End If
                     Next iPos
 
-                    ' sCampo is reused as the bound of this loop. From here on it holds
-                    ' optInterv.Count - 1, not the optRelat choice found above. sIntervalo ends as
+                    ' sCampo keeps the optRelat choice found above. sIntervalo ends as
                     ' the chosen optInterv index, or keeps optRelat.Count - 1 when no optInterv
                     ' option is set.
-                    sCampo = pFrm.optInterv.Count - 1
-                    For iPos = 0 To sCampo
+                    For iPos = 0 To pFrm.optInterv.Count - 1
                         If pFrm.optInterv(iPos).value = True Then
                             sIntervalo = iPos
                             Exit For
@@ -182,9 +180,9 @@ Partial Module B_Filtros
                         Case 0
                             'BAIXADA COM DIREITO DE PARTICIPAÇÃO (LISTA GERAL OU AUTORIZADAS)
                             'PRESTAÇÃO DE CONTAS
-                            If sRelatorio <> 2 Then
-                                If sRelatorio = 0 Or sRelatorio = 1 Then
-                                    sFiltro = sFiltro & " AND BXD_BAIXADA_DET.Status = " & sRelatorio & " "
+                            If sCampo <> 2 Then
+                                If sCampo = 0 Or sCampo = 1 Then
+                                    sFiltro = sFiltro & " AND BXD_BAIXADA_DET.Status = " & sCampo & " "
                                 End If
                             End If
                             'ESTATISCAS DE CONCESSÕES
@@ -194,9 +192,9 @@ Partial Module B_Filtros
                                 Case 2, 0
                                     If oModObj.GetTextBoxValue(pFrm.mskDataIni) <> "" And oModObj.GetTextBoxValue(pFrm.mskDataFim) <> "" Then
                                         If (VB6Methods.IsDate6(pFrm.mskDataIni.FormattedText) And VB6Methods.IsDate6(pFrm.mskDataFim.FormattedText)) Then
-                                            ' Here the start must be strictly before the end, so
-                                            ' equal dates add no clause.
-                                            If (VB6Methods.Format6(pFrm.mskDataIni.FormattedText, "yyyymmdd", 0, 0) < VB6Methods.Format6(pFrm.mskDataFim.FormattedText, "yyyymmdd", 0, 0)) Then
+                                            ' Here the start must not be after the end, so
+                                            ' equal dates select that single day.
+                                            If (VB6Methods.Format6(pFrm.mskDataIni.FormattedText, "yyyymmdd", 0, 0) <= VB6Methods.Format6(pFrm.mskDataFim.FormattedText, "yyyymmdd", 0, 0)) Then
                                                 Select Case sIntervalo
                                                     Case 0
                                                         sCampoData = "BXD_BAIXADA_DET.DtCadastro"
