@@ -20,6 +20,7 @@ Partial Module B_Filtros
 10010: 		oParam = New oParamCalculo
 10015: 		Dim rs As ADODB.Recordset
 10020: 		Dim celOrigem, celEmp, i, j As Short
+		Dim lRetErro As Short
 10025: 		Dim habilitado As Boolean
 10030: 		Dim LotacionalEmpresas, CargoEmpresas, Empresas, strEmp, lJoins, qry As String
 10035: 		LotacionalEmpresas = ""
@@ -86,6 +87,7 @@ Partial Module B_Filtros
 					
 10245: 					qry = qry & " ORDER BY F.filCodEmpresa, F.filNroFilial ASC"
 					
+					If Not rs Is Nothing Then rs.Close() : rs = Nothing
 10250: 					rs = HSIS.BDConexao.Execute(qry)
 					
 10255: 					Do While Not rs.EOF
@@ -437,7 +439,7 @@ Partial Module B_Filtros
 11625: 				Else
 11630: 					For celOrigem = 1 To VB6ArrayMethods.UBound6(pFiltros, 1)
 11635: 						If pFiltros(celOrigem).Dados = 1 Then
-11640: 							i = celOrigem
+11640: 							i = pFiltros(celOrigem).Ordem
 11645: 							celOrigem = 0
 11650: 							Exit For
 11655: 						End If
@@ -647,7 +649,7 @@ Partial Module B_Filtros
 12470: 					rs = HSIS.BDConexao.Execute(qry)
 					
 12475: 					Do While Not rs.EOF
-12480: 						pFrm.lstDados(j).AddItem(rs.Fields("fihCodEmpresa").Value & " - " & oLib.CR_fAjustaDireita(rs.Fields("fihNroFilial").Value, 4, "0") & " - " & oLib.CR_fAjustaDireita(rs.Fields("fihNroMatrExterno").Value, 10, "0") & " - " & Left(Trim(rs.Fields("fihNomeExtenso").Value) & Space(38), 38) & " - " & Right(VB6Methods.String6(2, "0") & If(Trim(rs.Fields("mteUltSituacao").Value) = "", "1", Trim(rs.Fields("mteUltSituacao").Value)), 2))
+12480: 						pFrm.lstDados(j).AddItem(rs.Fields("fihCodEmpresa").Value & " - " & oLib.CR_fAjustaDireita(rs.Fields("fihNroFilial").Value, 4, "0") & " - " & oLib.CR_fAjustaDireita(rs.Fields("fihNroMatrExterno").Value, 10, "0") & " - " & Left(Trim(rs.Fields("fihNomeExtenso").Value) & Space(38), 38) & " - " & Right(VB6Methods.String6(2, "0") & If(Trim("" & rs.Fields("mteUltSituacao").Value) = "", "1", Trim("" & rs.Fields("mteUltSituacao").Value)), 2))
 12485: 						pFrm.lstDados(j).ItemData(pFrm.lstDados(j).NewIndex) = rs.Fields("fihCodPessoa").Value
 12490: 						pFrm.lstDados(j).Selected(pFrm.lstDados(j).NewIndex) = True
 12495: 						rs.MoveNext()
@@ -868,11 +870,11 @@ sCarregaDados_Exit:
 ' The numeric labels on each statement are what Erl reports, so the message sent to CR_TrataErros
 ' can point at the failing statement. Removing or renumbering them makes that text useless. A
 ' return of 5 resumes at the next statement, and any other value goes to the cleanup. The result
-' goes into j, so after a resumed error j no longer holds the target list index.
+' goes into lRetErro, so after a resumed error j still holds the target list index.
 sCarregaDados_Error:
 		
-13325: 		j = oErr.CR_TrataErros(Err.Number, ErrorToString, 0, "sCarregaDados Nr.Lin.: " & CStr(Erl))
-13330: 		If j = 5 Then Resume Next
+13325: 		lRetErro = oErr.CR_TrataErros(Err.Number, ErrorToString, 0, "sCarregaDados Nr.Lin.: " & CStr(Erl))
+13330: 		If lRetErro = 5 Then Resume Next
 13335: 		Resume sCarregaDados_Exit
 13340: 		Resume 
 	End Sub
