@@ -1511,7 +1511,7 @@ Dim vTrocaOrdemReal As String
          vEstruturaCampos(vIndice).Indice = vIndice
          vEstruturaCampos(vIndice).NomeColuna = "Cód. Grau de Experiência ESocial"
          vEstruturaCampos(vIndice).CampoSql = "pfuESGrauExp"
-         vEstruturaCampos(vIndice).OrdemReal = 195
+         vEstruturaCampos(vIndice).OrdemReal = 196
 
          vIndice = 197
          ReDim Preserve vEstruturaCampos(vIndice)
@@ -2314,7 +2314,7 @@ End Function
 
 ''' <summary>
 ''' Returns "Sim" when at least one SAU_CIPA_MEMBRO row for the person has an end-of-mandate date on
-''' or before today, and "Não" otherwise. An error that is not resumed gives "".
+''' or after today, and "Não" otherwise. An error that is not resumed gives "".
 ''' </summary>
 Public Function fParticipaCipa(ByRef pCodPessoa As Integer) As String
 On Error GoTo L_Err
@@ -2331,7 +2331,7 @@ Dim vErro As Short
    vSql = vSql & "SAU_CIPA_MEMBRO.cipCodPessoa = " & CStr(pCodPessoa)
    vSql = vSql & " AND "
    ' A row whose cipDataFimMandato is Null fails this comparison in SQL and never counts.
-   vSql = vSql & "SAU_CIPA_MEMBRO.cipDataFimMandato <= " & CR77Lib.oLib.CR_fFormatData(Today, CR77LibLogin.HSIS.BDClasse)
+   vSql = vSql & "SAU_CIPA_MEMBRO.cipDataFimMandato >= " & CR77Lib.oLib.CR_fFormatData(Today, CR77LibLogin.HSIS.BDClasse)
    vSql = vSql & " ORDER BY "
    vSql = vSql & "SAU_CIPA_MEMBRO.cipDataFimMandato DESC"
 
