@@ -255,6 +255,8 @@ Module B_Importa
     ''' </summary>
     Public iaux As Integer
 
+    Private ImportCadFunFalhou As Boolean
+
     Function fBuscaCodAgrupMatr(ByVal TpPessoa As String) As String
 
         On Error GoTo L1
@@ -368,8 +370,8 @@ L1:
     ''' field untouched.
     ''' </summary>
     Function MoveDados(ByRef tabela As String, Optional ByRef pAux As Integer = 0) As Short
-        ' True stored in a Short is -1. Nothing below assigns the result again, so the function
-        ' always returns -1, even when the delimited parser reported an error.
+        ' True stored in a Short is -1. The function returns -1 unless the delimited parser
+        ' reported an error, in which case it returns 0.
         MoveDados = True
 
         Select Case tabela
@@ -380,6 +382,7 @@ L1:
                 ' therefore parsed as delimited.
                 If InStr(1, Buffer, ";", CompareMethod.Binary) > 0 Then
                     Call sImportCadFun()
+                    If ImportCadFunFalhou Then MoveDados = False
                 Else
                     ' Fixed-width layout with 1-based Mid positions: CDEMP is 1-3, FICGC 4-7,
                     ' MATRI 8-17, TPPES 18-19, NMREG 20-29 and NOMEF 30-99. The trailing comments
@@ -600,6 +603,8 @@ L1:
         ' Any runtime error while parsing, such as a missing separator, jumps to L0.
         On Error GoTo L0
 
+        ImportCadFunFalhou = False
+
 
         'Variaveis
         Dim InicioBuffer As Short
@@ -621,11 +626,6 @@ L1:
         fimBuffer = InStr(InicioBuffer + 1, Buffer, ";", CompareMethod.Binary)
         CPS_FICGC = Trim(Mid(Buffer, InicioBuffer + 1, (fimBuffer) - (InicioBuffer + 1))) '04
         InicioBuffer = InStr(InicioBuffer + 1, Buffer, ";", CompareMethod.Binary)
-
-        If Val(CPS_FICGC) = 0 Then
-            Call VB6Methods.MsgBox6("Funcionário sem filial no SPACPE" & vbLf & "Assumindo filial 0001 - Verifique!! " & vbLf & CPS_MATRI & " " & CPS_NOMEF, MsgBoxStyle.Critical, "Importação")
-            CPS_FICGC = "0001"
-        End If
 
         fimBuffer = InStr(InicioBuffer + 1, Buffer, ";", CompareMethod.Binary)
         CPS_MATRI = Trim(Mid(Buffer, InicioBuffer + 1, (fimBuffer) - (InicioBuffer + 1))) '10
@@ -650,6 +650,11 @@ L1:
         fimBuffer = InStr(InicioBuffer + 1, Buffer, ";", CompareMethod.Binary)
         CPS_NOMEF = Trim(Mid(Buffer, InicioBuffer + 1, (fimBuffer) - (InicioBuffer + 1))) '70
         InicioBuffer = InStr(InicioBuffer + 1, Buffer, ";", CompareMethod.Binary)
+
+        If Val(CPS_FICGC) = 0 Then
+            Call VB6Methods.MsgBox6("Funcionário sem filial no SPACPE" & vbLf & "Assumindo filial 0001 - Verifique!! " & vbLf & CPS_MATRI & " " & CPS_NOMEF, MsgBoxStyle.Critical, "Importação")
+            CPS_FICGC = "0001"
+        End If
 
         ' A lone advance with no read skips one column. The delimited columns follow the fixed
         ' layout's position order, and each skipped column falls where the fixed layout leaves
@@ -1238,16 +1243,17 @@ L1:
         CPS_MOTSA = Trim(Mid(Buffer, InicioBuffer + 1, (fimBuffer) - (InicioBuffer + 1)))
         InicioBuffer = InStr(InicioBuffer + 1, Buffer, ";", CompareMethod.Binary)
 
-        ' The last column is read as at most 3 characters after the final separator, and any
+        ' The last column is read as at most 17 characters after the final separator, and any
         ' semicolon in them is dropped, so the line may or may not end with ";". For example,
         ' "...;07" and "...;07;" both give "07".
-        CPS_CTIME = Replace(Trim(Mid(Buffer, InicioBuffer + 1, 3)), ";", "")
+        CPS_CTIME = Replace(Trim(Mid(Buffer, InicioBuffer + 1, 17)), ";", "")
 
         Exit Sub
 
-' There is no Resume here, so the sub ends after the message and the caller gets no signal that
-' the line failed.
+' There is no Resume here, so the sub ends after the message. The failure is recorded in
+' ImportCadFunFalhou so that MoveDados can report it.
 L0:
+        ImportCadFunFalhou = True
         ' A missing separator makes InStr return 0, so the Mid length goes negative and raises
         ' error 5. That error is reported as incomplete data on line iaux. Columns parsed before
         ' the failure already hold this line's values, and the rest keep whatever the previous
@@ -1453,9 +1459,9 @@ L0:
         fimBuffer = InStr(InicioBuffer + 1, Buffer, ";", CompareMethod.Binary)
         DEP_NOME = Trim(Mid(Buffer, InicioBuffer + 1, (fimBuffer) - (InicioBuffer + 1))) '070
         InicioBuffer = InStr(InicioBuffer + 1, Buffer, ";", CompareMethod.Binary)
-        ' Only the first 2 characters after the last separator are kept, with any semicolon
-        ' removed. A longer nationality code is cut to 2 characters.
-        DEP_NACIO = Replace(Trim(Mid(Buffer, InicioBuffer + 1, 2)), ";", "")
+        ' Only the first 3 characters after the last separator are kept, with any semicolon
+        ' removed. A longer nationality code is cut to 3 characters.
+        DEP_NACIO = Replace(Trim(Mid(Buffer, InicioBuffer + 1, 3)), ";", "")
 
         Exit Sub
 
