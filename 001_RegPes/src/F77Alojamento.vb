@@ -76,7 +76,7 @@ Friend Class F77Alojamento
             If CRMATR1.CR_oTpPessoaCadastro = 1 Then
                 OpTipo(0).Value = True
             Else
-                OpTipo(1).Value = False
+                OpTipo(1).Value = True
             End If
 
         Else
@@ -551,7 +551,7 @@ ErrorHandler:
 				.MontaSet()
 			Else
                 CRTBAR1.CR_SetBarra("1222200")
-                Exit Sub
+                GoTo AtualizaVagas
 			End If
 		End With
 		
@@ -610,6 +610,7 @@ ErrorHandler:
                 .LeProximo()
 			End While
 		End With
+AtualizaVagas:
 
         With oAloj
             .CodEmpresa = CR77LibLogin.HSIS.CodEmpresa
