@@ -448,6 +448,9 @@ L1:
                 txContato.Text = ""
                 TxEmail.Text = ""
 
+                TxCodTPAloj.Text = ""
+                TxTpAloj.Text = ""
+
                 TxVagas.Text = "0"
                 TxVagasDisp.Text = "0"
                 TxVagasOcup.Text = "0"
