@@ -252,10 +252,10 @@ L1:
                     End If
 
                     .Salva(iModoEdicao)
-                    If iModoEdicao = 0 Then
-                        oAudit.CR_Registra("Cad. Baixada/Inclui/Município: " & HSIS.CodEmpresa & "/" & TxNroFilial.Text & "/" & TxCodBenef.Text & "/" & sCodMun & " " & fBuscaMun(VBLibrary.VB6SpecialMethods.ByVal6(.CodMunicipio)) & "/" & TxValor.Text)
+                    If iModoEdicao = 1 Then
+                        oAudit.CR_Registra("Cad. Baixada/Inclui/Município: " & HSIS.CodEmpresa & "/" & TxNroFilial.Text & "/" & TxCodBenef.Text & "/" & TxCodMunicipio.Text & " " & fBuscaMun(VBLibrary.VB6SpecialMethods.ByVal6(.CodMunicipio)) & "/" & TxValor.Text)
                     Else
-                        oAudit.CR_Registra("Cad. Baixada/Edita/Município: " & HSIS.CodEmpresa & "/" & TxNroFilial.Text & "/" & TxCodBenef.Text & "/" & sCodMun & " " & fBuscaMun(VBLibrary.VB6SpecialMethods.ByVal6(.CodMunicipio)) & "/" & TxValor.Text)
+                        oAudit.CR_Registra("Cad. Baixada/Edita/Município: " & HSIS.CodEmpresa & "/" & TxNroFilial.Text & "/" & TxCodBenef.Text & "/" & TxCodMunicipio.Text & " " & fBuscaMun(VBLibrary.VB6SpecialMethods.ByVal6(.CodMunicipio)) & "/" & TxValor.Text)
                     End If
                 End With
                 sLimpaTela()
@@ -633,11 +633,12 @@ L0:
             .CodEmpresa = HSIS.CodEmpresa
             .TotalSet = False
             ' BuscaChave is called with only the company set and TotalSet False, and MontaSet then
-            ' gives the rows read by LeProximo. If nothing is found, the method returns before
-            ' touching the grid.
+            ' gives the rows read by LeProximo. If nothing is found, the grid is cleared to its
+            ' headers and the method returns.
             If .BuscaChave Then
                 .MontaSet()
             Else
+                sLimpaGrid()
                 CRTBAR1.CR_SetBarra("1222200")
                 Exit Sub
             End If
