@@ -78,9 +78,9 @@ Partial Friend Class F77CadSolicDepend
 		sMontaTela()
 		
 		If ModoSelecao = True Then
-			cbSelSituacao.ListIndex = 1 '1 = Aberta
+			cbSelSituacao.ListIndex = 0 '0 = Aberta
 		Else
-			cbSelSituacao.ListIndex = 0 '0 = Todos
+			cbSelSituacao.ListIndex = 3 '3 = Todos
 		End If
 		
 		sCarregaGrade()
@@ -154,6 +154,8 @@ Partial Friend Class F77CadSolicDepend
 		End With
 		
 		'Preenche combo com situação
+        cbSituacao.Clear()
+        cbSelSituacao.Clear()
         cbSituacao.AddItem("Aberta", -1)
         cbSituacao.AddItem("Aprovada", -1)
         cbSituacao.AddItem("Não Aprovada", -1)
@@ -229,7 +231,6 @@ Partial Friend Class F77CadSolicDepend
 			' is reloaded.
 			oSolic.Situacao = 1
 		End If
-		oCadSolic.Edita(oSolic)
 		
         VBLibrary.VB6Methods.Load6(f76CadDependEdita)
 
@@ -243,6 +244,7 @@ Partial Friend Class F77CadSolicDepend
             If Trim(CR77Lib.oModObj.CR_retNomePessoa) = "" Then
                 Exit Sub
             End If
+            oCadSolic.Edita(oSolic)
             .CR_Matricula = CR77Lib.oModObj.CR_retMatricula
             .CR_NomePessoa = CR77Lib.oModObj.CR_retNomePessoa
             .CR_NroDependente = 0
@@ -333,6 +335,7 @@ L1:
 		' Objetivo:  Carrega Grade - Requisicoes do sistema
 		'*********************************************
 		fLoading = True
+		cmdEfetiva.Enabled = False
 		
 		With grGrid
 			
