@@ -691,7 +691,7 @@ Partial Friend Class f77HistoricoConvTrabInterm
         txeEndCep.Text = ""
         txeCodMunIBGE.Text = ""
 
-        If Not IdExCampoDtPrevPgto Then
+        If IdExCampoDtPrevPgto Then
             txeDtPrevPgto.Text = ""
         End If
 
