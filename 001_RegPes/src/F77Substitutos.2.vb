@@ -191,7 +191,7 @@ Partial Friend Class F77Substitutos
 
                         .Valor = txValor.Item((1)).Text
 
-                        .DataVigenciaInicioSub = mskVigInicio.Item((0)).FormattedText
+                        .DataVigenciaInicioSub = mskVigInicio.Item((1)).FormattedText
 
                         'INCLUSÃO (CÓDIGO ABAIXO): Erro julho/2005
                         If mskVigFim.Item((1)).Text <> "" Then
@@ -441,6 +441,8 @@ TrataErro:
                 txCodAtoDesig.Text = .TextMatrix(.RowSel, 7)
                 If .TextMatrix(.RowSel, 8) <> "" Then
                     mskDtDispensa.Text = .TextMatrix(.RowSel, 8)
+                Else
+                    mskDtDispensa.Text = ""
                 End If
                 txCodAtoDisp.Text = .TextMatrix(.RowSel, 9)
 
@@ -598,6 +600,7 @@ sai:
             End If
 
         End If
+        If rs IsNot Nothing Then rs.Close()
         rs = Nothing
 
     End Function
