@@ -172,6 +172,7 @@ Partial Class F77Substitutos
                 mskVigFim(0).Text = "" & rRs.Fields("gpsDataFimFuncConf").Value
             End If
         End If
+        rRs.Close()
 
     End Sub
 
@@ -225,6 +226,7 @@ Partial Class F77Substitutos
             ' giving 1.
             pIncorp = Val(0 & rRs.Fields("gpsIncorporaFuncao").Value)
         End If
+        rRs.Close()
     End Function
 
     Private Sub txObservacao_GotFocus() Handles txObservacao.GotFocus
