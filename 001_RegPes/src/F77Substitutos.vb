@@ -168,6 +168,7 @@ Partial Friend Class F77Substitutos
                 Call sLimpaTela(0)
                 CRMATR1.CR_Reset()
                 CRTBAR1.CR_SetBarra("2222201")
+                fLoading = False
                 Exit Sub
             End If
 
@@ -256,7 +257,7 @@ Partial Friend Class F77Substitutos
         ' -1 marks no substitute selected; only the substitute panel is cleared, leaving the
         ' holder's data in place.
         lCodPessoaSubs = -1
-        frEdicao.Enabled = False
+        frEdicao.Enabled = (lCodPessoa <> -1)
 		
 		Call sLimpaTela(1)
 
