@@ -41,6 +41,10 @@ Partial Class F77SubstitutosImp
       Loop
    End Sub
    Private Sub chkDesabilitadas_Click() Handles chkDesabilitadas.Click
+      If CR77LibLogin.HSIS.UsrNivel > 0 And CR77Lib.oModObj.CR_TipoRestricao = 3 Then
+         Call sListaLotacao()
+         Exit Sub
+      End If
       oLot.CodEmpresa = CR77Lib.P_EmpLotac
       oLot.TotalSet = True
       If chkDesabilitadas.Value = 1 Then
@@ -254,7 +258,11 @@ Trata_Erro:
             If lstLotacao.SelCount > 0 And Not lstLotacao.ListCount = lstLotacao.SelCount Then
                For i = 0 To lstLotacao.ListCount - 1
                   If lstLotacao.Selected(i) Then
-                     sFiltroCodPessoa = sFiltroCodPessoa & "'" & Trim(Strings.Left(lstLotacao.List(i), 17)) & "',"
+                     If CR77LibLogin.HSIS.UsrNivel > 0 And CR77Lib.oModObj.CR_TipoRestricao = 3 Then
+                        sFiltroCodPessoa = sFiltroCodPessoa & "'" & Trim(Strings.Mid(lstLotacao.List(i), 8, 17)) & "',"
+                     Else
+                        sFiltroCodPessoa = sFiltroCodPessoa & "'" & Trim(Strings.Left(lstLotacao.List(i), 17)) & "',"
+                     End If
                   End If
                Next
                sFiltroCodPessoa = Microsoft.VisualBasic.Strings.Left(sFiltroCodPessoa, VBLibrary.VB6Methods.Len6(sFiltroCodPessoa) - 1)
@@ -338,7 +346,10 @@ Trata_Erro:
          .PermiteSelecao = True
       End With
       ' If the registration selector cannot start, the form is unloaded.
-      If Not CRLibMatric.CR_fStartMATRIC(CRMATR1) Then VBLibrary.VB6Methods.Unload6(Me)
+      If Not CRLibMatric.CR_fStartMATRIC(CRMATR1) Then
+         VBLibrary.VB6Methods.Unload6(Me)
+         Exit Sub
+      End If
       SSTab1.Tab = 0
       sListaFilial()
 
@@ -528,6 +539,10 @@ Trata_Erro:
             ' For a restricted user (type 2), the filial filter always applies. Selecting none or
             ' all uses every listed filial, which are only the permitted ones.
             If CR77LibLogin.HSIS.UsrNivel > 0 And CR77Lib.oModObj.CR_TipoRestricao = 2 Then
+               If lstFilial.ListCount = 0 Then
+                  VBLibrary.VB6Methods.MsgBox6("Nenhum colaborador selecionado", MsgBoxStyle.Information, "AVISO")
+                  Exit Sub
+               End If
                If lstFilial.SelCount > 0 And Not lstFilial.SelCount = lstFilial.ListCount Then
                   For i = 0 To lstFilial.ListCount - 1
                      If lstFilial.Selected(i) Then
@@ -560,6 +575,10 @@ Trata_Erro:
             ' For type 3, both filial and lotação are always constrained to the listed, permitted
             ' pairs. Selecting none or all uses the whole list.
             If CR77LibLogin.HSIS.UsrNivel > 0 And CR77Lib.oModObj.CR_TipoRestricao = 3 Then
+               If lstLotacao.ListCount = 0 Then
+                  VBLibrary.VB6Methods.MsgBox6("Nenhum colaborador selecionado", MsgBoxStyle.Information, "AVISO")
+                  Exit Sub
+               End If
                If lstLotacao.SelCount > 0 And Not lstLotacao.SelCount = lstLotacao.ListCount Then
                   For i = 0 To lstLotacao.ListCount - 1
                      If lstLotacao.Selected(i) Then
@@ -611,6 +630,7 @@ Trata_Erro:
          ' With no rows, a message is shown and LstColab stays empty.
          If oRs.EOF = True Then
             VBLibrary.VB6Methods.MsgBox6("Nenhum colaborador selecionado", MsgBoxStyle.Information, "AVISO")
+            oRs.Close()
             Exit Sub
          End If
          Do While oRs.EOF = False
@@ -620,6 +640,7 @@ Trata_Erro:
             LstColab.AddItem(Strings.Left(oRs.Fields("mteNroMatrExterno").Value & Strings.Space(8), 8) & " - " & Strings.Left(oRs.Fields("mteNomeExtenso").Value & Strings.Space(100), 100) & oRs.Fields("mteCodPessoa").Value)
             oRs.MoveNext()
          Loop
+         oRs.Close()
       End If
    End Sub
 End Class
