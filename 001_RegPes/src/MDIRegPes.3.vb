@@ -86,10 +86,12 @@ Partial Class MDIRegPes
                 A_ADM.A_Opcoes.TamMinSenha = Val(sParSenha)
             End If
             .CR_fGetOpcaoModulo(9, 2, sParSenha)
-            ' Only a value outside 0 to 99 (for example 150 or -1) changes SalvaUltNSenha, setting
-            ' it to 0.
+            ' A value from 0 to 99 is stored in SalvaUltNSenha; any other value (for example 150
+            ' or -1) sets it to 0.
             If Val(sParSenha) < 0 Or Val(sParSenha) > 99 Then
                 A_ADM.A_Opcoes.SalvaUltNSenha = 0
+            Else
+                A_ADM.A_Opcoes.SalvaUltNSenha = Val(sParSenha)
             End If
         End With
         Call A_sCarregaOpcoes()
