@@ -475,7 +475,7 @@ Partial Class MDIRegPes
         ltInputInfo.cbSize = VB6Methods.Len6(ltInputInfo)
         GetLastInputInfo(ltInputInfo)
         ' Idle time in whole seconds, e.g. 90,400 ms since the last input gives 90.
-        TempoInativo = CShort(FormatNumber((GetTickCount() - ltInputInfo.dwTime) / 1000, 0))
+        TempoInativo = CShort(FormatNumber(Math.Min(CDbl(Short.MaxValue), (GetTickCount() - ltInputInfo.dwTime) / 1000), 0))
 
         '-----------------------------
         'Testa modo bloqueio inatividade
