@@ -10,7 +10,7 @@ Module Pathing
         Dim sb As New System.Text.StringBuilder(512)
         Dim size As Integer = sb.Capacity
 
-        If originalPath(1) <> ":"c Then
+        If originalPath.Length < 2 OrElse originalPath(1) <> ":"c Then
             ' no drive letter
             Return originalPath
         End If
@@ -25,7 +25,7 @@ Module Pathing
         Dim error_Renamed As Integer = WNetGetConnection(originalPath.Substring(0, 2), sb, size)
         If error_Renamed = 0 Then
             Dim new_path As New System.IO.DirectoryInfo(originalPath)
-            Dim path_without_root As String = System.IO.Path.GetFullPath(originalPath).Substring(System.IO.Path.GetPathRoot(originalPath).Length)
+            Dim path_without_root As String = System.IO.Path.GetFullPath(originalPath).Substring(System.IO.Path.GetPathRoot(System.IO.Path.GetFullPath(originalPath)).Length - 1)
 
             Return sb.ToString().Trim() & path_without_root
         Else
