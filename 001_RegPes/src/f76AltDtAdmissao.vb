@@ -253,6 +253,7 @@ TrataErro:
         If dset.EOF Then
             CR77Lib.oErr.CR_Msg(289, 16, "Crítica")
             List1.Clear()
+            dset.Close()
             Exit Sub
         Else
             List1.Clear()
@@ -276,12 +277,14 @@ TrataErro:
                 dset.MoveNext()
             End While
         End If
+        dset.Close()
         'tipo de transferencia coletiva
         iTipoTransferencia = 1
         lblTipoTransferencia.Caption = "Alteração Coletiva"
         Exit Sub
 TrataErro:
         CR77Lib.oErr.CR_TrataErros(Err.Number, ErrorToString, 0, "Executa Seleção Coletiva")
+        If Not dset Is Nothing AndAlso (dset.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then dset.Close()
     End Sub
 
     Private Sub cmdInicialFiltros_Click() Handles cmdInicialFiltros.Click
@@ -423,6 +426,7 @@ trataerro:
             If CR77LibLogin.HSIS.BDClasse <> 2 Then
                 CR77LibLogin.HSIS.BDConexao.RollbackTrans()
             End If
+            iErro = 0
         End If
         Resume Sair
     End Sub
