@@ -469,7 +469,7 @@ Bye:
 		End If
 		
 		txeTpFolha.Text = PL1.Retorno1
-		txNomeFol.Text = PL1.Retorno3
+		txNomeFol.Text = PL1.Retorno2
 		Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
 		
 	End Sub
