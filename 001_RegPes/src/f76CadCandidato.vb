@@ -200,6 +200,7 @@ Trata_Saida:
 		Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
 		Exit Sub
 Trata_erro: 
+		lfLoading = False
 		Call oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical, "Exibição da Tela", Nothing)
 		Resume Trata_Saida
 	End Sub
@@ -445,7 +446,7 @@ Trata_erro:
 				NodeX.Image = 11
 				With oFases
 					
-					.CodPessoa = mCodPessoa
+					.CodPessoa = oCandProc.CodPessoa
 					.CodProcSeletivo = oCandProc.CodProcesso
 					.TotalSet = True
 					.MontaSet()
