@@ -306,7 +306,7 @@ Trata_Erro:
 
         ' Passes the range-option state as the mode flag. A False result means no employee
         ' matched.
-        If oModObj.CR_fReajCampoUsu(VB6SpecialMethods.ByVal6(cbFilial.Text), VB6SpecialMethods.ByVal6(txCargo.Text), VB6SpecialMethods.ByVal6(txTpSal.Text), strTpPessoa, sRlSind, VB6SpecialMethods.ByVal6(optFormaReaj(1).Value), HSIS.CodEmpresa, sPercent, Val(txVlAgregar.Text), CSng(Val(txCodCus.Text))) = True Then
+        If oModObj.CR_fReajCampoUsu(VB6SpecialMethods.ByVal6(cbFilial.Text), VB6SpecialMethods.ByVal6(txCargo.Text), VB6SpecialMethods.ByVal6(txTpSal.Text), strTpPessoa, sRlSind, VB6SpecialMethods.ByVal6(optFormaReaj(1).Value), HSIS.CodEmpresa, sPercent, Val(Replace(txVlAgregar.Text, ",", ".")), CSng(Val(txCodCus.Text))) = True Then
             VB6Methods.MsgBox6("Processo Concluído!", vbInformation, "Informação")
         Else
             VB6Methods.MsgBox6("Nenhum colaborador selecionado!", vbCritical, "Crítica")
@@ -406,10 +406,12 @@ Trata_Erro:
         ' table fields.
         If Index = 1 Then
             If Me.optFormaReaj(0).Value Then
-                Me.txPercent.Enabled = False
+                Me.txPercent.Enabled = True
                 Me.txPercent.Text = ""
-                Me.txVlAgregar.Enabled = False
+                Me.txVlAgregar.Enabled = True
                 Me.txVlAgregar.Text = ""
+                Me.txTbFaixa.Text = ""
+                Me.txVigencia.Text = ""
                 Me.txPercent.SetFocus()
                 Me.cmdTabFx.Enabled = False
             Else
