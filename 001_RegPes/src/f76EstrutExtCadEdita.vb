@@ -31,11 +31,11 @@ Friend Class f76EstrutExtCadEdita
         If fLoading = False Then
             If iIdEnum = 1 Then '-- Já está enumerado
                 ' The type is locked once at least one allowed value exists (iIdEnum = 1), and the
-                ' combo is put back to iTpCmpAnt.
+                ' combo is put back to iTpCmpAtual.
                 If cbTipoCampo.ListIndex <> iTpCmpAtual Then ' Não permite alterar o tipo do campo se estiver enumerado.
                     oErr.CR_Msg(737, vbCritical, "Crítica")
 
-                    cbTipoCampo.ListIndex = iTpCmpAnt
+                    cbTipoCampo.ListIndex = iTpCmpAtual
                 End If
             Else
                 ' Once loading is done, every edit sets this toolbar state. QueryUnload reads
@@ -123,6 +123,8 @@ Friend Class f76EstrutExtCadEdita
 
             End If
 
+        Else
+            frEnumeracao.Enabled = True
         End If
         If fLoading = False Then
             CRTBAR1.CR_SetBarra("00011")
@@ -143,6 +145,7 @@ Friend Class f76EstrutExtCadEdita
                 Call sCarregaEnumeracao()
             End If
         End With
+        Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
     End Sub
 
     Private Sub cmdInclui_Click() Handles cmdInclui.Click
@@ -331,7 +334,7 @@ Friend Class f76EstrutExtCadEdita
                     iTpCmpAtual = iTpCmpAnt
                     fLoading = False
                     Call sCarregaEnumeracao()
-                    ' The Click handler only disables the frame, so a ticked box is enabled here.
+                    ' A ticked box keeps the frame enabled after loading as well.
                     If chkEnumeracao.Value = 1 Then
                         frEnumeracao.Enabled = True
                     End If
