@@ -86,6 +86,8 @@ Partial Class f76FichaRegistro
     txLocalNascim.Text = ""
     txEstadoNascim.Text = ""
     opSexo(0).Value = True
+    opTpVisto(0).Value = False
+    opTpVisto(1).Value = False
     txEstadoCivil.Text = ""
     txNacionalidade.Text = ""
     txGrauInstrucao.Text = ""
@@ -166,8 +168,12 @@ Partial Class f76FichaRegistro
     VB6Methods.DoEvents6()
     Me.Refresh()
     MousePointer = MousePointerConstants.vbDefault
+    Exit Sub
 
 Erro:
+    Dim i As Short
+    MousePointer = MousePointerConstants.vbDefault
+    i = oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Operação", 0)
 
   End Sub
 
@@ -179,8 +185,11 @@ Erro:
     VB6Methods.DoEvents6()
     Me.Refresh()
     MousePointer = MousePointerConstants.vbDefault
+    Exit Sub
 
 Erro:
+    MousePointer = MousePointerConstants.vbDefault
+    Call oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Operação", 0)
 
   End Sub
 
@@ -192,8 +201,11 @@ Erro:
     VB6Methods.DoEvents6()
     Me.Refresh()
     MousePointer = MousePointerConstants.vbDefault
+    Exit Sub
 
 Erro:
+    MousePointer = MousePointerConstants.vbDefault
+    Call oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Operação", 0)
 
   End Sub
 
@@ -205,8 +217,11 @@ Erro:
     VB6Methods.DoEvents6()
     Me.Refresh()
     MousePointer = MousePointerConstants.vbDefault
+    Exit Sub
 
 Erro:
+    MousePointer = MousePointerConstants.vbDefault
+    Call oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Operação", 0)
 
   End Sub
 
@@ -218,8 +233,11 @@ Erro:
     VB6Methods.DoEvents6()
     Me.Refresh()
     MousePointer = MousePointerConstants.vbDefault
+    Exit Sub
 
 Erro:
+    MousePointer = MousePointerConstants.vbDefault
+    Call oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Operação", 0)
 
   End Sub
 
@@ -231,8 +249,11 @@ Erro:
     VB6Methods.DoEvents6()
     Me.Refresh()
     MousePointer = MousePointerConstants.vbDefault
+    Exit Sub
 
 Erro:
+    MousePointer = MousePointerConstants.vbDefault
+    Call oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Operação", 0)
 
   End Sub
 
@@ -244,8 +265,11 @@ Erro:
     VB6Methods.DoEvents6()
     Me.Refresh()
     MousePointer = MousePointerConstants.vbDefault
+    Exit Sub
 
 Erro:
+    MousePointer = MousePointerConstants.vbDefault
+    Call oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Operação", 0)
 
   End Sub
 
@@ -276,8 +300,12 @@ Erro:
     VB6Methods.DoEvents6()
     Me.Refresh()
     MousePointer = MousePointerConstants.vbDefault
+    Exit Sub
 
 Erro:
+    Dim i As Short
+    MousePointer = MousePointerConstants.vbDefault
+    i = oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Operação", 0)
 
   End Sub
 
@@ -292,8 +320,11 @@ Erro:
     VB6Methods.DoEvents6()
     Me.Refresh()
     MousePointer = MousePointerConstants.vbDefault
+    Exit Sub
 
 Erro:
+    MousePointer = MousePointerConstants.vbDefault
+    Call oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Operação", 0)
 
   End Sub
 
