@@ -50,8 +50,8 @@ Friend Class f76HistoricoDisciplinar
                     .Campo2 = "todDescricao"
                     .Campo3 = "todSuspendeAtividade"
                     .Sql = "RGL_TIPOOCORR_DISCIPLINAR"
-                    .SqlOrdAlfa = "todCodTipo"
-                    .SqlOrdCod = "todDescricao"
+                    .SqlOrdAlfa = "todDescricao"
+                    .SqlOrdCod = "todCodTipo"
                 Case Else
                     .Campo1 = "mpdCodMotivo"
                     .Campo2 = "mpdDescricao"
@@ -298,8 +298,8 @@ Friend Class f76HistoricoDisciplinar
                     ' coluna do código da ocorrência.
                     sCodTipo = .Text ' Pegando o código da ocorrência.
                     lblObservacao.Caption = fGetObservacao() ' Chamando a função que mostra a observação do histórico.
-                    CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.csEditar)
                     CRTBAR1.CR_SetBarra("2112101")
+                    CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.csEditar)
                 End If
             End With
         End If
@@ -607,6 +607,7 @@ TrataErro:
             ' rows to its height: a height of 2820 gives 12 rows.
             .Rows = 1
             .Rows = CInt(.Height / 235)
+            .Enabled = False
         End With
 
         Dim iInd As Short
