@@ -389,6 +389,8 @@ Partial Friend Class f76HistoricoLotacao
 
                     .Salva(iModoEdicao)
 
+                    If .Retorno <> 0 Then GoTo SubSai
+
                     If .Retorno = 0 Then
                         oAudit.CR_Registra("Hist. Lotação/" & If(iModoEdicao = 1, "Inclui", "Edita") & "/Matricula:" & txNroMatric.Text)
                         Me.CRTBAR1.CR_ClicaBotao(crTBTeclaF8)
@@ -454,6 +456,7 @@ SubSai:
 SubErro:
 
         ' Every error ends at SubSai, so the mouse pointer is always restored.
+        fLoading = False
         oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Operação", 0)
         Resume SubSai
 
