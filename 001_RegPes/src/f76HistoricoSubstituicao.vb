@@ -190,6 +190,7 @@ Friend Class f76HistoricoSubstituicao
 
             Case "EDITA"
                 If CR_f76ChecaUsrPriv(lsUsrPrivInd, crEnumPrivilegios.crGrava, 0) Then
+                    fEdic = False
                     Frame2.Enabled = True
 
                     CRTBAR1.CR_SetBotao(crEnumTBBotoes.crTBCancela, crEnumTBBotaoStatus.crTBBloqueado)
@@ -269,7 +270,7 @@ Friend Class f76HistoricoSubstituicao
                     ' Prefixing "0" lets an empty value convert to 0 instead of failing. For
                     ' example, "" becomes "0", which is 0, and "12" becomes "012", which is 12.
                     fHstSubImp.NroFilial = CInt(0 & CStr(CRMATR1.CR_oNroFilial))
-                    fHstSubImp.CodPessoa = CInt(0 & CStr(lCodPessoa))
+                    fHstSubImp.CodPessoa = If(lCodPessoa > 0, lCodPessoa, 0)
                     fHstSubImp.NroMatr = CInt(0 & CStr(CRMATR1.CR_oMatricula))
                     ' Appending "" turns a Nothing value into an empty string.
                     fHstSubImp.CodAgrupMatr = CRMATR1.CR_oCodAgrupMatr & ""
@@ -382,6 +383,7 @@ Trata_Erro:
                     lContFilhos = lContFilhos + 1
                     Call fRecursivo(lCodPessoaImp, CStr(lContFilhos) & ".")
                 End If
+                oReg.Close()
                 oReg = Nothing
 
                 Call .LeProximo()
@@ -576,6 +578,11 @@ Trata_Erro:
 
                 VB6Methods.DoEvents6()
 
+                If .VerificaReferenciaCircular(lCodPessoaDemitido, pCodPessoa) Then
+                    fRecursivo = False
+                    Exit Function
+                End If
+
                 ' Each level appends "1." to the grouping. For example, a chain started with "2."
                 ' is stored as "2.", then "2.1.", then "2.1.1.".
                 Call fRecursivo(lCodPessoaDemitido, pAgrupamento & "1.")
@@ -607,6 +614,7 @@ Trata_Erro:
     Private Sub sMontaCabecalho()
         With grCot
             .Cols = 8
+            .Rows = 1
             ' The row count is derived from the grid height, so the grid shows blank rows even
             ' when the chain is short.
             .Rows = CInt(grCot.Height / 230)
