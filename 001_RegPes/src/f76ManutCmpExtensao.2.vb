@@ -294,6 +294,7 @@ Rotina_Erro:
     Private Sub cmdSalvaMatr_Click() Handles cmdSalvaMatr.Click
         Dim sSql As String
         Dim sMatrOldeSocial As String = ""
+        On Error GoTo Rotina_Erro
 
         ' Nothing is saved or logged when the field is blank.
         If Trim(txCampo_074.Text) <> "" Then
@@ -303,7 +304,7 @@ Rotina_Erro:
             sSql = "UPDATE PESSOA_FIS_FUNC"
 
             ' When I_TpMatrESocial is 1 the value goes to the numeric column, and CDec raises on
-            ' non-numeric text. This routine has no error handler, so that error leaves it.
+            ' non-numeric text. On Error sends that error to Rotina_Erro.
             If I_TpMatrESocial = 1 Then
                 sSql &= " SET pffESMatrESocial = " & CDec(Trim(txCampo_074.Text)).ToString()
             Else
@@ -321,6 +322,14 @@ Rotina_Erro:
             'limpa campo
             txCampo_074.Text = ""
         End If
+
+        Exit Sub
+
+Rotina_Erro:
+
+        Call oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "Salva Matr. eSocial")
+        Exit Sub
+
     End Sub
 
 #Region "para o evento Click nos Command Buttons cmdSelCrgTodos e cmdSelLotacTodos"
@@ -406,6 +415,9 @@ Rotina_Erro:
             sSit = Trim(CRMATR1.CR_oUltimaSituacao)
 
             Select Case sSit
+
+                Case "3"
+                    List1.AddItem(P_dtaMatricula & " - " & P_dtaNomePessoa & " - " & P_dtaTipoPessoa & "  -  (Desligado)")
 
                 Case "4"
                     List1.AddItem(P_dtaMatricula & " - " & P_dtaNomePessoa & " - " & P_dtaTipoPessoa & "  -  (Serv.Militar)")
