@@ -20,6 +20,7 @@ Partial Friend Class f76TransfColab
 
         sSql = "SELECT * FROM RGL_HISTORICO_HORARIO WHERE CodPessoa = " & P_movCodPessoa
         sSql = sSql & " AND DataAlteracao = " & CR77Lib.oLib.CR_FormatData(txeDtMovDestino.FormattedText, CR77LibLogin.HSIS.BDClasse)
+        rsHHor.Close()
         rsHHor = CR77LibLogin.HSIS.BDConexao.Execute(sSql, , 0)
         If rsHHor.EOF Then
             sSql = "INSERT INTO RGL_HISTORICO_HORARIO "
