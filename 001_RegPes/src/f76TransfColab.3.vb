@@ -435,7 +435,7 @@ TrataErro:
                     ElseIf HSIS.BDClasse = 2 Or HSIS.BDClasse = 3 Or HSIS.BDClasse = 4 Then
                         .SqlOrdCod = "ORDER BY RG.CodGrupo ASC, Cast(RH.CodHorario as int) ASC"
                     Else
-                        .SqlOrdCod = "ORDER BY TO_NUMBER(RH.Codcargo) ASC"
+                        .SqlOrdCod = "ORDER BY RG.CodGrupo ASC, RH.CodHorario ASC"
                     End If
                 Else
                     .SqlOrdCod = "ORDER BY RG.CodGrupo ASC, RH.CodHorario ASC"
