@@ -77,7 +77,7 @@ Partial Class f76TransfColab
                 ' current value.
                 If MsgBox("Não foi selecionado uma nova lotação. Preserva a lotação atual? ", vbYesNo + vbQuestion + vbDefaultButton2,
                           "Confirmação") <> vbYes Then
-                    cmdPList(12).SetFocus()
+                    cmdPList(11).SetFocus()
                     Exit Sub
                 End If
             End If
@@ -141,7 +141,7 @@ Partial Class f76TransfColab
             Exit Sub
         ElseIf Not IsDate(txeDtMovDestino.FormattedText) Then
             oErr.CR_Msg(22, 64, "Crítica")
-            txMovDestino.SetFocus()
+            txeDtMovDestino.SetFocus()
             Exit Sub
         End If
 
@@ -304,6 +304,8 @@ Prox_Cod:
         If lNumRegs = 0 Then
             MsgBox("Nenhum Colaborador foi selecionado!", vbCritical, "Crítica")
         End If
+
+        FileClose(ArqMsg)
 
         ' FlagErro is reset before the loop. The summary is shown only when something else set it
         ' during this run and the transfer type is 1.
