@@ -17,6 +17,7 @@ Partial Friend Class f76TransfColab
         Dim sFlgParametro As String
         Dim bExisteMatrESocial As Boolean
         Dim sCodLotacao As String
+        Dim sCodLotacaoOrig As String
         Dim iCodGrps As Short
         Dim iESMatrESocial As Integer
         Dim sESMatrESocialTx As String
@@ -113,13 +114,14 @@ Partial Friend Class f76TransfColab
                         End If
                     Else
                         ' For CST0139 a typed matrícula must carry a valid check digit. This exit
-                        ' returns 0.
+                        ' returns 1.
                         If CR77LibLogin.HSIS.CustomID = "CST0139" AndAlso oTpPess.DVAtivo = 1 Then
                             'Verifica se digito verificador da matricula é válido
                             If Not CR77GeraMatrDV.CR_fValidaMatriculaDV(txNroMatricCol.Text) Then
+                                Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
                                 VB6Methods.MsgBox6("Matrícula com dígito verificador inválido ou faltando.", MsgBoxStyle.Critical, "Aviso")
-                                ' Returns 0 although this is the interactive path.
-                                ProcessaTransferencia = 0
+                                ' Returns 1, as on the other interactive exits.
+                                ProcessaTransferencia = 1
                                 GoTo Sai_Processa
                             End If
                         End If
@@ -203,7 +205,9 @@ Partial Friend Class f76TransfColab
         End If
 
         'Alt. Nro Registro na Transf.
-        txNvNroRegistro.Text = ""
+        If Not (opTipoTransf(0).Value = True AndAlso iTipoTransferencia = 2 AndAlso opAltNroReg(1).Value = True AndAlso opRegIndiv(2).Value = True) Then
+            txNvNroRegistro.Text = ""
+        End If
         ' lfGetProxNrReg and lfGetNroRegistro scope 1 matches the company-level message and scope
         ' 2 the branch-level one, following opNroRegistro(0).
         If opTipoTransf(0).Value = True Then
@@ -322,6 +326,7 @@ Partial Friend Class f76TransfColab
         ' Keeps the GPS code before oPesPFU.CodGRPS is overwritten below. An empty txCodGPSDest
         ' saves 0 in PESSOA_FUNC, but HIST_COD_GFIP still receives this old code.
         iCodGrps = oPesPFU.CodGRPS
+        sCodLotacaoOrig = oPesPFU.CodLotacao
 
         ' P_EmpLotac "000" skips the check. The lotação checked is the person's current one, not
         ' txCodLotacao.
@@ -1087,7 +1092,7 @@ Partial Friend Class f76TransfColab
                     .CTPS = ""
                     .Cell = Me.oPesPes.TelCelular
                     .Email = CR77Lib.oModObj.CR_f77BuscaEmailBRASAFEN(A_ADM.P_movCodPessoa, CR77LibLogin.HSIS.CodEmpresa)
-                    .DepName = CR77Lib.oModObj.CR_f77GetNomeLotacao(CR77LibLogin.HSIS.CodEmpresa, oPesPFU.CodLotacao)
+                    .DepName = CR77Lib.oModObj.CR_f77GetNomeLotacao(CR77LibLogin.HSIS.CodEmpresa, sCodLotacaoOrig)
                     .IvrRoute = 3
                     .TelAllow = "08005550100"
                     .CarNumber = ""
@@ -1117,9 +1122,9 @@ Partial Friend Class f76TransfColab
                     .Filial = txFilial.Text
                     .DataProc = txeDtMovDestino.FormattedText
                     .Email = CR77Lib.oModObj.CR_f77BuscaEmailBRASAFEN(A_ADM.P_movCodPessoa, vrCodEmpresa)
-                    .DepName = CR77Lib.oModObj.CR_f77GetNomeLotacao(vrCodEmpresa, txCodLotacao.Text)
-                    ' Uses the new matrícula only when opAltMatr(1) is set.
-                    .id = If(opAltMatr(1).Value, txNroMatricCol.Text, A_ADM.P_movMatricula)
+                    .DepName = CR77Lib.oModObj.CR_f77GetNomeLotacao(vrCodEmpresa, oPesPFU.CodLotacao)
+                    ' Uses the matrícula saved in MATRICULA_EXTERNA.
+                    .id = A_ADM.A_MT.NroMatr
 
                     CR77Lib.oFAD.CR_fGetParamGEF(2, vrCodEmpresa, txFilial.Text, 7000, sFlgParametro)
                     .ApiKey = sFlgParametro
