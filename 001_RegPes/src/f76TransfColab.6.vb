@@ -428,7 +428,7 @@ L1:     cmdExecSelec.Enabled = False
                 frRegColetiv.Enabled = True
                 frRegColetivOpc.Enabled = False
             Else
-                opMatrIndiv(1).Value = True
+                opRegIndiv(1).Value = True
                 txNvNroRegistro.Text = ""
                 frRegIndiv.Enabled = False
                 frRegColetiv.Enabled = False
@@ -656,9 +656,9 @@ L1:     cmdExecSelec.Enabled = False
                 ' With the module option set to "1", picking a workplace also fills the
                 ' destination GPS linked to it. If none is linked, the previous GPS entry stays
                 ' and only a message is shown.
-                If Trim(sLotVincGPS) = "1" Then
-                    ' CShort needs a numeric branch already in txFilial. An empty or non-numeric
-                    ' branch raises an error, and this handler has no error trap.
+                If Trim(sLotVincGPS) = "1" AndAlso IsNumeric(txFilial.Text) Then
+                    ' CShort needs a numeric branch already in txFilial. Without one the lookup
+                    ' is skipped and the GPS entry stays as it is.
                     If oModObj.CR_fGetGPSPessoa(vrCodEmpresa, CShort(txFilial.Text), txCodLotacao.Text, iGPSPessoa, sGPSPessoa) = True Then
                         txCodGPSDest.Text = iGPSPessoa
                         lblGPSDest.Caption = sGPSPessoa
