@@ -219,8 +219,8 @@ Trata_Erro:
 		Dim aAloj() As TD_Aloj
 		Dim intUltDiaMes As Short
 		
-		' Counts only links that entered before the first day of the month and still have no exit
-		' date. This is the opening balance for day 1.
+		' Counts only links that entered before the first day of the month and have no exit date
+		' before it. This is the opening balance for day 1.
 		sSql = "SELECT count(alvCodEmpresa) as Total "
 		sSql = sSql & " From ALJ_VINC_ALOJAMENTO"
 		sSql = sSql & " WHERE alvCodEmpresa = ?"
@@ -228,7 +228,7 @@ Trata_Erro:
 		' MskCompet.Text holds only the digits, because literals are excluded. The first four are
 		' the year and the last two the month.
 		sSql = sSql & " AND alvDataEntrada < " & CR77Lib.oLib.CR_fFormatData("01/" & Strings.Right(Me.MskCompet.Text, 2) & "/" & Strings.Left(Me.MskCompet.Text, 4), CR77LibLogin.HSIS.BDClasse)
-		sSql = sSql & " AND alvDataSaida Is Null"
+		sSql = sSql & " AND (alvDataSaida Is Null OR alvDataSaida >= " & CR77Lib.oLib.CR_fFormatData("01/" & Strings.Right(Me.MskCompet.Text, 2) & "/" & Strings.Left(Me.MskCompet.Text, 4), CR77LibLogin.HSIS.BDClasse) & ")"
 		rs = fConsultaAlojamento(sSql, pCodAlojamento)
 		
 		If Not rs.EOF Then
@@ -236,6 +236,7 @@ Trata_Erro:
 		Else
 			lngTotAntigo = 0
 		End If
+		rs.Close()
 		intUltDiaMes = CR77Lib.oLib.CR_fUltimoDiaMes(CShort(Strings.Right(Me.MskCompet.Text, 2)), CShort(Strings.Left(Me.MskCompet.Text, 4)))
 		' After the loop the array ends at the month's last day. Index 0 stays unused, so aAloj(n)
 		' is day n.
@@ -268,6 +269,7 @@ Trata_Erro:
 			Loop 
 		End If
 
+        rs.Close()
         sSql = "SELECT count(alvDataSaida) as Saida, alvDataSaida"
         sSql = sSql & " From ALJ_VINC_ALOJAMENTO"
         sSql = sSql & " WHERE alvCodEmpresa = ?"
@@ -290,6 +292,7 @@ Trata_Erro:
             Loop
         End If
 
+        rs.Close()
         ' Running balance: each day's Antigo is the count open before the month plus earlier days'
         ' entries minus earlier days' exits. For example, 5 open before the month, with 2 entries
         ' and 1 exit on day 1, gives Antigo 5 on day 1 and 6 on day 2.
