@@ -120,7 +120,7 @@ Partial Friend Class f77BaixadaColet
 					' days are taken for the summary check and processing goes straight to the
 					' detail.
 					If .BuscaChave = False Then
-						barra = TxDiasUteis.Text
+						barra = Val(TxDiasUteis.Text)
 					Else
 						.MontaSet()
 						
