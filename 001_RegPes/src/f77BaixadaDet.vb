@@ -684,6 +684,7 @@ TrataErr:
         Else
             fCalcDias = 0
         End If
+        rs.Close()
 
 Sair_CRMATR1_Resposta:
         Me.MousePointer = 0
