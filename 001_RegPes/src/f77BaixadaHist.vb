@@ -252,6 +252,11 @@ Trata_Erro:
                     MskDtFolga.SetFocus()
                     Exit Sub
                 End If
+                If CbStatus.ListIndex < 0 Then
+                    MsgBox6("Selecione o Status", MsgBoxStyle.Critical, "Crítica")
+                    CbStatus.SetFocus()
+                    Exit Sub
+                End If
 
                 With A_ADM.oBaixadaHist
                     .CodPessoa = A_ADM.lCodPessoa
@@ -303,8 +308,10 @@ Trata_Erro:
                 ' other value. Exclui then removes the same period's row under the opposite
                 ' status. Any status other than 1 becomes 1.
                 With A_ADM.oBaixadaHist
-                    .Status = If(.Status = 1, 0, 1)
-                    .Exclui()
+                    If .Retorno = 0 Then
+                        .Status = If(.Status = 1, 0, 1)
+                        .Exclui()
+                    End If
                 End With
                 Frame4.Enabled = False
                 CRTBAR1.CR_ClicaBotao(crTBLimpa)
@@ -622,12 +629,13 @@ Trata_Erro:
 
         A_ADM.oBaixadaHist.CodPessoa = A_ADM.lCodPessoa
         A_ADM.oBaixadaHist.TotalSet = False
-        ' If no record exists for the person, the grid is not touched here and the toolbar still
+        ' If no record exists for the person, the grid is cleared here and the toolbar still
         ' gets the browse state.
         If A_ADM.oBaixadaHist.BuscaChave() = True Then
             A_ADM.oBaixadaHist.MontaSet()
             CRTBAR1.CR_SetBarra("1222201")
         Else
+            sLimpaGrid()
             CRTBAR1.CR_SetBarra("1222201")
             Exit Sub
         End If
