@@ -3,7 +3,7 @@ Imports VBLibrary.VB6Methods
 Friend Class f77BaixadaImporta
     Inherits VBLibrary.VB6Form
     Private oCmDialog As New VBLibrary.VB6CommonDialog
-    Private lCodPessoa As Short
+    Private lCodPessoa As Integer
     ''' <summary>
     ''' 0 saves over an existing key, 1 inserts. This is set again for every row.
     ''' </summary>
@@ -245,8 +245,8 @@ Trata_Erro:
 
         With rRecordPessoa
             If .EOF Then
-                ' 0 means no matching registration. Callers pass this value on without checking
-                ' it.
+                ' 0 means no matching registration. Callers stop the import when they get this
+                ' value.
                 fBuscaCodPessoa = 0
             Else
                 fBuscaCodPessoa = .Fields("mteCodPessoa").Value
@@ -370,8 +370,12 @@ Trata_Erro:
                 ' row, using the file's company, branch and registration fields.
                 sCodAgrup = fBuscaCodAgrupMatr(sVetImp(2))
                 lCodPessoa = fBuscaCodPessoa(sVetImp(0), Val(sVetImp(1)), sCodAgrup, Val(sVetImp(3)))
-                ' When no registration matches, fBuscaCodPessoa gives 0, and the key search and
-                ' save below still run with that code.
+                ' When no registration matches, fBuscaCodPessoa gives 0, and the import stops at
+                ' this row.
+                If lCodPessoa = 0 Then
+                    MsgBox6("Matrícula não encontrada na linha " & iCont, MsgBoxStyle.Critical, "Importador de Cad_Inicial")
+                    GoTo Trata_Erro_Exit
+                End If
                 .CodPessoa = lCodPessoa
 
                 'Se já houver chave, modo de edição é '0', senão '1'
@@ -404,6 +408,7 @@ Trata_Erro:
         ' before that line stay saved.
         If Err.Number = 5 Then
             MsgBox6("Dados para importação incompletos na linha " & iCont & vbCrLf & vbCrLf & Err.Number & " - " & ErrorToString(), MsgBoxStyle.Critical, "Importador de Cad_Inicial")
+            Resume Trata_Erro_Exit
         Else
             Resp = CR77Lib.oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "Sub: sCadInicial")
             If Resp = vbIgnore Then
@@ -544,6 +549,10 @@ Trata_Erro:
 
                 sCodAgrup = fBuscaCodAgrupMatr(sVetImp(2))
                 lCodPessoa = fBuscaCodPessoa(sVetImp(0), Val(sVetImp(1)), sCodAgrup, Val(sVetImp(3)))
+                If lCodPessoa = 0 Then
+                    MsgBox6("Matrícula não encontrada na linha " & iCont, MsgBoxStyle.Critical, "Importação de Históricos")
+                    GoTo Trata_Erro_Exit
+                End If
                 .CodPessoa = lCodPessoa
 
                 'Se já houver chave, modo de edição é '0', senão '1'
@@ -571,6 +580,7 @@ Trata_Erro_Exit:
 Trata_Erro:
         If Err.Number = 5 Then
             MsgBox6("Dados para importação incompletos na linha " & iCont & vbCrLf & vbCrLf & Err.Number & " - " & ErrorToString(), MsgBoxStyle.Critical, "Importação de Históricos")
+            Resume Trata_Erro_Exit
         Else
             Resp = CR77Lib.oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "Sub: sHistBaixada")
             If Resp = vbIgnore Then
@@ -723,6 +733,10 @@ Trata_Erro:
 
                 sCodAgrup = fBuscaCodAgrupMatr(sVetImp(2))
                 lCodPessoa = fBuscaCodPessoa(sVetImp(0), Val(sVetImp(1)), sCodAgrup, Val(sVetImp(3)))
+                If lCodPessoa = 0 Then
+                    MsgBox6("Matrícula não encontrada na linha " & iCont, MsgBoxStyle.Critical, "Importador de Prog_Viagens")
+                    GoTo Trata_Erro_Exit
+                End If
                 .CodPessoa = lCodPessoa
 
                 'Se já houver chave, modo de edição é '0', senão '1'
@@ -750,6 +764,7 @@ Trata_Erro_Exit:
 Trata_Erro:
         If Err.Number = 5 Then
             MsgBox6("Dados para importação incompletos na linha " & iCont & vbCrLf & vbCrLf & Err.Number & " - " & ErrorToString(), MsgBoxStyle.Critical, "Importador de Prog_Viagens")
+            Resume Trata_Erro_Exit
         Else
             Resp = CR77Lib.oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "Sub: sProgViagens")
             If Resp = vbIgnore Then
