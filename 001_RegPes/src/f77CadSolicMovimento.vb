@@ -121,6 +121,7 @@ Inherits VBLibrary.VB6Form
 			
 		End With
 		
+		If Me.cbSelSituacao.ListCount = 0 Then
 		Me.cbSituacao.AddItem("Aberta")
 		Me.cbSituacao.AddItem("Aprovada")
 		Me.cbSituacao.AddItem("Não Aprovada")
@@ -131,6 +132,7 @@ Inherits VBLibrary.VB6Form
 		Me.cbSelSituacao.AddItem("Todos")
 		Me.cbSelSituacao.ListIndex = 3
 		Me.cbSituacao.ListIndex = 0
+		End If
 	End Sub
 	
 	Private Sub cbSituacao_Click() Handles cbSituacao.Click
@@ -276,7 +278,7 @@ Inherits VBLibrary.VB6Form
 			Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
 			lCodPessoaMovida = 0
             CRLibMatric.MATRIC.Candidato = CRLibMatric.crEnumCandidato.crFalse
-            iRet = CRLibMatric.CR_fStartMATRIC(Me.CRMATR1)
+            iRet = CRLibMatric.CR_fStartMATRIC(Me.CRMATR2)
 			Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
 		End If
 	End Sub
@@ -297,7 +299,7 @@ Inherits VBLibrary.VB6Form
 		Else
 			lCodPessoaAprovador = 0
             CRLibMatric.MATRIC.Candidato = CRLibMatric.crEnumCandidato.crFalse
-            iRet = CRLibMatric.CR_fStartMATRIC(Me.CRMATR1)
+            iRet = CRLibMatric.CR_fStartMATRIC(Me.CRMATR3)
 			Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
 		End If
 	End Sub
@@ -441,7 +443,7 @@ Inherits VBLibrary.VB6Form
                     End If
                     .CodSolicitante = lCodPessoaRequisitante
                     .ObservacaoSolic = txObservacaoSolic1.Text
-                    .CodAprovador = 0
+                    .CodAprovador = lCodPessoaAprovador
                     ' A blank approver date is stored as an empty string. A non-blank one was
                     ' already checked as a date above.
                     If VBLibrary.VB6Methods.IsDate6(txeDataAcaoAprovador.FormattedText) = True Then
@@ -502,8 +504,8 @@ Erro_CRTBAR1_Clicado:
 		End If
 		
 		' The row's requester and moved-person codes come from the hidden columns 7 and 8. The
-		' lookup is keyed by these two codes, not by the request number, and only the first result
-		' (Item(1)) is shown.
+		' lookup is keyed by these two codes; the result whose request number matches
+		' txCodSolicitacao is shown, otherwise the first result (Item(1)).
 		grGrid.Col = 7
 		lCodPessoaRequisitante = Val(grGrid.Text)
 		grGrid.Col = 8
@@ -517,6 +519,9 @@ Erro_CRTBAR1_Clicado:
 			If Not .SolicMovimentos Is Nothing Then
 				If oCadSolic.SolicMovimentos.Count > 0 Then
 					oSolic = .Item(1)
+					For Each oItem As o77SolicMovimento In .SolicMovimentos
+						If Val(txCodSolicitacao.Text) = oItem.NroSolicitacao Then oSolic = oItem
+					Next
 					With oSolic
                         iIndex = 0
 						Me.txCodSolicitacao.Text = CStr(.NroSolicitacao)
@@ -568,6 +573,8 @@ Erro_CRTBAR1_Clicado:
 						Me.txJustificativa1.Text = .Justificativa
 						Me.txObservacaoSolic1.Text = .ObservacaoSolic
 						iIndex = 2
+						lCodPessoaAprovador = .CodAprovador
+						Me.CRMATR3.CR_SetPessoa(lCodPessoaAprovador)
                         Me.txeDataAcaoAprovador.Text = .DataAprovacao
                         Me.txObservacaoAprov1.Text = .ObservacaoAprov
                         iIndex = 0
@@ -998,8 +1005,11 @@ Erro_sCarregaLotacao:
 
         With oCadSolic
             .BuscaSolicitacao(lCodPessoaRequisitante, lCodPessoaMovida)
-            ' Item(1) is the first request for the requester and moved person of the current row.
+            ' Picks the request of the current row among those for its requester and moved person.
             oSolic = .Item(1)
+            For Each oItem As o77SolicMovimento In .SolicMovimentos
+                If Val(txCodSolicitacao.Text) = oItem.NroSolicitacao Then oSolic = oItem
+            Next
         End With
 
         VBLibrary.VB6Methods.Load6(fMovimento)
