@@ -248,6 +248,7 @@ L1:
 		Else
 			cmdPLst(0).Enabled = False
 			txNomeLotacao.Text = ""
+			sLotac = ""
 		End If
 		
 	End Sub
