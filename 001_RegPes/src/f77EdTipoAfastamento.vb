@@ -73,6 +73,7 @@ Friend Class f77EdTipoAfastamento
                     Return
                 End If
 
+                lfCancela = False
                 VBLibrary.VB6Methods.Unload6(Me)
                 Return
 
@@ -163,13 +164,12 @@ L4:
             txCodHomologNet.Text = ""
             txCodRetHomologNet.Text = ""
         End If
-        ' Reset after loading, so only the toolbar buttons decide whether the dialog was
-        ' cancelled.
-        lfCancela = False
+        ' Set after loading, so the dialog counts as cancelled unless SALVA confirms it.
+        lfCancela = True
     End Sub
 
     Private Sub Form_Unload(ByRef Cancel As Short) Handles MyBase.Unload
-        ' Only SAI and CANCELA set this. SALVA leaves it False, so the values are copied back.
+        ' Only SALVA clears this, after validation, so only then are the values copied back.
         ' P_CodRetorno is -1 when the caller should save and 0 when it should not.
         If lfCancela Then
             P_CodRetorno = 0
