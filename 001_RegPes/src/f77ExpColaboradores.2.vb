@@ -181,6 +181,8 @@ Partial Friend Class f77ExpColaboradores
         '''''''''''''''''''''''''''''''''''''''''''''''''''''''
 
         ' Executando SQL novamente para comecar a populagem do CSV
+        tRs.Close()
+        tRs = Nothing
         tRs = HSIS.BDConexao.Execute(sSql)
 
         X = VB6FileMethods.FreeFile6(0)
