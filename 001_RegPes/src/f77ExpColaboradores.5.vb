@@ -212,9 +212,9 @@ TrataErro:
                                     iBaseOrdem = 0
                                 Case 202
                                     If Not bFlag1 Then
-                                        ' The 202 base is worked out only once per load, on the
-                                        ' first 202 clause, and kept in iOrdem for the rest.
-                                        iOrdem = iCtlCmpCustom - iCtlCmpNormal - 1
+                                        ' The 202 base is 0, as for 201 and 203: sGravaConsulta
+                                        ' stores the column's own ItemData.
+                                        iOrdem = 0
                                         bFlag1 = True
                                     End If
                                     iBaseOrdem = iOrdem
@@ -226,8 +226,8 @@ TrataErro:
                                     iBaseOrdem = j
                             End Select
                             ' A saved column is matched as its segment text plus the base for its
-                            ' clause. For example, if iCtlCmpCustom - iCtlCmpNormal - 1 were 99, a
-                            ' 202 segment of "5" would select the item whose ItemData is 104.
+                            ' clause. For example, a 202 segment of "105" selects the item whose
+                            ' ItemData is 105.
                             If Val(.TextoSegmento) + iBaseOrdem = Val(lstCampos(0).ItemData(i)) Then
                                 lstCampos(0).Selected(i) = True
                                 ' The matched item is the only one selected when the add handler
