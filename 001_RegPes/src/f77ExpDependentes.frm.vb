@@ -155,6 +155,8 @@ Partial Class f77ExpDependentes
         fPercent = 100 / iQtdeReg
 
         'Seta a consulta.
+        rs.Close()
+        rs = Nothing
         rs = HSIS.BDConexao.Execute(sComando)
 
         'Abre arquivo para geração exportação
@@ -603,7 +605,6 @@ MsgErro:
     End Sub
 
     Private Sub Form_Unload(ByRef Cancel As Short) Handles Me.Unload
-        f77ExpColaboradores = Nothing
     End Sub
 
     Private Sub Grid_Click() Handles Grid.Click
