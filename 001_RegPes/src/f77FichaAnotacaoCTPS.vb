@@ -223,22 +223,22 @@ Friend Class f77FichaAnotacaoCTPS
         ' the print stops there.
         If oModObj.CR_fGetMascEdicao(4, "global", CgcMask, CgcFormat) > 0 Then
             oErr.CR_Msg(30, 16, "Crítica")
-            Exit Sub
+            GoTo Trata_Saida
         End If
 
         If oModObj.CR_fGetMascEdicao(5, "global", CeiMask, CEIFormat) > 0 Then
             oErr.CR_Msg(31, 16, "Crítica")
-            Exit Sub
+            GoTo Trata_Saida
         End If
 
         If oModObj.CR_fGetMascEdicao(14, "global", NroPismask, NroPisFormat) > 0 Then
             oErr.CR_Msg(34, 16, "Crítica")
-            Exit Sub
+            GoTo Trata_Saida
         End If
 
         If oModObj.CR_fGetMascEdicao(6, "global", CpfMask, CPFFormat) > 0 Then
             oErr.CR_Msg(32, 16, "Crítica")
-            Exit Sub
+            GoTo Trata_Saida
         End If
         Dim c As String
 
@@ -384,7 +384,8 @@ Friend Class f77FichaAnotacaoCTPS
             If optOpc(4).Value = False Then
                 For w = 1 To wTpPess
                     If w = 1 Then
-                        sSql = sSql & " AND {PESSOA_PESS.pesTipoPessoa} in ['" & Replace(CStr(vtTpPess(w)), "'", "''") & "'"
+                        If sSql <> "" Then sSql = sSql & " AND"
+                        sSql = sSql & " {PESSOA_PESS.pesTipoPessoa} in ['" & Replace(CStr(vtTpPess(w)), "'", "''") & "'"
                     Else
                         sSql = sSql & ", '" & Replace(CStr(vtTpPess(w)), "'", "''") & "'"
                     End If
