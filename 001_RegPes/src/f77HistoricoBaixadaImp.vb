@@ -114,10 +114,10 @@ Friend Class f77HistoricoBaixadaImp
             End If
 
             If VBLibrary.VB6Methods.IsDate6(txeDtDoc.FormattedText) And (VBLibrary.VB6Methods.IsDate6(txeDtDocF.FormattedText) Or optInterv(3).Value = True) Then
-                ' Start must be strictly before end, so a one-day range such as 05/03/2024 to
-                ' 05/03/2024 is refused. The entitlement option skips this because it has no end
+                ' Start must not be after end, so a one-day range such as 05/03/2024 to
+                ' 05/03/2024 is accepted. The entitlement option skips this because it has no end
                 ' date.
-                If Not optInterv(3).Value = True AndAlso VBLibrary.VB6Methods.Format6(txeDtDoc.FormattedText, "yyyymmdd", 0, 0) >= VBLibrary.VB6Methods.Format6(txeDtDocF.FormattedText, "yyyymmdd", 0, 0) Then
+                If Not optInterv(3).Value = True AndAlso VBLibrary.VB6Methods.Format6(txeDtDoc.FormattedText, "yyyymmdd", 0, 0) > VBLibrary.VB6Methods.Format6(txeDtDocF.FormattedText, "yyyymmdd", 0, 0) Then
                     oErr.CR_Msg(238, 16, "Crítica")
                     txeDtDocF.SetFocus()
                     GoTo erro1
@@ -298,7 +298,7 @@ Erro:
 
         If Status Then
             Select Case Indice
-                Case 4
+                Case 0
                     sLotac = PL1.Retorno1
                     txNomeLotacao.Text = PL1.Retorno2
                     ' A department the user may not access is rejected, and both the code and the
@@ -315,7 +315,7 @@ Erro:
             optOpc(4).Value = True
         Else
             Select Case Indice
-                Case 4
+                Case 0
                     txNomeLotacao.Text = ""
                     sLotac = ""
             End Select
