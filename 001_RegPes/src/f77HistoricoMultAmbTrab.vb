@@ -562,7 +562,7 @@ L1:
         'elimina referencias ao form filho(impressão) antes de fechar
         '---------------------------------
         On Error Resume Next
-        f77HistoricoConvTrabInterm = Nothing
+        f77HistoricoMultAmbTrabImp = Nothing
     End Sub
 
     Private Sub grCot_Click() Handles grCot.Click
@@ -611,7 +611,7 @@ L1:
                 End If
             End With
 
-            CRTBAR1.CR_ClicaBotao(crBTSave)
+            CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.csEditar)
 
             '-------------------------------
             'As operacoes permitidas pelo controle são
