@@ -242,17 +242,25 @@ Trata_Erro:
         If opTpRel(0).Value Then
             sFormEstrut = sFormEstrut & " AND ({PESSOA_FISICA.PFIMOBILITYID} = 1 or {PESSOA_FISICA.PFIMOBILITYID} = 2)"
             If vParam1 <> "" Then
-                ' Inclusive Crystal date range built from the validated start and end texts.
-                sFormEstrut = sFormEstrut & " AND {PESSOA_FISICA.PFIMOBILITYINICIO} In Date(" & Year(vParam1) & "," & Month(vParam1) & "," & Day(vParam1) & ")"
-                sFormEstrut = sFormEstrut & " To Date(" & Year(vParam2) & "," & Month(vParam2) & "," & Day(vParam2) & ")"
+                ' Inclusive Crystal date range built from the validated start and end texts; an empty end leaves it open.
+                If vParam2 <> "" Then
+                    sFormEstrut = sFormEstrut & " AND {PESSOA_FISICA.PFIMOBILITYINICIO} In Date(" & Year(vParam1) & "," & Month(vParam1) & "," & Day(vParam1) & ")"
+                    sFormEstrut = sFormEstrut & " To Date(" & Year(vParam2) & "," & Month(vParam2) & "," & Day(vParam2) & ")"
+                Else
+                    sFormEstrut = sFormEstrut & " AND {PESSOA_FISICA.PFIMOBILITYINICIO} >= Date(" & Year(vParam1) & "," & Month(vParam1) & "," & Day(vParam1) & ")"
+                End If
             End If
         End If
 
         If opTpRel(2).Value Then
             sFormEstrut = sFormEstrut & " AND ({PESSOA_FUNC.pfuPossuiCarro} = 1)"
             If vParam1 <> "" Then
-                sFormEstrut = sFormEstrut & " AND {PESSOA_FUNC.pfuDtInicioCarro} In Date(" & Year(vParam1) & "," & Month(vParam1) & "," & Day(vParam1) & ")"
-                sFormEstrut = sFormEstrut & " To Date(" & Year(vParam2) & "," & Month(vParam2) & "," & Day(vParam2) & ")"
+                If vParam2 <> "" Then
+                    sFormEstrut = sFormEstrut & " AND {PESSOA_FUNC.pfuDtInicioCarro} In Date(" & Year(vParam1) & "," & Month(vParam1) & "," & Day(vParam1) & ")"
+                    sFormEstrut = sFormEstrut & " To Date(" & Year(vParam2) & "," & Month(vParam2) & "," & Day(vParam2) & ")"
+                Else
+                    sFormEstrut = sFormEstrut & " AND {PESSOA_FUNC.pfuDtInicioCarro} >= Date(" & Year(vParam1) & "," & Month(vParam1) & "," & Day(vParam1) & ")"
+                End If
             End If
         End If
 
