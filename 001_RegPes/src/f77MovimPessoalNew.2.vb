@@ -428,12 +428,12 @@ Partial Friend Class f77MovimPessoalNew
 
             Report1.ReportFileName = CR77Lib.CR_f76MontaNomeExterno("raadmi_o.rpt", True, 0)
             If chkOpcaoRel(1).Value = System.Windows.Forms.CheckState.Checked Then
-                ' The result of Exporta is not acted on in either branch. A failed export shows
-                ' nothing here.
+                ' A failed export shows the report's own error code and message.
                 If Report1.Exporta(False) Then
 
                 Else
                     'Falha ao exportar.
+                    iCont1 = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
                 End If
             Else
                 ' Action(1) runs the report when not exporting. A false result shows the report's
@@ -508,6 +508,7 @@ Partial Friend Class f77MovimPessoalNew
 
                 Else
                     'Falha ao exportar.
+                    iCont1 = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
                 End If
             Else
                 If Not Report1.Action(1) Then
@@ -563,6 +564,7 @@ Partial Friend Class f77MovimPessoalNew
 
                 Else
                     'Falha ao exportar.
+                    iCont1 = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
                 End If
             Else
                 If Not Report1.Action(1) Then
@@ -604,6 +606,7 @@ Partial Friend Class f77MovimPessoalNew
 
                 Else
                     'Falha ao exportar.
+                    iCont1 = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
                 End If
             Else
                 If Not Report1.Action(1) Then
@@ -686,6 +689,7 @@ Partial Friend Class f77MovimPessoalNew
 
                 Else
                     'Falha ao exportar.
+                    iCont1 = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
                 End If
             Else
                 If Not Report1.Action(1) Then
@@ -728,6 +732,7 @@ Partial Friend Class f77MovimPessoalNew
 
                 Else
                     'Falha ao exportar.
+                    iCont1 = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
                 End If
             Else
                 If Not Report1.Action(1) Then
@@ -779,6 +784,7 @@ Partial Friend Class f77MovimPessoalNew
 
                 Else
                     'Falha ao exportar.
+                    iCont1 = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
                 End If
             Else
                 If Not Report1.Action(1) Then
@@ -852,6 +858,7 @@ Partial Friend Class f77MovimPessoalNew
 
                 Else
                     'Falha ao exportar.
+                    iCont1 = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
                 End If
             Else
                 If Not Report1.Action(1) Then
@@ -1046,6 +1053,7 @@ Partial Friend Class f77MovimPessoalNew
 
                 Else
                     'Falha ao exportar.
+                    iCont1 = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
                 End If
             Else
                 If Not Report1.Action(1) Then
@@ -1082,7 +1090,7 @@ Partial Friend Class f77MovimPessoalNew
             Report1.SelectionFormula = sFiltro
 
             If chkOpcaoRel(1).Value = System.Windows.Forms.CheckState.Checked Then
-                Report1.Destination = CRRelMgr80.crExpDestinationType.crEDTEMailMAPI
+                Report1.Destination = CRRelMgr80.crExpDestinationType.crEDTDiskFile
                 Report1.PrintFileName = sTamEmpresas
                 Report1.PrintFormatType = CRRelMgr80.crExpFormatType.crEFTText
             End If
@@ -1093,6 +1101,7 @@ Partial Friend Class f77MovimPessoalNew
 
                 Else
                     'Falha ao exportar.
+                    iCont1 = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
                 End If
             Else
                 If Not Report1.Action(1) Then
