@@ -31,7 +31,7 @@ Partial Friend Class f77MovimPessoalNew
         ' Item 4 is enabled only while option 0 is selected, item 3 is set and item 1 is
         ' unchecked. Otherwise it is unchecked before being disabled, so a disabled box never
         ' keeps a checked value.
-        If (chkOpcaoRel.Item(3).Value = -1) And (optRel(0).Value = True) And (chkOpcaoRel.Item(1).Value = VBRUN.CheckBoxConstants.vbUnchecked) Then
+        If (chkOpcaoRel.Item(3).Value = VBRUN.CheckBoxConstants.vbChecked) And (optRel(0).Value = True) And (chkOpcaoRel.Item(1).Value = VBRUN.CheckBoxConstants.vbUnchecked) Then
             chkOpcaoRel.Item(4).Enabled = True
         Else
             chkOpcaoRel.Item(4).Value = VBRUN.CheckBoxConstants.vbUnchecked
@@ -94,7 +94,7 @@ Partial Friend Class f77MovimPessoalNew
             Call sMarcaDesmarcaTodos(lstDados(10), False)
             SSTab1.TabEnabled(10) = False
             SSTab1.Tab = 0
-            chkOpcaoRel.Item(0).Enabled = True
+            chkOpcaoRel.Item(0).Enabled = Not optRel(5).Value
         End If
         If optRel(7).Value Then
             SSTab1.TabEnabled(11) = True
