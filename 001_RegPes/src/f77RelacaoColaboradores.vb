@@ -658,8 +658,11 @@ L1:
                 EmpSel = EmpSel & "'" & Replace(Trim(VB.Left$(lstEmpresa.Text, InStr(1, lstEmpresa.Text, "-", CompareMethod.Binary) - 1)), "'", "''") & "',"
             End If
         Next i
-        ' Unlike the other lists, there is no check for an empty company pick before the trailing
-        ' comma is cut.
+        ' With no company picked the GPS list is emptied and no query is run.
+        If EmpSel = "" Then
+            lstGPS.Clear()
+            Exit Sub
+        End If
         EmpSel = VB.Left$(EmpSel, VB6Methods.Len6(EmpSel) - 1)
 
         lstGPS.Clear()
@@ -736,8 +739,12 @@ L1:
                     T = T + 1
                     ReDim Preserve vLotacao(T)
                     ' Lotação items built with a company prefix start with the company code, so
-                    ' only the text up to the first "-" is kept here.
-                    vLotacao(T) = Trim(Mid(lstLotac.List(i), 1, InStr(lstLotac.List(i), "-", CompareMethod.Binary) - 1))
+                    ' the 17-character code after the first " - " is kept for them.
+                    If CR77Lib.P_EmpLotac <> "000" Then
+                        vLotacao(T) = Trim(Mid(lstLotac.List(i), InStr(lstLotac.List(i), " - ", CompareMethod.Binary) + 3, 17))
+                    Else
+                        vLotacao(T) = Trim(Mid(lstLotac.List(i), 1, InStr(lstLotac.List(i), "-", CompareMethod.Binary) - 1))
+                    End If
                 End If
             Next i
         End If
@@ -771,8 +778,8 @@ L1:
                 If lstFilial.Selected(i) = True Then
                     T = T + 1
                     ReDim Preserve vFilial(T)
-                    ' CShort raises an error if the text before the first "-" is not numeric.
-                    vFilial(T) = CShort(Mid(lstFilial.List(i), 1, InStr(lstFilial.List(i), "-", CompareMethod.Binary) - 1))
+                    ' CShort raises an error if the filial number after the first " - " is not numeric.
+                    vFilial(T) = CShort(Mid(lstFilial.List(i), InStr(lstFilial.List(i), " - ", CompareMethod.Binary) + 3, 4))
                 End If
             Next i
         Else
@@ -786,7 +793,7 @@ L1:
 
                     T = T + 1
                     ReDim Preserve vFilial(T)
-                    vFilial(T) = CShort(Mid(lstFilial.List(i), 1, InStr(lstFilial.List(i), "-", CompareMethod.Binary) - 1))
+                    vFilial(T) = CShort(Mid(lstFilial.List(i), InStr(lstFilial.List(i), " - ", CompareMethod.Binary) + 3, 4))
 
                 Next i
             End If
@@ -804,7 +811,7 @@ L1:
                 If lstGPS.Selected(i) = True Then
                     T = T + 1
                     ReDim Preserve vGPS(T)
-                    vGPS(T) = Trim(Mid(lstGPS.List(i), 1, InStr(lstGPS.List(i), "-", CompareMethod.Binary) - 1))
+                    vGPS(T) = Trim(Mid(lstGPS.List(i), InStr(lstGPS.List(i), "-", CompareMethod.Binary) + 1, InStr(lstGPS.List(i), " - ", CompareMethod.Binary) - InStr(lstGPS.List(i), "-", CompareMethod.Binary) - 1))
                 End If
             Next i
         End If
