@@ -111,8 +111,8 @@ Friend Class f77RelacaoEnderecos
         End If
 
         ' These reset the arrays and refill them from the lists. The loops below fill them again
-        ' with the text before the first hyphen. vFilial is instead refilled with branch numbers,
-        ' but only when some branch is ticked.
+        ' with the text before the first hyphen. vFilial and vGPS are instead refilled with branch
+        ' numbers and group codes, but only when some branch or group is ticked.
         fSelFilial()
         fSelCargo()
         fSelLotacao()
@@ -167,7 +167,7 @@ Friend Class f77RelacaoEnderecos
             If lstGPS.Selected(n1) Then
                 n = lstGPS.List(n1)
                 ii = InStr(n, "-")
-                n = Strings.Left(n, ii - 1)
+                n = Trim(Mid(n, ii + 1, InStr(ii + 1, n, "-") - ii - 1))
                 m += 1
                 ReDim Preserve vGPS(m)
                 vGPS(m) = n
@@ -370,7 +370,7 @@ Friend Class f77RelacaoEnderecos
             sExpr = CR_GetSqlRelRestricao(Trim(vEmpresa(i1)), "{MATRICULA_EXTERNA.mteNroFilial}",
                     "{PESSOA_FUNC.pfuCodLotacao}", oSegMgr.CR_TipoRestricao(Trim(vEmpresa(i1))))
             If Trim(sExpr) <> "" Then
-                If i1 = 1 Then
+                If Not bRestr Then
                     Sele = Sele & " AND (" & "({MATRICULA_EXTERNA.mteCodEmpresa} = '" & vEmpresa(i1) & "'" & sExpr & ")"
                 Else
                     Sele = Sele & " OR " & "({MATRICULA_EXTERNA.mteCodEmpresa} = '" & vEmpresa(i1) & "'" & sExpr & ")"
@@ -771,6 +771,10 @@ L1:
                 EmpSel = EmpSel & "'" & Replace(Trim(Strings.Left(lstEmpresa.Text, (InStr(1, lstEmpresa.Text, "-")) - 1)), "'", "''") & "',"
             End If
         Next cY
+        If EmpSel = "" Then
+            lstGPS.Clear()
+            Exit Sub
+        End If
         EmpSel = Strings.Left(EmpSel, (VBLibrary.VB6Methods.Len6(EmpSel) - 1))
 
         lstGPS.Clear()
