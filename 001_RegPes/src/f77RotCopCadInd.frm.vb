@@ -773,6 +773,7 @@ L0:
 10250:
 ' Cleanup for both the normal path and Resume L0.
 L0:
+        If Not dt1 Is Nothing AndAlso dt1.State <> ObjectStateEnum.adStateClosed Then dt1.Close()
 10255:  dt1 = Nothing
 10260:  Comando = Nothing
 10265:  rs2 = Nothing
