@@ -500,6 +500,7 @@ L1:
                 Case ""
                     '---não é permitido dupla ação sobre a linha vazia da grid
                     CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBIncluir)
+                    Exit Sub
             End Select
 
             txTipoPessoa.Text = grCot.Text
