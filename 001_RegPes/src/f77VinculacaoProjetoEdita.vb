@@ -219,11 +219,12 @@ Partial Friend Class f77VinculacaoProjetoEdita
 					txCodLotacao.Text = CStr(PL1.Retorno1)
 					lblLotac.Caption = CStr(PL1.Retorno2)
 			End Select
-			MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
 		End If
+		MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
 	End Sub
 	
 	Private Sub PL1_TrapError(ByVal Tipo As Short, ByVal CodErro As Integer, ByVal Descricao As String, ByVal OndeOcorreu As String) Handles PL1.TrapError
+		MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
 		CR77Lib.oErr.CR_TrataErros(CodErro, Descricao, 16, "Picklist")
 	End Sub
 	
