@@ -93,10 +93,12 @@ Friend Class f77VinculacaoProjetos
                 fFechaEm100 = False
                 Exit Function
             End If
+        ElseIf acumul = 100 Then
+            GoTo Preponderante
         Else
-            ' This branch covers a total of exactly 100 and also a total of 0 or less. In both
-            ' cases True is returned here and the main-project count below is never checked. That
-            ' count is reached only after the user accepts a total other than 100.
+            ' This branch covers a total of 0 or less. True is returned here and the main-project
+            ' count below is never checked. That count is reached for a total of exactly 100 or
+            ' after the user accepts a total other than 100.
             fFechaEm100 = True
             Exit Function
         End If
