@@ -141,11 +141,13 @@ For i1 = 0 To lstColab.ListCount - 1
     End With
 Next
 
-' Reached on success and after an error alike, so the completion message shows either way.
-Fim:
 Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
 
 VB6Methods.MsgBox6("Processo Concluido", MsgBoxStyle.Information, "AVISO")
+
+' Reached on success and after an error alike; the completion message shows only on success.
+Fim:
+Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
 
 Exit Sub
 
@@ -169,9 +171,11 @@ PL1.DBConexao = CR77LibLogin.HSIS.BDConexao
 
 PL1.Indice = Index
 
-' Activities belong to a project, so any new pick clears the chosen activity.
-TxCodAtividade.Text = ""
-TxDenominacaoAtv.Text = ""
+' Activities belong to a project, so a project or activity pick clears the chosen activity.
+If Index <> 2 Then
+    TxCodAtividade.Text = ""
+    TxDenominacaoAtv.Text = ""
+End If
 
 Select Case Index
     Case 0 'projeto
