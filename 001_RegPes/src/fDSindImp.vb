@@ -22,6 +22,12 @@ Friend Class fDSindImp
 		End If
 		
 		
+		If Not (optSindic.Value) AndAlso optOpc(1).Value AndAlso Trim(cbFilial.Text) = "" Then
+			MsgBox("Selecione a filial.", MsgBoxStyle.Exclamation, "Crítica")
+			cbFilial.SetFocus()
+			Exit Sub
+		End If
+		
 		MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
 		CR77LibRelats.CR_s77SetRPreviewDim(Report1, "Relação de Dirigentes Sindicais")
         Report1.LogOnServer(CR77Lib.CR_oRegConexao.FonteDados, CR77Lib.CR_oRegConexao.UserID, CR77Lib.CR_oRegConexao.UserPWD)
@@ -114,7 +120,7 @@ Error_Handler:
     Private Sub optColab_Click() Handles optColab.Click
         optOpc(0).Enabled = True
         optOpc(1).Enabled = True
-        optOpc(2).Enabled = True
+        optOpc(2).Enabled = (A_ADM.P_dsiCodPessoa <> "")
         cbFilial.Enabled = True
     End Sub
 
