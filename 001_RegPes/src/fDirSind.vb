@@ -8,6 +8,7 @@ Friend Class fDirSind
   Dim lfLoading As Short
   Dim liNroFilial As Short
   Dim lCodPessoa As Integer
+  Dim liOrdem As Integer
   ''' <summary>
   ''' Wraps the three sort-order buttons. The clicked button's Index becomes the Ordem passed to
   ''' sMostraGrid.
@@ -55,7 +56,7 @@ Friend Class fDirSind
         VBLibrary.VB6Methods.DoEvents6()
         Me.Refresh()
         'Atualiza os dados na tela MDI
-        sMostraGrid()
+        sMostraGrid(liOrdem)
       Case "EDITA"
         If Not CR_f76ChecaUsrPriv(lsUsrPrivInd, cr_altera, 0) Then
           Exit Sub
@@ -76,7 +77,7 @@ Friend Class fDirSind
         fDirSindGr.Show(1, Nothing)
         VBLibrary.VB6Methods.DoEvents6()
         Me.Refresh()
-        sMostraGrid()
+        sMostraGrid(liOrdem)
         CRTBAR1.CR_ClicaBotao(cr_recupera)
         MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
       Case "EXCLUI"
@@ -108,7 +109,7 @@ Friend Class fDirSind
             oAudit.CR_Registra("Dirigentes Sindicais/Exclui/Matr.: " & liMatrHist)
           End With
           'Atualiza a grid
-          sMostraGrid()
+          sMostraGrid(liOrdem)
           MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
         End If
       Case "CANCELA"
@@ -427,7 +428,7 @@ ErrorHandler:
         fDirSindGr.Show(1, Nothing)
         VBLibrary.VB6Methods.DoEvents6()
         Me.Refresh()
-        sMostraGrid()
+        sMostraGrid(liOrdem)
         CRTBAR1.CR_ClicaBotao(cr_recupera)
         MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
       End If
@@ -490,6 +491,7 @@ ErrorHandler:
   ''' The sort order is applied by reloading the whole grid.
   ''' </summary>
   Private Sub optOrdem1_Click(ByRef Index As Short)
+    liOrdem = Index
     Call sMostraGrid(Index)
   End Sub
 End Class
