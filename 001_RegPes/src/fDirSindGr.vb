@@ -160,11 +160,16 @@ Friend Class fDirSindGr
                     End If
                 End If
 
+                If A_ADM.P_dsiModoAbre <> 0 And lCodPessoa <= 0 Then
+                    CR77Lib.oErr.CR_Msg(289, 16, "Crítica")
+                    Exit Sub
+                End If
+
                 Me.MousePointer = MousePointerConstants.vbHourglass
 
                 With oDirSin
                     ' Mode 0 edits the record the caller passed in. Any other mode saves for the
-                    ' employee picked in CRMATR1, which is -1 after a failed selection.
+                    ' employee picked in CRMATR1, which must be a valid selection.
                     If A_ADM.P_dsiModoAbre = 0 Then
                         .CodPessoa = A_ADM.P_dsiCodPessoa
                     Else
@@ -184,12 +189,13 @@ Friend Class fDirSindGr
 
                     Call .BuscaChave()
                     Call .Salva(A_ADM.P_dsiModoAbre)
-                    ' This flag is raised even when Salva reports Retorno 2.
-                    A_ADM.P_dsiAlterou = True
 
                     If .Retorno = 2 Then
                         CR77Lib.oErr.CR_Msg(.Retorno, 16, "Salva")
+                        GoTo Sair
                     Else
+                        ' The flag is only raised when Salva does not report Retorno 2.
+                        A_ADM.P_dsiAlterou = True
                         ' The audit entry records the external registration number, not the
                         ' internal person code.
                         lCod = CR77Lib.oModObj.CR_fGetMatrExterna(.CodPessoa)
@@ -399,6 +405,7 @@ Criticar:
                 ' which converts to 12.
                 sPadrao = 0 & oRs.Fields("sinEstabilDirSindic").Value
             End If
+            oRs.Close()
 
             ' The stability date is only proposed while its box holds no valid date, so a date the
             ' user typed, or one loaded from the record, is never overwritten. Changing the
@@ -435,9 +442,10 @@ Criticar:
 
 
     Sub sAtualizaTela()
-        ' Any failing statement is skipped, so a lookup error can leave the fields partly filled
-        ' without a message.
-        On Error Resume Next
+        ' A failing statement stops the lookup and its error is shown.
+        Dim cErr As Short
+
+        On Error GoTo Criticar
 
         ' In mode 1 the union and start date form the lookup key, so nothing is read until both
         ' are filled.
@@ -446,8 +454,12 @@ Criticar:
         End If
 
         With oDirSin
-            ' The person always comes from A_ADM, even in mode 1.
-            .CodPessoa = A_ADM.P_dsiCodPessoa
+            ' Mode 0 reads the caller's person. Other modes read the employee picked in CRMATR1.
+            If A_ADM.P_dsiModoAbre = 0 Then
+                .CodPessoa = A_ADM.P_dsiCodPessoa
+            Else
+                .CodPessoa = lCodPessoa
+            End If
             .CodEmpresa = CR77LibLogin.HSIS.CodEmpresa
             .CodSindicato = txsindicato.Text
             .DtInicioMandato = txeDataInicio.FormattedText
@@ -471,6 +483,10 @@ Criticar:
             End If
 
         End With
+        Exit Sub
+
+Criticar:
+        cErr = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Operação", 0)
 
     End Sub
 
