@@ -197,7 +197,27 @@ Friend Class fEdHstMov
 					
 				End If
 				
+				If Not VBLibrary.VB6Methods.IsNumeric6(txNroMatric.Text) Then
+					lCodErro = 24
+					lTipoErro = vbExclamation
+					sMsg = "Crítica"
+					CR77Lib.oErr.CR_Msg(lCodErro, lTipoErro, sMsg)
+					txNroMatric.SetFocus()
+					Exit Sub
+					
+				End If
+				
 				If Trim(txNroRegistro.Text) = "" Then
+					lCodErro = 24
+					lTipoErro = vbExclamation
+					sMsg = "Crítica"
+					CR77Lib.oErr.CR_Msg(lCodErro, lTipoErro, sMsg)
+					txNroRegistro.SetFocus()
+					Exit Sub
+					
+				End If
+				
+				If Not VBLibrary.VB6Methods.IsNumeric6(txNroRegistro.Text) Then
 					lCodErro = 24
 					lTipoErro = vbExclamation
 					sMsg = "Crítica"
