@@ -83,9 +83,9 @@ Partial Friend Class fEdTpAfast
                 ' Mode 0 is editing, where the code box is disabled, so this limit is checked only
                 ' when a new type is added.
                 If A_ADM.P_ModoOperacao <> 0 Then
-                    ' This compares text, not numbers. "49" and "5" are rejected, while "50" and
-                    ' "7" pass.
-                    If txTipMovim.Text < "50" Then
+                    ' The code must be numeric and is compared as a number, so "49" and "5" are
+                    ' rejected, while "50" and "100" pass.
+                    If Not IsNumeric(Trim(txTipMovim.Text)) OrElse Val(Trim(txTipMovim.Text)) < 50 Then
                         VB6Methods.MsgBox6("Código de afastamento inferiores a '50' são exclusivos do Mitadex!", MsgBoxStyle.Critical, "Crítica")
                         txTipMovim.SetFocus()
                         Exit Sub
