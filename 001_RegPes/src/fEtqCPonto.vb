@@ -344,6 +344,11 @@ LbErro:
             CRMATR1.SetFocus()
             Exit Sub
 
+        ElseIf (optOpc(3).Value And Trim(sCodLotacao) = "") Then
+            CR77Lib.oErr.CR_Msg(24, vbCritical, "Crítica")
+            cmdPLst.SetFocus()
+            Exit Sub
+
         ElseIf Val(txDiaSem.Text) < 1 Or Val(txDiaSem.Text) > 7 Then    'Verifica se o dia da semana é um dia válido
             CR77Lib.oErr.CR_Msg(24, vbCritical, "Crítica")
             txDiaSem.SetFocus()
