@@ -112,7 +112,7 @@ Friend Class fFeriasHistPerAqs
                 ' the grid refresh.
                 If (.Retorno = 0) = False Then
                     'Cancela Transação
-                    HSIS.BDConexao.RollbackTrans()
+                    If HSIS.BDClasse <> 2 Then HSIS.BDConexao.RollbackTrans()
                     MousePointer = VBRUN.MousePointerConstants.vbDefault
                     Exit Sub
                 End If
@@ -129,7 +129,7 @@ Friend Class fFeriasHistPerAqs
                 .Exclui()
                 If (.Retorno = 0) = False Then
                     'Cancela Transação
-                    HSIS.BDConexao.RollbackTrans()
+                    If HSIS.BDClasse <> 2 Then HSIS.BDConexao.RollbackTrans()
                     MousePointer = VBRUN.MousePointerConstants.vbDefault
                     Exit Sub
                 End If
@@ -292,7 +292,7 @@ Err_sExclui:
 
                             oErr.CR_Msg(.Retorno, 16, "Salva")
 
-                        ElseIf .Retorno Then
+                        ElseIf .Retorno = 0 Then
 
                             'Audita
                             oAudit.CR_Registra("Hist. Férias/Inclui/Matr.: " & A_ADM.P_hfaMatricula)
