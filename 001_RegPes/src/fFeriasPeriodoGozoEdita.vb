@@ -2,7 +2,7 @@ Friend Class fFeriasPeriodoGozoEdita
     Inherits VBLibrary.VB6Form
 
     ''' <summary>
-    ''' Set to 0 on load and to -1 by SAI or CANCELA.
+    ''' Set to -1 on load and by SAI or CANCELA, and to 0 by SALVA just before closing.
     ''' </summary>
     Dim lfCancela As Short
 
@@ -86,8 +86,9 @@ Friend Class fFeriasPeriodoGozoEdita
 530:                Exit Sub
 540:            End If
 
+                lfCancela = 0
 550:            VBLibrary.VB6Methods.Unload6(Me)
-                ' lfCancela is still 0 from Form_Load here, so Form_Unload copies the values out.
+                ' lfCancela was set to 0 just above, so Form_Unload copies the values out.
                 Exit Sub
 
             Case "CANCELA"
@@ -163,7 +164,7 @@ CRTBAR1_Click_Error:
 450:        txDiasGozados.Text = ""                          '(30/11/2004)
 460:    End If
 
-470:    lfCancela = 0
+470:    lfCancela = -1
 
     End Sub
 
