@@ -113,7 +113,7 @@ TrataErro:
 		' With no beneficiaries, the grid keeps only its titles and empty rows.
 		If RSTemp.EOF Then
 			Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
-			Exit Sub
+			GoTo FechaArquivo
 		End If
 
 		' Row 0 holds the column titles, so data starts at row 1.
