@@ -117,6 +117,9 @@ TrataErro:
 			
 TrataFim: 
 		' Both success and errors end here, so the pointer is always restored.
+		If Not rsFichaCompl Is Nothing Then
+			If rsFichaCompl.State = ADODB.ObjectStateEnum.adStateOpen Then rsFichaCompl.Close()
+		End If
 		rsFichaCompl = Nothing
 		Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
 		Exit Sub
