@@ -141,6 +141,10 @@ Trata_Erro:
         iResp = CR77Lib.oErr.CR_TrataErros(Err.Number, ErrorToString(), False, "Exibição da Tela")
         ' When the handler returns 5, execution resumes after the failing statement.
         If iResp = 5 Then Resume Next
+        If Not oCrt Is Nothing Then
+            If (oCrt.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then oCrt.Close()
+        End If
+        oCrt = Nothing
         MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
 
     End Sub
