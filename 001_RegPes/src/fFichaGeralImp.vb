@@ -74,33 +74,39 @@ Partial Class fFichaGeralImp
         If CR77Lib.oModObj.CR_fGetMascEdicao(4, "global", CgcMask, CgcFormat) > 0 Then
             FilDeAte2 = 30 : FilDeAte1 = 16 : MsgRelat = "Crítica"
             Call CR77Lib.oErr.CR_Msg(FilDeAte2, FilDeAte1, MsgRelat)
+            Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
             Exit Sub
         End If
 
         If CR77Lib.oModObj.CR_fGetMascEdicao(5, "global", CeiMask, CEIFormat) > 0 Then
             FilDeAte1 = 31 : FilDeAte2 = 16 : MsgRelat = "Crítica"
             Call CR77Lib.oErr.CR_Msg(FilDeAte1, FilDeAte2, MsgRelat)
+            Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
             Exit Sub
         End If
 
         If CR77Lib.oModObj.CR_fGetMascEdicao(6, "global", CpfMask, CPFFormat) > 0 Then
             FilDeAte2 = 32 : FilDeAte1 = 16 : MsgRelat = "Crítica"
             Call CR77Lib.oErr.CR_Msg(FilDeAte2, FilDeAte1, MsgRelat)
+            Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
             Exit Sub
         End If
         If CR77Lib.oModObj.CR_fGetMascEdicao(13, "global", DocIdentmask, DocIdentFormat) > 0 Then
             FilDeAte1 = 34 : FilDeAte2 = 16 : MsgRelat = "Crítica"
             Call CR77Lib.oErr.CR_Msg(FilDeAte1, FilDeAte2, MsgRelat)
+            Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
             Exit Sub
         End If
         If CR77Lib.oModObj.CR_fGetMascEdicao(14, "global", NroPismask, NroPisFormat) > 0 Then
             FilDeAte2 = 34 : FilDeAte1 = 16 : MsgRelat = "Crítica"
             Call CR77Lib.oErr.CR_Msg(FilDeAte2, FilDeAte1, MsgRelat)
+            Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
             Exit Sub
         End If
         If CR77Lib.oModObj.CR_fGetMascEdicao(12, "global", CodMnIBGEmask, CodMnIBGEformat) > 0 Then
             FilDeAte1 = 34 : FilDeAte2 = 64 : MsgRelat = "Crítica"
             Call CR77Lib.oErr.CR_Msg(FilDeAte1, FilDeAte2, MsgRelat)
+            Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
             Exit Sub
         End If
 
@@ -178,6 +184,7 @@ Partial Class fFichaGeralImp
             ' are dropped, and the base selection formula is rebuilt just below. This way the
             ' lotação or rubrica filters appended by one section never reach the next. The filial
             ' key in that formula is forced to 0 when P_InsNumMatr is 1.
+            If Not dset Is Nothing Then dset.Close() : dset = Nothing
             Report1.SubreportToChange = ""
             Report1.ClearSubRelatorios()
 
