@@ -150,7 +150,7 @@ TrataErro:
 
                 ' Days run from 1 (Domingo) to 7 (Sábado). Any other value, including the null of
                 ' a schedule with no day rows under the LEFT JOIN, leaves the cell empty.
-                Select Case rs.Fields("DiaSemana").Value
+                Select Case If(IsDBNull(rs.Fields("DiaSemana").Value), 0, rs.Fields("DiaSemana").Value)
                     Case 1
                         grCot.Text = "Domingo"
                     Case 2
@@ -185,7 +185,7 @@ TrataErro:
 
                 grCot.Col = 5
                 grCot.set_ColAlignment(5, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
-                If rs.Fields("Descanso").Value = 0 Then
+                If 0 & rs.Fields("Descanso").Value = 0 Then
                     grCot.Text = "Não"
                 Else
                     grCot.Text = "Sim"
@@ -211,6 +211,7 @@ TrataErro:
 
 ' Every exit path passes here, so the wait cursor set above is always restored.
 Saida:
+        If Not rs Is Nothing AndAlso rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
         rs = Nothing
         Me.MousePointer = 0
         Exit Sub
