@@ -314,6 +314,8 @@ Trata_Erro:
             End If
             tb.MoveNext()
         End While
+		tb.Close()
+		tb = Nothing
 		
 		MousePointer = VBRUN.MousePointerConstants.vbDefault
 		Exit Sub
@@ -325,6 +327,8 @@ sMostraGrid_Erro:
 		If iResp = 5 Then
 			Resume Next
 		End If
+		If Not tb Is Nothing AndAlso tb.State = ADODB.ObjectStateEnum.adStateOpen Then tb.Close()
+		tb = Nothing
 		MousePointer = VBRUN.MousePointerConstants.vbDefault
 	End Sub
 	
