@@ -237,6 +237,9 @@ Erro_Imprime:
                     lNroPessoasMesmoNivel = lNroPessoasMesmoNivel + 1
                     Call fRecursivo(lCodPessoaImp, CStr(lNroPessoasMesmoNivel) & ".")
                 End If
+                If Not rRegistros Is Nothing Then
+                    rRegistros.Close()
+                End If
                 rRegistros = Nothing
 
                 .LeProximo()
