@@ -88,7 +88,7 @@ Partial Friend Class fImporta
                 If Not Me.B_Importa.MoveDados("SPACPE", 0) Then
                     ' A line that MoveDados cannot load ends the whole import. Lines already
                     ' processed stay written.
-                    Exit Sub
+                    GoTo TrataFim
                 End If
 
                 ' The grouping code derived from the person type is part of the external
@@ -106,6 +106,7 @@ Partial Friend Class fImporta
                     ' New person: the code is the last code stored in CONTROLE_GLOBAL plus one,
                     ' and it is written back before any row uses it.
                     sWhere = "SELECT ctlUltColab FROM CONTROLE_GLOBAL"
+                    sFechaRecSet(RecSet)
                     RecSet = CR77LibLogin.HSIS.BDConexao.Execute(sWhere, , 0)
                     If RecSet.EOF Then
                         ' An empty CONTROLE_GLOBAL means no person exists yet. The first one gets
@@ -146,6 +147,7 @@ Partial Friend Class fImporta
                         ' blank text gives 0 and "12ab" gives 12. The same holds for every Val in
                         ' these statements.
                         sWhere = sWhere & " mteNroMatrExterno = " & Val(Me.B_Importa.CPS_MATRI)
+                        sFechaRecSet(RecSet)
                         RecSet = CR77LibLogin.HSIS.BDConexao.Execute(sWhere, , 0)
                         ' The new key may not already belong to anyone. This check runs before the
                         ' DELETE below, so on a conflict the person's current registration stays
@@ -223,6 +225,7 @@ Partial Friend Class fImporta
                     sWhere = "SELECT * FROM SITUACAO_PESSOA WHERE sitCodPessoa = " & lContPessoa & " AND "
                     sWhere = sWhere & " sitDataInicio = " & CR77Lib.oLib.CR_FormatData(Me.B_Importa.CPS_DTRES, CR77LibLogin.HSIS.BDClasse)
 
+                    sFechaRecSet(RecSet)
                     RecSet = CR77LibLogin.HSIS.BDConexao.Execute(sWhere, , 0)
 
                     ' The status row is keyed by person plus start date. A termination is stored
@@ -259,6 +262,7 @@ Partial Friend Class fImporta
                     sWhere = "SELECT * FROM SITUACAO_PESSOA WHERE sitCodPessoa = " & lContPessoa & " AND "
                     sWhere = sWhere & " sitDataInicio = " & CR77Lib.oLib.CR_FormatData(Me.B_Importa.CPS_DTAFA, CR77LibLogin.HSIS.BDClasse)
 
+                    sFechaRecSet(RecSet)
                     RecSet = CR77LibLogin.HSIS.BDConexao.Execute(sWhere, , 0)
 
                     ' A leave is keyed by person plus leave date, and it is opened with no end
@@ -288,6 +292,7 @@ prox_movto:
                 ' Same pattern for each table from here on: an existing row with this person code
                 ' gets an UPDATE, otherwise an INSERT.
                 sWhere = "SELECT pffCodPessoa FROM PESSOA_FIS_FUNC WHERE pffCodPessoa = " & lContPessoa
+                sFechaRecSet(RecSet)
                 RecSet = CR77LibLogin.HSIS.BDConexao.Execute(sWhere, , 0)
 
                 Me.B_Importa.CodSindicato = VB.Trim(Me.B_Importa.CPS_SINDC)
@@ -472,6 +477,7 @@ prox_movto:
 
                 CR77LibLogin.HSIS.BDConexao.Execute(sWhere)
                 sWhere = "SELECT pfiCodPessoa FROM PESSOA_FISICA WHERE pfiCodPessoa = " & lContPessoa
+                sFechaRecSet(RecSet)
                 RecSet = CR77LibLogin.HSIS.BDConexao.Execute(sWhere, , 0)
 
                 Me.B_Importa.CodEstCivil = Me.B_Importa.CPS_ESTCV
@@ -680,6 +686,7 @@ prox_movto:
                 CR77LibLogin.HSIS.BDConexao.Execute(sWhere)
 
                 sWhere = "SELECT pfuCodPessoa FROM PESSOA_FUNC WHERE pfuCodPessoa = " & lContPessoa
+                sFechaRecSet(RecSet)
                 RecSet = CR77LibLogin.HSIS.BDConexao.Execute(sWhere, , 0)
 
                 Me.B_Importa.CodLotacao = Me.B_Importa.CPS_CCUST
@@ -762,6 +769,7 @@ prox_movto:
                 CR77LibLogin.HSIS.BDConexao.Execute(sWhere)
 
                 sWhere = "SELECT pesCodPessoa FROM PESSOA_PESS WHERE pesCodPessoa = " & lContPessoa
+                sFechaRecSet(RecSet)
                 RecSet = CR77LibLogin.HSIS.BDConexao.Execute(sWhere, , 0)
 
                 If RecSet.EOF Then
@@ -846,12 +854,8 @@ TrataErro:
         If TrataErro = 5 Then Resume Next
         VBLibrary.VB6Methods.MsgBox6(sWhere, MsgBoxStyle.OkOnly, Nothing)
         VisualBasic6_Support.Screen6.MousePointer = 0
-        ' A return of 1 leaves at once, bypassing TrataFim. Any other value goes through TrataFim.
-        If TrataErro = 1 Then
-            Exit Sub
-        Else
-            Resume TrataFim
-        End If
+        ' Every return other than 5 goes through TrataFim.
+        Resume TrataFim
 
     End Sub
 
@@ -862,5 +866,10 @@ TrataErro:
     Private Function fTextoSQL(ByVal vValor As Object) As String
         Return CStr("" & vValor).Replace("'", "''")
     End Function
+
+    Private Sub sFechaRecSet(ByRef rs As Recordset)
+        If Not rs Is Nothing AndAlso rs.State <> ObjectStateEnum.adStateClosed Then rs.Close()
+        rs = Nothing
+    End Sub
 
 End Class
