@@ -65,6 +65,9 @@ Partial Friend Class fImporta
 			L_SQL = L_SQL & " AND "
 			L_SQL = L_SQL & "lotCodLotacao = '" & Replace(B_Importa.CodLotacao, "'", "''") & "'"
 			
+			If Not oRs Is Nothing Then
+				oRs.Close()
+			End If
 			oRs = CR77LibLogin.HSIS.BDConexao.Execute(L_SQL, , 0)
 			
 			If oRs.EOF Then
