@@ -20,6 +20,7 @@ Partial Friend Class fImporta
         Dim sSQL As String = ""
         Dim bResumoAberto As Boolean
         Dim iLinha As Integer = 0
+        Dim bTransacao As Boolean
 
         ' The file is read twice. The first pass only counts lines so the second pass can show a
         ' percentage, and sequential input cannot rewind, so the file is closed and reopened.
@@ -190,6 +191,10 @@ Partial Friend Class fImporta
             sSQL = sSQL & " HIST_AFASTAMENTO.hafDataInicioAfast = " & oLib.CR_fFormatData(rHist.C005, HSIS.BDClasse)
             sSQL = sSQL & " AND "
             sSQL = sSQL & " HIST_AFASTAMENTO.hafTipoAfastamento = '" & fSQLTexto(Trim(rHist.C009)) & "'"
+            If Not oRs Is Nothing Then oRs.Close()
+            oRs = Nothing
+            HSIS.BDConexao.BeginTrans()
+            bTransacao = True
             oRs = HSIS.BDConexao.Execute(sSQL, , 0)
             If Not oRs.EOF Then
                 sSQL = "DELETE"
@@ -318,6 +323,8 @@ Partial Friend Class fImporta
                     sSQL = sSQL & " HIST_ACIDTRAB_DOENCA_OCUP.hacDataInicioAfast = " & oLib.CR_fFormatData(rHist.C005, HSIS.BDClasse)
                     sSQL = sSQL & " AND "
                     sSQL = sSQL & " HIST_ACIDTRAB_DOENCA_OCUP.hacTipoAfastamento = '" & fSQLTexto(Trim(rHist.C009)) & "'"
+                    If Not oRs Is Nothing Then oRs.Close()
+                    oRs = Nothing
                     oRs = HSIS.BDConexao.Execute(sSQL, , 0)
                     If oRs.EOF Then
                         sSQL = "INSERT INTO HIST_ACIDTRAB_DOENCA_OCUP "
@@ -451,6 +458,8 @@ Partial Friend Class fImporta
                         HSIS.BDConexao.Execute(sSQL)
                     End If
             End Select
+            HSIS.BDConexao.CommitTrans()
+            bTransacao = False
 Pul:
             If bResumoAberto Then
                 oResumo.CR_GravaTexto("")
@@ -466,7 +475,7 @@ Pul:
             ' A success message is shown only for this CustomID. Other installations finish
             ' silently when there were no errors.
             If HSIS.CustomID = "CST0003" Then
-                VB6Methods.MsgBox6("Processo de Importação Concluído!", MsgBoxStyle.Critical, "Importação")
+                VB6Methods.MsgBox6("Processo de Importação Concluído!", MsgBoxStyle.Information, "Importação")
             End If
         End If
         VB6FileMethods.FileClose6(Arquivo)
@@ -475,9 +484,18 @@ Pul:
         oRs = Nothing
         Exit Sub
 ' Any runtime error in a row is logged with the row number, the error and the last SQL text built.
-' Resume Pul then skips to the next row, so one bad row never stops the import. Each statement
-' runs on its own, so statements of that row that already ran stay in effect.
+' Resume Pul then skips to the next row, so one bad row never stops the import. The row's
+' statements run in one transaction, which is rolled back here, so none of them stay in effect.
 ErrOp:
+        If oResumo Is Nothing Then
+            VB6Methods.MsgBox6("Erro: " & Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "Importação")
+            oProgresso.CR_Termina()
+            Exit Sub
+        End If
+        If bTransacao Then
+            bTransacao = False
+            HSIS.BDConexao.RollbackTrans()
+        End If
         If Not bResumoAberto Then
             oResumo.CR_GravaTexto("Linha Processada: " & iLinha)
             bResumoAberto = True
