@@ -191,7 +191,7 @@ Partial Friend Class fImporta
             End If
 
             ' The limit is inclusive: 9999 passes and 10000 fails.
-            If Trim(H_Afast.C002) <> "" And Val(H_Afast.C002) > 9999 Then
+            If Trim(H_Afast.C002) <> "" And (Not IsNumeric(H_Afast.C002) Or Val(H_Afast.C002) > 9999) Then
                 iCampo = 2
                 If Not blnGeraArquivoLog Then oResumo.CR_GravaTexto("Linha Processada: " & iCont) : blnGeraArquivoLog = True
                 oResumo.CR_GravaTexto("Campo " & Format(iCampo, "000") & ": Deve ser numérico de 0 a 9999!")
@@ -238,7 +238,7 @@ Partial Friend Class fImporta
                 blnAuxR = True
             End If
 
-            If Trim(H_Afast.C007) <> "" And Val(H_Afast.C007) > 9999 Then
+            If Trim(H_Afast.C007) <> "" And (Not IsNumeric(H_Afast.C007) Or Val(H_Afast.C007) > 9999) Then
                 iCampo = 7
                 If Not blnGeraArquivoLog Then oResumo.CR_GravaTexto("Linha Processada: " & iCont) : blnGeraArquivoLog = True
                 oResumo.CR_GravaTexto("Campo " & Format(iCampo, "000") & ": Deve ser numérico de 0 a 9999!")
@@ -364,7 +364,7 @@ Partial Friend Class fImporta
                 blnAuxR = True
             End If
 
-            If Trim(H_Afast.C021) = "" And (Not IsNumeric(H_Afast.C021) Or Val(H_Afast.C021) > 999) Then
+            If Trim(H_Afast.C021) <> "" And (Not IsNumeric(H_Afast.C021) Or Val(H_Afast.C021) > 999) Then
                 iCampo = 21
                 If Not blnGeraArquivoLog Then oResumo.CR_GravaTexto("Linha Processada: " & iCont) : blnGeraArquivoLog = True
                 oResumo.CR_GravaTexto("Campo " & Format(iCampo, "000") & ": Obrigatório e deve ser numérico até 999!")
