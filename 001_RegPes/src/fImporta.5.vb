@@ -87,7 +87,7 @@ Partial Friend Class fImporta
             oProgresso.CR_SetProgresso("", Conta * Percent)
             Texto = VB6.VB6Methods.Split6(Buffer, ";", -1, CompareMethod.Binary)
 
-            ' UBound of 19 means exactly 20 fields. A record with 7 or more fields but not 20 is
+            ' UBound of 19 means exactly 20 fields. A record with any other number of fields is
             ' logged once and then skipped entirely, including the blank separator line.
             If VB6.VB6ArrayMethods.UBound6(Texto, 1) <> 19 Then
                 If Not linhaProcessada Then
@@ -98,9 +98,7 @@ Partial Friend Class fImporta
                 ' sValida is never cleared, so a single error anywhere marks the whole file as
                 ' failed.
                 sValida = True
-                If VB6.VB6ArrayMethods.UBound6(Texto, 1) > 5 Then
-                    GoTo Continua
-                End If
+                GoTo Continua
             End If
 
 
@@ -289,8 +287,8 @@ Partial Friend Class fImporta
                 oResumo.CR_GravaTexto("Campo " & VB6.VB6Methods.Format6(Campo, "000", 0, 0) & ": A Data deve ser válida ou não preenchida!")
                 sValida = True
             End If
-            ' For field 16 only values above 9999 are rejected; there is no lower-bound check.
-            If Trim(lin.C016) <> "" And Val(lin.C016) > 9999 Then
+            ' When filled, field 16 must be numeric and fall between 0 and 9999.
+            If Trim(lin.C016) <> "" And (VB6.VB6Methods.IsNumeric6(lin.C016) = False Or Val(lin.C016) < 0 Or Val(lin.C016) > 9999) Then
                 Campo = 16
                 If Not linhaProcessada Then
                     oResumo.CR_GravaTexto("Linha Processada: " & Conta)
