@@ -85,6 +85,7 @@ Partial Friend Class fImporta
                         Sql = Sql & " AND lotCodLotacao = '" & Replace(B_Importa.CodLotacao, "'", "''") & "'"
                         ' Whether the company and code pair already exists decides between insert
                         ' and update.
+                        If RdExecSql Is Nothing = False Then RdExecSql.Close()
                         RdExecSql = HSIS.BDConexao.Execute(Sql, , 0)
                         If RdExecSql.EOF Then
                             'insert
@@ -129,6 +130,7 @@ Partial Friend Class fImporta
                         B_Importa.CodCargo = TxtFunc
                         Sql = "SELECT * FROM CES_CARGO WHERE CodEmpresa = '" & Replace(P_EmpCargo, "'", "''") & "'"
                         Sql = Sql & " AND CodCargo = '" & Replace(B_Importa.CodCargo, "'", "''") & "'"
+                        If RdExecSql Is Nothing = False Then RdExecSql.Close()
                         RdExecSql = HSIS.BDConexao.Execute(Sql, , 0)
 
                         If RdExecSql.EOF Then
@@ -141,7 +143,7 @@ Partial Friend Class fImporta
                             Sql = Sql & CR77Lib.oLib.CR_fCheckTexto(B_Importa.Trocastring(Trim(Mid(B_Importa.Buffer, 14, 70)))) & "','"
                             Sql = Sql & Replace(Trim(Mid(B_Importa.Buffer, 84, 1)), "'", "''") & "','"
                             Sql = Sql & Replace(Trim(Mid(B_Importa.Buffer, 85, 10)), "'", "''") & "',"
-                            Sql = Sql & CStr(Val(Trim(Mid(B_Importa.Buffer, 95, 10))))
+                            Sql = Sql & "'" & Replace(Trim(Mid(B_Importa.Buffer, 95, 10)), "'", "''") & "'"
                             Sql = Sql & ")"
                         Else
                             'update
@@ -257,6 +259,7 @@ Pr_HistAfast:
 		
 ' This label is also the normal end of every run, not only an error exit.
 Trata_Erro: 
+		On Error Resume Next
 		
 		If RdExecSql Is Nothing = False Then RdExecSql.Close()
 		
@@ -275,16 +278,17 @@ Trata_Erro:
         Exit Sub
 
 Trata_Err:
-		' Error 3704 only restores the pointer. Neither branch reaches the cleanup at Trata_Erro,
+		' Error 3704 restores the pointer. Both branches then go on to the cleanup at Trata_Erro,
 		' unless Ignore resumes the code.
 		If Err.Number = 3704 Then
 			MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
 		Else
 			x = CR77Lib.oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "Atualização")
-            ' Ignore resumes at the statement after the one that failed; any other answer ends the
-            ' routine with the file and progress window left as they are.
+            ' Ignore resumes at the statement after the one that failed; any other answer goes on
+            ' to the cleanup at Trata_Erro.
             If x = vbIgnore Then Resume Next
         End If
+        Resume Trata_Erro
 		
 	End Sub
 	
