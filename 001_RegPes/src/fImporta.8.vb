@@ -162,6 +162,9 @@ Partial Friend Class fImporta
                     sSql = sSql & " AND "
                     ' Single quotes are doubled so the value stays inside the SQL string literal.
                     sSql = sSql & "hltCodLotacao = '" & Replace(sCodLotacao, "'", "''") & "'"
+                    If Not rs Is Nothing Then
+                        rs.Close()
+                    End If
                     rs = HSIS.BDConexao.Execute(sSql, , 0)
 
                     If rs.EOF() Then
@@ -388,6 +391,9 @@ Trata_Erro:
                     sSql = sSql & "hmvDataMovimentacao = " & CR77Lib.oLib.CR_FormatData(vDateTime_DataMovimentacao, HSIS.BDClasse)
                     sSql = sSql & " AND "
                     sSql = sSql & "hmvTipoMovimentacao = '" & Replace(sTipoMovimentacao, "'", "''") & "'"
+                    If Not rs Is Nothing Then
+                        rs.Close()
+                    End If
                     rs = HSIS.BDConexao.Execute(sSql, , 0)
 
                     If rs.EOF() Then
