@@ -27,6 +27,8 @@ Partial Friend Class fMovimento
         ' still False and the handler returns 0 without reporting anything.
         sSql = "SELECT * FROM RGL_HISTORICO_HORARIO"
         ctaHis = BDConexao.Execute(sSql, , 0)
+        ctaHis.Close()
+        ctaHis = Nothing
 
         bAchou = True
 
