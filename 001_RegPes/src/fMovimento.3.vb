@@ -399,7 +399,7 @@ Partial Friend Class fMovimento
 11445:                  .CodPessoaSuperv = lCodPessoaSupAux
 11450:              End If
 11455:              .Salva(2)
-11460:              If .Retorno <> 0 And idAltSuperv = 1 Then
+11460:              If .Retorno <> 0 Then
 11465:                  VBLibrary.VB6Methods.MsgBox6("Alteração PESSOA_FUNC!", MsgBoxStyle.Critical, "")
 11470:                  If CR77LibLogin.HSIS.BDClasse = 1 Then
 11475:                      CR77LibLogin.HSIS.BDConexao.RollbackTrans()
