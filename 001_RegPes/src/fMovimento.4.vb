@@ -224,9 +224,9 @@ TrataErro:
             Case 11
                 Me.txCodLotacao.Text = PL1.Retorno1
                 ' When lotação is tied to GPS, the GPS code is derived from company, branch and
-                ' lotação. CShort needs a numeric branch, so the branch must be chosen before the
-                ' lotação.
-                If Trim(sLotVincGPS) = "1" Then
+                ' lotação. CShort needs a numeric branch, so nothing is derived while the branch
+                ' is empty.
+                If Trim(sLotVincGPS) = "1" AndAlso Trim(Me.txFilial.Text) <> "" Then
                     If oModObj.CR_fGetGPSPessoa(vrCodEmpresa, CShort(Me.txFilial.Text), Me.txCodLotacao.Text, vCodGRPS, _
                                                      vTipoFolha) Then
                         Me.txCodGRPS.Text = CStr(vCodGRPS)
@@ -337,6 +337,7 @@ TrataErro:
             End If
 
             If R_Result.EOF = True Then
+                R_Result.Close()
                 Exit Function
             End If
 
@@ -347,7 +348,8 @@ TrataErro:
 
                 Contador = Contador + 1
                 fBuscaSupervisorLotacao = R_Result.Fields("pfuCodPessoaSuperv").Value
-                ' Row 0 is the header and the grid has 20 rows, so results fill rows 1 to 19.
+                ' Row 0 is the header and the grid starts with 20 rows; it grows when more results arrive.
+                If Contador >= Me.grSupervisor.Rows Then Me.grSupervisor.Rows = Contador + 1
                 Me.grSupervisor.Row = Contador
                 Me.grSupervisor.Col = 0
                 Me.grSupervisor.Text = R_Result.Fields("mteNroMatrExterno").Value
@@ -359,6 +361,7 @@ TrataErro:
                 Me.grSupervisor.Text = R_Result.Fields("pfuCodPessoaSuperv").Value
                 R_Result.MoveNext()
             Loop
+            R_Result.Close()
 
             ' Rows are counted, not distinct supervisors, so one supervisor listed under two
             ' external matrículas also yields 0.
@@ -369,6 +372,7 @@ TrataErro:
         Exit Function
 TrataErro:
         oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "Método: fBuscaSupervisorLotacao")
+        If R_Result IsNot Nothing AndAlso R_Result.State = ADODB.ObjectStateEnum.adStateOpen Then R_Result.Close()
         Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
         Exit Function
     End Function
@@ -427,7 +431,7 @@ TrataErro:
             ' At the 20th level the supervisor just found is discarded and the walk stops. This
             ' keeps the strings at 240 characters and ends the loop even if the supervisor links
             ' form a cycle.
-            If lnContador = 20 Then
+            If lnContador = 20 AndAlso lnAuxNiveChefia <> 0 Then
                 lnAuxNiveChefia = 0
                 MsgBox6("Níveis de hierarquia passou de 20! Revise a estrutura.", MsgBoxStyle.Critical, "Seleção")
             End If
