@@ -172,7 +172,7 @@ Partial Friend Class fMovimento
                             .SqlOrdCod = "ORDER BY RG.CodGrupo ASC, Cast(RH.CodHorario as int) ASC"
 
                         Case Else
-                            .SqlOrdCod = "ORDER BY TO_NUMBER(RH.Codcargo) ASC"
+                            .SqlOrdCod = "ORDER BY RG.CodGrupo ASC, RH.CodHorario ASC"
 
                     End Select
                 Else
@@ -240,7 +240,7 @@ Partial Friend Class fMovimento
     Private Sub CRMATR1_Resposta(ByVal Status As Boolean) Handles CRMATR1.Resposta
         VB6Methods.DoEvents6()
         Dim iCont As Short
-        Dim oBooleanTemp As Boolean
+        Dim oBooleanTemp As Short
         Dim DBProperty As Boolean
         If Status = True Then
             P_movCodPessoa = CRMATR1.CR_oCodPessoa
