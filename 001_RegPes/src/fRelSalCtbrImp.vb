@@ -377,6 +377,7 @@ Partial Class fRelSalCtbrImp
             llNomSub6 = Strings.Left(CR77Lib.oModObj.CR_fGetNomeSubGrupo(CR77Lib.P_EmpRubrica, 9, 6), 11)
             llNomSub7 = Strings.Left(CR77Lib.oModObj.CR_fGetNomeSubGrupo(CR77Lib.P_EmpRubrica, 9, 7), 11)
 
+            dset.Close()
             lsSQL = "SELECT * FROM RGL_HISTORICO_SALARIAL"
             lsSQL = lsSQL & " WHERE CodPessoa = " & lCodPessoa
 
@@ -387,12 +388,12 @@ Partial Class fRelSalCtbrImp
             lvasalario = 0
             llMes = 0
             Do While Not dset.EOF
-                ' Salary changes dated before the first day counted (lCData) only set the starting
+                ' Salary changes dated before the first day of lCData's month only set the starting
                 ' salary. Changes from that day up to the last day of the reference month (lsData)
                 ' are listed. Later changes are ignored. Both dates are formatted as yyyy/mm/dd so
                 ' that comparing them as strings follows date order. The query's ascending order
                 ' keeps lvasalario equal to the previous salary.
-                If Format6(dset.Fields("DataAlteracao").Value, "yyyy/mm/dd", 0, 0) < Format6(lCData, "yyyy/mm/dd", 0, 0) Then
+                If Format6(dset.Fields("DataAlteracao").Value, "yyyy/mm/dd", 0, 0) < Format6(lCData, "yyyy/mm", 0, 0) & "/01" Then
                     lvasalario = CR77Lib.oLib.CR_fFormataValor(dset.Fields("ValorSalario").Value)
                     llMes = 1
                 Else
@@ -456,7 +457,7 @@ Partial Class fRelSalCtbrImp
             lsSQL = lsSQL & " and {MATRICULA_EXTERNA.mteCodPessoa} = " & lCodPessoa
             Report1.SelectionFormula = lsSQL
 
-            Report1.SetFormula("NomEmpr= '" & HSIS.NomeEmpresa & "'", 0)
+            Report1.SetFormula("NomEmpr= '" & Replace(HSIS.NomeEmpresa, "'", "''") & "'", 0)
             Report1.SetFormula("maskImpFilial= '" & lMatrEnter & "'", 1)
 
             'Máscara do Cei.
@@ -465,13 +466,13 @@ Partial Class fRelSalCtbrImp
             'Máscara do número do Pis.
             Report1.SetFormula("maskImpPIS= '" & lNumPis & "'", 3)
 
-            Report1.SetFormula("NomeP1= '" & llNomSub2 & "'", 4)
-            Report1.SetFormula("NomeP2= '" & llNomSub3 & "'", 5)
-            Report1.SetFormula("NomeP3= '" & llNomSub4 & "'", 6)
-            Report1.SetFormula("NomeP4= '" & llNomSub5 & "'", 7)
-            Report1.SetFormula("NomeP5= '" & llNomSub6 & "'", 8)
+            Report1.SetFormula("NomeP1= '" & Replace(llNomSub2, "'", "''") & "'", 4)
+            Report1.SetFormula("NomeP2= '" & Replace(llNomSub3, "'", "''") & "'", 5)
+            Report1.SetFormula("NomeP3= '" & Replace(llNomSub4, "'", "''") & "'", 6)
+            Report1.SetFormula("NomeP4= '" & Replace(llNomSub5, "'", "''") & "'", 7)
+            Report1.SetFormula("NomeP5= '" & Replace(llNomSub6, "'", "''") & "'", 8)
 
-            Report1.SetFormula("NomeP6= '" & llNomSub7 & "'", 9)
+            Report1.SetFormula("NomeP6= '" & Replace(llNomSub7, "'", "''") & "'", 9)
 
             'Dia da data de geração do documento.
             Report1.SetFormula("DiaDoc= " & Day(txeDtDoc.FormattedText), 10)
@@ -507,6 +508,9 @@ Partial Class fRelSalCtbrImp
 
         End If
 sai:
+        If Not dset Is Nothing Then
+            If dset.State = ADODB.ObjectStateEnum.adStateOpen Then dset.Close()
+        End If
         CRMATR1.CR_iBloqueado = False
         MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
         Exit Sub
