@@ -435,6 +435,7 @@ Trata_Erro:
             .MontaSet()
         End With
         If oTpAfast.Retorno <> 0 Then
+            grCot.Redraw = True
             Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
             'Desabilita botão imprimir
             Me.CRTBAR1.CR_SetBotao(CRToolBar80.crEnumTBBotoes.botao_Imprime, CRToolBar80.crEnumTBBotaoStatus.botao_Desabilitado)
