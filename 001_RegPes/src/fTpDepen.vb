@@ -211,7 +211,7 @@ Friend Class fTpDepen
                         .TipoDepend = A_ADM.P_tdpTipDepen
                         .Exclui()
                         If .Retorno = 0 Then
-                            CR77Lib.oAudit.CR_Registra("Tipos de Dependentes/Inclui/Exclui: " & A_ADM.P_tdpTipDepen)
+                            CR77Lib.oAudit.CR_Registra("Tipos de Dependentes/Exclui/Tipo: " & A_ADM.P_tdpTipDepen)
                             'CONCORDO
                             Call sMostraGrid()
                         End If
