@@ -173,6 +173,7 @@ Trata_Erro:
             optOpc(3).Enabled = 1
         Else
             optOpc(3).Enabled = 0
+            If optOpc(3).Value Then optOpc(0).Value = 1
         End If
 
     End Sub
