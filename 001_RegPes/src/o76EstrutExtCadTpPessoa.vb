@@ -130,6 +130,8 @@ MontaSet_err:
 	Public Sub Salva(ByVal pModo As Short)
 		Dim sSql As String
 		Dim iOperacao As Short
+		Dim rsExiste As ADODB.Recordset
+		Dim bVazio As Boolean
 		
         ' pModo 1 inserts and requires the number/type pair to be absent, otherwise error 15. Any
         ' other pModo updates and requires the pair to exist, otherwise error 45.
@@ -138,7 +140,11 @@ MontaSet_err:
 		sSql = sSql & " WHERE cmpUsuNroSeql = " & mcmpUsuNroSeql
 		sSql = sSql & " AND cmpUsuTipoPessoa ='" & Replace(mcmpUsuTipoPessoa, "'", "''") & "'"
 		' The recordset is used only for the existence test and is not kept.
-		If mvarCn.Execute(sSql,  , 0).EOF Then
+		rsExiste = mvarCn.Execute(sSql,  , 0)
+		bVazio = rsExiste.EOF
+		rsExiste.Close()
+		rsExiste = Nothing
+		If bVazio Then
 			If pModo = 1 Then
 				iOperacao = 1
 			Else
