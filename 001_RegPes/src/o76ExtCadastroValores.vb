@@ -81,7 +81,10 @@ AltGeral_err:
 			Exit Sub
 		End If
 		
-		' The reference to the previous recordset is dropped before the new query replaces it.
+		' The previous recordset is closed and dropped before the new query replaces it.
+		If Not mvarDset Is Nothing Then
+			If mvarDset.State <> ADODB.ObjectStateEnum.adStateClosed Then mvarDset.Close()
+		End If
 		mvarDset = Nothing
 		sSql = "SELECT * FROM CAMPO_USUARIO "
 		sSql = sSql & " WHERE cusUsuNroSeql=" & mcusUsuNroSeql
