@@ -155,6 +155,7 @@ Friend Class o76HistoricoDisciplinar
             mvarRetorno = 2
             Exit Sub
         End If
+        If Not mvarDset Is Nothing AndAlso mvarDset.State <> ADODB.ObjectStateEnum.adStateClosed Then mvarDset.Close()
         mvarDset = Nothing
         mvarDset = New ADODB.Recordset
         Sql = "SELECT * FROM RGL_HISTORICO_DISCIPLINAR"
@@ -209,6 +210,7 @@ MontaSet_Err:
             mvarChaveExiste = True
             BuscaChave = True
         End If
+        mvarAux.Close()
         mvarBuscaChave = True
 
 BuscaChave_Fim:
@@ -419,6 +421,7 @@ Exclui_Err:
     ''' </summary>
     Private Sub Class_Terminate_VB6()
         On Error Resume Next
+        If Not mvarDset Is Nothing AndAlso mvarDset.State <> ADODB.ObjectStateEnum.adStateClosed Then mvarDset.Close()
         mvarDset = Nothing
     End Sub
     Public Sub New()
