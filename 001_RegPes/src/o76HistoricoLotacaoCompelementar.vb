@@ -125,7 +125,7 @@ Friend Class o76HistoricoLotacaoCompelementar
 TrataErro:
         Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, VB.Constants.vbCritical, "Método: Edita", VB.Constants.vbOKOnly)
         mRetorno = 45
-        Resume Next
+        Exit Sub
     End Sub
 
     Public Sub Exclui()
@@ -158,7 +158,7 @@ TrataErro:
 TrataErro:
         Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, VB.Constants.vbCritical, "Método: Exclui", VB.Constants.vbOKOnly)
         mRetorno = 2
-        Resume Next
+        Exit Sub
     End Sub
 
     Public Sub Inclui()
@@ -194,8 +194,9 @@ TrataErro:
         Exit Sub
 
 TrataErro:
+        Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, VB.Constants.vbCritical, "Método: Inclui", VB.Constants.vbOKOnly)
         mRetorno = 15
-        Resume Next
+        Exit Sub
 
     End Sub
 
@@ -227,6 +228,7 @@ TrataErro:
         ElseIf mTipoBanco = -1 Then
             Call CR77Lib.oErr.CR_ExibeErros(1020, "", VB.Constants.vbOKOnly + VB.Constants.vbCritical, "Método: MontaSet", VB.Constants.vbOK)
         Else
+            If Not mRst Is Nothing AndAlso mRst.State = ADODB.ObjectStateEnum.adStateOpen Then mRst.Close()
             mRst = Nothing
             mRst = New ADODB.Recordset
 
@@ -256,7 +258,8 @@ TrataErro:
         Exit Sub
 TrataErro:
         Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, VB.Constants.vbCritical, "Método: MontaSet", VB.Constants.vbOKOnly)
-        Resume Next
+        mRetorno = 2
+        Exit Sub
     End Sub
 
     Private Sub MoveDados()
@@ -284,6 +287,7 @@ trataerro:
 
     Private Sub Class_Terminate_VB6()
         On Error Resume Next
+        If Not mRst Is Nothing AndAlso mRst.State = ADODB.ObjectStateEnum.adStateOpen Then mRst.Close()
         mRst = Nothing
         mCnx = Nothing
     End Sub
