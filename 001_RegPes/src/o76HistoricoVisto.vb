@@ -93,6 +93,7 @@ Friend Class o76HistoricoVisto
                 Call CR77Lib.oErr.CR_ExibeErros(1020, "", VB.Constants.vbOKOnly + VB.Constants.vbCritical, "Método: MontaSet", VB.Constants.vbOK)
                 mRetorno = 2
             Else
+                If mDset IsNot Nothing AndAlso mDset.State = ADODB.ObjectStateEnum.adStateOpen Then mDset.Close()
                 mDset = Nothing
                 mDset = New ADODB.Recordset
 
@@ -182,6 +183,7 @@ trataerro:
         mBuscaChave = True
         BuscaChave = True
 Saida:
+        If rst IsNot Nothing AndAlso rst.State = ADODB.ObjectStateEnum.adStateOpen Then rst.Close()
         rst = Nothing
         Exit Function
 trataerro:
@@ -255,6 +257,7 @@ trataerro:
         Else
             Call CR77Lib.oErr.CR_ExibeErros(1019, oSQL.CR_MsgErro & VB.Constants.vbCrLf & oSQL.CR_SQLGerado, VB.Constants.vbCritical, _
                "Método: Salva", VB.Constants.vbOKOnly)
+            mRetorno = 2
             Exit Sub
         End If
         oSQL = Nothing
@@ -356,6 +359,7 @@ trataerro:
 
     Private Sub Class_Terminate_VB6()
         On Error Resume Next
+        If mDset IsNot Nothing AndAlso mDset.State = ADODB.ObjectStateEnum.adStateOpen Then mDset.Close()
         mDset = Nothing
         mCnx = Nothing
     End Sub
