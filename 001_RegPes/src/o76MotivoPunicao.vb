@@ -148,13 +148,15 @@ Erro_Ocorrencia:
         mvSQL = "SELECT * FROM RGL_MOTIVO_PUNICAO"
         mvSQL = mvSQL & " WHERE "
         mvSQL = mvSQL & " mpdCodMotivo ='" & Replace(mmpdCodMotivo, "'", "''") & "'"
-        If mvarCn.Execute(mvSQL, Missing.Value, 0).EOF Then
+        Dim vRs As ADODB.Recordset = mvarCn.Execute(mvSQL, Missing.Value, 0)
+        If vRs.EOF Then
             mvarChaveExiste = False
             BuscaChave = False
         Else
             mvarChaveExiste = True
             BuscaChave = True
         End If
+        vRs.Close()
         ' Salva trusts this flag and mvarChaveExiste, so change CodMotivo only before calling
         ' BuscaChave again.
         mvarBuscaChave = True
