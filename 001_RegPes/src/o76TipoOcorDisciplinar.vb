@@ -177,6 +177,7 @@ Trata_Erro:
     Public Function BuscaChave() As Boolean
 
         Dim Sql As String = ""
+        Dim rsChave As ADODB.Recordset
 
         On Error GoTo Trata_Erro
 
@@ -190,13 +191,15 @@ Trata_Erro:
         Sql = Sql & " WHERE "
         Sql = Sql & " todCodTipo ='" & fTextoSql(mtodCodTipo) & "'"
 
-        If mvarCn.Execute(Sql, , 0).EOF Then
+        rsChave = mvarCn.Execute(Sql, , 0)
+        If rsChave.EOF Then
             mvarChaveExiste = False
             BuscaChave = False
         Else
             mvarChaveExiste = True
             BuscaChave = True
         End If
+        rsChave.Close()
 
         mvarBuscaChave = True
 
