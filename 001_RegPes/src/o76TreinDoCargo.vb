@@ -121,7 +121,7 @@ Friend Class o76TreinDoCargo
     End Function
 
     ''' <summary>
-    ''' Joins links to courses, with the course company taken from CodEmpCurso. Full mode has no
+    ''' Joins links to courses on course code and course company. Full mode has no
     ''' ORDER BY, so row order is whatever the database returns.
     ''' </summary>
     Public Sub MontaSet()
@@ -137,6 +137,9 @@ Friend Class o76TreinDoCargo
 
         ' The previous set is released before the query runs; if the query fails, LeProximo
         ' reports 1.
+        If Not mvarDset Is Nothing Then
+            If mvarDset.State <> ObjectStateEnum.adStateClosed Then mvarDset.Close()
+        End If
         mvarDset = Nothing
 
 
@@ -145,10 +148,9 @@ Friend Class o76TreinDoCargo
         Sql = Sql & " WHERE "
         Sql = Sql & " tccCodEmpresa ='" & fTextoSql(mtccCodEmpresa) & "'"
         Sql = Sql & " AND tccCodCargo = '" & fTextoSql(mtccCodCargo) & "'"
-        ' The join is on course code only; the course company is fixed by the next filter rather
-        ' than joined.
+        ' The join is on course code and on the link's course company.
         Sql = Sql & " AND tccCodCurso=crsCodCurso"
-        Sql = Sql & " AND crsCodEmpresa='" & fTextoSql(mtccCodEmpCurso) & "'"
+        Sql = Sql & " AND tccCodEmpCurso=crsCodEmpresa"
 
         If Not mvarTotalSet Then
             Sql = Sql & " AND tccCodEmpCurso ='" & fTextoSql(mtccCodEmpCurso) & "'"
@@ -185,6 +187,9 @@ Trata_Erro:
             Exit Sub
         End If
 
+        If Not mvarDset Is Nothing Then
+            If mvarDset.State <> ObjectStateEnum.adStateClosed Then mvarDset.Close()
+        End If
         mvarDset = Nothing
 
         Sql = "SELECT * FROM TRN_CARGO_CURSO, TRN_CURSO"
@@ -192,9 +197,8 @@ Trata_Erro:
         Sql = Sql & " tccCodEmpresa ='" & fTextoSql(mtccCodEmpresa) & "'"
         Sql = Sql & " AND tccCodCargo = '" & fTextoSql(mtccCodCargo) & "'"
         Sql = Sql & " AND tccCodCurso=crsCodCurso"
-        ' Here the course company is matched against CodEmpresa, the position's company, not
-        ' CodEmpCurso as in MontaSet.
-        Sql = Sql & " AND crsCodEmpresa='" & fTextoSql(mtccCodEmpresa) & "'"
+        ' As in MontaSet, the course company is joined to the link's course company.
+        Sql = Sql & " AND tccCodEmpCurso=crsCodEmpresa"
         Sql = Sql & " AND crsExigido= 1"
         If Not mvarTotalSet Then
             Sql = Sql & " AND tccCodEmpCurso ='" & fTextoSql(mtccCodEmpCurso) & "'"
@@ -227,6 +231,8 @@ Trata_Erro:
         On Error GoTo Trata_Erro
         Dim xModo As Short
         Dim Sql As String
+        Dim lRs As ADODB.Recordset
+        Dim lVazio As Boolean
 
         Sql = "SELECT * FROM TRN_CARGO_CURSO"
         Sql = Sql & " WHERE "
@@ -235,7 +241,10 @@ Trata_Erro:
         Sql = Sql & " AND tccCodEmpCurso ='" & fTextoSql(mtccCodEmpCurso) & "'"
         Sql = Sql & " AND tccCodCurso ='" & fTextoSql(mtccCodCurso) & "'"
 
-        If mvarCn.Execute(Sql, , 0).EOF Then
+        lRs = mvarCn.Execute(Sql, , 0)
+        lVazio = lRs.EOF
+        lRs.Close()
+        If lVazio Then
             If pModo = 1 Then
                 xModo = 1
             Else
