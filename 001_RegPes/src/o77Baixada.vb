@@ -205,6 +205,9 @@ Friend Class o77Baixada
             Exit Sub
         End If
 
+        If Not mDset Is Nothing Then
+            If mDset.State = ObjectStateEnum.adStateOpen Then mDset.Close()
+        End If
         mDset = Nothing
         mDset = New Recordset
 
@@ -299,6 +302,9 @@ Sai_funcao:
 
         ' RdoSet can still be Nothing here if the query never ran, and assigning Nothing to it is
         ' harmless.
+        If Not RdoSet Is Nothing Then
+            If RdoSet.State = ObjectStateEnum.adStateOpen Then RdoSet.Close()
+        End If
         RdoSet = Nothing
         Exit Function
 
@@ -450,6 +456,7 @@ Monta_SQL:
                 mCnx.Execute(.CR_SQLGerado, , -1)
             Else
                 Call oErr.CR_ExibeErros(1019, .CR_MsgErro & vbNewLine & .CR_SQLGerado, vbCritical, "Método: Salva", 0)
+                mRetorno = 2
                 Exit Sub
             End If
         End With
@@ -650,6 +657,9 @@ Trata_Erro:
     Private Sub Class_Terminate_VB6()
 
         On Error Resume Next
+        If Not mDset Is Nothing Then
+            If mDset.State = ObjectStateEnum.adStateOpen Then mDset.Close()
+        End If
         mDset = Nothing
         mCnx = Nothing
         Exit Sub
@@ -660,8 +670,8 @@ Trata_Erro:
 
     ' IDisposable
     Protected Overridable Sub Dispose(disposing As Boolean)
-        ' The disposing flag is ignored. This only releases the recordset and connection
-        ' references and does not close either one.
+        ' The disposing flag is ignored. This closes the recordset and releases the recordset
+        ' and connection references, but does not close the connection.
         Call Class_Terminate_VB6()
     End Sub
 
