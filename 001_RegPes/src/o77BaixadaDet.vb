@@ -370,6 +370,7 @@ L0:
 
       mBuscaChave = True
 L1:
+      If Not Dset Is Nothing AndAlso Dset.State = ADODB.ObjectStateEnum.adStateOpen Then Dset.Close()
       Dset = Nothing
       Exit Function
 L2:
