@@ -334,6 +334,9 @@ Erro_Rotina:
 
 Libera_Memoria:
 
+        If Not rRset Is Nothing Then
+            If rRset.State = ADODB.ObjectStateEnum.adStateOpen Then rRset.Close()
+        End If
         rRset = Nothing
 
         Exit Function
@@ -518,6 +521,7 @@ Monta_SQL:
 
         Else
             x = oErr.CR_ExibeErros(1019, oSQL.CR_MsgErro & vbCrLf & oSQL.CR_SQLGerado, 16, "Método: Salva", 0)
+            mRetorno = 2
             Exit Sub
 
         End If
