@@ -118,6 +118,9 @@ If mTipoBanco = -1 Then
    Exit Sub
 End If
 
+If Not mDset Is Nothing Then
+   If mDset.State <> ADODB.ObjectStateEnum.adStateClosed Then mDset.Close()
+End If
 mDset = Nothing
 mDset = New ADODB.Recordset
 
@@ -204,6 +207,9 @@ End If
 mBuscaChave = True
 
 Sai_BuscaChave:
+If Not mBSet Is Nothing Then
+   If mBSet.State <> ADODB.ObjectStateEnum.adStateClosed Then mBSet.Close()
+End If
 mBSet = Nothing
 Exit Function
 
@@ -276,6 +282,7 @@ End If
 With oSQL
      If Not .CR_Traduz(xSQL, False) Then
         Call oErr.CR_ExibeErros(1019, .CR_MsgErro & vbNewLine & .CR_SQLGerado, vbCritical, "Método: Salva", 0)
+        mRetorno = 2
         Exit Sub
      Else
         Call mCnx.Execute(.CR_SQLGerado)
