@@ -373,8 +373,9 @@ Friend Class o77CadAlojamento
             Exit Sub
         End If
 		
-        ' Any earlier set is dropped first, so rows from a previous call cannot be read after this
-        ' one fails.
+        ' Any earlier set is closed and dropped first, so rows from a previous call cannot be read
+        ' after this one fails.
+        If Not mDset Is Nothing AndAlso mDset.State <> ADODB.ObjectStateEnum.adStateClosed Then mDset.Close()
         mDset = Nothing
         mDset = New ADODB.Recordset
 		
@@ -481,6 +482,7 @@ vbErrProc:
         mBuscaChave = True
 		
 Exit_BuscaChave: 
+        If Not dRecordset Is Nothing AndAlso dRecordset.State <> ADODB.ObjectStateEnum.adStateClosed Then dRecordset.Close()
         dRecordset = Nothing
         Exit Function
 
@@ -651,6 +653,7 @@ Monta_SQL:
         With CR77Lib.oSQL
             If Not .CR_Traduz(vSQL, False) Then
                 Call_Erro = CR77Lib.oErr.CR_ExibeErros(1019, .CR_MsgErro & vbCrLf & .CR_SQLGerado, 16, "Método: Salva", 0)
+                mRetorno = 2
                 Exit Sub
             End If
 			
@@ -979,8 +982,9 @@ vbErrProc:
     Private Sub Class_Terminate_VB6()
         On Error Resume Next
 		
-        ' Only the references to the set and the connection are dropped, and neither is closed
+        ' The set is closed and both references are dropped. The connection is not closed
         ' here.
+        If Not mDset Is Nothing AndAlso mDset.State <> ADODB.ObjectStateEnum.adStateClosed Then mDset.Close()
         mDset = Nothing
         mCnx = Nothing
     End Sub
