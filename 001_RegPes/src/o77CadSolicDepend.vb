@@ -455,6 +455,7 @@ Friend Class o77CadSolicDepend
             BuscaChave = True
         End If
 
+        vDset.Close()
         vDset = Nothing
 
     End Function
@@ -550,6 +551,7 @@ Friend Class o77CadSolicDepend
 
         End If
 
+        vDset.Close()
         vDset = Nothing
 
         'Retorna o próximo número de cadastramento disponível
