@@ -640,6 +640,7 @@ Class o77CadSolicMovimento
         Else
             BuscaChave = True
         End If
+        mDset.Close()
 
         '-------------------------------------------------------------------------------------------------------------------------------
 
@@ -725,6 +726,7 @@ Class o77CadSolicMovimento
                 Proximo = mDset.Fields("M").value + 1
             End If
         End If
+        mDset.Close()
         '-------------------------------------------------------------------------------------------------------------------------------
         mDset = Nothing
 
