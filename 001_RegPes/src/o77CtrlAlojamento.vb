@@ -405,6 +405,7 @@ MontaSQL:
         With oSQL
             If Not .CR_Traduz(SQL, False) Then
                 oErr.CR_ExibeErros(1019, .CR_MsgErro & vbNewLine & .CR_SQLGerado, 16, "Método: Salva", 0)
+                mRetorno = 2
                 Exit Sub
             Else
                 mCnx.Execute(.CR_SQLGerado)
@@ -538,6 +539,7 @@ MoveDados_Err:
         SQL = "DELETE FROM ALJ_CTRL_ALOJAMENTO"
 
         ' Carrega WHERE da empresa
+        ' Dia is left out on purpose: every day of the lodging is removed before the month is saved again.
         SQL = SQL & " WHERE "
         SQL = SQL & " CodEmpresa =$[" & mCodEmpresa & "]"
         SQL = SQL & " AND NroEstacao = %" & CStr(mNroEstacao)
