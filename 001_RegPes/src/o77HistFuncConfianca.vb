@@ -538,7 +538,7 @@ OnError_Resume_Next:
 
 ErrorHandler:
         Call oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Método: VerificaIntervalo", 0)
-        VerificaIntervalo = False
+        VerificaIntervalo = True
         Resume OnError_Resume_Next
     End Function 'VerificaIntervalo
 
@@ -850,6 +850,7 @@ MontaSql:
                 mCnx.Execute(.CR_SQLGerado)
             Else
                 Call oErr.CR_ExibeErros(1019, .CR_MsgErro & vbNewLine & .CR_SQLGerado, 16, "Método: Salva", 0)
+                mRetorno = 2
                 Exit Sub
             End If
         End With
