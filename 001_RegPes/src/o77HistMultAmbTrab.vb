@@ -190,6 +190,9 @@ Friend Class o77HistMultAmbTrab
 		End If 
 		
 		' Instancia a classe de Recordset
+		If Not mDset Is Nothing Then
+			If mDset.State = ADODB.ObjectStateEnum.adStateOpen Then mDset.Close()
+		End If
 		mDset = Nothing
 		mDset = New ADODB.Recordset
 		
@@ -315,6 +318,9 @@ Err_Rtn:
 		Resume Sai_Rtn
 		
 Sai_Rtn: 
+		If Not vDset Is Nothing Then
+			If vDset.State = ADODB.ObjectStateEnum.adStateOpen Then vDset.Close()
+		End If
 		vDset = Nothing
 		Exit Function
 	End Function
@@ -448,6 +454,7 @@ Monta_Rtn:
                 mCnx.Execute(.CR_SQLGerado)
 			Else
 				oErr.CR_ExibeErros(1019, .CR_MsgErro & vbNewLine & .CR_SQLGerado, 16, "Método: Salva", 0)
+				mRetorno = 2
 				
 				' Cancela batch atualização
 				GoTo Sai_Rtn
@@ -640,9 +647,12 @@ Err_Rtn:
 	' Class_Terminate
 	'-----------------------------------------------------------------------------------------
 	Private Sub Class_Terminate_VB6()
-		' Only drops the references to the recordset and the connection; the connection itself is
-		' not closed here.
+		' Closes the recordset and drops the references to it and the connection; the connection
+		' itself is not closed here.
 		On Error Resume Next
+		If Not mDset Is Nothing Then
+			If mDset.State = ADODB.ObjectStateEnum.adStateOpen Then mDset.Close()
+		End If
 		
 		mDset = Nothing
 		
