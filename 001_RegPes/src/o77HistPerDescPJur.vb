@@ -180,6 +180,9 @@ Class o77HistPerDescPJur
             mRetorno = 2
             Exit Sub
         End If
+        If Not mDset Is Nothing Then
+            If mDset.State <> ADODB.ObjectStateEnum.adStateClosed Then mDset.Close()
+        End If
         mDset = Nothing
         mDset = New ADODB.Recordset
 
@@ -249,6 +252,9 @@ Erro_MontaSet:
         End If
         mBuscaChave = True
 Sai_BuscaChave:
+        If Not rs Is Nothing Then
+            If rs.State <> ADODB.ObjectStateEnum.adStateClosed Then rs.Close()
+        End If
         rs = Nothing
         Exit Function
 Erro_BuscaChave:
@@ -361,6 +367,7 @@ Grava_Salva:
         With oSQL
             If Not .CR_Traduz(s, False) Then
                 oErr.CR_ExibeErros(1019, .CR_MsgErro & vbNewLine & .CR_SQLGerado, vbCritical, "Método: " & "Salva", 0)
+                mRetorno = 2
                 Exit Sub
             End If
             mCnx.Execute(.CR_SQLGerado, , ADODB.CommandTypeEnum.adCmdUnspecified)
@@ -515,6 +522,9 @@ Erro_Exclui:
 
     Private Sub Class_Terminate_VB6()
         On Error Resume Next
+        If Not mDset Is Nothing Then
+            If mDset.State <> ADODB.ObjectStateEnum.adStateClosed Then mDset.Close()
+        End If
         mDset = Nothing
         mCnx = Nothing
     End Sub
