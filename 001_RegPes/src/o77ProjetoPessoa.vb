@@ -223,6 +223,9 @@ Friend Class o77ProjetoPessoa
 
         ' Clearing the previous recordset first means a failed Execute leaves Nothing, so
         ' LeProximo reports the end instead of reading stale rows.
+        If (mvarDset Is Nothing) = False Then
+            If mvarDset.State = ADODB.ObjectStateEnum.adStateOpen Then mvarDset.Close()
+        End If
         mvarDset = Nothing
 
         If mvarTipoRateio = 0 Then
@@ -280,6 +283,9 @@ MontaSet_Error:
             Exit Sub
         End If
 
+        If (mvarDset Is Nothing) = False Then
+            If mvarDset.State = ADODB.ObjectStateEnum.adStateOpen Then mvarDset.Close()
+        End If
         mvarDset = Nothing
 
 
@@ -329,6 +335,7 @@ MontaSetFiltro_Error:
         Dim vObjSet As ADODB.Recordset
         Dim sql As String
         Dim vNovo As Short
+        Dim vAfetados As Object = Nothing
 
         On Error GoTo Salva_Error
 
@@ -445,9 +452,13 @@ MontaSetFiltro_Error:
 
         End If
 
-        mvarCn.Execute(sql)
+        mvarCn.Execute(sql, vAfetados)
 
-        mvarRetorno = 0
+        If vNovo = 0 And CInt(vAfetados) = 0 Then
+            mvarRetorno = 45
+        Else
+            mvarRetorno = 0
+        End If
 
 ' The error handler resumes here too, so the lookup recordset is closed on every path after it was
 ' opened.
@@ -567,7 +578,11 @@ Salva_Error:
         ' "Denominacao" is the unprefixed activity name from PROJETO_ATIVIDADE. That table is
         ' joined only when TipoRateio is not 0.
         If mvarTipoRateio <> 0 Then
-            mprjDenominacaoAtividade = mvarDset.Fields("Denominacao").Value
+            If IsDBNull(mvarDset.Fields("Denominacao").Value) Then
+                mprjDenominacaoAtividade = ""
+            Else
+                mprjDenominacaoAtividade = mvarDset.Fields("Denominacao").Value
+            End If
         Else
             mprjDenominacaoAtividade = ""
         End If
