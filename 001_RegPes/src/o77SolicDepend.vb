@@ -232,10 +232,10 @@ Friend Class o77SolicDepend
     '**********************************
     Public Property DataNascDep() As String
         Get
-            DataNascDep = mDataNascDep
+            If mDataNascDep = Date.MinValue Then DataNascDep = "" Else DataNascDep = mDataNascDep
         End Get
         Set(ByVal Value As String)
-            mDataNascDep = Value
+            If Value = "" Then mDataNascDep = Date.MinValue Else mDataNascDep = Value
         End Set
     End Property
 
