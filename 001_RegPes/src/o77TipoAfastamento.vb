@@ -219,7 +219,7 @@ Class o77TipoAfastamento
 
         End If
 
-        mvarDset = HSIS.BDConexao.Execute(SQL, , 0)
+        mvarDset = mvarCn.Execute(SQL, , 0)
 
         'Se não existir codigo, retornaria erro para inclusao
         If mvarDset.EOF Then
@@ -256,7 +256,7 @@ Trata_Erro:
         SQL = SQL & " WHERE "
         SQL = SQL & " tafTipoAfastamento ='" & Replace(Me.mtafTipoAfastamento, "'", "''") & "'"
 
-        mvarDsetTemp = HSIS.BDConexao.Execute(SQL, , 0)
+        mvarDsetTemp = mvarCn.Execute(SQL, , 0)
 
         If mvarDsetTemp.EOF Then
             If pModo = 1 Then
@@ -327,7 +327,7 @@ Trata_Erro:
 
         End If
 
-        HSIS.BDConexao.Execute(SQL)
+        mvarCn.Execute(SQL)
 
         ' Retorno is set to 0 only after the write runs. An error skips this line and leaves
         ' Retorno at 2.
@@ -461,7 +461,7 @@ Trata_Erro:
         ' No row count is checked, so deleting a key that does not exist still gives Retorno 0.
         SQL = SQL & " WHERE tafTipoAfastamento = '" & Replace(Me.mtafTipoAfastamento, "'", "''") & "'"
 
-        HSIS.BDConexao.Execute(SQL)
+        mvarCn.Execute(SQL)
 
         mvarRetorno = 0
 
