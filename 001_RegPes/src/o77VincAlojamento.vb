@@ -276,7 +276,8 @@ Friend Class o77VincAlojamento
 			Exit Sub
 		End If
 
-        ' The previous result set is dropped, so any LeProximo loop over it ends here.
+        ' The previous result set is closed and dropped, so any LeProximo loop over it ends here.
+        If Not mDset Is Nothing AndAlso mDset.State = ADODB.ObjectStateEnum.adStateOpen Then mDset.Close()
         mDset = Nothing
 
         mDset = New ADODB.Recordset
@@ -393,6 +394,7 @@ TrataErro:
 		mBuscaChave = True
 
 SaiBusca: 
+		If Not RdsBusca Is Nothing AndAlso RdsBusca.State = ADODB.ObjectStateEnum.adStateOpen Then RdsBusca.Close()
 		RdsBusca = Nothing
 		Exit Function
 TrataErro: 
@@ -455,6 +457,7 @@ TrataErro:
         mBuscaAlojPessoa = True
 
 SaiBusca:
+        If Not RdsBusca Is Nothing AndAlso RdsBusca.State = ADODB.ObjectStateEnum.adStateOpen Then RdsBusca.Close()
         RdsBusca = Nothing
         Exit Function
 TrataErro:
@@ -509,6 +512,7 @@ TrataErro:
         End With
 
 SaiBusca: 
+		If Not RdsBusca Is Nothing AndAlso RdsBusca.State = ADODB.ObjectStateEnum.adStateOpen Then RdsBusca.Close()
 		RdsBusca = Nothing
 		Exit Function
 TrataErro: 
@@ -636,6 +640,7 @@ MontaComando:
                 mCnx.Execute((oSQL.CR_SQLGerado), , -1)
             Else
                 Call oErr.CR_ExibeErros(1019, .CR_MsgErro & vbNewLine & .CR_SQLGerado, CStr(16), "Método: Salva", 0)
+                mRetorno = 2
                 Exit Sub
 			End If
 		End With
