@@ -310,7 +310,7 @@ uTrataErros:
         Dim strSQL As String = ""
         Dim lTipoAcao As Short
 
-        ' Salva trusts the existence flag from the last BuscaChave and never clears it, so
+        ' Salva trusts the existence flag from the last BuscaChave or insert and never clears it, so
         ' after changing any key property BuscaChave must run again before the next Salva.
         If Not mvarBuscaChave Then
             MsgBox6("oDirSind:Método BuscaChave não executado!", MsgBoxStyle.Critical, "Método: Salva")
@@ -400,6 +400,7 @@ uTrataErros:
         End If
 
         mvarCn.Execute(strSQL)
+        mvarChaveExiste = True
         mvarRetorno = 0
 
 uSaida:
