@@ -255,6 +255,7 @@ Friend Class oHistMovim
         ' Closes the previous result before the field is replaced, so calling MontaSet again does
         ' not leave the old recordset open.
         If Not mvarDset Is Nothing Then Call mvarDset.Close()
+        mvarDset = Nothing
 
         sSQL = "SELECT * FROM HIST_MOVIMENTACAO WHERE"
         sSQL = sSQL & " hmvCodPessoa = " & mhmvCodPessoa
