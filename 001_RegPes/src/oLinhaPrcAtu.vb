@@ -193,6 +193,8 @@ MontaSet_Error:
         objSQL = CR77Lib.oSQL
         With objSQL
             If .CR_Traduz(mstrExp, False) = True Then
+                If Not mvarDset Is Nothing Then mvarDset.Close()
+                mvarDset = Nothing
                 mvarDset = CR77LibLogin.HSIS.BDConexao.Execute(.CR_SQLGerado, , 0)
             Else
                 ' If translation fails, the message carries the generated SQL and the previous
