@@ -125,6 +125,9 @@ Friend Class oProcSeletivos
         End If
 
         'Instanciar o Recordset (Cursor que retorna o Select)
+        If Not mvarDset Is Nothing Then
+            If (mvarDset.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then mvarDset.Close()
+        End If
         mvarDset = Nothing
 
         'Query de Carga
@@ -167,6 +170,8 @@ ErrorHandler:
     Public Sub Salva(ByVal pModo As Short)
         Dim pSQL As String
         Dim lExistReg As Short
+        Dim lRs As ADODB.Recordset
+        Dim lVazio As Boolean
         On Error GoTo ErrorHandler
 
         pSQL = "SELECT * FROM RES_PROC_SELETIVO"
@@ -174,7 +179,10 @@ ErrorHandler:
         pSQL = pSQL & " AND pslCodProcSeletivo='" & Replace(mpslCodProcSeletivo, "'", "''") & "'"
 
         'Instanciar Recordset
-        If mvarCn.Execute(pSQL, , 0).EOF = True Then
+        lRs = mvarCn.Execute(pSQL, , 0)
+        lVazio = lRs.EOF
+        lRs.Close()
+        If lVazio = True Then
             If pModo = 1 Then
                 ' lExistReg 1 means the INSERT branch, 0 means the UPDATE branch.
                 lExistReg = 1
@@ -373,6 +381,7 @@ ErrorHandler:
     End Sub
     Private Sub Class_Terminate_VB6()
         On Error Resume Next
+        If Not mvarDset Is Nothing Then mvarDset.Close()
         mvarDset = Nothing
     End Sub
 
