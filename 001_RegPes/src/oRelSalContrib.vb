@@ -258,16 +258,23 @@ Friend Class oRelSalContrib
         pSQL = pSQL & " AND rscParte = " & mrscParte
         ' The key lookup formats the date with CR_FormatData, while the INSERT uses
         ' CR_FormatDataEdit. Both receive mvarTipoBanco, which is -1 unless TipoBanco was set.
-        pSQL = pSQL & " AND rscDtCompet = " & (CR77Lib.oLib.CR_FormatData(mrscDtCompet, mvarTipoBanco))
+        If Trim(mrscDtCompet) = "" Then
+            pSQL = pSQL & " AND rscDtCompet IS NULL"
+        Else
+            pSQL = pSQL & " AND rscDtCompet = " & (CR77Lib.oLib.CR_FormatData(mrscDtCompet, mvarTipoBanco))
+        End If
 
         'Instanciar Recordset
-        If mvarCn.Execute(pSQL, , 0).EOF = True Then
+        mvarDset = mvarCn.Execute(pSQL, , 0)
+        If mvarDset.EOF = True Then
             lExistReg = 1
+            mvarDset.Close()
         Else
+            mvarDset.Close()
             Exit Sub
         End If
 
-' Retry point. When CR_TrataErros returns 4, the handler resumes here and the statement is
+' Retry point. When CR_TrataErros returns 4 after the lookup found no row, the handler resumes here and the statement is
 ' executed again. The amounts are cleared only after success, so a retry sends the same values.
 Retoma:
         If lExistReg = 1 Then
@@ -295,8 +302,8 @@ Retoma:
             pSQL = pSQL & mrscCodPessoa & ","
             pSQL = pSQL & mrscPagina & ","
             pSQL = pSQL & mrscParte & ","
-            ' An empty competence date is inserted as NULL. The lookup above does not use this
-            ' NULL branch for an empty date.
+            ' An empty competence date is inserted as NULL. The lookup above matches it with
+            ' IS NULL.
             If Trim(mrscDtCompet) = "" Then
                 pSQL = pSQL & "NULL,"
             Else
@@ -348,6 +355,9 @@ ErrorHandler:
 
         ' Any result other than 4 from CR_TrataErros ends the call with Retorno 2.
         If CR77Lib.oErr.CR_TrataErros(Err.Number, Err.Description, 0, "Método: Salva") = 4 Then
+            If lExistReg <> 1 Then
+                Resume
+            End If
             Resume Retoma
         End If
 
