@@ -176,7 +176,7 @@ Friend Class oTipoDepend
 
         ' The previous recordset is closed before it is replaced, so repeated calls do not leave
         ' it open.
-        If Not mvarDset Is Nothing Then mvarDset.Close()
+        If Not mvarDset Is Nothing AndAlso mvarDset.State <> ObjectStateEnum.adStateClosed Then mvarDset.Close()
 
         sSQL = "SELECT * FROM TIPO_DEPEND"
 
