@@ -140,7 +140,7 @@ Friend Class oTipoMovim
         On Error GoTo MontaSet_Err
 
         ' The previous recordset is closed before a new one is opened.
-        If Not mvarDset Is Nothing Then mvarDset.Close()
+        If Not mvarDset Is Nothing AndAlso mvarDset.State <> ObjectStateEnum.adStateClosed Then mvarDset.Close()
 
         sSQL = "SELECT * FROM TIPO_MOVIMENTACAO"
 
