@@ -226,12 +226,12 @@ Err:
                 vModo = 1
             Else
                 mvarRetorno = 45
-                Exit Sub
+                GoTo LbExit
             End If
         Else
             If pModo = 1 Then
                 mvarRetorno = 15
-                Exit Sub
+                GoTo LbExit
             Else
                 vModo = 0
             End If
@@ -244,7 +244,7 @@ Err:
             If Not mvarIdESMatrESocial4 Then
                 mstrSQL = mstrSQL & "(pffCodPessoa,pffNroRegistro,pffCodHorario, pffCodSindicato)"
             Else
-                mstrSQL = mstrSQL & "(pffCodPessoa,pffNroRegistro,pffCodHorario, pffCodSindicato, pffESMatrESocial)"
+                mstrSQL = mstrSQL & "(pffCodPessoa,pffNroRegistro,pffCodHorario, pffCodSindicato, pffESMatrESocial, pffESMatrESocialTx)"
             End If
             mstrSQL = mstrSQL & " VALUES ("
             mstrSQL = mstrSQL & CStr(mpffCodPessoa) & ","
@@ -256,7 +256,8 @@ Err:
                 mstrSQL = mstrSQL & "'" & Replace(mpffCodSind, "'", "''") & "')"
             Else
                 mstrSQL = mstrSQL & "'" & Replace(mpffCodSind, "'", "''") & "',"
-                mstrSQL = mstrSQL & CStr(mpffESMatrESocial) & ")"
+                mstrSQL = mstrSQL & CStr(mpffESMatrESocial) & ","
+                mstrSQL = mstrSQL & "'" & Replace(mpffESMatrESocialTx, "'", "''") & "')"
             End If
         Else
             mstrSQL = "UPDATE PESSOA_FIS_FUNC"
@@ -335,7 +336,7 @@ Err:
         '--------------------------------------------
         If rsChecaExistencia.EOF Then
             mvarRetorno = 45
-            Exit Sub
+            GoTo LbExit
         End If
         '--------------------------------------------
         mstrSQL = "UPDATE PESSOA_FIS_FUNC"
