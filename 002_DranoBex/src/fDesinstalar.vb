@@ -32,13 +32,14 @@ Public Class fDesinstalar
             ' Nothing is removed unless the LocalMachine application key exists. Otherwise the
             ' result is a failure.
             If Not IsNothing(RegKeyI) Then
-                lstDetalhes.SelectedIndex = lstDetalhes.Items.Add("Iniciando atualização do sistema...")
+                lstDetalhes.SelectedIndex = lstDetalhes.Items.Add(If(BTipoInstalacao = td_TipoInstalacao.cr2atualizacao, "Iniciando atualização do sistema...", "Iniciando desinstalação do sistema..."))
                 lstDetalhes.SelectedIndex = lstDetalhes.Items.Add("Removendo os componentes...")
 
                 ' If a value is missing, the string is Nothing and Directory.Exists returns False,
                 ' so those folder steps are skipped.
                 DirSistema = RegKeyI.GetValue("DirSistema")
                 DirComp = RegKeyI.GetValue("DirComp")
+                RegKeyI.Close()
 
                 ' Somando todos os arquivos que serão apagados para trabalhar com a Barra de Progresso
                 If Directory.Exists(My.Computer.FileSystem.SpecialDirectories.Programs & "\Mitadex 8.0") Then
@@ -66,18 +67,19 @@ Public Class fDesinstalar
                             ' Lets the list and progress bar repaint during the deletion loop.
                             Application.DoEvents()
 
-                            ' Loops as long as any process has this file's base name. The
-                            ' one-argument MessageBox shows only OK, so the loop ends only when
-                            ' that process exits.
+                            ' Loops as long as any process has this file's base name. Answering
+                            ' No stops the removal, which ends as a failure.
                             While Executando(foundFile)
-                                MessageBox.Show("O arquivo '" & foundFile & "' está sendo executado. Feche todas as aplicações deste sistema para continuar." & vbCrLf & vbCrLf & "Deseja tentar novamente?")
+                                If MessageBox.Show("O arquivo '" & foundFile & "' está sendo executado. Feche todas as aplicações deste sistema para continuar." & vbCrLf & vbCrLf & "Deseja tentar novamente?", "", MessageBoxButtons.YesNo) = DialogResult.No Then
+                                    Throw New OperationCanceledException()
+                                End If
                             End While
 
-                            ' Applies an access rule granting the current user ChangePermissions
-                            ' to the file before it is deleted.
-                            Dim ac As New FileSystemAccessRule(WindowsIdentity.GetCurrent().Name, FileSystemRights.ChangePermissions, AccessControlType.Allow)
-                            Dim fs As New FileSecurity()
-                            fs.SetAccessRule(ac)
+                            ' Adds an access rule granting the current user ChangePermissions
+                            ' and Delete to the file's existing permissions before it is deleted.
+                            Dim ac As New FileSystemAccessRule(WindowsIdentity.GetCurrent().Name, FileSystemRights.ChangePermissions Or FileSystemRights.Delete, AccessControlType.Allow)
+                            Dim fs As FileSecurity = File.GetAccessControl(foundFile)
+                            fs.AddAccessRule(ac)
                             File.SetAccessControl(foundFile, fs)
 
                             My.Computer.FileSystem.DeleteFile(foundFile, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
@@ -167,11 +169,13 @@ Public Class fDesinstalar
                         ' With False, a missing "8.0" subkey raises no exception. The subkey is
                         ' removed under both LocalMachine and CurrentUser.
                         RegKeyI.DeleteSubKeyTree("8.0", False)
+                        RegKeyI.Close()
                     End If
 
                     RegKeyI = Registry.CurrentUser.OpenSubKey("SOFTWARE\\Mitadex", True)
                     If Not IsNothing(RegKeyI) Then
                         RegKeyI.DeleteSubKeyTree("8.0", False)
+                        RegKeyI.Close()
                     End If
                 End If
                 resultInstalacao = td_ResulInstalacao.cr3SucessoDesinstalacao
