@@ -162,6 +162,32 @@ Public Class BaixadaTests
         End Try
     End Sub
 
+    ''' <summary>Importação: a CAD_INICIAL.txt row whose registration (999) matches no one stops the import with
+    ''' its line named; nothing is saved, under person 0 or anyone.</summary>
+    <Fact>
+    Public Sub Importacao_CadInicialComMatriculaDesconhecidaNaoGrava()
+        Dim arq = Pasta & "CAD_INICIAL.txt"
+        IO.Directory.CreateDirectory(Pasta)
+        IO.File.WriteAllLines(arq, {"001;1;01;999;1;15/03/2025;15/06/2025;180;90;0;IMPORTADA"})
+        Ambiente.AbreSessao()
+        Try
+            Ambiente.NaTela(Of f77BaixadaImporta)(Function(m) m.mnuCadOpcBxd_003,
+                Sub(t)
+                    Dim r = New Respondedor().Quando(Respondedor.Janela("Selecione o arquivo de origem"), Escolhe(arq))
+                    t.cmdBusca.PerformClick()
+                    r.Quando(Function(f) Respondedor.Mensagem("Importador de Cad_Inicial")(f) OrElse Respondedor.Mensagem("Importação")(f), Respondedor.Clica(""))
+                    t.cmdImporta.PerformClick()
+                    Assert.Equal(0, r.Pendentes)
+                    Assert.Equal({"Selecione o arquivo de origem", "Importador de Cad_Inicial"}, r.Vistos)
+                End Sub)
+            Ambiente.AbreSessao()
+            Assert.Equal(0, Conta("BXD_BAIXADA WHERE CodPessoa = 0 OR Observacao1 = 'IMPORTADA'"))
+        Finally
+            Ambiente.Limpa("DELETE FROM BXD_BAIXADA WHERE CodPessoa = 0")
+            IO.File.Delete(arq)
+        End Try
+    End Sub
+
     ''' <summary>Relatórios ▸ Imprimir: the Programação report, broken by branch, goes to the report stand-in.</summary>
     <Fact>
     Public Sub Relatorios_ImprimeAProgramacaoPorFilial()
