@@ -109,6 +109,29 @@ Public Class BaixadaTests
         End Try
     End Sub
 
+    ''' <summary>Histórico of JOSE: a period typed in with no Status chosen is not saved; SALVA asks for the Status.</summary>
+    <Fact>
+    Public Sub Historico_SemStatusNaoGrava()
+        Const Onde = "BXD_HIST_BAIXADA WHERE CodPessoa = 1 AND DATE(DtInicDir) = '2025-02-03'"
+        Try
+            Ambiente.NaTela(Of f77BaixadaHist)(Function(m) m.mnuCadOpcBxd_001,
+                Sub(t)
+                    t.CRMATR1.CR_SetPessoa(1)
+                    Ambiente.Aperta(t.CRTBAR1, "INCLUI")
+                    t.MskDireito.Text = "03/02/2025" : t.MskDtCadastro.Text = "20/01/2025" : t.MskDtViagem.Text = "03/02/2025"
+                    t.MskDtRetorno.Text = "10/02/2025" : t.MskDtCompensacao.Text = "10/02/2025" : t.MskDtFolga.Text = "03/02/2025"
+                    t.TxBaixadas.Text = "2" : t.TxDiasUteis.Text = "5" : t.TxValor.Text = "250" : t.TxCodBenef.Text = "1"
+                    Dim r = New Respondedor().Quando(Respondedor.Mensagem("Crítica"), Respondedor.Clica(""))
+                    Ambiente.Aperta(t.CRTBAR1, "SALVA")
+                    Assert.Equal(0, r.Pendentes)
+                    Assert.Equal(0, Conta(Onde))
+                End Sub)
+        Finally
+            Ambiente.AbreSessao()
+            Ambiente.Executa("DELETE FROM " & Onde)
+        End Try
+    End Sub
+
     ''' <summary>Municípios ▸ Importa: CAD_MUNICIPIO.TXT (company;branch;benefit;municipality;value) chosen in a
     ''' lower-case folder, which the screen upper-cases, is found and its row lands in BXD_MUNICIPIO.</summary>
     <Fact>
