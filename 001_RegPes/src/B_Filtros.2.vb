@@ -176,9 +176,9 @@ Partial Module B_Filtros
 										
 										If CR77Lib.oModObj.GetTextBoxValue(pFrm.mskDataIni) <> "" And CR77Lib.oModObj.GetTextBoxValue(pFrm.mskDataFim) <> "" Then
 											If IsDate6(pFrm.mskDataIni.FormattedText) And IsDate6(pFrm.mskDataFim.FormattedText) Then
-												' This is a strict comparison, so equal dates add no
-												' date clause.
-												If Format6(pFrm.mskDataIni.FormattedText, "yyyymmdd", 0, 0) < Format6(pFrm.mskDataFim.FormattedText, "yyyymmdd", 0, 0) Then
+												' The start must not be after the end, so equal dates select
+												' that single day.
+												If Format6(pFrm.mskDataIni.FormattedText, "yyyymmdd", 0, 0) <= Format6(pFrm.mskDataFim.FormattedText, "yyyymmdd", 0, 0) Then
 													
 													Select Case vlTipoIntervalo
 														Case 0
