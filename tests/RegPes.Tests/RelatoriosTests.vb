@@ -161,6 +161,27 @@ Public Class RelatoriosTests
         Assert.Contains("{PESSOA_FIS_FUNC.PFFDTRESCISAO} <= CDate('' & Date(2025,6,30))", r)
     End Sub
 
+    ''' <summary>Deficiência, Exporta para Arquivo: the report goes to the file picked in Salva como.</summary>
+    <Fact>
+    Public Sub MovimentacaoDePessoal_ExportaADeficienciaParaOArquivoEscolhido()
+        Dim arq = IO.Path.Combine(IO.Path.GetTempPath(), "regpes-deficiencia.txt")
+        IO.File.Delete(arq)
+        Ambiente.NaTela(Of f77MovimPessoalNew)(Function(m) m.mnuRelOpc_008,
+            Sub(t)
+                t.optRel(9).Value = True : t.mskDataIni(0).Text = "01/01/2025" : t.mskDataFim(0).Text = "30/06/2025"
+                t.chkOpcaoRel(1).Value = 1
+                Dim r = New Respondedor().Quando(Respondedor.Janela("Salva como"),
+                    Sub(f)
+                        Todos(f).OfType(Of ComboBox)().First(Function(c) c.Text = "RDeficiencia.txt").Text = arq
+                        DirectCast(f.AcceptButton, Button).PerformClick()
+                    End Sub)
+                Ambiente.Aperta(t.CRTBAR1, "IMPRIME")
+                Assert.Equal(0, r.Pendentes)
+            End Sub)
+        Assert.Contains("Destino: crEDTDiskFile", IO.File.ReadAllText(arq))
+        IO.File.Delete(arq)
+    End Sub
+
     <Fact>
     Public Sub ConsistenciaVinculos_ImprimeAFilialEscolhida()
         Dim r = Imprime(Of f77ConsistenciaVinculos)(Function(m) m.mnuRelOpc_009, "racsmo",
@@ -208,6 +229,19 @@ Public Class RelatoriosTests
             End Sub)
         Dim arq = IO.Directory.GetFiles(IO.Path.GetTempPath(), "racmob*.txt").Single()
         Assert.Contains("{MATRICULA_EXTERNA.mteNroFilial} = 1", IO.File.ReadAllText(arq))
+    End Sub
+
+    ''' <summary>Mobility with only the start date (the end left empty, as the checks allow): printed from that date on.</summary>
+    <Fact>
+    Public Sub MobilityBranch_SoADataInicialImprimeAPartirDela()
+        For Each f In IO.Directory.GetFiles(IO.Path.GetTempPath(), "racmob*.txt") : IO.File.Delete(f) : Next
+        Ambiente.NaTela(Of f77MobilityBranch)(Function(m) m.mnuRelOpc_018,
+            Sub(t)
+                t.txeDtDoc.Text = "01/01/2025"
+                t.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBImprime)
+            End Sub)
+        Dim arq = IO.Directory.GetFiles(IO.Path.GetTempPath(), "racmob*.txt").Single()
+        Assert.Contains("{PESSOA_FISICA.PFIMOBILITYINICIO} >= Date(2025,1,1)", IO.File.ReadAllText(arq))
     End Sub
 
     ''' <summary>Exports from the screen the menu item opens: moves the fields whose name holds campo to the chosen
