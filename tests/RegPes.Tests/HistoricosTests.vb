@@ -31,12 +31,44 @@ Public Class HistoricosTests
     <Fact>
     Public Sub Ferias_IncluiEExcluiUmPeriodoAquisitivo()
         Const Onde = "HIST_FERIAS_AQS WHERE hfaCodPessoa = 1 AND hFAInicPerAquisitivo = '2021-01-02'"
+        ' The entry is audited, as the edits are.
+        Const Auditadas = "SIS_AUDITORIA WHERE Descricao LIKE 'Hist. F%rias/Inclui/Matr.: 1'"
+        Dim antes = Conta(Auditadas)
         IncluiEExclui(Of fFeriasHistPerAqs, fFeriasHistPerAqsEdita)(Function(m) m.mnuRLegHst_002, 1,
             Sub(ed)
                 ed.txeData.Text = "02/01/2021" : ed.txeData1.Text = "01/01/2022"
             End Sub,
             Sub() Assert.Equal(1, Conta(Onde & " AND hfaFimPerAquisitivo = '2022-01-01' AND hfaQtdeDiasDireito = 30 AND hfaCodEmpresa = '001'")), 0, "02/01/2021", "Exclusão")
         Assert.Equal(0, Conta(Onde))
+        Assert.Equal(antes + 1, Conta(Auditadas))
+    End Sub
+
+    <Fact>
+    Public Sub Ferias_FecharAFruicaoPelaJanelaNaoGrava()
+        ' A leave of the seeded period, typed in full, then the editor closed by its window's close box: nothing is saved.
+        Const Onde = "HIST_FERIAS_GOZO WHERE hfgCodPessoa = 1 AND hfgInicPerAquisitivo = '2020-01-02' AND hfgNroPeriodoGozo = 2"
+        Try
+            NaTela(Of fFeriasHistPerAqs)(Function(m) m.mnuRLegHst_002,
+                Sub(t)
+                    t.CRMATR1.CR_SetPessoa(1)
+                    ClicaLinha(t.grCot, 0, "02/01/2020")
+                    Dim editor = New Respondedor().Quando(Function(f) TypeOf f Is fFeriasPeriodoGozoEdita,
+                        Sub(f)
+                            Dim ed = DirectCast(f, fFeriasPeriodoGozoEdita)
+                            ed.txNroPeriodoGozo.Text = "2" : ed.txeInicUsoFruicao.Text = "01/06/2021" : ed.txeFimUsofruicao.Text = "10/06/2021"
+                            ed.txDiasGozados.Text = "10" : ed.Close()
+                        End Sub)
+                    Dim gozo = New Respondedor().Quando(Function(f) TypeOf f Is fFeriasPeriodoGozo,
+                        Sub(f)
+                            Aperta(Controle(f, "CRTBAR1"), "INCLUI") : Aperta(Controle(f, "CRTBAR1"), "SAI")
+                        End Sub)
+                    t.cmdComplem.PerformClick()
+                    Assert.True(editor.Pendentes = 0 AndAlso gozo.Pendentes = 0, "Sem a janela dos períodos de fruição")
+                End Sub)
+            Assert.Equal(0, Conta(Onde))
+        Finally
+            Limpa("DELETE FROM " & Onde)
+        End Try
     End Sub
 
     <Fact>
@@ -192,6 +224,24 @@ Public Class HistoricosTests
             End Sub,
             Sub() Assert.Equal(1, Conta(Onde & " AND hltCodLotacao = '01' AND hltDataDocumento IS NULL AND hltCodEmpresa = '001' AND hltNroRegistro = 1")), 0, "15/07/2025", "Exclusão")
         Assert.Equal(0, Conta(Onde))
+    End Sub
+
+    <Fact>
+    Public Sub Lotacao_InclusaoRecusadaNaoGravaAObservacao()
+        ' CST0068 keeps the observation apart; an entry on the seeded row's date and lotação is refused, and so is its observation.
+        Const Onde = "HIST_LOTACAO_COMPLEMENTO WHERE hltCodPessoa = 1"
+        Try
+            NaTela(Of f76HistoricoLotacao)(Function(m) m.mnuRLegHst_003,
+                Sub(t)
+                    t.CRMATR1.CR_SetPessoa(1)
+                    Aperta(t.CRTBAR1, "INCLUI")
+                    t.txeData.Text = "02/01/2020" : t.txCodLotacao.Text = "01" : t.txtObservacao.Text = "REPETIDA"
+                    Aperta(t.CRTBAR1, "SALVA")
+                End Sub, "CST0068")
+            Assert.Equal(0, Conta(Onde))
+        Finally
+            Limpa("DELETE FROM " & Onde)
+        End Try
     End Sub
 
     <Fact>
