@@ -180,7 +180,7 @@ Friend Class oTransfPFF
         On Error GoTo Err
 
         ' Any recordset from an earlier load is closed before it is replaced.
-        If Not mvarDset Is Nothing Then mvarDset.Close()
+        If Not mvarDset Is Nothing AndAlso mvarDset.State <> ADODB.ObjectStateEnum.adStateClosed Then mvarDset.Close()
         mstrSQL = "SELECT * FROM PESSOA_FIS_FUNC WHERE"
         mstrSQL = mstrSQL & " pffCodPessoa=" & CStr(mpffCodPessoa)
         mvarDset = mvarCn.Execute(mstrSQL, , 0)
