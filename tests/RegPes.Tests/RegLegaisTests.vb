@@ -38,6 +38,28 @@ Public Class RegLegaisTests
             End Sub)
     End Sub
 
+    ''' <summary>Solicitação de Movimento: JOSE's second request for MARIA (2) is the one edited, not the seed's first of
+    ''' that pair; its save keeps the approver picked (JOSE) and leaves the first request as it was.</summary>
+    <Fact>
+    Public Sub SolicitacaoDeMovimento_EditaOSegundoPedidoDoMesmoParComOAprovador()
+        Ambiente.AbreSessao()
+        Ambiente.Executa("INSERT INTO PES_SOLICITACAO_MOVIMENTO (CodSolicitante, NroSolicitacao, CodPessoaMov, DataInclusao, CodEmpresaDestino, NroFilialDestino, CodLotacDestino, Justificativa1, OrigemSolicitacao, Situacao) VALUES (1, 2, 4, '2025-06-01', '001', 1, '01', 'SEGUNDO PEDIDO', 0, 1)")
+        Try
+            Ambiente.NaTela(Of f77CadSolicMovimento)(Function(m) m.mnuRLegOpc_008,
+                Sub(t)
+                    Ambiente.ClicaLinha(t.grGrid, 0, "2")
+                    Ambiente.Aperta(t.CRTBAR1, "EDITA")
+                    Assert.Equal("SEGUNDO PEDIDO", t.txJustificativa1.Text)
+                    t.CRMATR3.CR_SetPessoa(1)
+                    Ambiente.Aperta(t.CRTBAR1, "SALVA")
+                End Sub)
+            Assert.Equal(1, Conta("PES_SOLICITACAO_MOVIMENTO WHERE NroSolicitacao = 2 AND Justificativa1 = 'SEGUNDO PEDIDO' AND CodAprovador = 1"))
+            Assert.Equal(1, Conta("PES_SOLICITACAO_MOVIMENTO WHERE NroSolicitacao = 1 AND Justificativa1 = 'REFORCO DA EQUIPE'"))
+        Finally
+            Ambiente.Limpa("DELETE FROM PES_SOLICITACAO_MOVIMENTO WHERE NroSolicitacao = 2")
+        End Try
+    End Sub
+
     <Fact>
     Public Sub FichaDeRegistro_MostraAPessoaEImprimeASuaFicha()
         Dim texto = Ambiente.Imprime(Of f76FichaRegistro)(Function(m) m.mnuRLegOpc_006, "rafcad",
