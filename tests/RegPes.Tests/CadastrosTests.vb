@@ -453,4 +453,21 @@ Public Class CadastrosTests
                            "UPDATE SOLICITACAO_DEPEND SET Status = 0, CodAprovador = NULL WHERE CodEmpresa = '001' AND NroSolicitacao = 2")
         End Try
     End Sub
+
+    ''' <summary>Solicitação de Inclusão de Dependente: a request sent without the dependant's birth date (3, LUIZ, of
+    ''' JOSE) is listed, its date blank.</summary>
+    <Fact>
+    Public Sub SolicitacaoDeDependente_ListaOPedidoSemDataDeNascimento()
+        Ambiente.AbreSessao()
+        Executa("INSERT INTO SOLICITACAO_DEPEND (CodEmpresa, NroSolicitacao, CodSolicitante, NomeDepend, SexoDepend, EstadoCivil, NomeMae, TipoDepend, CpfDep, DataInclusao, Status, OrigemSolicitacao, CodPessoaDepend) VALUES ('001', 3, 1, 'LUIZ DA SILVA', '1', '1', 'MARIA SOUZA', '3', '', '2026-12-12', 0, 0, 1)")
+        Try
+            Ambiente.NaTela(Of F77CadSolicDepend)(Function(m) m.mnuCadOpc_020,
+                Sub(t)
+                    Ambiente.ClicaLinha(t.grGrid, 0, "3")
+                    Assert.Equal("", Trim(t.grGrid.TextMatrix(t.grGrid.Row, 5)))
+                End Sub)
+        Finally
+            Ambiente.Limpa("DELETE FROM SOLICITACAO_DEPEND WHERE CodEmpresa = '001' AND NroSolicitacao = 3")
+        End Try
+    End Sub
 End Class
