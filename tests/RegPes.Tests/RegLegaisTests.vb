@@ -258,6 +258,40 @@ Public Class RegLegaisTests
         End Try
     End Sub
 
+    ''' <summary>Movimentação Coletiva for one person (MARIA, 4, picked by matrícula) with a register number typed (77):
+    ''' she moves to the second branch with that number.</summary>
+    <Fact>
+    Public Sub MovimentacaoColetiva_IndividualGravaONroDeRegistroDigitado()
+        Ambiente.AbreSessao()
+        Guarda("4", False)
+        Try
+            Ambiente.NaTela(Of f76TransfColab)(Function(m) m.mnuRLegOpc_002,
+                Sub(t)
+                    Dim r = New Respondedor().Quando(Respondedor.Janela("Empresas"), Escolhe("001")).Quando(Respondedor.Janela("Filiais"), Escolhe("2")) _
+                        .Quando(Respondedor.Janela("Lotação"), Escolhe("02")).Quando(Respondedor.Janela("Tipos de Movimentação"), Escolhe(Nothing)).Quando(Respondedor.Janela("Tipos de Movimentação"), Escolhe(Nothing)) _
+                        .Quando(Respondedor.Janela("Horários"), Escolhe("002"))
+                    For Each i As Short In {1, 2, 11, 3, 4, 12}
+                        If i = 3 Then t.SSTab1.Tab = 3
+                        If i = 12 Then t.SSTab1.Tab = 4
+                        t.cmdPList(i).PerformClick()
+                    Next
+                    t.txeDtMovOrigem.Text = "31/12/2024" : t.txeDtMovDestino.Text = "01/01/2025"
+                    t.CRMATR1.CR_SetPessoa(4)
+                    t.opAltMatr(0).Value = True : t.opAltNroReg(1).Value = True
+                    t.opRegIndiv(2).Value = True : t.txNvNroRegistro.Text = "77"
+                    For Each titulo In {"Confirmação", "Confirmação", "AVISO", "AVISO"}
+                        r.Quando(Respondedor.Mensagem(titulo), Respondedor.Clica(""))
+                    Next
+                    t.cmdPrograma.PerformClick()
+                    Assert.True(r.Pendentes = 0, String.Join(", ", r.Vistos))
+                End Sub)
+            Assert.Equal(1, Conta("PESSOA_FIS_FUNC WHERE pffCodPessoa = 4 AND pffNroRegistro = 77"))
+        Finally
+            Ambiente.AbreSessao()
+            Guarda("4", True)
+        End Try
+    End Sub
+
     ''' <summary>Substituto Função de Confiança (CST0139): JOSE (1) holds G1 with MARIA (4) as open substitute; a past
     ''' substitution of hers is included, saved and deleted.</summary>
     <Fact>
