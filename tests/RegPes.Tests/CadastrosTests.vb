@@ -434,6 +434,28 @@ Public Class CadastrosTests
         End Try
     End Sub
 
+    ''' <summary>A lodger who entered before the month and leaves in it counts in the opening balance, so the
+    ''' balance after the exit is zero, not negative.</summary>
+    <Fact>
+    Public Sub Alojamentos_ControleMensalContaNoSaldoQuemEntrouAntesDoMesESaiNele()
+        Ambiente.Executa("INSERT INTO ALJ_VINC_ALOJAMENTO (alvCodAlojamento, alvCodEmpresa, alvCodPessoa, alvDataEntrada, alvDataSaida) VALUES ('01', '001', 1, '2025-02-20', '2025-03-15')")
+        Try
+            Ambiente.Imprime(Of F77AlojamentoCadastro)(Function(m) m.mnuCadOpc_016, "ractra",
+                Sub(t)
+                    ClicaAlojamento(t, "01")
+                    Ambiente.Aperta(t.CRTBAR1, "IMPRIME")
+                    Dim imp = Tela(Of f77AlojamentoImprime)()
+                    imp.OpRel(2).Value = True : imp.optOpc(1).Value = True : imp.MskCompet.Text = "202503"
+                    Ambiente.Aperta(imp.CRTBAR1, "IMPRIME")
+                    VBLibrary.VB6Methods.Unload6(imp)
+                End Sub)
+            Assert.Equal("1|1|0", Valor("SELECT CONCAT_WS('|', SUM(Antigo * (Dia = 1)), SUM(Saida * (Dia = 15)), SUM(Antigo * (Dia = 16)))" &
+                                        " FROM ALJ_CTRL_ALOJAMENTO WHERE CodEmpresa = '001' AND CodAlojamento = '01'"))
+        Finally
+            Ambiente.Limpa("DELETE FROM ALJ_VINC_ALOJAMENTO WHERE alvCodAlojamento = '01' AND alvCodPessoa = 1", "DELETE FROM ALJ_CTRL_ALOJAMENTO WHERE CodEmpresa = '001'")
+        End Try
+    End Sub
+
     ''' <summary>Solicitação de Inclusão de Dependente ▸ Efetiva on the open request 2 (PEDRO, of JOSE): the dependant
     ''' screen comes prefilled, its save adds him to JOSE's dependants, and the request is approved.</summary>
     <Fact>
