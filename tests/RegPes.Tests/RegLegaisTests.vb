@@ -313,4 +313,29 @@ Public Class RegLegaisTests
                 Assert.Equal(0, Conta(Onde))
             End Sub, "CST0139")
     End Sub
+
+    ''' <summary>A substitute of the second type (own table and function) is saved with the start date typed for him,
+    ''' not the holder's.</summary>
+    <Fact>
+    Public Sub SubstitutoFuncaoDeConfianca_GuardaAVigenciaInicialDoSubstituto()
+        Const Onde = "HIST_FUNCAO_CONFIANCA WHERE CodPessoaTitular = 1 AND CodPessoaSubstituto = 4 AND DataDesignacao = '2024-06-01'"
+        Try
+            Ambiente.NaTela(Of F77Substitutos)(Function(m) m.mnuRLegOpc_009,
+                Sub(t)
+                    t.CRMATR1.CR_SetPessoa(1)
+                    Ambiente.ClicaLinha(t.gridHist, 6, "10/01/2025")
+                    Ambiente.Aperta(t.CRTBAR1, "CANCELA")
+                    Ambiente.Aperta(t.CRTBAR1, "INCLUI")
+                    t.CRMATR2.CR_SetPessoa(4)
+                    t.mskDtDesignacao.Text = "01/06/2024" : t.mskDtDispensa.Text = "31/12/2024"
+                    t.opTipoSubstituto(1).Value = True
+                    t.txCodGrupo(1).Text = "T1" : t.mskVigTab(1).Text = "01/01/2024" : t.txCodGratif(1).Text = "G1"
+                    t.txValor(1).Text = "150,00" : t.mskVigInicio(1).Text = "01/07/2024"
+                    Ambiente.Aperta(t.CRTBAR1, "SALVA")
+                End Sub, "CST0139")
+            Assert.Equal("2024-07-01", CStr(Ambiente.Valor("SELECT DATE_FORMAT(DataVigenciaInicioSub, '%Y-%m-%d') FROM " & Onde)))
+        Finally
+            Ambiente.Limpa("DELETE FROM " & Onde)
+        End Try
+    End Sub
 End Class
