@@ -58,7 +58,6 @@ Namespace CRLibMatric
         Public Const cr_salva As CRToolBar80.crEnumTBBotoes = CRToolBar80.crEnumTBBotoes.cr_salva
         Public Const cr_recupera As CRToolBar80.crEnumTBBotoes = CRToolBar80.crEnumTBBotoes.cr_recupera
         Public Const crBTList As CRToolBar80.crEnumTBBotoes = CRToolBar80.crEnumTBBotoes.crBTList
-        Public Const crBTSave As CRToolBar80.crEnumTBBotoes = CRToolBar80.crEnumTBBotoes.crBTSave
         Public Const cr_habilitado As CRToolBar80.crEnumTBBotaoStatus = CRToolBar80.crEnumTBBotaoStatus.cr_habilitado
         Public Const cr_desabilitado As CRToolBar80.crEnumTBBotaoStatus = CRToolBar80.crEnumTBBotaoStatus.cr_desabilitado
         Public Const crSemRestEmpresa As CRSegMgr80.cr_Base.crEnumTipoRestricao = CRSegMgr80.cr_Base.crEnumTipoRestricao.crSemRestEmpresa

@@ -11,7 +11,7 @@ Namespace CRToolBar80
         crTBIncluiBtn = 1 : crToolBarBotaoNew = 1 : tbBotaoNovo = 1 : CR_TBinclui = 1 : csIncluir = 1 : cr_novo = 1
         crTBEdita = 2 : crTBModificar = 2 : crBotModifica = 2 : crBotEDITA = 2 : tbAlterar = 2 : TBBotaoAlterar = 2 : tbEdita = 2
         tbbAltera = 2 : tbrEdita = 2 : botao_Edita = 2 : crTBEditaBtn = 2 : crToolBarBotaoEdit = 2 : tbBotaoEdita = 2
-        crtbrEditar = 2 : csEditar = 2 : crTBAltera = 2 : crEditar = 2 : crTBTeclaEdita = 2 : cr_inclui = 2 : crBTSave = 2
+        crtbrEditar = 2 : csEditar = 2 : crTBAltera = 2 : crEditar = 2 : crTBTeclaEdita = 2 : cr_inclui = 2
         crTBExclui = 3 : tbExclui = 3 : tbExcluir = 3 : tbbExclui = 3 : tbrExclui = 3 : botao_Exclui = 3 : crTBExcluiBtn = 3
         crToolBarBotaoDelete = 3 : cr_tbExcluir = 3 : CR77_Exclui = 3 : cr_exclui = 3
         crTBSalva = 4 : crTBGravar = 4 : crTBBotaoGravar = 4 : tbGravar = 4 : csSalvar = 4 : tbSalva = 4 : tbBotaoSalva = 4
