@@ -38,6 +38,9 @@ Friend Class o76EstrutExtCadTpPessoa
 			Exit Sub
 		End If
 		
+		If Not mvarDset Is Nothing Then
+			If mvarDset.State <> ADODB.ObjectStateEnum.adStateClosed Then mvarDset.Close()
+		End If
 		mvarDset = Nothing
 		sSql = "SELECT CU.*, TP.tppDenominacao"
         sSql = sSql & " FROM (CAMPO_USUARIO_TIPOPESSOA  CU LEFT JOIN TIPO_PESSOA TP"
