@@ -105,6 +105,22 @@ Public Class ManutencaoTests
     End Sub
 
     <Fact>
+    Public Sub ReajusteDeExtensao_SomaOValorComCentavos()
+        Try
+            Ambiente.NaTela(Of f76CadExtensaoReajuste)(Function(m) m.mnuManutOpc_002,
+                Sub(t)
+                    t.txCodCus.Text = "2" : t.txVlAgregar.Text = "25,50"
+                    Dim r As New Respondedor
+                    r.Quando(Respondedor.Mensagem("Informação"), Respondedor.Clica(""))
+                    t.cmdReajusta.PerformClick()
+                    Assert.Equal(175.5, CDbl(Ambiente.Valor("SELECT cusValorDbl FROM CAMPO_USUARIO WHERE cusCodPessoa = 1 AND cusUsuNroSeql = 2")))
+                End Sub)
+        Finally
+            Ambiente.Limpa("UPDATE CAMPO_USUARIO SET cusValorDbl = 150 WHERE cusCodPessoa = 1 AND cusUsuNroSeql = 2")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub AjusteDaDataDeAdmissao_GravaANovaData()
         Try
             Ambiente.NaTela(Of f76AltDtAdmissao)(Function(m) m.mnuManutOpc_003,
