@@ -317,6 +317,26 @@ Public Class CadastrosTests
     End Sub
 
     <Fact>
+    Public Sub ExtensaoDoCadastro_EnumeracaoMarcadaLiberaOsValores()
+        Dim liberada As Boolean
+        Try
+            Ambiente.NaTela(Of f76EstrutExtCadastro)(Function(m) m.mnuCadOpc_001,
+                Sub(t)
+                    Ambiente.Edita(Of f76EstrutExtCadEdita)(t.CRTBAR1, "INCLUI",
+                        Sub(ed)
+                            ed.txDenom.Text = "TAMANHO DA BOTA" : ed.cbTipoCampo.ListIndex = 1 : ed.txQtdePos.Text = "2"
+                            ed.chkEnumeracao.Value = 1
+                            liberada = ed.frEnumeracao.Enabled
+                            ed.chkEnumeracao.Value = 0
+                        End Sub)
+                End Sub)
+            Assert.True(liberada, "Enumeração marcada sem os valores liberados")
+        Finally
+            Ambiente.Limpa("DELETE FROM ESTRUT_CAMPO_USUARIO WHERE ecuUsuNroSeql = 3")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub GruposDeHorarios_IncluiEExclui()
         Const Onde = "RGL_GRUPO_HORARIO WHERE CodEmpresa = '001' AND CodGrupo = '90'"
         Try
