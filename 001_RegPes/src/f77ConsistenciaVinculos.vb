@@ -64,6 +64,10 @@ Partial Friend Class f77ConsistenciaVinculos
             oErr.CR_Msg(264, 16, "Crítica")
             Exit Sub
         End If
+        If optOpc.Item(2).Value = True And Trim(sLotac) = "" Then
+            oErr.CR_Msg(24, 16, "Crítica")
+            Exit Sub
+        End If
 
 		'======================================================
 		'Carrega o relatório
