@@ -28,6 +28,34 @@ Public Class ArquivoTests
         End Try
     End Sub
 
+    ''' <summary>With Relatórios denied, the Cadastros and history items that follow it in A_Rec still obey their own privileges.</summary>
+    <Fact>
+    Public Sub UsuarioNaoAdministrador_SemRelatorios_GuardaOsPrivilegiosDosCadastros()
+        Ambiente.AbreSessao()
+        Dim r = New Respondedor().Quando(Respondedor.Janela("Login"), Respondedor.Entra("OPERADOR", "operador80"))
+        Assert.True(CR_f77Login(True, False, "OPERADOR"))
+        Try
+            NaJanelaPrincipal(
+                Sub(mdi)
+                    ' OPERADOR loses Relatórios and gains Reg. Legais, Históricos, Aprovação de Admissão and Aba Rescisão.
+                    Executa("UPDATE SIS_USUARIO_RECURSO SET Privilegio = '0' WHERE CodUsuario = 'OPERADOR' AND ItemID = 'RELAT'")
+                    Executa("INSERT INTO SIS_USUARIO_RECURSO (CodUsuario, NroModulo, ItemID, Privilegio) VALUES ('OPERADOR', 4, 'REGLEGAL', '3'), ('OPERADOR', 4, 'HISTORICO', '3'), ('OPERADOR', 4, 'APROVADM', '1'), ('OPERADOR', 4, 'ABARESC', '3')")
+                    EscolheEmpresa(mdi)
+                    Assert.False(mdi.mnuRelat.Enabled)
+                    ' Alojamentos, Controle de Baixada and Licença-Prêmio are not granted.
+                    Assert.False(mdi.mnuCadOpc_016.Enabled)
+                    Assert.False(mdi.mnuCadOpc_018.Enabled)
+                    Assert.False(mdi.mnuRLegHst_008.Enabled)
+                    Assert.True(mdi.Toolbar.Buttons.Item("COLAB").Enabled)
+                    Assert.True(CR77Lib.I_fAprovResc)
+                End Sub)
+        Finally
+            HSIS.UsrNome = "ADMIN" : HSIS.UsrNivel = 0 : HSIS.UsrPrivilegioNivel = "3"
+            Limpa("UPDATE SIS_USUARIO_RECURSO SET Privilegio = '1' WHERE CodUsuario = 'OPERADOR' AND ItemID = 'RELAT'",
+                  "DELETE FROM SIS_USUARIO_RECURSO WHERE CodUsuario = 'OPERADOR' AND ItemID IN ('REGLEGAL', 'HISTORICO', 'APROVADM', 'ABARESC')")
+        End Try
+    End Sub
+
     ''' <summary>Seleção de Empresa and Bloqueia Módulo are refused while a screen is open.</summary>
     <Fact>
     Public Sub SelecaoDeEmpresaEBloqueio_RecusadosComUmaTelaAberta()
