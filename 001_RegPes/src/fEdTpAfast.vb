@@ -92,7 +92,8 @@ Partial Friend Class fEdTpAfast
                     End If
                 End If
 
-                ' SALVA closes the form without setting lfCancela, so it stays at 0.
+                ' Only SALVA clears lfCancela, so only then are the values handed back.
+                lfCancela = 0
                 VB6Methods.Unload6(Me)
                 Exit Sub
             Case "CANCELA"
@@ -188,8 +189,8 @@ TrataErro:
             'P_47.02489 - 30/07/2021
             chkSuspContrFerias.Value = VBRUN.CheckBoxConstants.vbUnchecked
         End If
-        ' A fresh load starts as not cancelled, whatever happened before.
-        lfCancela = 0
+        ' A fresh load starts as cancelled, so closing the window saves nothing.
+        lfCancela = -1
 
     End Sub
 
