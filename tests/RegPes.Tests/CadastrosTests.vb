@@ -64,6 +64,25 @@ Public Class CadastrosTests
             End Sub)
     End Sub
 
+    ''' <summary>Tipos de Afastamentos: the editor closed by its window's close box saves nothing.</summary>
+    <Fact>
+    Public Sub TiposDeAfastamentos_EditorFechadoPelaJanela_NaoGrava()
+        Const Onde = "TIPO_AFASTAMENTO WHERE tafTipoAfastamento = '61'"
+        Ambiente.NaTela(Of fTpAfast)(Function(m) m.mnuCadOpc_008,
+            Sub(t)
+                Dim r = New Respondedor().Quando(Function(f) TypeOf f Is fEdTpAfast,
+                    Sub(f)
+                        DirectCast(f, fEdTpAfast).txTipMovim.Text = "61" : DirectCast(f, fEdTpAfast).txDenominacao.Text = "FECHADO"
+                        f.Close()
+                    End Sub)
+                Ambiente.Aperta(t.CRTBAR1, "INCLUI")
+                Dim salvas = Conta(Onde)
+                Ambiente.Executa("DELETE FROM " & Onde)
+                Assert.Equal(0, r.Pendentes)
+                Assert.Equal(0, salvas)
+            End Sub)
+    End Sub
+
     ''' <summary>Cadastro de Pessoal, after reading JOSE: a new person gets a free registration, its own admission date and
     ''' none of JOSE's data (a blank CEP stored empty), the header shows it, its candidate data are saved; deleting it leaves
     ''' no row of it and the header empty.</summary>
