@@ -271,6 +271,25 @@ Public Class CadastrosTests
             End Sub)
     End Sub
 
+    ''' <summary>Dirigentes Sindicais: an entry saved with no employee picked is refused, and closing then asks
+    ''' whether to save (answered No).</summary>
+    <Fact>
+    Public Sub DirigentesSindicais_SemColaborador_NaoGrava()
+        NaTela(Of fDirSind)(Function(m) m.mnuCadOpc_012,
+            Sub(f)
+                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Crítica"), Respondedor.Clica("")).Quando(Respondedor.Mensagem("Aviso"), AddressOf Respondedor.Nao)
+                Edita(Of fDirSindGr)(f.CRTBAR1, "INCLUI",
+                    Sub(ed)
+                        ed.txsindicato.Text = "01" : ed.txcargo.Text = "1"
+                        ed.txeDataInicio.Text = "01/03/2025" : ed.txeDataFim.Text = "28/02/2027"
+                    End Sub, "SAI")
+                Dim salvas = Conta("DIR_SINDICAL WHERE disCodPessoa <= 0")
+                Executa("DELETE FROM DIR_SINDICAL WHERE disCodPessoa <= 0")
+                Assert.Equal(0, salvas)
+                Assert.Equal(0, r.Pendentes)
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub Regra_CampoObrigatorioVazio_NaoGrava()
         Dim antes = Conta("TIPO_MOVIMENTACAO")
