@@ -150,6 +150,23 @@ Public Class RelatoriosTests
         End Try
     End Sub
 
+    ''' <summary>Relação dos Salários de Contribuição: a salary change dated early in the period's first month is listed.</summary>
+    <Fact>
+    Public Sub SalariosDeContribuicao_ListaAAlteracaoDoPrimeiroMes()
+        Ambiente.AbreSessao()
+        Try
+            Imprime(Of fRelSalCtbrImp)(Function(m) m.mnuRelOpc_006, "rarlsc",
+                Sub(t)
+                    ' Seven months up to 2024/12 start in June 2024, the month of the seed's change of 01/06/2024.
+                    t.CRMATR1.CR_SetPessoa(1) : t.txeCompet.Text = "2024/12" : t.opOpcSal(3).Value = True : t.txNroMeses.Text = "7" : t.txeDtDoc.Text = "10/01/2025"
+                    Ambiente.Aperta(t.CRTBAR1, "IMPRIME")
+                    Assert.Equal(1, Ambiente.Conta("REL_SAL_CONTRIB WHERE rscCodPessoa = 1 AND rscPagina = 1 AND rscParte = 2 AND rscDtCompet = '2024-06-01' AND rscSalario_2 = 3000"))
+                End Sub)
+        Finally
+            Ambiente.Limpa("DELETE FROM REL_SAL_CONTRIB WHERE rscCodPessoa = 1")
+        End Try
+    End Sub
+
     <Fact>
     Public Sub MovimentacaoDePessoal_ImprimeOsDesligadosDoPeriodo()
         Dim r = Imprime(Of f77MovimPessoalNew)(Function(m) m.mnuRelOpc_008, "rademi_o",
