@@ -52,13 +52,13 @@ Friend Class fDSindImp
               " and {MATRICULA_EXTERNA.mteCodPessoa} = " & Val(A_ADM.P_dsiCodPessoa)
             End If
 
-            Report1.SetFormula("NomEmpr= '" & CR77LibLogin.HSIS.NomeEmpresa & "'", 0)
+            Report1.SetFormula("NomEmpr= '" & Replace(CR77LibLogin.HSIS.NomeEmpresa, "'", "''") & "'", 0)
             Report1.ReportFileName = CR77Lib.CR_f76MontaNomeExterno("rasind", False, 0)
         Else 'Sindicato
             Report1.SelectionFormula = "{MATRICULA_EXTERNA.mteCodEmpresa} = '" & _
                             CR77LibLogin.HSIS.CodEmpresa & "'"
 
-            Report1.SetFormula("NomEmpr= '" & CR77LibLogin.HSIS.NomeEmpresa & "'", 0)
+            Report1.SetFormula("NomEmpr= '" & Replace(CR77LibLogin.HSIS.NomeEmpresa, "'", "''") & "'", 0)
             If VBLibrary.VB6Methods.IsDate6(txeDataMandato.FormattedText) Then
                 ' Year, month and day are sent as separate numbers, so the report formula does not
                 ' depend on how the date text is written.
