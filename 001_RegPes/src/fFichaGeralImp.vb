@@ -194,7 +194,7 @@ Partial Class fFichaGeralImp
                         " and {MATRICULA_EXTERNA.mteCodAgrupMatr} = '" & P_frgCodAgrupMatr & _
                         "' and {MATRICULA_EXTERNA.mteCandidato} = 0 and {MATRICULA_EXTERNA.mteNroMatrExterno} = " & P_frgNroMatricula
 
-            Report1.SetFormula("NomEmpr= '" & CR77LibLogin.HSIS.NomeEmpresa & "'", 0)
+            Report1.SetFormula("NomEmpr= '" & Replace(CR77LibLogin.HSIS.NomeEmpresa, "'", "''") & "'", 0)
 
             ' Only for CustomID "CST0024" is slot 8 set to the upper-cased P_sParEmp500. In Case
             ' 0, slot 8 is then overwritten by CodCustom.
@@ -257,7 +257,7 @@ Partial Class fFichaGeralImp
 
                             Report1.SelectionFormula = MsgRelat
 
-                            Report1.SetFormula("NomEmpr= '" & CR77LibLogin.HSIS.NomeEmpresa & "'", 0)
+                            Report1.SetFormula("NomEmpr= '" & Replace(CR77LibLogin.HSIS.NomeEmpresa, "'", "''") & "'", 0)
                             Report1.SetFormula("", 1)
                             Report1.SetFormula("", 2)
                             Report1.SetFormula("", 3)
@@ -613,7 +613,7 @@ PulaTrein:
                         "' and {MATRICULA_EXTERNA.mteCandidato} = 0 and {MATRICULA_EXTERNA.mteNroMatrExterno} = " & P_frgNroMatricula
             Report1.SelectionFormula = MsgRelat
 
-            Report1.SetFormula("NomEmpr= '" & CR77LibLogin.HSIS.NomeEmpresa & "'", 0)
+            Report1.SetFormula("NomEmpr= '" & Replace(CR77LibLogin.HSIS.NomeEmpresa, "'", "''") & "'", 0)
 
             If HSIS.CustomID = "CST0024" Then
                 Report1.SetFormula("ImpNomeFilial= '" & UCase(P_sParEmp500) & "'", 8)
