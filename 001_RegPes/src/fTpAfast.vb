@@ -205,7 +205,7 @@ Partial Friend Class fTpAfast
                 End If
                 Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
                 Me.Report1.LogOnServer(CR_oRegConexao.FonteDados, CR_oRegConexao.UserID, CR_oRegConexao.UserPWD)
-                Me.Report1.SetFormula("NomEmpr= '" & HSIS.NomeEmpresa & "'", 1)
+                Me.Report1.SetFormula("NomEmpr= '" & Replace(HSIS.NomeEmpresa, "'", "''") & "'", 1)
                 Me.Report1.ReportFileName = CR77Lib.CR_f76MontaNomeExterno("raTpaf", False, 0)
                 'Envia relatório para a Impressora 
                 '1- Janela Normal, 2- Minimizada, 3-Maximizada
