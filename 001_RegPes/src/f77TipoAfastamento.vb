@@ -205,7 +205,7 @@ Friend Class f77TipoAfastamento
 				End If
 				Me.MousePointer = VBRUN.MousePointerConstants.vbHourglass
 				Report1.LogOnServer(CR_oRegConexao.FonteDados, CR_oRegConexao.UserID, CR_oRegConexao.UserPWD)
-				Report1.SetFormula("NomEmpr= '" & HSIS.NomeEmpresa & "'", 1)
+				Report1.SetFormula("NomEmpr= '" & Replace(HSIS.NomeEmpresa, "'", "''") & "'", 1)
 				Report1.ReportFileName = CR_f76MontaNomeExterno("raTpaf", False, 0)
 				If Not Report1.Action(1) Then
 					Dim X As Short
