@@ -87,6 +87,7 @@ Friend Class fEdTpMovim
 
                 End If
 
+                lfCancela = False
                 VBLibrary.VB6Methods.Unload6(Me)
                 Exit Sub
 
@@ -177,8 +178,8 @@ TrataErro:
 
         End If
 
-        ' Reset after loading, so only SAI or CANCELA can set it.
-        lfCancela = False
+        ' Set after loading, so the dialog counts as cancelled unless SALVA clears it.
+        lfCancela = True
 
     End Sub
 
