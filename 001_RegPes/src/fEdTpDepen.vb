@@ -86,8 +86,9 @@ Friend Class fEdTpDepen
                             Exit Sub
                         End If
                     End If
-                    ' Saving happens in Form_Unload. lfCancela is still False here, so closing the
+                    ' Saving happens in Form_Unload. lfCancela is cleared here, so closing the
                     ' form copies the fields into A_ADM and sets P_CodRetorno to True.
+                    lfCancela = False
                     VBLibrary.VB6Methods.Unload6(Me)
                     Exit Sub
                 Case "CANCELA"
@@ -209,8 +210,8 @@ L4:
             Me.cbDepDirfESocial.ListIndex = 0
             'eSocial
         End If
-        '
-        lfCancela = False
+        ' The dialog counts as cancelled unless SALVA clears this.
+        lfCancela = True
         '
     End Sub
     '
