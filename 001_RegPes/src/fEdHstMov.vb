@@ -263,6 +263,7 @@ Friend Class fEdHstMov
 					End If
 				End If				
 				
+				lfCancela = 0
 				VBLibrary.VB6Methods.Unload6(Me)
 				Exit Sub
 				
@@ -396,16 +397,16 @@ TrataErro:
 			txSucessora.Text = ""
 		End If
 		
-		' Clears any cancel flag so that a later save returns the entered values.
-		lfCancela = 0
+		' Set on every load, so the dialog counts as cancelled unless SALVA clears it.
+		lfCancela = -1
 		
 	End Sub
 	
 	
 	Private Sub Form_Unload(ByRef Cancel As Short) Handles MyBase.Unload
 		
-		' lfCancela is -1 only after SAI or CANCELA. Form_Load sets it to 0, so an unload after
-		' SALVA copies every field back to A_ADM.
+		' lfCancela is 0 only after SALVA, which clears the -1 Form_Load sets, so only then is
+		' every field copied back to A_ADM.
 		If lfCancela Then
 			A_ADM.P_CodRetorno = 0
 			' The mask is cleared when the dialog is cancelled.
