@@ -111,7 +111,7 @@ Friend Class fFeriasHistPerAqsEdita
 
 
                 ' Each failed check shows the message, focuses the field and returns with the
-                ' dialog still open. Only a full pass reaches Unload6 with lfCancela False.
+                ' dialog still open. Only a full pass clears lfCancela and reaches Unload6.
                 If Not IsDate6(Trim(txeData.Text)) Then
                     CR77Lib.oErr.CR_Msg(24, 64, "Crítica")
                     txeData.SetFocus()
@@ -202,6 +202,7 @@ Friend Class fFeriasHistPerAqsEdita
                     Exit Sub
                 End If
 
+                lfCancela = False
                 'fecha a tela
                 Me.Unload6()
 
@@ -289,8 +290,8 @@ L4:
         End If
 
 
-        ' Reset after loading, so closing counts as a save unless SAI or CANCELA sets it.
-        lfCancela = False
+        ' Set after loading, so closing counts as a cancel unless SALVA clears it.
+        lfCancela = True
     End Sub
 
     Private Sub Form_Unload(ByRef Cancel As Short) Handles Me.Unload
