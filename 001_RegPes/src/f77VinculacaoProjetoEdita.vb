@@ -186,8 +186,8 @@ Partial Friend Class f77VinculacaoProjetoEdita
 			
 		End If
 		
-		' Cleared on every load so a previous cancel does not carry over.
-		lfCancela = 0
+		' Set on every load, so the dialog counts as cancelled unless SALVA clears it.
+		lfCancela = True
 		
 	End Sub
 	
@@ -294,6 +294,7 @@ Partial Friend Class f77VinculacaoProjetoEdita
 					txParticipacao.SetFocus()
 					Exit Sub
 				End If
+				lfCancela = 0
 				VBLibrary.VB6Methods.Unload6(Me)
 		End Select
 		Exit Sub
