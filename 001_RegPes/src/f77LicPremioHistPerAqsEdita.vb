@@ -162,7 +162,6 @@ Partial Class f77LicPremioHistPerAqsEdita
             A_ADM.P_hlaObservacao = txObservacao.Text
             A_ADM.P_hlaAlteracaoManual = 1
             A_ADM.P_hlaSituacao = 0
-            lfCancela = 0
             ' Only a verification that reaches this line lets SALVA close the form. Every Change
             ' handler clears this flag again.
             bVerifica = True
@@ -188,9 +187,10 @@ Partial Class f77LicPremioHistPerAqsEdita
                 VB6Methods.Unload6(Me)
                 Exit Sub
             Case "SALVA"
-                ' After a passed verification lfCancela stays 0, so Form_Unload reports -1, which
+                ' After a passed verification lfCancela is cleared, so Form_Unload reports -1, which
                 ' means saved.
                 If bVerifica Then
+                    lfCancela = 0
                     VB6Methods.Unload6(Me)
                     Exit Sub
                 End If
@@ -301,7 +301,8 @@ Trata_Erro:
             cbStatus.ListIndex = 0
         End If
 
-        lfCancela = 0
+        ' The dialog counts as cancelled unless SALVA clears this.
+        lfCancela = -1
     End Sub
     Private Sub Form_Unload(ByRef Cancel As Short) Handles MyBase.Unload
         ' Clearing the fruition masks happens only on cancel.
