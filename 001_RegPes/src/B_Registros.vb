@@ -146,7 +146,7 @@ Module B_Registros
     Public Sub sImprimeRegistros(ByVal pForm As VBLibrary.VB6Form, ByVal pReport As CRRelMgr80.CRGerenciadorRelatorios, ByVal pPriv As String, ByVal pSelecao As String, ByVal pRelatorio As String)
         If Not CR77Lib.CR_f76ChecaUsrPriv(pPriv, CRSegMgr80.crEnumPrivilegios.Impressao, 0) Then Exit Sub
         pForm.MousePointer = VBRUN.MousePointerConstants.vbHourglass
-        pReport.SetFormula("NomEmpr = '" & CR77LibLogin.HSIS.NomeEmpresa & "'", 1)
+        pReport.SetFormula("NomEmpr = '" & Replace(CR77LibLogin.HSIS.NomeEmpresa, "'", "''") & "'", 1)
         CR77LibRelats.CR_fImprime(pReport, pSelecao, CR77Lib.CR_f76MontaNomeExterno(pRelatorio, False, 0))
     End Sub
 
