@@ -346,7 +346,7 @@ erro_sMostraGrid:
 				
 				Report1.LogOnServer(CR_oRegConexao.FonteDados, CR_oRegConexao.UserID, CR_oRegConexao.UserPWD)
 				Report1.SelectionFormula = ""
-				Report1.SetFormula("NomEmpr= '" & CR77LibLogin.HSIS.NomeEmpresa & "'", 1)
+				Report1.SetFormula("NomEmpr= '" & Replace(CR77LibLogin.HSIS.NomeEmpresa, "'", "''") & "'", 1)
 				Report1.ReportFileName = CR77Lib.CR_f76MontaNomeExterno("ramtpn", False, 0)
 				If Not Report1.Action(1) Then
 					iRetorno = oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, vbCritical, "Impressão", 0)
