@@ -124,7 +124,7 @@ Friend Class f76EstrutExtCadastro
                 ' before each subreport gets its own logon in the loop.
                 Report1.SubreportToChange = ""
                 Report1.LogOnServer(CR_oRegConexao.FonteDados, CR_oRegConexao.UserID, CR_oRegConexao.UserPWD)
-                Report1.SetFormula(("NomEmpr= '" & CR77LibLogin.HSIS.NomeEmpresa & "'"), 1)
+                Report1.SetFormula(("NomEmpr= '" & Replace(CR77LibLogin.HSIS.NomeEmpresa, "'", "''") & "'"), 1)
                 Report1.ReportFileName = CR_f76MontaNomeExterno("rpEscu", False, 0)
                 For i = 0 To Report1.GetNSubreports - 1
                     lNomeRPT = Report1.GetNthSubreportName(i)
