@@ -173,7 +173,7 @@ Trata_Erro:
 
         Report1.SelectionFormula = sSelectStr
 
-        Report1.SetFormula("NomEmpr= '" & HSIS.NomeEmpresa & "'", 0)
+        Report1.SetFormula("NomEmpr= '" & Replace(HSIS.NomeEmpresa, "'", "''") & "'", 0)
         Report1.SetFormula("QbrLot= " & chkQbrLot.Value, 1)
 
         ' Other scopes print the history layout. The selected occurrence prints a letter: model 0
