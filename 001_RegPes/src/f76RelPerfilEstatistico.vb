@@ -49,7 +49,7 @@ Partial Friend Class f76RelPerfilEstatistico
         sSele = sSele & " AND (IsNull({PESSOA_FIS_FUNC.pffDtRescisao}) OR {PESSOA_FIS_FUNC.pffDtRescisao} > Date(" & dRef.Year & "," & dRef.Month & "," & dRef.Day & "))"
         If cbFilial.ListIndex > 0 Then sSele = sSele & " AND {MATRICULA_EXTERNA.mteNroFilial} = " & Val(cbFilial.Text)
         sSele = sSele & CR77LibRelats.CR_fRestricao()
-        Report1.SetFormula("NomEmpr = '" & CR77LibLogin.HSIS.NomeEmpresa & "'", 0)
+        Report1.SetFormula("NomEmpr = '" & Replace(CR77LibLogin.HSIS.NomeEmpresa, "'", "''") & "'", 0)
         Report1.SetFormula("DataReferencia = Date(" & dRef.Year & "," & dRef.Month & "," & dRef.Day & ")", 1)
         Report1.SetFormula("QbrLot = " & chkQbrLot.Value, 2)
         For i = 0 To 5
