@@ -84,7 +84,7 @@ Friend Class f77AlojamentoImprime
 		
 		'    Outras formulas que estiverem no relatório não devem ser atribuidos aqui.
 		Report1.SelectionFormula = strFormula
-		Report1.SetFormula("NomEmpr= '" & CR77LibLogin.HSIS.NomeEmpresa & "'", 0)
+		Report1.SetFormula("NomEmpr= '" & Replace(CR77LibLogin.HSIS.NomeEmpresa, "'", "''") & "'", 0)
 		
 		If Me.ChkExporta.Value = VBLibrary.VBRUN.CheckBoxConstants.vbUnchecked Then
 			If Me.OpRel(0).Value = True Then  'Quadro de Vagas
