@@ -49,7 +49,7 @@ Partial Friend Class f77DlgRelatEspecial
         If cbFilial.ListIndex > 0 Then sSele = sSele & " AND {MATRICULA_EXTERNA.mteNroFilial} = " & Val(cbFilial.Text)
         If chkInclRes.Value = 0 Then sSele = sSele & " AND {MATRICULA_EXTERNA.mteUltSituacao} <> '3'"
         sSele = sSele & CR77LibRelats.CR_fRestricao()
-        Report1.SetFormula("NomEmpr = '" & CR77LibLogin.HSIS.NomeEmpresa & "'", 0)
+        Report1.SetFormula("NomEmpr = '" & Replace(CR77LibLogin.HSIS.NomeEmpresa, "'", "''") & "'", 0)
         Report1.WindowTitle = lstRelat.Text
         Call CR77LibRelats.CR_fImprime(Report1, sSele, IO.Path.Combine(sDirEspeciais, lstRelat.Text & ".rpt"))
 Fim_Imprime:
