@@ -806,7 +806,7 @@ L0:
                 MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
                 Report1.LogOnServer(CR_oRegConexao.FonteDados, CR_oRegConexao.UserID, CR_oRegConexao.UserPWD)
                 Report1.SelectionFormula = ""
-                Report1.SetFormula("NomEmpr= '" & HSIS.NomeEmpresa & "'", 1)
+                Report1.SetFormula("NomEmpr= '" & Replace(HSIS.NomeEmpresa, "'", "''") & "'", 1)
                 Report1.ReportFileName = CR_f76MontaNomeExterno("raTppe", False, 0)
                 If Not Report1.Action(1) Then
                     oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, vbCritical, "Impressão", 0)
