@@ -128,7 +128,7 @@ Partial Class fAniverImp
         strSql = strSql & strSql2
 
         Report1.SelectionFormula = strSql
-        Report1.SetFormula("NomEmpr= '" & CR77LibLogin.HSIS.NomeEmpresa & "'", 0)
+        Report1.SetFormula("NomEmpr= '" & Replace(CR77LibLogin.HSIS.NomeEmpresa, "'", "''") & "'", 0)
         Report1.SetFormula("MesAniver= " & Val(txMes.Text) & "", 1)
         Report1.SetFormula("QbrLot= " & Me.chkQbrLot.Value, 2)
         Report1.SetFormula("PagNova= " & Me.chkPagNova.Value, 3)
