@@ -71,7 +71,7 @@ Partial Friend Class fEmissDocum
         End If
         dDoc = CDate(txeDataDoc.FormattedText)
         MousePointer = VBRUN.MousePointerConstants.vbHourglass
-        Report1.SetFormula("NomEmpr = '" & CR77LibLogin.HSIS.NomeEmpresa & "'", 0)
+        Report1.SetFormula("NomEmpr = '" & Replace(CR77LibLogin.HSIS.NomeEmpresa, "'", "''") & "'", 0)
         Report1.SetFormula("DataDocumento = Date(" & dDoc.Year & "," & dDoc.Month & "," & dDoc.Day & ")", 1)
         Report1.WindowTitle = lstDocumento.Text
         If CR77LibRelats.CR_fImprime(Report1, "{MATRICULA_EXTERNA.mteCodPessoa} = " & lCodPessoa & " AND {MATRICULA_EXTERNA.mteCodEmpresa} = '" & CR77LibLogin.HSIS.CodEmpresa & "'", CR77Lib.CR_f76MontaNomeExterno(vDocumentos(lstDocumento.ListIndex, 1), False, 0)) Then
