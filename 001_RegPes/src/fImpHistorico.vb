@@ -94,7 +94,7 @@ Partial Friend Class fImpHistorico
         End If
         sSele = sSele & CR77LibRelats.CR_fRestricao()
         Report1.SetFormula("Titulo = '" & mTitulo & "'", 0)
-        Report1.SetFormula("NomEmpr = '" & CR77LibLogin.HSIS.NomeEmpresa & "'", 1)
+        Report1.SetFormula("NomEmpr = '" & Replace(CR77LibLogin.HSIS.NomeEmpresa, "'", "''") & "'", 1)
         Call CR77LibRelats.CR_fImprime(Report1, sSele, CR77Lib.CR_f76MontaNomeExterno(mRelatorio, False, 0))
 Fim_Imprime:
         MousePointer = VBRUN.MousePointerConstants.vbDefault
