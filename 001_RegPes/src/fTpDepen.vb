@@ -237,7 +237,7 @@ Friend Class fTpDepen
                 ' run.
                 Call Report1.LogOnServer(CR77Lib.CR_oRegConexao.FonteDados, CR77Lib.CR_oRegConexao.UserID, CR77Lib.CR_oRegConexao.UserPWD)
 
-                Report1.SetFormula("NomEmpr= '" & CR77LibLogin.HSIS.NomeEmpresa & "'", 1)
+                Report1.SetFormula("NomEmpr= '" & Replace(CR77LibLogin.HSIS.NomeEmpresa, "'", "''") & "'", 1)
 
                 Report1.ReportFileName = CR77Lib.CR_f76MontaNomeExterno("raTpdp", False, 0)
 
