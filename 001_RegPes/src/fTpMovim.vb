@@ -170,7 +170,7 @@ Friend Class fTpMovim
 				
 				' The report must log on to the database before it runs.
 				Report1.LogOnServer(CR_oRegConexao.FonteDados, CR_oRegConexao.UserID, CR_oRegConexao.UserPWD)
-				Report1.SetFormula("NomEmpr= '" & CR77LibLogin.HSIS.NomeEmpresa & "'", 1)
+				Report1.SetFormula("NomEmpr= '" & Replace(CR77LibLogin.HSIS.NomeEmpresa, "'", "''") & "'", 1)
 				Report1.ReportFileName = CR_f76MontaNomeExterno("raTpmv", False, 0)
 				If Not Report1.Action(1) Then
 					oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
