@@ -605,6 +605,8 @@ MsgErro:
     End Sub
 
     Private Sub Form_Unload(ByRef Cancel As Short) Handles Me.Unload
+        ' Nothing to release: the closed form is disposed, and its default instance is made anew
+        ' on the next open. Another form's reference (f77ExpColaboradores) is not this form's to clear.
     End Sub
 
     Private Sub Grid_Click() Handles Grid.Click
