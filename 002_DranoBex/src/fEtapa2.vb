@@ -100,7 +100,11 @@ Public Class fEtapa2
                 .StartInfo.Arguments = sCaminho
                 .StartInfo.FileName = "setup1.exe"
                 .StartInfo.WindowStyle = ProcessWindowStyle.Minimized
-                .Start()
+                Try
+                    .Start()
+                Catch ex As Exception
+                    Return
+                End Try
             End With
 
             Application.DoEvents()
@@ -211,7 +215,7 @@ Public Class fEtapa2
                     lblAguarde.Visible = True
                     Dim dirinfo_ As IO.DirectoryInfo
 
-                    If System.IO.Directory.Exists(DirLocal) Then
+                    If System.IO.Directory.Exists(DirLocal) AndAlso (mIsInstalacoesLocais Or UCase(DirLocal) <> UCase(DirRepositorio)) Then
                         dirinfo_ = New IO.DirectoryInfo(DirLocal)
 
                         Call setAttributesNormal(dirinfo_)
@@ -234,22 +238,27 @@ Public Class fEtapa2
                     reg1_0.SetValue("DirComp", DirRoot)
                     ProgBar1.Value = 50
 
+                    reg1_0.Close()
                     KeyReg1_0 = "SOFTWARE\\Mitadex\\8.0"
                     reg1_0 = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(KeyReg1_0, True)
+                    If Not IsNothing(reg1_0) Then reg1_0.Close()
                     KeyReg1_0 = "Conexao"
                     reg1_0 = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(KeyReg1_0, True)
 
                     If IsNothing(reg1_0) Then
                         KeyReg1_0 = "SOFTWARE\\Mitadex\\8.0"
                         reg1_0 = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(KeyReg1_0, True)
-                        reg1_0.CreateSubKey("Conexao")
+                        reg1_0.CreateSubKey("Conexao").Close()
                         KeyReg1_0 = "Conexao"
+                        Dim regPai As RegistryKey = reg1_0
                         reg1_0 = reg1_0.OpenSubKey(KeyReg1_0, True)
+                        regPai.Close()
                     End If
 
                     ProgBar1.Value = 75
                     reg1_0.SetValue("DefaultUserID", "ADMIN")
                     reg1_0.SetValue("DSNRelatorios", "")
+                    reg1_0.Close()
                     ProgBar1.Value = 100
                 End If
             Else
@@ -307,19 +316,23 @@ Public Class fEtapa2
 
                     KeyReg1_0 = "SOFTWARE\\Mitadex\\8.0"
                     reg1_0 = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(KeyReg1_0, True)
+                    If Not IsNothing(reg1_0) Then reg1_0.Close()
                     KeyReg1_0 = "Conexao"
                     reg1_0 = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(KeyReg1_0, True)
 
                     If IsNothing(reg1_0) Then
                         KeyReg1_0 = "SOFTWARE\\Mitadex\\8.0"
                         reg1_0 = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(KeyReg1_0, True)
-                        reg1_0.CreateSubKey("Conexao")
+                        reg1_0.CreateSubKey("Conexao").Close()
                         KeyReg1_0 = "Conexao"
+                        Dim regPai As RegistryKey = reg1_0
                         reg1_0 = reg1_0.OpenSubKey(KeyReg1_0, True)
+                        regPai.Close()
                     End If
 
                     reg1_0.SetValue("DefaultUserID", "ADMIN")
                     reg1_0.SetValue("DSNRelatorios", "")
+                    reg1_0.Close()
                 End If
 
                 setaPermissaoRegistroWindows("8.0")
@@ -442,7 +455,13 @@ Public Class fEtapa2
                 ProgBar2.Visible = True
                 ProgBar1.Visible = False
 
+                Dim bSetupEncerrado As Boolean = False
                 Do While Not File.Exists(_Value & "setup\Mitadex80.rar") Or Not File.Exists(_Value & "setup\Rar.exe") Or Not File.Exists(_Value & "setup\CRRuntime_32bit_13_0_22.msi")
+                    If bSetupEncerrado Then
+                        MessageBox.Show("Não foi possível extrair os arquivos de instalação.", "Instalação...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Return td_ResulInstalacao.cr1Falha
+                    End If
+                    bSetupEncerrado = (Process.GetProcessesByName("setup1").Length = 0)
                     Application.DoEvents()
                 Loop
                 Thread.Sleep(1000)
@@ -505,8 +524,8 @@ Public Class fEtapa2
                 Dim reader As Process
                 reader = UnRar(DirRoot, DirRoot & "Mitadex80.rar")
                 TI = 0
-                Do While TI < 100
-                    ProgBar1.Value = TI
+                Do Until reader.HasExited
+                    ProgBar1.Value = TI Mod 100
                     Application.DoEvents()
                 Loop
 
@@ -626,8 +645,8 @@ Public Class fEtapa2
             'Apagando os arquivos temporários de instalação:
             errNumber = 28
             If bTipoInstalacao <> td_TipoInstalacao.cr1Estacao Then
-                sKillArquivos(DirRepositorio & "Mitadex80.rar")
-                sKillArquivos(DirRepositorio & "rar.exe")
+                sKillArquivos(DirRoot & "Mitadex80.rar")
+                sKillArquivos(DirRoot & "rar.exe")
             End If
 
             'Criando os atalhos no Desktop:
@@ -648,7 +667,7 @@ Public Class fEtapa2
 
             Return td_ResulInstalacao.cr0Sucesso
         Catch ex As Exception
-            If MsgBox(Err.Number & "-" & Err.Description & " [" & DirLocal & "] Linha: " & errNumber & "! Continua?", vbQuestion + vbYesNo, "Instalação...") = vbYes Then
+            If MsgBox(Err.Number & "-" & Err.Description & " [" & DirLocal & "] Linha: " & errNumber & "! Continua?", vbQuestion + vbYesNo, "Instalação...") = vbNo Then
                 Return td_ResulInstalacao.cr1Falha
             End If
         End Try
@@ -680,6 +699,12 @@ Public Class fEtapa2
         On Error Resume Next
         Dim p() As Process = Process.GetProcessesByName(pTitulo)
         If p.Length > 0 Then Return True
+        If File.Exists(pTitulo) Then
+            Err.Clear()
+            Dim fs As FileStream = File.Open(pTitulo, FileMode.Open, FileAccess.Read, FileShare.None)
+            If Err.Number <> 0 Then Return True
+            fs.Close()
+        End If
         Return False
     End Function
 
@@ -728,8 +753,8 @@ ErrorHandler:
             caminho = "\" & caminho
         End If
         'Retira o atalho se o mesmo já existir:
-        While File.Exists(caminho & pTitulo & ".lnk")
-            Kill(caminho & pTitulo & ".lnk")
+        While File.Exists(Path.Combine(caminho, pTitulo & ".lnk"))
+            Kill(Path.Combine(caminho, pTitulo & ".lnk"))
             Application.DoEvents()
         End While
 
