@@ -8,6 +8,7 @@ Public Class fEtapa3
 
         Dim s As String
         Dim oProc As New Process
+        Dim bIniciou As Boolean = False
 
         s = Application.StartupPath
         'Acerto da string do path
@@ -54,7 +55,7 @@ Public Class fEtapa3
                     .StartInfo.FileName = "msiexec"
                     .StartInfo.Arguments = "/i """ & s & "CRRuntime_32bit_13_0_22.msi"""
                     .StartInfo.WindowStyle = ProcessWindowStyle.Normal
-                    .Start()
+                    bIniciou = .Start()
                     Application.DoEvents()
                 End With
 
@@ -62,7 +63,7 @@ Public Class fEtapa3
 
                 ' Keeps the form responsive while waiting; the MSI must not be deleted until
                 ' msiexec exits.
-                While oProc.HasExited = False
+                While bIniciou AndAlso oProc.HasExited = False
                     Application.DoEvents()
                 End While
 
