@@ -44,7 +44,7 @@ Public Class fInicializa
 
         'Este trecho do metodo vai buscar no registro do windows a ultima versão instalada caso ela exista 
         Dim reg As Microsoft.Win32.RegistryKey
-        reg = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\\Mitadex\\8.0\\Aplicativo", True)
+        reg = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\\Mitadex\\8.0\\Aplicativo", False)
 
         If Not IsNothing(reg) Then
             ' Collapses doubled separators, then restores the leading pair of a network path:
@@ -53,7 +53,7 @@ Public Class fInicializa
             If ControleProcesso.versaoInstaladaDirRep.StartsWith("\", StringComparison.Ordinal) Then
                 ControleProcesso.versaoInstaladaDirRep = "\" & ControleProcesso.versaoInstaladaDirRep
             End If
-            ControleProcesso.versaoInstaladaDirComp = CStr(reg.GetValue("DirComp")).Replace("\\", "\")
+            ControleProcesso.versaoInstaladaDirComp = CStr(reg.GetValue("DirComp", "")).Replace("\\", "\")
             If ControleProcesso.versaoInstaladaDirComp.StartsWith("\", StringComparison.Ordinal) Then
                 ControleProcesso.versaoInstaladaDirComp = "\" & ControleProcesso.versaoInstaladaDirComp
             End If
@@ -63,6 +63,7 @@ Public Class fInicializa
                 Me.frJaExiste.Visible = True
                 Me.frJaExiste.PerformLayout()
             End If
+            reg.Close()
         End If
 
 
