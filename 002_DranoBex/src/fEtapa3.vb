@@ -140,6 +140,12 @@ Public Class fEtapa3
 
         Dim procs() As Process = Process.GetProcessesByName(pTitulo)
 
+        If IO.File.Exists(pTitulo) Then
+            Err.Clear()
+            IO.File.Open(pTitulo, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.None).Close()
+            If Err.Number <> 0 Then Return True
+        End If
+
         If procs.Length > 0 Then
             Return True
         Else
