@@ -49,7 +49,7 @@ Public Class fInicializa
         If Not IsNothing(reg) Then
             ' Collapses doubled separators, then restores the leading pair of a network path:
             ' "\\\\srv\\rep" becomes "\srv\rep", then "\\srv\rep".
-            ControleProcesso.versaoInstaladaDirRep = CStr(reg.GetValue("DirSistema")).Replace("\\", "\")
+            ControleProcesso.versaoInstaladaDirRep = CStr(reg.GetValue("DirSistema", "")).Replace("\\", "\")
             If ControleProcesso.versaoInstaladaDirRep.StartsWith("\", StringComparison.Ordinal) Then
                 ControleProcesso.versaoInstaladaDirRep = "\" & ControleProcesso.versaoInstaladaDirRep
             End If
