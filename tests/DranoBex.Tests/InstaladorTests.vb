@@ -106,6 +106,14 @@ Public Class InstaladorTests
         Assert.Equal(If(dirSistema, ""), ControleProcesso.versaoInstaladaDirRep)
     End Sub
 
+    <Fact>
+    Public Sub Inicio_ShowsExistingInstallationFrameWithoutDirComp()
+        Using k = Registry.LocalMachine.CreateSubKey(Chave80 & "\Aplicativo")
+            k.SetValue("DirSistema", "\\srv\rep\Mitadex 8.0\")
+        End Using
+        Assert.True(Inicio().frJaExiste.Visible)
+    End Sub
+
     ' Job 3: update goes through fDesinstalar in update mode (nothing deleted), then fEtapa1 locked to the
     ' registered folders, whose Avançar goes on to step 2.
     <Fact>
@@ -160,8 +168,8 @@ Public Class InstaladorTests
         Assert.False(MyProject.Forms.fEtapa2.Visible)
     End Sub
 
-    ' Runs the action and answers the message box it shows with its first button; returns the box's text.
-    Private Shared Function Responde(acao As Action) As String
+    ' Runs the action and answers the message box it shows with its first button, or the one named; returns the box's text.
+    Private Shared Function Responde(acao As Action, Optional botao As String = Nothing) As String
         Dim texto As String = Nothing
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
@@ -169,7 +177,7 @@ Public Class InstaladorTests
                                    If f.GetType().Name = "MessageBoxForm" Then
                                        t.Stop()
                                        texto = CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
-                                       f.Controls.OfType(Of Button)().First().PerformClick()
+                                       f.Controls.OfType(Of Button)().First(Function(b) botao Is Nothing OrElse b.Text = botao).PerformClick()
                                        Exit For
                                    End If
                                Next
@@ -179,6 +187,37 @@ Public Class InstaladorTests
         t.Stop()
         Return texto
     End Function
+
+    ' An update of a complete install, from the first screen to step 2.
+    Private Function AtualizacaoAtePasso2() As fEtapa2
+        Dim dir = PastaInstalada("completa")
+        Registrar(dir & "\", dir & "\")
+        Inicio().btnAvancar.PerformClick()
+        MyProject.Forms.fDesinstalar.btnAvancar.PerformClick()
+        MyProject.Forms.fEtapa1.btnAvancar.PerformClick()
+        Return MyProject.Forms.fEtapa2
+    End Function
+
+    ' Step 2 of an update under Mono stops at its first line ("Linha: 1 ! Continua?"). Not going on is a failure.
+    <Fact>
+    Public Sub Step2_ErrorNotContinued_EndsInFailure()
+        Dim passo2 = AtualizacaoAtePasso2()
+        Assert.EndsWith("Continua?", Responde(Sub() passo2.btnAvancar.PerformClick(), "No"))
+        Assert.Equal(ControleProcesso.td_ResulInstalacao.cr1Falha, ControleProcesso.resultInstalacao)
+        Assert.StartsWith("Ocorreu uma falha no processo de atualização", MyProject.Forms.fEtapa3.lblDescricao.Text)
+    End Sub
+
+    ' Step 3's Finalizar with the Crystal box ticked, where msiexec can't start: the program still closes.
+    <Fact>
+    Public Sub Step3_CrystalThatCannotStart_StillCloses()
+        Dim passo2 = AtualizacaoAtePasso2()
+        Dim ini = MyProject.Forms.fInicializa
+        Responde(Sub() passo2.btnAvancar.PerformClick())
+        Dim passo3 = MyProject.Forms.fEtapa3
+        passo3.chkInstalaCrystal.Checked = True
+        passo3.btnFinalizar.PerformClick()
+        Assert.True(ini.IsDisposed)
+    End Sub
 
     ' Job 4 for a workstation install: its folder (read-only file included), its menu shortcuts and the
     ' registry key go; the repository stays.
