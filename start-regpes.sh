@@ -4,8 +4,8 @@
 # Arguments are RegPes's own (\DSN\station\user\level). The program stops at its licence check.
 # With --try first, tests/TryRegPes runs instead (the same start less the licence check).
 root=$(cd "$(dirname "$0")" && pwd)
-exe="$root/001_RegPes/src/bin/Debug/net48/RegPes.exe"
-"$root/001_RegPes/db/db.sh" start || exit 1
+exe="$root/RegPes/src/bin/Debug/net48/RegPes.exe"
+"$root/RegPes/db/db.sh" start || exit 1
 
 # The program is written for a Brazilian Portuguese locale (dd/mm/yyyy dates).
 export LANG=pt_BR.UTF-8 MONO_IOMAP=all MONO_REGISTRY_PATH="$root/.registry"
@@ -37,11 +37,11 @@ setting conexao BaseDados regpes
 setting conexao Usuario regpes
 setting conexao Senha regpes
 
-proj="$root/001_RegPes/src/RegPes.vbproj"
+proj="$root/RegPes/src/RegPes.vbproj"
 if [ "$1" = "--try" ]; then
   shift; exe="$root/tests/TryRegPes/bin/Debug/net48/TryRegPes.exe"; proj="$root/tests/TryRegPes/TryRegPes.vbproj"
 fi
-if [ ! -f "$exe" ] || [ -n "$(find "$root/001_RegPes/src" "$root/stubs" "$root/tests/TryRegPes" -path '*/bin' -prune -o -path '*/obj' -prune -o \
+if [ ! -f "$exe" ] || [ -n "$(find "$root/RegPes/src" "$root/stubs" "$root/tests/TryRegPes" -path '*/bin' -prune -o -path '*/obj' -prune -o \
      \( -name '*.vb' -o -name '*.resx' -o -name '*.vbproj' \) -newer "$exe" -print | head -1)" ]; then
   env -u BUILD_OUT dotnet build "$proj" -nologo -v q || exit 1
 fi

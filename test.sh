@@ -8,8 +8,8 @@ export LANG=pt_BR.UTF-8 MONO_IOMAP=all MONO_REGISTRY_PATH="$root/.out/registry"
 export PATH="$root/stubs/Windows:$PATH"
 dotnet build tests/RegPes.Tests/RegPes.Tests.vbproj -nologo -v q
 dotnet build tests/DranoBex.Tests/DranoBex.Tests.vbproj -nologo -v q
-001_RegPes/db/db.sh start
-trap '001_RegPes/db/db.sh stop' EXIT
+RegPes/db/db.sh start
+trap 'RegPes/db/db.sh stop' EXIT
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
 mkdir -p .out; rc=0
 for p in RegPes DranoBex; do
