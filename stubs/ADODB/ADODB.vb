@@ -71,7 +71,7 @@ Namespace ADODB
         End Sub
 
         ''' <summary>A query gives an open Recordset; any other statement a closed one and its row count in RecordsAffected.</summary>
-        Public Function Execute(ByVal CommandText As String, Optional ByRef RecordsAffected As Object = Nothing, Optional ByVal Options As Integer = -1) As Recordset
+        Public Function Execute(ByVal CommandText As String, Optional ByRef RecordsAffected As Object = Nothing, Optional ByVal Options As Integer = CommandTypeEnum.adCmdUnspecified) As Recordset
             Dim n As Integer
             Execute = Run(CommandText, Nothing, n)
             RecordsAffected = n

@@ -112,9 +112,9 @@ Namespace CRSelMat80
             If Trim(txEmpresa.Text) <> "" Then sql &= " AND M.mteCodEmpresa = ?" : valores.Add(Trim(txEmpresa.Text))
             If Val(txFilial.Text) > 0 Then sql &= " AND M.mteNroFilial = ?" : valores.Add(CInt(Val(txFilial.Text)))
             If Not pLista Then sql &= " AND M.mteNroMatrExterno = ?" : valores.Add(CLng(Val(txMatricula.Text)))
-            If Not (mFiltro.Cadastro = 0 AndAlso mFiltro.Candidato <> 0) Then sql &= " AND (M.mteCandidato = 0 OR M.mteCandidato IS NULL)"
-            If mFiltro.Pessoa = 1 Then sql &= " AND (T.tppTipoFisJur = 1 OR T.tppTipoFisJur IS NULL)"
-            If mFiltro.Pessoa = 2 Then sql &= " AND T.tppTipoFisJur = 2"
+            If Not (mFiltro.Cadastro = crEnumTipoCadastro.CRCAD_TODOS AndAlso mFiltro.Candidato <> 0) Then sql &= " AND (M.mteCandidato = 0 OR M.mteCandidato IS NULL)"
+            If mFiltro.Pessoa = crEnumTipoPessoa.crPessoaFisica Then sql &= " AND (T.tppTipoFisJur = 1 OR T.tppTipoFisJur IS NULL)"
+            If mFiltro.Pessoa = crEnumTipoPessoa.crPessoaJuridica Then sql &= " AND T.tppTipoFisJur = 2"
             If mFiltro.Situacao = 1 Then sql &= " AND (M.mteUltSituacao <> '3' OR M.mteUltSituacao IS NULL)"
             sql &= " ORDER BY M.mteNomeExtenso"
             Dim achadas As List(Of String())

@@ -118,7 +118,7 @@ Namespace CRToolBar80
         ''' still runs. Cancelar is the exception: the screens press it from code to return to their idle toolbar while it is
         ''' still off (Histórico Disciplinar after listing the person picked), so it runs whatever its state.</summary>
         Public Sub CR_ClicaBotao(ByVal pBotao As crEnumTBBotoes)
-            If (CR_BotaoAtivo(pBotao) OrElse pBotao = 5) AndAlso (pBotao <> 6 OrElse mPermiteSelecao) Then Clica(pBotao - 1)
+            If (CR_BotaoAtivo(pBotao) OrElse pBotao = crEnumTBBotoes.crTBCancela) AndAlso (pBotao <> 6 OrElse mPermiteSelecao) Then Clica(pBotao - 1)
         End Sub
 
         Private Sub Clica(ByVal i As Integer)
