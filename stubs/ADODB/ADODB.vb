@@ -271,8 +271,7 @@ Namespace ADODB
 
         ''' <summary>Adds the bytes to the end of a binary value.</summary>
         Public Sub AppendChunk(ByVal Data As Object)
-            Dim b() As Byte = If(TypeOf Value Is Byte(), DirectCast(Value, Byte()), New Byte() {})
-            Value = b.Concat(DirectCast(Data, Byte())).ToArray()
+            Value = If(TypeOf Value Is Byte(), DirectCast(Value, Byte()), New Byte() {}).Concat(DirectCast(Data, Byte())).ToArray()
         End Sub
     End Class
 

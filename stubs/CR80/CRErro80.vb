@@ -23,8 +23,7 @@ Namespace CRErro80
         End Function
 
         Private Function Mostra(ByVal pCodigo As Object, ByVal pTexto As String, ByVal pEstilo As Integer, ByVal pTitulo As String) As MsgBoxResult
-            Dim texto As String = If(Trim(pTexto) <> "", pTexto, "Mensagem " & CStr(pCodigo))
-            Return MsgBox(texto, CType(pEstilo, MsgBoxStyle), pTitulo)
+            Return MsgBox(If(Trim(pTexto) <> "", pTexto, "Mensagem " & CStr(pCodigo)), CType(pEstilo, MsgBoxStyle), pTitulo)
         End Function
     End Class
 

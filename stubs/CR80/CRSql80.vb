@@ -100,8 +100,7 @@ Namespace CRSql80
         Private Shared Function DataSQL(ByVal v As String) As String
             If v = "" Then Return "NULL"
             Dim d As Date
-            Dim br As New CultureInfo("pt-BR")
-            If Not Date.TryParse(v, br, DateTimeStyles.None, d) AndAlso Not Date.TryParse(v, CultureInfo.CurrentCulture, DateTimeStyles.None, d) Then Return Nothing
+            If Not Date.TryParse(v, New CultureInfo("pt-BR"), DateTimeStyles.None, d) AndAlso Not Date.TryParse(v, CultureInfo.CurrentCulture, DateTimeStyles.None, d) Then Return Nothing
             Return "'" & d.ToString(If(d.TimeOfDay.Ticks = 0, "yyyy-MM-dd", "yyyy-MM-dd HH:mm:ss"), CultureInfo.InvariantCulture) & "'"
         End Function
     End Class
