@@ -707,7 +707,6 @@ L0:
     ''' AddHandler in New.
     ''' </summary>
     Private Sub CRTBAR1_Clicado(ByVal Button As VBLibrary.VB6Button)
-        Dim iRetorno As Short
         On Error GoTo Trata_Erro
 
         Select Case Button.Key
@@ -743,8 +742,7 @@ L0:
                 If Not CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.Exclusao, 0) Then Exit Sub
                 ' A type still given to a person is kept.
                 If oModObj.CR_fNaoPodeExcluir("SELECT pesCodPessoa FROM PESSOA_PESS WHERE pesTipoPessoa = ?", "Cadastro de Pessoal", txTipoPessoa.Text) = -1 Then Exit Sub
-                iRetorno = oErr.CR_ExibeErros(12, "", vbQuestion + vbYesNo + vbDefaultButton2, "Confirmação", 1)
-                If iRetorno = vbNo Then Exit Sub
+                If oErr.CR_ExibeErros(12, "", vbQuestion + vbYesNo + vbDefaultButton2, "Confirmação", 1) = vbNo Then Exit Sub
                 With oTpPess
                     .CodTipoPessoa = txTipoPessoa.Text
                     .Exclui()
