@@ -651,7 +651,7 @@ Trata_erro:
 						stBar.Panels.Item(1).Text = "Edição"
 						Call CRTBAR1.CR_SetBarra("0002200")
 					Else
-						Call oErr.CR_Msg(.Retorno, 16, "Salva")
+						Call oErr.CR_Msg(.Retorno, MsgBoxStyle.Critical, "Salva")
 					End If
 				End With
 		End Select
