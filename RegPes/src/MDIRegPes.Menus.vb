@@ -274,7 +274,7 @@ Partial Class MDIRegPes
                     CR_oWinUtil.CR_ForcaFoco("fHstMov")
                 End If
             Case 1
-                ' Both branches open the one salary history screen (the newer one joined to it).
+                ' Both branches open the same salary history screen.
                 If HSIS.CustomID <> "CST0139" Then
 
                     ativo = CR_oWinUtil.CR_FormAtivo("f77HistoricoSalarial", indice)

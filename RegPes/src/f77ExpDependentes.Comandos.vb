@@ -606,7 +606,7 @@ MsgErro:
 
     Private Sub Form_Unload(ByRef Cancel As Short) Handles Me.Unload
         ' Nothing to release: the closed form is disposed, and its default instance is made anew
-        ' on the next open. Another form's reference (f77ExpColaboradores) is not this form's to clear.
+        ' on the next open.
     End Sub
 
     Private Sub Grid_Click() Handles Grid.Click
