@@ -70,7 +70,7 @@ Namespace VBLibrary
 
         ''' <summary>The VB6 Key the designer kept in the item's Tag, or "".</summary>
         Friend Shared Function KeyOf(ByVal item As ToolStripItem) As String
-            For Each entry In CStr(If(TryCast(item.Tag, String), "")).Split(ChrW(10))
+            For Each entry In If(TryCast(item.Tag, String), "").Split(ChrW(10))
                 Dim parts = entry.Split(ChrW(13))
                 If parts.Length = 2 AndAlso parts(0) = "Key" Then Return parts(1)
             Next
