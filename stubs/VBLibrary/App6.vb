@@ -22,7 +22,7 @@ Namespace VisualBasic6_Support
             Try
                 Dim cmdline = "/proc/" & p.Id & "/cmdline"
                 If Not IO.File.Exists(cmdline) Then Return String.Equals(p.ProcessName, processName, StringComparison.OrdinalIgnoreCase)
-                Dim args = IO.File.ReadAllText(cmdline).Split(ChrW(0))
+                Dim args = IO.File.ReadAllText(cmdline).Split(ControlChars.NullChar)
                 Dim program = If(IO.Path.GetFileName(args(0)).StartsWith("mono", StringComparison.OrdinalIgnoreCase), args.Skip(1).FirstOrDefault(Function(a) Not a.StartsWith("-")), args(0))
                 Return String.Equals(IO.Path.GetFileName(If(program, "")), exe, StringComparison.OrdinalIgnoreCase)
             Catch ex As Exception When TypeOf ex Is InvalidOperationException OrElse TypeOf ex Is IO.IOException

@@ -20,7 +20,7 @@ Namespace VBLibrary
                 mStyle = value
                 Select Case CInt(value)
                     Case 1 : DropDownStyle = ComboBoxStyle.Simple
-                    Case 2 : DropDownStyle = ComboBoxStyle.DropDownList
+                    Case VBRUN.ComboBoxConstants.vbComboDropdownList : DropDownStyle = ComboBoxStyle.DropDownList
                     Case Else : DropDownStyle = ComboBoxStyle.DropDown
                 End Select
             End Set

@@ -9,7 +9,7 @@ Namespace VBLibrary
         ''' <summary>A String * length: filled with zeros until a value is set.</summary>
         Public Sub New(ByVal length As Integer)
             mLength = length
-            mValue = New String(ChrW(0), length)
+            mValue = New String(ControlChars.NullChar, length)
         End Sub
 
         ''' <summary>The value, cut or padded with spaces to the fixed length.</summary>

@@ -70,8 +70,8 @@ Namespace VBLibrary
 
         ''' <summary>The VB6 Key the designer kept in the item's Tag, or "".</summary>
         Friend Shared Function KeyOf(ByVal item As ToolStripItem) As String
-            For Each entry In If(TryCast(item.Tag, String), "").Split(ChrW(10))
-                Dim parts = entry.Split(ChrW(13))
+            For Each entry In If(TryCast(item.Tag, String), "").Split(ControlChars.Lf)
+                Dim parts = entry.Split(ControlChars.Cr)
                 If parts.Length = 2 AndAlso parts(0) = "Key" Then Return parts(1)
             Next
             Return ""
