@@ -109,14 +109,14 @@ Namespace VBLibrary
         ' A delegate of the event's type that calls method(Index, the event's own arguments...); the event's
         ' arguments are passed on when the method takes them (ByRef ones come back), else only Index.
         Private Function MakeHandler(ByVal delegateType As Type, ByVal method As MethodInfo, ByVal index As Short) As [Delegate]
-            Dim mPars = method.GetParameters()
-            If mPars.Length = 0 OrElse Not String.Equals(mPars(0).Name, "Index", StringComparison.OrdinalIgnoreCase) Then Return Nothing
+            Dim methodPars = method.GetParameters()
+            If methodPars.Length = 0 OrElse Not String.Equals(methodPars(0).Name, "Index", StringComparison.OrdinalIgnoreCase) Then Return Nothing
             Dim evPars = delegateType.GetMethod("Invoke").GetParameters().Select(Function(p) Expression.Parameter(p.ParameterType, p.Name)).ToArray()
-            If mPars.Length > 1 AndAlso mPars.Length - 1 <> evPars.Length Then Return Nothing
-            Dim indexType = mPars(0).ParameterType
+            If methodPars.Length > 1 AndAlso methodPars.Length - 1 <> evPars.Length Then Return Nothing
+            Dim indexType = methodPars(0).ParameterType
             If indexType.IsByRef Then indexType = indexType.GetElementType()
             Dim args As New List(Of Expression) From {Expression.Constant(Convert.ChangeType(index, indexType), indexType)}
-            If mPars.Length > 1 Then args.AddRange(evPars)
+            If methodPars.Length > 1 Then args.AddRange(evPars)
             Dim body = Expression.Call(Expression.Constant(mTarget), method, args)
             Return Expression.Lambda(delegateType, body, evPars).Compile()
         End Function
