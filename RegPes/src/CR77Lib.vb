@@ -191,7 +191,7 @@ Public Module CR77Lib
 
     ''' <summary>Looks the address of a CEP up in the CEP table; False when the CEP is not there.</summary>
     Public Function CR_f77BuscaLogradouro(ByVal pLogradouro As String, ByVal pCep As String, ByRef pLogrCep As TD_LogrCep) As Boolean
-        Dim sCep As String = New String(CStr(pCep).Where(Function(c) Char.IsDigit(c)).ToArray())
+        Dim sCep As String = New String(pCep.Where(Function(c) Char.IsDigit(c)).ToArray())
         If sCep = "" Then Return False
         Dim oRs As ADODB.Recordset = CR_fConsulta("SELECT * FROM CEP WHERE cepCodigo = ?", sCep)
         If oRs.EOF Then Return False

@@ -447,7 +447,7 @@ Public Class CR77LibObjetos
     ''' <summary>Whether the user is in his restricted hours now (SIS_USUARIO_HORARIO: the weekday's allowed span).</summary>
     Public Function CR_f77VerificaRestrHorario(ByVal pUsuario As String, ByVal pProcGeracao As Short) As Boolean
         If pProcGeracao > 0 Then Return False
-        Dim oRs As ADODB.Recordset = Rs("SELECT HoraInicio, HoraFim FROM SIS_USUARIO_HORARIO WHERE CodUsuario = ? AND DiaSemana = ?", UCase(pUsuario), CInt(Weekday(Now)))
+        Dim oRs As ADODB.Recordset = Rs("SELECT HoraInicio, HoraFim FROM SIS_USUARIO_HORARIO WHERE CodUsuario = ? AND DiaSemana = ?", UCase(pUsuario), Weekday(Now))
         If oRs.EOF Then Return False
         Dim sAgora As String = Strings.Format(Now, "HH:mm")
         Return sAgora < Trim(oRs.Fields("HoraInicio").Value & "") Or sAgora > Trim(oRs.Fields("HoraFim").Value & "")
@@ -728,7 +728,7 @@ Public Class CR77LibObjetos
         End If
         If Val(Txt("SELECT COUNT(*) FROM " & sTabelas & sWhere, vWhere.ToArray())) = 0 Then Return False
         Dim vSet As New List(Of Object)
-        If Not CBool(pPorFaixa) Then vSet.Add(CDbl(Val(pPercentual)))
+        If Not CBool(pPorFaixa) Then vSet.Add(Val(pPercentual))
         vSet.Add(pAgregar)
         vSet.AddRange(vWhere)
         Rs("UPDATE " & sTabelas & " SET C.cusValorDbl = " & If(CBool(pPorFaixa), "C.cusValorDbl + ?", "C.cusValorDbl * ? + ?") & sWhere, vSet.ToArray())

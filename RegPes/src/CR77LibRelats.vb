@@ -21,7 +21,7 @@ Public Module CR77LibRelats
 
     ''' <summary>The part of a selection that keeps the user to the branches and lotações he may see.</summary>
     Public Function CR_fRestricao() As String
-        Return CR77Lib.CR_GetSqlRelRestricao(CR77LibLogin.HSIS.CodEmpresa, "{MATRICULA_EXTERNA.mteNroFilial}", "{PESSOA_FUNC.pfuCodLotacao}", CType(CR77Lib.oModObj.CR_TipoRestricao, crEnumTipoRestricao))
+        Return CR77Lib.CR_GetSqlRelRestricao(CR77LibLogin.HSIS.CodEmpresa, "{MATRICULA_EXTERNA.mteNroFilial}", "{PESSOA_FUNC.pfuCodLotacao}", CR77Lib.oModObj.CR_TipoRestricao)
     End Function
 
     ''' <summary>Runs report file pArquivo on the module's connection with selection pSele; False, the report manager's error shown, when it fails.</summary>
