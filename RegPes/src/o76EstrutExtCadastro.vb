@@ -65,7 +65,7 @@ Friend Class o76EstrutExtCadastro
     ''' <summary>Deletes the field and its enumerated values.</summary>
     Public Overrides Sub Exclui()
         Executa("Exclui", "DELETE FROM ESTRUT_CAMPO_USUARIO_ENUM WHERE eceUsuNroSeql = ?", UsuNroSeql)
-        If mvarRetorno = 0 Then Apaga()
+        If mvarRetorno = RetOK Then Apaga()
     End Sub
 
     ' ---- Enumerated values of a field
@@ -106,7 +106,7 @@ Friend Class o76EstrutExtCadastro
 
     Public Sub ENUMLeProximo()
         If mEnum Is Nothing OrElse mEnum.EOF Then
-            mvarRetorno = 1
+            mvarRetorno = RetEOF
         Else
             mEnum.MoveNext()
             ENUMLeValor()
@@ -115,17 +115,17 @@ Friend Class o76EstrutExtCadastro
 
     Private Sub ENUMLeValor()
         If mEnum.EOF Then
-            mvarRetorno = 1
+            mvarRetorno = RetEOF
         Else
             mEnumValor = mEnum.Fields(0).Value
-            mvarRetorno = 0
+            mvarRetorno = RetOK
         End If
     End Sub
 
     Public Sub ENUMGravaValor(ByVal pNroSeql As Short, ByVal pValor As String)
         Try
             CR77Lib.CR_fConsulta("INSERT INTO ESTRUT_CAMPO_USUARIO_ENUM (eceUsuNroSeql, " & ColunaEnum() & ") VALUES (?, ?)", pNroSeql, ValorEnum(pValor))
-            mvarRetorno = 0
+            mvarRetorno = RetOK
         Catch ex As Exception
             Falha("ENUMGravaValor")
         End Try
@@ -134,7 +134,7 @@ Friend Class o76EstrutExtCadastro
     Public Sub ENUMExcluiValor(ByVal pNroSeql As Short, ByVal pValor As String)
         Try
             CR77Lib.CR_fConsulta("DELETE FROM ESTRUT_CAMPO_USUARIO_ENUM WHERE eceUsuNroSeql = ? AND " & ColunaEnum() & " = ?", pNroSeql, ValorEnum(pValor))
-            mvarRetorno = 0
+            mvarRetorno = RetOK
         Catch ex As Exception
             Falha("ENUMExcluiValor")
         End Try
@@ -204,7 +204,7 @@ Friend Class o76EstrutExtCadastro
                 CR77Lib.CR_fConsulta("INSERT INTO CAMPO_USUARIO (cusCodPessoa, cusUsuNroSeql, cusString, cusData, cusValorInt, cusValorDbl) VALUES (?, ?, ?, ?, ?, ?)",
                         pCodPessoa, pNroSeql, mVcuString, DataBanco(mVcuData), mVcuValorInt, mVcuValorDbl)
             End If
-            mvarRetorno = 0
+            mvarRetorno = RetOK
         Catch ex As Exception
             Falha("SalvaValorCmpUsr")
         End Try

@@ -87,10 +87,10 @@ Friend Class o76InformacaoAlvo
                 mvarRetorno = 45
             ElseIf pInclusao = 1 Then
                 CR77Lib.CR_fConsulta("INSERT INTO GRL_INFOR_ALVO_N (griCodInfAlvo, griDenominacao, griTipoBanco) VALUES (?, ?, ?)", CodInfAlvo, Denominacao, mTipoInfo)
-                mvarRetorno = 0
+                mvarRetorno = RetOK
             Else
                 CR77Lib.CR_fConsulta("UPDATE GRL_INFOR_ALVO_N SET griDenominacao = ? WHERE griCodInfAlvo = ? AND griTipoBanco = ?", Denominacao, CodInfAlvo, mTipoInfo)
-                mvarRetorno = 0
+                mvarRetorno = RetOK
             End If
         Catch ex As Exception
             Falha("SalvaCons")
@@ -119,7 +119,7 @@ Friend Class o76InformacaoAlvo
 
     Public Sub LeProximoClausulaCons()
         If mClausulas Is Nothing OrElse mClausulas.EOF Then
-            mvarRetorno = 1
+            mvarRetorno = RetEOF
         Else
             mClausulas.MoveNext()
             LeClausula()
@@ -128,11 +128,11 @@ Friend Class o76InformacaoAlvo
 
     Private Sub LeClausula()
         If mClausulas.EOF Then
-            mvarRetorno = 1
+            mvarRetorno = RetEOF
         Else
             mCodClausula = mClausulas.Fields(0).Value & ""
             mTextoSegmento = mClausulas.Fields(1).Value & ""
-            mvarRetorno = 0
+            mvarRetorno = RetOK
         End If
     End Sub
 
@@ -144,7 +144,7 @@ Friend Class o76InformacaoAlvo
     ''' <summary>Deletes the query and its clauses.</summary>
     Public Overrides Sub Exclui()
         ExcluiClausula()
-        If mvarRetorno <> 0 Then Exit Sub
+        If mvarRetorno <> RetOK Then Exit Sub
         Executa("Exclui", "DELETE FROM GRL_INFOR_ALVO_N WHERE griCodInfAlvo = ? AND griTipoBanco = ?", CodInfAlvo, mTipoInfo)
     End Sub
 

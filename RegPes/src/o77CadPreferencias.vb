@@ -22,7 +22,7 @@ Friend Class o77CadPreferencias
                 Next
                 oPref.CodPessoa = pCodPessoa
             End If
-            mvarRetorno = If(rs.EOF, 1, 0)
+            mvarRetorno = If(rs.EOF, RetEOF, RetOK)
         Catch ex As Exception
             Falha("BuscaPreferencias")
         End Try
@@ -36,7 +36,7 @@ Friend Class o77CadPreferencias
             CR77Lib.CR_fConsulta("DELETE FROM PES_PREFERENCIAS WHERE CodPessoa = ?", pPref.CodPessoa)
             CR77Lib.CR_fConsulta("INSERT INTO PES_PREFERENCIAS (" & String.Join(", ", pPref.Colunas.Keys) & ") VALUES (" &
                     String.Join(", ", Enumerable.Repeat("?", pPref.Colunas.Count)) & ")", pPref.Colunas.Values.ToArray())
-            mvarRetorno = 0
+            mvarRetorno = RetOK
         Catch ex As Exception
             Falha("SalvaPreferencias")
         End Try

@@ -69,7 +69,7 @@ Friend Class o77HistConvInterm
 
     Public Overrides Sub Salva(ByVal pModo As Short)
         Grava(pModo)
-        If mvarRetorno <> 0 Or Not mIdExCampoDtPrevPgto Then Exit Sub
+        If mvarRetorno <> RetOK Or Not mIdExCampoDtPrevPgto Then Exit Sub
         Executa("Salva", "UPDATE RGL_HIST_CONV_INTERM SET DtPrevPgto = ? WHERE " & Onde("CodPessoa", "CodConv"), DataBanco(mDtPrevPgto), CodPessoa, CodConv)
     End Sub
 

@@ -65,7 +65,7 @@ Friend Class o77LicPremioProgramacao
     Public Overrides Sub Exclui()
         If Historico Then
             Executa("Exclui", "DELETE FROM HIST_LIC_PREMIO_GOZO WHERE hlgCodPessoa = ? AND hlgCompetPagamento = ? AND hlgNroSeq = ?", CodPessoa, CompetLP, NroSeq)
-            If mvarRetorno <> 0 Then Exit Sub
+            If mvarRetorno <> RetOK Then Exit Sub
         End If
         Apaga("CodPessoa", "CompetLP", "NroSeq")
     End Sub

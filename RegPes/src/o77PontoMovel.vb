@@ -43,7 +43,7 @@ Friend Class o77PontoMovel
             Else
                 BuscaChave = ExisteChave()
             End If
-            mvarRetorno = If(BuscaChave, 0, 1)
+            mvarRetorno = If(BuscaChave, RetOK, RetEOF)
         Catch ex As Exception
             Falha("BuscaChave")
         End Try

@@ -62,7 +62,7 @@ Friend Class o77TipoPessoa
                 mvarRetorno = 45
             Else
                 CR77Lib.CR_fConsulta("UPDATE TIPO_PESSOA SET tppCodEspAgrupMatr = ? WHERE " & Onde("CodTipoPessoa"), CodEspAgrupMatr, CodTipoPessoa)
-                mvarRetorno = 0
+                mvarRetorno = RetOK
             End If
         Catch ex As Exception
             Falha("SalvaEsp")

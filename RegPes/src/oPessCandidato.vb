@@ -38,7 +38,7 @@ Friend Class oPessCandidato
             Abre("", Coluna("CodPessoa"))
         Else
             AbreChave()
-            If mvarRetorno = 1 AndAlso CR77Lib.CR_fConsulta("SELECT 1 FROM PESSOA_PESS WHERE pesCodPessoa = ?", CodPessoa).EOF Then mvarRetorno = 2
+            If mvarRetorno = RetEOF AndAlso CR77Lib.CR_fConsulta("SELECT 1 FROM PESSOA_PESS WHERE pesCodPessoa = ?", CodPessoa).EOF Then mvarRetorno = 2
         End If
     End Sub
 

@@ -130,7 +130,7 @@ Public MustInherit Class oTabela
         Try
             FechaSet()
             mvarDset = CR77Lib.CR_fConsulta(pSQL, pValores)
-            If mvarDset.EOF Then mvarRetorno = 1 Else MoveDados(mvarDset)
+            If mvarDset.EOF Then mvarRetorno = RetEOF Else MoveDados(mvarDset)
         Catch ex As Exception
             Falha("MontaSet")
         End Try
@@ -155,12 +155,12 @@ Public MustInherit Class oTabela
     Public Overridable Function BuscaChave() As Boolean
         Try
             Dim rs As ADODB.Recordset = CR77Lib.CR_fConsulta("SELECT * FROM " & mTabela & " WHERE " & Onde(mChave), Valores(mChave))
-            mvarRetorno = 1
+            mvarRetorno = RetEOF
             If Not rs.EOF Then MoveDados(rs)
         Catch ex As Exception
             Falha("BuscaChave")
         End Try
-        Return mvarRetorno = 0
+        Return mvarRetorno = RetOK
     End Function
 
     ''' <summary>Copies the current row of rs into the fields: NULL text and dates as "", NULL numbers as 0.</summary>
@@ -183,17 +183,17 @@ Public MustInherit Class oTabela
                 End If
             End If
         Next
-        mvarRetorno = 0
+        mvarRetorno = RetOK
     End Sub
 
     Public Sub LeProximo()
         Try
             If mvarDset Is Nothing OrElse mvarDset.State = ADODB.ObjectStateEnum.adStateClosed Then
-                mvarRetorno = 1
+                mvarRetorno = RetEOF
                 Exit Sub
             End If
             mvarDset.MoveNext()
-            If mvarDset.EOF Then mvarRetorno = 1 Else MoveDados(mvarDset)
+            If mvarDset.EOF Then mvarRetorno = RetEOF Else MoveDados(mvarDset)
         Catch ex As Exception
             Falha("LeProximo")
         End Try
@@ -244,7 +244,7 @@ Public MustInherit Class oTabela
             vals.AddRange(Valores(mChave))
             CR77Lib.CR_fConsulta("UPDATE " & mTabela & " SET " & String.Join(", ", cols) & " WHERE " & Onde(mChave), vals.ToArray())
         End If
-        mvarRetorno = 0
+        mvarRetorno = RetOK
     End Sub
 
     ''' <summary>Deletes the rows whose pCampos equal the fields (the key when none are named).</summary>
@@ -252,7 +252,7 @@ Public MustInherit Class oTabela
         Try
             If pCampos.Length = 0 Then pCampos = mChave
             CR77Lib.CR_fConsulta("DELETE FROM " & mTabela & " WHERE " & Onde(pCampos), Valores(pCampos))
-            mvarRetorno = 0
+            mvarRetorno = RetOK
         Catch ex As Exception
             Falha("Exclui")
         End Try
@@ -300,7 +300,7 @@ Public MustInherit Class oTabela
         Try
             Copia(cols, vals)
             ExisteCopia = Not CR77Lib.CR_fConsulta("SELECT 1 FROM " & mTabela & " WHERE " & OndeCopia(cols, vals, prm), prm.ToArray()).EOF
-            mvarRetorno = If(ExisteCopia, 0, 1)
+            mvarRetorno = If(ExisteCopia, RetOK, RetEOF)
         Catch ex As Exception
             Falha("BuscaChave")
         End Try
@@ -312,7 +312,7 @@ Public MustInherit Class oTabela
         Try
             Copia(cols, vals)
             CR77Lib.CR_fConsulta("DELETE FROM " & mTabela & " WHERE " & OndeCopia(cols, vals, prm), prm.ToArray())
-            mvarRetorno = 0
+            mvarRetorno = RetOK
         Catch ex As Exception
             Falha("Exclui")
         End Try
@@ -328,7 +328,7 @@ Public MustInherit Class oTabela
             End If
             Copia(cols, vals)
             CR77Lib.CR_fConsulta("INSERT INTO " & mTabela & " (" & String.Join(", ", cols) & ") VALUES (" & String.Join(", ", Enumerable.Repeat("?", cols.Count)) & ")", vals.ToArray())
-            mvarRetorno = 0
+            mvarRetorno = RetOK
         Catch ex As Exception
             Falha("Salva")
         End Try
@@ -338,7 +338,7 @@ Public MustInherit Class oTabela
     Protected Sub Executa(ByVal pMetodo As String, ByVal pSQL As String, ByVal ParamArray pValores() As Object)
         Try
             CR77Lib.CR_fConsulta(pSQL, pValores)
-            mvarRetorno = 0
+            mvarRetorno = RetOK
         Catch ex As Exception
             Falha(pMetodo)
         End Try
