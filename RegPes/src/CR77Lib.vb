@@ -294,9 +294,9 @@ Namespace Global.CR77Lib
             Dim bHora As Boolean = d.TimeOfDay.Ticks <> 0
             Dim inv As Globalization.CultureInfo = Globalization.CultureInfo.InvariantCulture
             Select Case pBDClasse
-                Case 0
+                Case CRLib80.crEnumClasseBD.crMSAccess
                     Return "#" & d.ToString(If(bHora, "MM\/dd\/yyyy HH:mm:ss", "MM\/dd\/yyyy"), inv) & "#"
-                Case 1
+                Case CRLib80.crEnumClasseBD.crOracle
                     Return "TO_DATE('" & d.ToString(If(bHora, "dd\/MM\/yyyy HH:mm:ss", "dd\/MM\/yyyy"), inv) & "','" & If(bHora, "DD/MM/YYYY HH24:MI:SS", "DD/MM/YYYY") & "')"
                 Case Else
                     Return "'" & d.ToString(If(bHora, "yyyy-MM-dd HH:mm:ss", "yyyy-MM-dd"), inv) & "'"

@@ -94,7 +94,7 @@ Public Module CR77LibLogin
                 Return False
             End Try
             .BDConexao = cn
-            .BDClasse = 2
+            .BDClasse = CRLib80.crEnumClasseBD.crMSSQLServer
         End With
         CRLib80.CRBiblioteca.CR_oConexao = cn
         CR77Lib.CR_oRegConexao.FonteDados = If(HSIS.DSNRelatorios = "", HSIS.BDNome, HSIS.DSNRelatorios)
