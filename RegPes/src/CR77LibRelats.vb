@@ -30,7 +30,7 @@ Public Module CR77LibRelats
         pRelatorio.SelectionFormula = pSele
         pRelatorio.ReportFileName = pArquivo
         CR_fImprime = pRelatorio.Action(1)
-        If Not CR_fImprime Then Call CR77Lib.oErr.CR_ExibeErros(pRelatorio.CodErro, pRelatorio.MsgErro, 16, "Impressão", 0)
+        If Not CR_fImprime Then Call CR77Lib.oErr.CR_ExibeErros(pRelatorio.CodErro, pRelatorio.MsgErro, MsgBoxStyle.Critical, "Impressão", 0)
     End Function
 
     ''' <summary>

@@ -346,7 +346,7 @@ Public MustInherit Class oTabela
 
     ''' <summary>Shows the error through the error manager and sets Retorno 2.</summary>
     Protected Sub Falha(ByVal pMetodo As String)
-        CR77Lib.oErr.CR_TrataErros(Err.Number, Err.Description, 0, Me.GetType().Name & " - Método: " & pMetodo)
+        CR77Lib.oErr.CR_TrataErros(Err.Number, Err.Description, MsgBoxStyle.OkOnly, Me.GetType().Name & " - Método: " & pMetodo)
         mvarRetorno = 2
     End Sub
 
