@@ -104,7 +104,7 @@ Module B_Registros
         If pCampo1 = "" Then
             pPL.Tipo = CRPLst80.crEnumTipoPickList.crPkListPadrao
         Else
-            pPL.Tipo = 0
+            pPL.Tipo = CRPLst80.crEnumTipoPickList.crTipoTabela
             pPL.Campo1 = pCampo1
             pPL.Campo2 = pCampo2
             pPL.SqlOrdCod = "ORDER BY " & pCampo1
@@ -136,7 +136,7 @@ Module B_Registros
     ''' the grid and the worker selector (pMatr, on the history screens) wait while it is open.
     ''' </summary>
     Public Sub sMostraEdicao(ByVal pFrame As VBLibrary.VB6Frame, ByVal pGrid As VBLibrary.VB6MSFlexGrid, ByVal pModo As Short, Optional ByVal pMatr As CRSelMat80.CRMATR = Nothing)
-        If pModo >= 0 Then pFrame.Text = IIf(pModo = 1, "Inclusão", "Edição")
+        If pModo >= 0 Then pFrame.Text = IIf(pModo = CR77Lib.CR_MODO_INCLUSAO, "Inclusão", "Edição")
         pFrame.Visible = (pModo >= 0)
         pGrid.Enabled = (pModo < 0)
         If pMatr IsNot Nothing Then pMatr.CR_iBloqueado = (pModo >= 0)
