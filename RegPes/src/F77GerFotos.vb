@@ -27,7 +27,7 @@ Partial Friend Class F77GerFotos
     End Sub
 
     Private Sub CRMATR1_Erro(ByVal CodErro As Integer, ByVal Descricao As String, ByVal Onde As String, ByVal Tipo As Short) Handles CRMATR1.Erro
-        Call CR77Lib.oErr.CR_ExibeErros(CodErro, Descricao, 16, Onde, Tipo)
+        Call CR77Lib.oErr.CR_ExibeErros(CodErro, Descricao, vbCritical, Onde, Tipo)
     End Sub
 
     Private Sub CRMATR1_Resposta(ByVal Status As Boolean) Handles CRMATR1.Resposta
@@ -69,7 +69,7 @@ Partial Friend Class F77GerFotos
         lblArquivo.Caption = oDlg.FileName
         Exit Sub
 Trata_Erro:
-        Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Carregar Foto", 0)
+        Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, vbCritical, "Carregar Foto", 0)
     End Sub
 
     Private Sub cmdRemove_Click() Handles cmdRemove.Click
@@ -80,7 +80,7 @@ Trata_Erro:
         CRFoto1.CR_LimpaFoto()
         Exit Sub
 Trata_Erro:
-        Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Remover Foto", 0)
+        Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, vbCritical, "Remover Foto", 0)
     End Sub
 
     Private Sub CRTBAR1_Clicado(ByVal Button As VB6Button) Handles CRTBAR1.Clicado

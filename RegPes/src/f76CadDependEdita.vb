@@ -57,7 +57,7 @@ Partial Friend Class f76CadDependEdita
         Show(VBRUN.FormShowConstants.vbModal)
         Return mSalvou
 Erro_Exibe:
-        Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Exibição", 0)
+        Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, vbCritical, "Exibição", 0)
         Return False
     End Function
 
@@ -81,7 +81,7 @@ Erro_Exibe:
     End Sub
 
     Private Sub PL1_TrapError(ByVal Tipo As Short, ByVal CodErro As Integer, ByVal Descricao As String, ByVal OndeOcorreu As String) Handles PL1.TrapError
-        Call CR77Lib.oErr.CR_TrataErros(CodErro, Descricao, 16, "Picklist")
+        Call CR77Lib.oErr.CR_TrataErros(CodErro, Descricao, vbCritical, "Picklist")
     End Sub
 
     ''' <summary>Checks and writes the dependant (a new one gets the person's next number); True when written.</summary>

@@ -27,7 +27,7 @@ Partial Friend Class f76HistoricoAfastamentosNv
     End Sub
 
     Private Sub CRMATR1_Erro(ByVal CodErro As Integer, ByVal Descricao As String, ByVal Onde As String, ByVal Tipo As Short) Handles CRMATR1.Erro
-        Call CR77Lib.oErr.CR_ExibeErros(CodErro, Descricao, 16, Onde, Tipo)
+        Call CR77Lib.oErr.CR_ExibeErros(CodErro, Descricao, vbCritical, Onde, Tipo)
     End Sub
 
     Private Sub CRMATR1_Resposta(ByVal Status As Boolean) Handles CRMATR1.Resposta
@@ -76,7 +76,7 @@ Partial Friend Class f76HistoricoAfastamentosNv
     End Sub
 
     Private Sub PL1_TrapError(ByVal Tipo As Short, ByVal CodErro As Integer, ByVal Descricao As String, ByVal OndeOcorreu As String) Handles PL1.TrapError
-        Call CR77Lib.oErr.CR_TrataErros(CodErro, Descricao, 16, "Picklist")
+        Call CR77Lib.oErr.CR_TrataErros(CodErro, Descricao, vbCritical, "Picklist")
     End Sub
 
     Private Sub CRTBAR1_Clicado(ByVal Button As VB6Button) Handles CRTBAR1.Clicado

@@ -21,7 +21,7 @@ Partial Friend Class f76SelecaoTabFaixa
 
     Private Sub cmdOK_Click() Handles cmdOK.Click
         If grTabela.Row < 1 OrElse Trim(grTabela.TextMatrix(grTabela.Row, 0)) = "" Then
-            CR77Lib.oErr.CR_Msg(178, 16, "Crítica")
+            CR77Lib.oErr.CR_Msg(178, vbCritical, "Crítica")
             Exit Sub
         End If
         I_sCodTbFaixas = grTabela.TextMatrix(grTabela.Row, 0)

@@ -59,7 +59,7 @@ Partial Friend Class f77CadBasico
     End Sub
 
     Private Sub CRMATR1_Erro(ByVal CodErro As Integer, ByVal Descricao As String, ByVal Onde As String, ByVal Tipo As Short) Handles CRMATR1.Erro
-        Call CR77Lib.oErr.CR_ExibeErros(CodErro, Descricao, 16, Onde, Tipo)
+        Call CR77Lib.oErr.CR_ExibeErros(CodErro, Descricao, vbCritical, Onde, Tipo)
     End Sub
 
     Private Sub CRMATR1_Resposta(ByVal Status As Boolean) Handles CRMATR1.Resposta

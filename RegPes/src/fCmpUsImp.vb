@@ -50,7 +50,7 @@ Friend Class fCmpUsImp
         Show()
         Return True
 Erro_Exibe:
-        Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Exibição", 0)
+        Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, vbCritical, "Exibição", 0)
         Return False
     End Function
 End Class

@@ -40,7 +40,7 @@ Partial Friend Class fEmissDocum
     End Sub
 
     Private Sub CRMATR1_Erro(ByVal CodErro As Integer, ByVal Descricao As String, ByVal Onde As String, ByVal Tipo As Short) Handles CRMATR1.Erro
-        Call CR77Lib.oErr.CR_ExibeErros(CodErro, Descricao, 16, Onde, Tipo)
+        Call CR77Lib.oErr.CR_ExibeErros(CodErro, Descricao, vbCritical, Onde, Tipo)
     End Sub
 
     ''' <summary>Print is offered while a worker is chosen.</summary>
@@ -81,7 +81,7 @@ Fim_Imprime:
         MousePointer = VBRUN.MousePointerConstants.vbDefault
         Exit Sub
 Erro_Imprime:
-        Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Impressão", 0)
+        Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, vbCritical, "Impressão", 0)
         Resume Fim_Imprime
     End Sub
 End Class
