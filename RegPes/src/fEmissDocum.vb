@@ -45,7 +45,7 @@ Partial Friend Class fEmissDocum
 
     ''' <summary>Print is offered while a worker is chosen.</summary>
     Private Sub CRMATR1_Resposta(ByVal Status As Boolean) Handles CRMATR1.Resposta
-        lCodPessoa = If(Status, CInt(CRMATR1.CR_oCodPessoa), 0)
+        lCodPessoa = If(Status, CRMATR1.CR_oCodPessoa, 0)
         CRTBAR1.CR_SetBotao(CRToolBar80.crEnumTBBotoes.crTBImprime, If(Status, CRToolBar80.crEnumTBBotaoStatus.crTBHabilitado, CRToolBar80.crEnumTBBotaoStatus.crTBdesabilitado))
         If Not Status Then
             MATRIC.Candidato = 0
