@@ -47,7 +47,7 @@ Partial Friend Class f76CadDependEdita
                 txeDataNascDep.Text = Replace(fTextoCampo(rs.Fields(4).Value), "/", "")
                 opSexo(IIf(Val(fTextoCampo(rs.Fields(5).Value)) = 0, 0, 1)).Value = True
                 txCPF.Text = fTextoCampo(rs.Fields(6).Value)
-                chkBeneficiario.Value = IIf(Val(fTextoCampo(rs.Fields(7).Value)) = 1, 1, 0)
+                chkBeneficiario.Value = IIf(Val(fTextoCampo(rs.Fields(7).Value)) = 1, vbChecked, vbUnchecked)
             End If
             rs.Close()
         End If
@@ -125,7 +125,7 @@ Erro_Exibe:
         If Not fSalva() Then Exit Sub
         txNomeDP.Text = "" : txNomeMae.Text = "" : txTipoDepend.Text = "" : lblTipoDepend.Caption = ""
         txEstadoCivil.Text = "" : lblEstadoCivil.Caption = "" : txeDataNascDep.Text = "" : txCPF.Text = ""
-        chkBeneficiario.Value = 0
+        chkBeneficiario.Value = vbUnchecked
         opSexo(0).Value = True
         CR_ModoEdicao = 1
         txNomeDP.SetFocus()

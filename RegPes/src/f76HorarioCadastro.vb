@@ -75,12 +75,12 @@ Partial Friend Class f76HorarioCadastro
                 rs.Close()
                 txCodHorario.Text = ""
                 txDescricao.Text = ""
-                chkDesabilitado.Value = 0
+                chkDesabilitado.Value = vbUnchecked
                 For d = 0 To 6
                     For i As Integer = 0 To 3
                         vTx(i)(d).Text = ""
                     Next
-                    chkDescanso(d).Value = IIf(d = 0, 1, 0)
+                    chkDescanso(d).Value = IIf(d = 0, vbChecked, vbUnchecked)
                 Next d
                 If liModoEdicao = 0 Then
                     rs = CR77Lib.CR_fConsulta("SELECT CodHorario, Descricao, CodGrupo, Habilitado FROM RGL_HORARIO WHERE CodEmpresa = ? AND CodHorario = ?", CR77Lib.P_EmpHorar, A_ADM.P_horCodHorario)
@@ -90,7 +90,7 @@ Partial Friend Class f76HorarioCadastro
                         For i As Integer = 0 To cbGrupo.ListCount - 1
                             If Split(cbGrupo.List(i), " - ")(0) = fTextoCampo(rs.Fields(2).Value) Then cbGrupo.ListIndex = i
                         Next
-                        chkDesabilitado.Value = IIf(fTextoCampo(rs.Fields(3).Value) = "1", 1, 0)
+                        chkDesabilitado.Value = IIf(fTextoCampo(rs.Fields(3).Value) = "1", vbChecked, vbUnchecked)
                     End If
                     rs.Close()
                     rs = CR77Lib.CR_fConsulta("SELECT DiaSemana, HoraInicioTurno1, HoraFimTurno1, HoraInicioTurno2, HoraFimTurno2, Descanso FROM RGL_HORARIO_DIA WHERE CodHorario = ?", A_ADM.P_horCodHorario)
@@ -100,7 +100,7 @@ Partial Friend Class f76HorarioCadastro
                             For i As Integer = 0 To 3
                                 vTx(i)(iDia).Text = If(IsDBNull(rs.Fields(i + 1).Value), "", Format(CInt(rs.Fields(i + 1).Value), "0000"))
                             Next
-                            chkDescanso(iDia).Value = IIf(Val(fTextoCampo(rs.Fields(5).Value)) <> 0, 1, 0)
+                            chkDescanso(iDia).Value = IIf(Val(fTextoCampo(rs.Fields(5).Value)) <> 0, vbChecked, vbUnchecked)
                         End If
                         rs.MoveNext()
                     Loop
@@ -135,12 +135,12 @@ Partial Friend Class f76HorarioCadastro
                             Exit Sub
                         End If
                     Next
-                    If chkDescanso(d).Value = 0 And (vMin(0) < 0 Or vMin(1) < 0) Then
+                    If chkDescanso(d).Value = vbUnchecked And (vMin(0) < 0 Or vMin(1) < 0) Then
                         CR77Lib.oErr.CR_Msg(24, vbCritical, "Crítica")
                         txEnt1(d).SetFocus()
                         Exit Sub
                     End If
-                    vHoras(d) = If(chkDescanso(d).Value = 0, (fIntervalo(vMin(0), vMin(1)) + fIntervalo(vMin(2), vMin(3))) / 60.0, 0)
+                    vHoras(d) = If(chkDescanso(d).Value = vbUnchecked, (fIntervalo(vMin(0), vMin(1)) + fIntervalo(vMin(2), vMin(3))) / 60.0, 0)
                     nSemanal = nSemanal + vHoras(d)
                 Next d
                 If liModoEdicao = 1 AndAlso fJaExiste("Horário já cadastrado!", "SELECT COUNT(*) FROM RGL_HORARIO WHERE CodEmpresa = ? AND CodHorario = ?", CR77Lib.P_EmpHorar, Trim(txCodHorario.Text)) Then Exit Sub

@@ -19,7 +19,7 @@ Partial Friend Class f76RelPerfilEstatistico
         cbFilial.ListIndex = 0
         txeDataRef.Text = Format(Today, "ddMMyyyy")
         For i = 0 To 5
-            chkDist(i).Value = 1
+            chkDist(i).Value = vbChecked
         Next i
     End Sub
 

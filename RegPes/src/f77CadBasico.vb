@@ -194,7 +194,7 @@ Trata_Erro:
                         .CR_EEMNroFilialChave = If(CR77Lib.P_InsNumMatr = 1, 0, .CR_EEMNroFilial)
                         .CR_EEMCandidato = 0
                         .CR_EEMUltimaSituacao = "1"
-                        If .CR_GetProxMatricula(chkAutomatica.Value = 1, CInt(Val(txMatricula.Text))) < 0 Then
+                        If .CR_GetProxMatricula(chkAutomatica.Value = vbChecked, CInt(Val(txMatricula.Text))) < 0 Then
                             CR77Lib.oErr.CR_Msg(15, vbCritical, "Matrícula")
                             GoTo Fim
                         End If

@@ -47,7 +47,7 @@ Partial Friend Class f77DlgRelatEspecial
         MousePointer = VBRUN.MousePointerConstants.vbHourglass
         sSele = "{MATRICULA_EXTERNA.mteCodEmpresa} = '" & CR77LibLogin.HSIS.CodEmpresa & "' AND {MATRICULA_EXTERNA.mteCandidato} = 0"
         If cbFilial.ListIndex > 0 Then sSele = sSele & " AND {MATRICULA_EXTERNA.mteNroFilial} = " & Val(cbFilial.Text)
-        If chkInclRes.Value = 0 Then sSele = sSele & " AND {MATRICULA_EXTERNA.mteUltSituacao} <> '3'"
+        If chkInclRes.Value = vbUnchecked Then sSele = sSele & " AND {MATRICULA_EXTERNA.mteUltSituacao} <> '3'"
         sSele = sSele & CR77LibRelats.CR_fRestricao()
         Report1.SetFormula("NomEmpr = '" & Replace(CR77LibLogin.HSIS.NomeEmpresa, "'", "''") & "'", 0)
         Report1.WindowTitle = lstRelat.Text

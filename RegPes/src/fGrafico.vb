@@ -55,7 +55,7 @@ Partial Friend Class fGrafico
         MousePointer = VBRUN.MousePointerConstants.vbHourglass
         sSele = "{MATRICULA_EXTERNA.mteCodEmpresa} = '" & CR77LibLogin.HSIS.CodEmpresa & "' AND {MATRICULA_EXTERNA.mteCandidato} = 0"
         sSele = sSele & " AND " & mCampoData & " In Date(" & dIni.Year & "," & dIni.Month & "," & dIni.Day & ") To Date(" & dFim.Year & "," & dFim.Month & "," & dFim.Day & ")"
-        If chkInclRes.Value = 0 Then sSele = sSele & " AND {MATRICULA_EXTERNA.mteUltSituacao} <> '3'"
+        If chkInclRes.Value = vbUnchecked Then sSele = sSele & " AND {MATRICULA_EXTERNA.mteUltSituacao} <> '3'"
         sSele = sSele & CR77LibRelats.CR_fRestricao()
         Report1.SetFormula("Titulo = '" & mTitulo & "'", 0)
         Report1.SetFormula("Periodo = '" & txeDataInicio.FormattedText & " a " & txeDataFinal.FormattedText & "'", 1)

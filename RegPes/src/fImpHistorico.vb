@@ -87,7 +87,7 @@ Partial Friend Class fImpHistorico
             sSele = sSele & " AND {MATRICULA_EXTERNA.mteNroFilial} = " & mNroFilial & " AND {MATRICULA_EXTERNA.mteCodAgrupMatr} = '" & mCodAgrupMatr & "'"
         End If
         If optOpc(2).Value Then sSele = sSele & " AND {MATRICULA_EXTERNA.mteNroMatrExterno} = " & mNroMatr
-        If Not optOpc(2).Value And chkInclRes.Value = 0 Then sSele = sSele & " AND {MATRICULA_EXTERNA.mteUltSituacao} <> '3'"
+        If Not optOpc(2).Value And chkInclRes.Value = vbUnchecked Then sSele = sSele & " AND {MATRICULA_EXTERNA.mteUltSituacao} <> '3'"
         If VB6Methods.IsDate6(txeDataInicio.FormattedText) Then
             Dim dIni As Date = CDate(txeDataInicio.FormattedText), dFim As Date = CDate(txeDataFinal.FormattedText)
             sSele = sSele & " AND " & mCampoData & " In Date(" & dIni.Year & "," & dIni.Month & "," & dIni.Day & ") To Date(" & dFim.Year & "," & dFim.Month & "," & dFim.Day & ")"
