@@ -60,7 +60,7 @@ Partial Friend Class f76HistoricoCodGfip
             .CodPessoa = lCodPessoa
             .TotalSet = True
             .MontaSet()
-            Do While .Retorno = 0
+            Do While .Retorno = RetOK
                 grCot.Rows = iLin + 2
                 grCot.TextMatrix(iLin, 0) = fTextoCampo(.DataCodigo)
                 grCot.TextMatrix(iLin, 1) = .CategTrab
@@ -121,7 +121,7 @@ Partial Friend Class f76HistoricoCodGfip
                     .CodPessoa = lCodPessoa
                     .DataCodigo = A_ADM.P_hdcData
                     .Exclui()
-                    If .Retorno = 0 Then
+                    If .Retorno = RetOK Then
                         CR77Lib.oAudit.CR_Registra("Hist. Cód. GFIP/Exclui/Matr.: " & A_ADM.P_hdcNroMatricula & " - " & A_ADM.P_hdcData)
                         CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
                     End If
@@ -152,7 +152,7 @@ Partial Friend Class f76HistoricoCodGfip
                     .Salva(liModoEdicao)
                     If .Retorno = 15 Then
                         CR77Lib.oErr.CR_Msg(15, vbCritical, "Salva")
-                    ElseIf .Retorno = 0 Then
+                    ElseIf .Retorno = RetOK Then
                         CR77Lib.oAudit.CR_Registra("Hist. Cód. GFIP/" & IIf(liModoEdicao = 1, "Inclui", "Edita") & "/Matr.: " & A_ADM.P_hdcNroMatricula & " - " & txeData.FormattedText)
                         CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
                     End If

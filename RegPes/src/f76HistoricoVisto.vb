@@ -48,7 +48,7 @@ Partial Friend Class f76HistoricoVisto
             .CodPessoa = A_ADM.P_ohsCodPessoa
             .TotalSet = True
             .MontaSet()
-            Do While .Retorno = 0
+            Do While .Retorno = RetOK
                 grCot.Rows = iLin + 2
                 grCot.TextMatrix(iLin, 0) = fTextoCampo(.VectoVisto)
                 grCot.TextMatrix(iLin, 1) = IIf(.TpVisto = 1, "Permanente", "Temporário")
@@ -100,7 +100,7 @@ Partial Friend Class f76HistoricoVisto
                     .VectoVisto = A_ADM.P_ohsDataCodigo
                     .TpVisto = A_ADM.P_ohsTpVisto
                     .Exclui()
-                    If .Retorno = 0 Then
+                    If .Retorno = RetOK Then
                         CR77Lib.oAudit.CR_Registra("Hist. Vistos/Exclui/Matr.: " & A_ADM.P_ohsNroMatricula & " - " & A_ADM.P_ohsDataCodigo)
                         CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
                     End If
@@ -123,7 +123,7 @@ Partial Friend Class f76HistoricoVisto
                     .NroVisto = Trim(txNroVisto.Text)
                     .BuscaChave()
                     .Salva(liModoEdicao)
-                    If .Retorno = 0 Then
+                    If .Retorno = RetOK Then
                         CR77Lib.oAudit.CR_Registra("Hist. Vistos/" & IIf(liModoEdicao = 1, "Inclui", "Edita") & "/Matr.: " & A_ADM.P_ohsNroMatricula & " - " & txeVencto.FormattedText)
                         CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
                     End If
