@@ -231,8 +231,8 @@ Trata_Erro:
                     .CR_PFFCodHorario = Trim(txCodHorario.Text)
                     .CR_PFFCodSindicato = Trim(txCodSindicato.Text)
                     .CR_EditaDadosPessoais()
-                    If .CR_oRetorno = 0 Then .CR_EditaDadosFuncionais()
-                    If .CR_oRetorno <> 0 Then GoTo Fim
+                    If .CR_oRetorno = CRCadPes80.crEnumRetornoBD.crOK Then .CR_EditaDadosFuncionais()
+                    If .CR_oRetorno <> CRCadPes80.crEnumRetornoBD.crOK Then GoTo Fim
                 End With
                 ' A new person's admission date is the one typed.
                 If liModoEdicao = 1 Then CR77Lib.CR_fConsulta("UPDATE PESSOA_FUNC SET pfuDataAdmissao = ? WHERE pfuCodPessoa = ?", fDataSql(txeAdmissao.FormattedText), lCodPessoa)
