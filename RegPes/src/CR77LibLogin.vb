@@ -13,13 +13,6 @@ Public Module CR77LibLogin
     Public oLogin As CRLgnMgr80.CRGerenciadorLogin
     Private moLicencas As New CRLicenca.ServidorLicencas
 
-    ''' <summary>The session under the name f77BaixadaColet gives it.</summary>
-    Public ReadOnly Property ZENTATRA As Global.CR77LibLogin.HSIS
-        Get
-            Return HSIS
-        End Get
-    End Property
-
     Public Class CR77ConexaoLogin
 
         Public FonteDados As String = ""

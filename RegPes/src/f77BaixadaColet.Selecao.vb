@@ -67,7 +67,7 @@ Partial Friend Class f77BaixadaColet
         sSql = sSql & ") "
 
         sSql = sSql & " WHERE "
-        sSql = sSql & "mteCodEmpresa = '" & ZENTATRA.CodEmpresa & "'"
+        sSql = sSql & "mteCodEmpresa = '" & CR77LibLogin.HSIS.CodEmpresa & "'"
         sSql = sSql & " AND mteNroFilial = " & CStr(P_dtaNroFilial)
 
         If cbTpPes.ListIndex > 0 Then
@@ -146,31 +146,31 @@ Partial Friend Class f77BaixadaColet
             sSql = sSql & " AND BXD_BAIXADA_DET.InicDireito BETWEEN "
             ' CR_fFormatData renders the date in the literal form of the current database class.
             ' BETWEEN includes both ends.
-            sSql = sSql & oLib.CR_fFormatData(MskDireito(0).FormattedText, ZENTATRA.BDClasse)
+            sSql = sSql & oLib.CR_fFormatData(MskDireito(0).FormattedText, CR77LibLogin.HSIS.BDClasse)
             sSql = sSql & " AND "
-            sSql = sSql & oLib.CR_fFormatData(MskDireito(1).FormattedText, ZENTATRA.BDClasse)
+            sSql = sSql & oLib.CR_fFormatData(MskDireito(1).FormattedText, CR77LibLogin.HSIS.BDClasse)
         End If
 
         '-----------Consiste se o Data de Cadastro Direito foi digitado-----------------
         If Not MskDtCadastro(0).Text = "" Then
             sSql = sSql & " AND BXD_BAIXADA_DET.DtCadastro BETWEEN "
-            sSql = sSql & oLib.CR_fFormatData(MskDtCadastro(0).FormattedText, ZENTATRA.BDClasse)
+            sSql = sSql & oLib.CR_fFormatData(MskDtCadastro(0).FormattedText, CR77LibLogin.HSIS.BDClasse)
             sSql = sSql & " AND "
-            sSql = sSql & oLib.CR_fFormatData(MskDtCadastro(1).FormattedText, ZENTATRA.BDClasse)
+            sSql = sSql & oLib.CR_fFormatData(MskDtCadastro(1).FormattedText, CR77LibLogin.HSIS.BDClasse)
         End If
         '-----------Consiste se o Data de Viagem foi digitado-----------------
         If Not MskDtViagem(0).Text = "" Then
             sSql = sSql & " AND BXD_BAIXADA_DET.DtViagem BETWEEN "
-            sSql = sSql & oLib.CR_fFormatData(MskDtViagem(0).FormattedText, ZENTATRA.BDClasse)
+            sSql = sSql & oLib.CR_fFormatData(MskDtViagem(0).FormattedText, CR77LibLogin.HSIS.BDClasse)
             sSql = sSql & " AND "
-            sSql = sSql & oLib.CR_fFormatData(MskDtViagem(1).FormattedText, ZENTATRA.BDClasse)
+            sSql = sSql & oLib.CR_fFormatData(MskDtViagem(1).FormattedText, CR77LibLogin.HSIS.BDClasse)
         End If
         '-----------Consiste se o Data de Retorno foi digitado-----------------
         If Not MskDtRetorno(0).Text = "" Then
             sSql = sSql & " AND BXD_BAIXADA_DET.DtRetorno BETWEEN "
-            sSql = sSql & oLib.CR_fFormatData(MskDtRetorno(0).FormattedText, ZENTATRA.BDClasse)
+            sSql = sSql & oLib.CR_fFormatData(MskDtRetorno(0).FormattedText, CR77LibLogin.HSIS.BDClasse)
             sSql = sSql & " AND "
-            sSql = sSql & oLib.CR_fFormatData(MskDtRetorno(1).FormattedText, ZENTATRA.BDClasse)
+            sSql = sSql & oLib.CR_fFormatData(MskDtRetorno(1).FormattedText, CR77LibLogin.HSIS.BDClasse)
         End If
 
 
@@ -181,7 +181,7 @@ Partial Friend Class f77BaixadaColet
             sSql = sSql & " ORDER BY mteNroMatrExterno ASC"
         End If
 
-        Rst = ZENTATRA.BDConexao.Execute(sSql, , 0)
+        Rst = CR77LibLogin.HSIS.BDConexao.Execute(sSql, , 0)
 
         ' On no match, a message is shown and the list is left empty instead of keeping the
         ' previous results.
@@ -260,8 +260,8 @@ Rotina_Erro:
         sSql = ""
         MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
 
-        PL1.DBClasse = ZENTATRA.BDClasse
-        PL1.DBConexao = ZENTATRA.BDConexao
+        PL1.DBClasse = CR77LibLogin.HSIS.BDClasse
+        PL1.DBConexao = CR77LibLogin.HSIS.BDConexao
         PL1.Indice = Index
         Select Case Index
             Case 0 To 1
@@ -279,7 +279,7 @@ Rotina_Erro:
 
                 sSql = "MATRICULA_EXTERNA INNER JOIN BXD_BAIXADA_DET ON MATRICULA_EXTERNA.mteCodPessoa = BXD_BAIXADA_DET.CodPessoa"
                 sSql = sSql & " WHERE "
-                sSql = sSql & "MATRICULA_EXTERNA.mteCodEmpresa = '" & ZENTATRA.CodEmpresa & "'"
+                sSql = sSql & "MATRICULA_EXTERNA.mteCodEmpresa = '" & CR77LibLogin.HSIS.CodEmpresa & "'"
 
                 sSql = sSql & " AND "
                 sSql = sSql & "MATRICULA_EXTERNA.mteCandidato = 0"
