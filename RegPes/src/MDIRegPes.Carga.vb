@@ -271,7 +271,7 @@ Partial Class MDIRegPes
         ' The MDI is shown before fImporta so the import form opens over a visible main window.
         Me.Show()
 
-        Screen6.MousePointer = 0
+        Screen6.MousePointer = VBRUN.MousePointerConstants.vbDefault
         If CR77LibLogin.HSIS.CustomID = "CST0098" Or CR77LibLogin.HSIS.CustomID = "CST0003" Then
             fImporta.Show()
         End If
@@ -287,7 +287,7 @@ L10:
 
 L11:
         fErroCargaMDI = True
-        Screen6.MousePointer = 0
+        Screen6.MousePointer = VBRUN.MousePointerConstants.vbDefault
         Unload6(Me)
     End Sub
 
@@ -325,7 +325,7 @@ L11:
         On Error Resume Next
         ' Resume Next lets the remaining cleanup run even if closing the customisations or the
         ' connection raises an error.
-        Me.MousePointer = 11
+        Me.MousePointer = VBRUN.MousePointerConstants.vbHourglass
 
         ' Customisations are closed while the shared connection is still open.
         CR_s77FechaCustomizacoes()
@@ -335,7 +335,7 @@ L11:
 
         CR77LibLogin.HSIS.BDConexao.Close()
         CR77LibLogin.HSIS.BDConexao = Nothing
-        Me.MousePointer = 0
+        Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
         oOpcMgr = Nothing
     End Sub
 
@@ -476,7 +476,7 @@ L11:
 
         On Error Resume Next
         ' Because of Resume Next, the pointer is reset at the end even if showing a form fails.
-        Me.MousePointer = 11
+        Me.MousePointer = VBRUN.MousePointerConstants.vbHourglass
         Me.picSelEmp.Visible = False
 
         Select Case Index
@@ -525,7 +525,7 @@ L11:
                 F77CadSolicDepend.Show()
 
         End Select
-        Me.MousePointer = 0
+        Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
 
     End Sub
 

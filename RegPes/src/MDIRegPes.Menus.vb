@@ -73,8 +73,7 @@ Partial Class MDIRegPes
     Private Sub mnuRelExpOpc_Click(ByRef Index As Short)
         Dim ativo, indice As Short
         On Error Resume Next
-        ' 11 is the hourglass pointer, the same as vbHourglass.
-        MousePointer = 11
+        MousePointer = VBRUN.MousePointerConstants.vbHourglass
         Select Case Index
             Case 0 'Colaboradores
                 ativo = CR_oWinUtil.CR_FormAtivo("f77ExpColaboradores", indice)
@@ -105,7 +104,7 @@ Partial Class MDIRegPes
         Dim ativo, indice As Short
         ' Errors are ignored so the pointer is always reset to default at the end.
         On Error Resume Next
-        MousePointer = 11
+        MousePointer = VBRUN.MousePointerConstants.vbHourglass
         ' The company selector is hidden before a report screen opens.
         picSelEmp.Visible = False
         Select Case Index
@@ -230,7 +229,7 @@ Partial Class MDIRegPes
     Private Sub mnuRelGrafOpc_Click(ByRef Index As Short)
         Dim ativo, indice As Short
         On Error Resume Next
-        MousePointer = 11
+        MousePointer = VBRUN.MousePointerConstants.vbHourglass
         Select Case Index
             Case 0
                 ativo = CR_oWinUtil.CR_FormAtivo("f76GrafAfastamento", indice)
@@ -264,7 +263,7 @@ Partial Class MDIRegPes
     Private Sub mnuRLegHst_Click(ByRef Index As Short)
         Dim ativo, indice As Short
         On Error Resume Next
-        MousePointer = 11
+        MousePointer = VBRUN.MousePointerConstants.vbHourglass
         Select Case Index
             Case 0
                 ativo = CR_oWinUtil.CR_FormAtivo("fHstMov", indice)
@@ -393,7 +392,7 @@ Partial Class MDIRegPes
     Private Sub mnuRLegOpc_Click(ByRef Index As Short)
         Dim ativo, indice As Short
         On Error Resume Next
-        MousePointer = 11
+        MousePointer = VBRUN.MousePointerConstants.vbHourglass
         picSelEmp.Visible = False
         Select Case Index
             Case 0

@@ -319,7 +319,7 @@ Prox_Cod:
         ' and leaves the list as it was.
         List1.Clear()
 
-        Me.MousePointer = 0
+        Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
 
         Exit Sub
 

@@ -30,7 +30,7 @@ Friend Class f77BaixadaDet
 
     Private Sub cmdPList_Click(ByRef Index As Short)
         ' PL1_Change or PL1_TrapError resets the busy pointer.
-        MousePointer = 11
+        MousePointer = VBRUN.MousePointerConstants.vbHourglass
         PL1.DBClasse = HSIS.BDClasse
         PL1.DBConexao = HSIS.BDConexao
         PL1.Tipo = CRPLST80.crEnumTipoPickList.crPLTLista
@@ -284,7 +284,7 @@ TrataErro:
                 End If
         End Select
 Sair_CRTBAR1_Clicado:
-        Me.MousePointer = 0
+        Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
 
         Exit Sub
 Trata_Erro:
@@ -328,10 +328,10 @@ Trata_Erro:
 
 
     Private Sub Form_Unload(ByRef Cancel As Short) Handles MyBase.Unload
-        Me.MousePointer = 11
+        Me.MousePointer = VBRUN.MousePointerConstants.vbHourglass
         On Error Resume Next
         DoEvents6()
-        Me.MousePointer = 0
+        Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
     End Sub
 
 
@@ -419,7 +419,7 @@ Trata_Erro:
                 Case 0
                     TxBenef.Text = ""
             End Select
-            Me.MousePointer = 0
+            Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
             Exit Sub
         End If
         Select Case Indice
@@ -429,13 +429,13 @@ Trata_Erro:
                 TxCodBenef.Text = CType(PL1.Retorno1, String)
                 TxBenef.Text = CType(PL1.Retorno2, String)
         End Select
-        Me.MousePointer = 0
+        Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
     End Sub
 
 
     Private Sub PL1_TrapError(ByVal Tipo As Short, ByVal CodErro As Integer, ByVal Descricao As String, ByVal OndeOcorreu As String) Handles PL1.TrapError
         Call oErr.CR_TrataErros(CodErro, Descricao, 16, "Picklist")
-        Me.MousePointer = 0
+        Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
 
     End Sub
 
@@ -551,7 +551,7 @@ Trata_Erro:
             End If
         End With
 Exit_Enabled:
-        Me.MousePointer = 0
+        Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
 
         Exit Sub
 TrataErro:
@@ -581,7 +581,7 @@ TrataErro:
         LblBaixadaExec.Caption = "0"
         LblBaixadaSN.Caption = ""
 Sair_sLimpaTela:
-        Me.MousePointer = 0
+        Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
 
         Exit Sub
 TrataErro:
@@ -595,7 +595,7 @@ TrataErro:
         ' confirms.
         If oErr.CR_Msg(12, 292, "Exclusão") = 6 Then
             On Error GoTo TrataErr
-            Me.MousePointer = 11
+            Me.MousePointer = VBRUN.MousePointerConstants.vbHourglass
             With oBaixadaDet
                 .CodPessoa = lCodPessoa
                 ' The detail row is removed first. If the history delete or the counter update
@@ -635,10 +635,10 @@ TrataErro:
                 End If
             End With
 
-            Me.MousePointer = 0
+            Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
         End If
 SaiExclui:
-        Me.MousePointer = 0
+        Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
 
         Exit Function
 TrataErr:
@@ -687,7 +687,7 @@ TrataErr:
         rs.Close()
 
 Sair_CRMATR1_Resposta:
-        Me.MousePointer = 0
+        Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
 
         Exit Function
 TrataErro:
@@ -752,7 +752,7 @@ TrataErro:
 
         End With
 Sair_sGravaHist:
-        Me.MousePointer = 0
+        Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
 
         Exit Sub
 TrataErro:

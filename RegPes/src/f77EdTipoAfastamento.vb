@@ -20,7 +20,7 @@ Friend Class f77EdTipoAfastamento
 	End Sub
 
     Private Sub cmdPlstPr_Click(ByRef Index As Short)
-        MousePointer = 11 '11 - Hourglass, 0 - Default
+        MousePointer = VBRUN.MousePointerConstants.vbHourglass '11 - Hourglass, 0 - Default
         PL1.DBClasse = HSIS.BDClasse
         PL1.DBConexao = HSIS.BDConexao
         ' The index goes back to PL1_Change as Indice, where 1, 2 and 3 choose which code field
@@ -37,7 +37,7 @@ Friend Class f77EdTipoAfastamento
                 PL1.Sql = "AFARAIS"
         End Select
         PL1.Ativa()
-        MousePointer = 0 '11 - Hourglass, 0 - Default
+        MousePointer = VBRUN.MousePointerConstants.vbDefault '11 - Hourglass, 0 - Default
 
     End Sub
 
@@ -86,7 +86,7 @@ Friend Class f77EdTipoAfastamento
         End Select
 
 L3:
-        MousePointer = 0
+        MousePointer = VBRUN.MousePointerConstants.vbDefault
 
         Exit Sub
 ' Any error is shown, then control resumes at L3 so the mouse pointer is reset.
@@ -235,12 +235,12 @@ L4:
         End Select
 L1:
 
-        MousePointer = 0 'Default
+        MousePointer = VBRUN.MousePointerConstants.vbDefault 'Default
 
     End Sub
 
     Private Sub PL1_TrapError(ByVal Tipo As Short, ByVal CodErro As Integer, ByVal Descricao As String, ByVal OndeOcorreu As String) Handles PL1.TrapError
         oErr.CR_TrataErros(CodErro, Descricao, 16, "Picklist")
-        MousePointer = 0 'Default
+        MousePointer = VBRUN.MousePointerConstants.vbDefault 'Default
     End Sub
 End Class

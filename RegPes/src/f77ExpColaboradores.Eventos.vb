@@ -277,7 +277,7 @@ Partial Friend Class f77ExpColaboradores
 		End If
 
 		' The pointer is restored even when the picklist was cancelled.
-		MousePointer = 0
+		MousePointer = VBRUN.MousePointerConstants.vbDefault
 
 	End Sub
 

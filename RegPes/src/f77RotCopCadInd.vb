@@ -640,13 +640,13 @@ L0:
 		End If
 		
 		' Resets the hourglass from cmdPL1_Click whether or not an item was chosen.
-		MousePointer = 0
+		MousePointer = VBRUN.MousePointerConstants.vbDefault
 	End Sub
 	
 	Private Sub PL1_TrapError(ByVal Tipo As Short, ByVal CodErro As Integer, ByVal Descricao As String, ByVal OndeOcorreu As String) Handles PL1.TrapError
 		
 		CR77Lib.oErr.CR_TrataErros(CodErro, Descricao, 16, "Picklist")
-		MousePointer = 0
+		MousePointer = VBRUN.MousePointerConstants.vbDefault
 	End Sub
 	
 	''' <summary>

@@ -101,7 +101,7 @@ Friend Class fFeriasPeriodoGozoEdita
         'RH_TATividades/RH_TACCustos/RH_TALotacao serao, contudo, feita aqui.
 
 CRTBAR1_Click_Error_Handler:
-580:    Me.MousePointer = 0
+580:    Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
 590:    Exit Sub
 
 ' Any runtime error is shown and execution resumes at the handler label, so the dialog stays open.

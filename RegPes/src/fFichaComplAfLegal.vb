@@ -126,8 +126,8 @@ TrataFim:
 			
 TrataErro: 
 		Resposta = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, vbCritical, "Exibiçao da Tela", False)
-		' 5 is vbIgnore: skip the failing line and carry on. Any other answer stops loading.
-		If Resposta = 5 Then
+		' Ignore skips the failing line and carries on. Any other answer stops loading.
+		If Resposta = vbIgnore Then
 			Resume Next
 		End If
 		Resume TrataFim

@@ -83,8 +83,8 @@ TrataErro:
 
     Private Sub Form_Unload(ByRef Cancel As Short) Handles MyBase.Unload
         On Error Resume Next
-        Me.MousePointer = 11
-        Me.MousePointer = 0
+        Me.MousePointer = VBRUN.MousePointerConstants.vbHourglass
+        Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
     End Sub
 
 
@@ -96,7 +96,7 @@ TrataErro:
         Dim linha, iRet As Short
         Dim SQL As String = ""
 
-        Me.MousePointer = 11
+        Me.MousePointer = VBRUN.MousePointerConstants.vbHourglass
 
         With grCot
             ' Shrinking to one row discards the previous rows and their text, so a reload starts
@@ -213,7 +213,7 @@ TrataErro:
 Saida:
         If Not rs Is Nothing AndAlso rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
         rs = Nothing
-        Me.MousePointer = 0
+        Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
         Exit Sub
 ' A return of 5 from the error dialog resumes at the statement after the failing one; any other
 ' return ends the load.

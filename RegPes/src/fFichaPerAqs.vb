@@ -15,13 +15,13 @@ Partial Friend Class fFichaPerAqs
             A_FCHREG.P_frgData = grCot.Text
             grCot.Col = 1
             A_FCHREG.P_frgData1 = grCot.Text
-            MousePointer = 11
+            MousePointer = VBRUN.MousePointerConstants.vbHourglass
             ' Modal, so the code below runs only after the vacation window closes. The start and
             ' end dates must be stored on A_FCHREG before this call.
             fFichaPerGozo.Show(1)
             VB6Methods.DoEvents6()
             Refresh()
-            MousePointer = 0
+            MousePointer = VBRUN.MousePointerConstants.vbDefault
         End If
     End Sub
 
@@ -90,8 +90,8 @@ TrataErro:
 
     Private Sub Form_Unload(ByRef Cancel As Short) Handles MyBase.Unload
         On Error Resume Next
-        MousePointer = 11
-        MousePointer = 0
+        MousePointer = VBRUN.MousePointerConstants.vbHourglass
+        MousePointer = VBRUN.MousePointerConstants.vbDefault
     End Sub
 
     Private Sub grCot_Click() Handles grCot.Click
@@ -112,7 +112,7 @@ TrataErro:
         Dim RdoGrd As ADODB.Recordset
         Dim lErr As Short
         On Error GoTo Trata_Erro
-        MousePointer = 11
+        MousePointer = VBRUN.MousePointerConstants.vbHourglass
         With grCot
             ' Dropping to the header row first clears the periods of a previous load before the
             ' grid is padded again.
@@ -159,7 +159,7 @@ TrataSaida:
         If Not RdoGrd Is Nothing Then RdoGrd.Close()
         RdoGrd = Nothing
 
-        MousePointer = 0
+        MousePointer = VBRUN.MousePointerConstants.vbDefault
         Exit Sub
 
 Trata_Erro:

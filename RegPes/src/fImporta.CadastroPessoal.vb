@@ -853,7 +853,7 @@ TrataErro:
 
         If TrataErro = 5 Then Resume Next
         VBLibrary.VB6Methods.MsgBox6(sWhere, MsgBoxStyle.OkOnly, Nothing)
-        VisualBasic6_Support.Screen6.MousePointer = 0
+        VisualBasic6_Support.Screen6.MousePointer = VBRUN.MousePointerConstants.vbDefault
         ' Every return other than 5 goes through TrataFim.
         Resume TrataFim
 

@@ -6,7 +6,7 @@ Partial Friend Class fMovimento
     Private Sub cmdPList_Click(ByRef Index As Short)
         Dim sSqlTemp As String = ""
         Dim lCodEmpresaPickList As String = ""
-        Me.MousePointer = 11
+        Me.MousePointer = VBRUN.MousePointerConstants.vbHourglass
 
         With PL1
             .DBClasse = CR77LibLogin.HSIS.BDClasse
@@ -282,7 +282,7 @@ Partial Friend Class fMovimento
             CRTBAR1.CR_SetBotao(CRToolBar80.crEnumTBBotoes.CR_TBinclui, CRToolBar80.crEnumTBBotaoStatus.CR_TBenabled)
             CRTBAR1.CR_SetBotao(CRToolBar80.crEnumTBBotoes.CR_TBimprime, CRToolBar80.crEnumTBBotaoStatus.CR_TBenabled)
         Else
-            Me.MousePointer = 11
+            Me.MousePointer = VBRUN.MousePointerConstants.vbHourglass
             ' -1 marks that no employee is selected. The fields are cleared before the selector
             ' restarts.
             P_movCodPessoa = -1
@@ -316,7 +316,7 @@ Partial Friend Class fMovimento
             MATRIC.Candidato = 0
 
             Call CRLibMatric.CR_fStartMATRIC(CRMATR1)
-            Me.MousePointer = 0
+            Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
         End If
 
     End Sub
@@ -381,7 +381,7 @@ Partial Friend Class fMovimento
 
         End Select
 Exit_CRTBAR1_Clicado:
-        Me.MousePointer = 0
+        Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
         Exit Sub
 Err_CRTBAR1_Clicado:
         Resp = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Operação", 0)
@@ -487,8 +487,8 @@ Err_CRTBAR1_Clicado:
     Private Sub Form_Unload(ByRef Cancel As Short) Handles Me.Unload
         'Inibe o Tratamento de erro
         On Error Resume Next
-        Me.MousePointer = 11
-        Me.MousePointer = 0
+        Me.MousePointer = VBRUN.MousePointerConstants.vbHourglass
+        Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
     End Sub
 
     Private Sub grSupervisor_Click() Handles grSupervisor.Click
