@@ -240,7 +240,7 @@ Partial Friend Class fMovimento
     Private Sub CRMATR1_Resposta(ByVal Status As Boolean) Handles CRMATR1.Resposta
         VB6Methods.DoEvents6()
         Dim iCont As Short
-        Dim oBooleanTemp As Short
+        Dim iParamESocial As Short
         Dim DBProperty As Boolean
         If Status = True Then
             P_movCodPessoa = CRMATR1.CR_oCodPessoa
@@ -264,12 +264,11 @@ Partial Friend Class fMovimento
             End If
             'verificação do parâmetro do eSocial
             DBProperty = CR77Lib.oModObj.CR_f77ExisteColunaTabela("PESSOA_FIS_FUNC", "pffESMatrESocial")
-            ' The global parameter is read only when the column exists; otherwise the flag stays
-            ' False.
+            ' The global parameter is read only when the column exists; otherwise it stays 0.
             If DBProperty = True Then
-                oBooleanTemp = CR77Lib.oModObj.CR_fGetParamGlobalESocial(1)
+                iParamESocial = CR77Lib.oModObj.CR_fGetParamGlobalESocial(1)
             End If
-            If DBProperty = True And Val(CShort(oBooleanTemp)) = 4 Then
+            If DBProperty = True And Val(iParamESocial) = 4 Then
                 'Implantação da controle da Matr registro no eSocial
                 idESMatrESocial4 = True
                 ' Only link type 1 keeps the eSocial registration control active.
