@@ -750,7 +750,6 @@ Err_grCot_DblClick:
         End With
 
         ' O grid estava sendo mostrado desabilitado, não sei porque
-        ' Chamado 28794
         grCot.Enabled = True
 
         'Obtém o Total de Registros Retornados

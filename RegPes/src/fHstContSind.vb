@@ -192,7 +192,6 @@ Trata_Erro:
 		grCot.Col = 2
 		grCot.Text = "Sindicato"
 		
-		' Modificado em 09/06/2008 - Chamado #14267 e #14328
 		'Modificado em 08/03/2012
 		If oModObj.CR_f77ExisteColunaTabela("PESSOA_FIS_FUNC", "pffESMatrESocial") Then
 			idESMatrESocial4 = True

@@ -301,7 +301,7 @@ Partial Friend Class fMovimento
 11130:              Exit Sub
 11135:          End If
 
-                'OS 51308 eSocial cadastro de funcionario
+                'eSocial cadastro de funcionario
                 lESMatrESocial = 0
                 ' These hold the new eSocial matricula for the destination company. They stay 0
                 ' and "" unless mode 4 applies and the company changes.
