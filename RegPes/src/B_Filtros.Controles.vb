@@ -79,8 +79,7 @@ Partial Module B_Filtros
 				
 				pFrm.chkHabilitado.Load(nIndice)
 				pFrm.chkHabilitado(nIndice).Container = pFrm.fraDados(nIndice)
-				' CShort(True) is -1, which is nonzero, so it reads as visible.
-				pFrm.chkHabilitado(nIndice).Visible = CShort(pFiltros(i).Habilitado)
+				pFrm.chkHabilitado(nIndice).Visible = pFiltros(i).Habilitado
 				pFrm.chkHabilitado(nIndice).Top = pFrm.fraDados(nIndice).height - (pFrm.chkHabilitado(nIndice).height + 120)
 				pFrm.chkHabilitado(nIndice).Left = 120
 				pFrm.chkHabilitado(nIndice).Caption = ""
@@ -161,7 +160,7 @@ Partial Module B_Filtros
 						rIdxRubri = i
 						
 						pFrm.fraGrupoRubrica.Container = pFrm.fraDados(nIndice)
-						pFrm.fraGrupoRubrica.Visible = CShort(pFiltros(i).Grupo)
+						pFrm.fraGrupoRubrica.Visible = pFiltros(i).Grupo
 						pFrm.fraGrupoRubrica.BorderStyle = 0
 						pFrm.fraGrupoRubrica.Top = 90
 						pFrm.fraGrupoRubrica.Left = 2960
