@@ -11,14 +11,14 @@ Partial Module B_Filtros
         Dim NumElementos As Short
         k = 0
         NumElementos = pFrm.msfFolha.Rows - 1
-        ReDim vFolha(CShort(k))
+        ReDim vFolha(k)
         ' Row 0 holds the headers laid out by sMontaGridFolha, so data starts at row 1.
         For i = 1 To NumElementos
             pFrm.msfFolha.Row = i
             pFrm.msfFolha.Col = 6
             If pFrm.msfFolha.CellPicture = pFrm.picOk.Picture Then
                 k = k + 1
-                ReDim Preserve vFolha(CShort(k))
+                ReDim Preserve vFolha(k)
                 pFrm.msfFolha.Col = 0
                 vFolha(k).CodEmpresa = pFrm.msfFolha.Text
                 pFrm.msfFolha.Col = 1

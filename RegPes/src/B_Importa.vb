@@ -1553,7 +1553,7 @@ L0:
             ' Takes the rest of the word together with its closing space. In "ANA MARIA " with i =
             ' 1 and k = 4 this adds "A" then "na ", and i becomes 5 for "Maria ". Only spaces
             ' start a new word, so "ANA-MARIA" gives "Ana-maria".
-            aux = aux & LCase(Mid(CStr(Conteudo), CShort(i) + 1, CShort(k) - (i)))
+            aux = aux & LCase(Mid(CStr(Conteudo), i + 1, k - (i)))
 
             ' Double spaces are kept: when k equals i, the space itself is appended and i moves
             ' past it.

@@ -37,7 +37,7 @@ Partial Class MDIRegPes
         sRet = App6.PrevInstance
         ' Failures from here on jump to L11, which unloads without showing an error message; only
         ' runtime errors pass through L10.
-        If CR_f77Inicializa(sRet, VB.Command(), CShort(CR77LibLogin.HSIS.NroModulo)) = False Then GoTo L11
+        If CR_f77Inicializa(sRet, VB.Command(), CR77LibLogin.HSIS.NroModulo) = False Then GoTo L11
         sRet = CR_f77VerificaAtualizacao()
         ' Only 0 or 1 from the update check lets loading continue; a negative value or anything
         ' above 1 aborts.
@@ -558,7 +558,7 @@ L11:
         Me.picSelEmp.Visible = False
         ' The Tag of each custom menu item is passed as the key of the customisation to run for
         ' this module.
-        CR_s77ExecutaCustomizacao(CR77LibLogin.HSIS.NroModulo, mnuCustomOpc(CShort(Index)).Tag)
+        CR_s77ExecutaCustomizacao(CR77LibLogin.HSIS.NroModulo, mnuCustomOpc(Index).Tag)
 
     End Sub
 End Class

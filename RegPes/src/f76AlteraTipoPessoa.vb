@@ -72,7 +72,7 @@ Friend Class f76AlteraTipoPessoa
 		PL1.Campo3 = "tflDenominRotina"
 		
 		' Single quotes are doubled so that the company code stays one SQL string literal.
-		PL1.Sql = "TIPOFOLHA WHERE tflCodEmpresa='" & Replace(CStr(P_EmpTpFolha), "'", "''") & "'"
+		PL1.Sql = "TIPOFOLHA WHERE tflCodEmpresa='" & Replace(P_EmpTpFolha, "'", "''") & "'"
 		PL1.SqlOrdCod = "ORDER BY tflCodFolha ASC"
 		PL1.SqlOrdAlfa = "ORDER BY tflDenominRotina ASC"
 		
