@@ -281,7 +281,7 @@ Partial Friend Class f76HistoricoLotacao
 
                 If Not (CR_f76ChecaUsrPriv(lsUsrPrivInd, crPrvExclusao, 0)) Then Exit Sub
 
-                If oErr.CR_Msg(12, 292, "Exclusão") = 6 Then
+                If oErr.CR_Msg(12, 292, "Exclusão") = MsgBoxResult.Yes Then
 
                     Me.MousePointer = vbDefault
 

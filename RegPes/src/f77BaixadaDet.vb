@@ -591,9 +591,8 @@ TrataErro:
     Private Function fExcluiBaixadaDet(ByRef CodPes As Integer) As Boolean
         fExcluiBaixadaDet = False
 
-        ' 6 is the Yes answer of the standard message box, so nothing is deleted unless the user
-        ' confirms.
-        If oErr.CR_Msg(12, 292, "Exclusão") = 6 Then
+        ' Nothing is deleted unless the user confirms.
+        If oErr.CR_Msg(12, 292, "Exclusão") = MsgBoxResult.Yes Then
             On Error GoTo TrataErr
             Me.MousePointer = VBRUN.MousePointerConstants.vbHourglass
             With oBaixadaDet
