@@ -373,7 +373,7 @@ Partial Friend Class f76HistoricoLotacao
                     .NroRegistro = txNroRegistro.Text
                     ' The value is taken through GetTextBoxValue rather than Text, so the mask
                     ' characters are not stored.
-                    .Reserva = CType(CRBiblioteca.GetTextBoxValue(txeCampo), String)
+                    .Reserva = CRBiblioteca.GetTextBoxValue(txeCampo)
 
                     .NroDocumento = txNumeroDocumento.Text
                     .TipoDocumento = txTipoDocumento.Text

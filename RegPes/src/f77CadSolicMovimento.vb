@@ -374,7 +374,7 @@ Inherits VBLibrary.VB6Form
                 Else
                     grGrid.Col = 4 '   cod do requisitante
                     oSolic.CodSolicitante = lCodPessoaRequisitante
-                    oSolic.NroSolicitacao = CStr(txCodSolicitacao.Text)
+                    oSolic.NroSolicitacao = txCodSolicitacao.Text
                     Call oCadSolic.Exclui(oSolic)
                     Call CR77Lib.oAudit.CR_Registra("Cad. Solicitação de Rescisão/Exclui/Código: " & txCodSolicitacao.Text & " - Usuário: " & HSIS.UsrNome)
                     Call Me.CRTBAR1.CR_ClicaBotao(CR77LibBarra.crEnumTBBotoes.CR77_Cancela)
