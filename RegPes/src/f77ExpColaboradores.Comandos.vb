@@ -31,7 +31,7 @@ Partial Friend Class f77ExpColaboradores
         Dim CodLot As String = ""
         Dim TipoPessoa As String = ""
 
-        Dim qUltCont As System.DateTime
+        Dim dDataRec As System.DateTime
 
         With oProgresso
             .CR_iAtivaGlobal = False
@@ -208,9 +208,9 @@ Partial Friend Class f77ExpColaboradores
                             If IsDBNull(tRs.Fields("pffDtRescisao").Value) OrElse Not IsDate(tRs.Fields("pffDtRescisao").Value) Then GoTo PROXIMO_REG
                             ' While the range applies, rows with a null or non-date termination
                             ' are skipped. Both limits are inclusive.
-                            qUltCont = tRs.Fields("pffDtRescisao").Value
-                            If qUltCont < CDate(mskDataIni.Item(1).FormattedText) Then GoTo PROXIMO_REG
-                            If qUltCont > CDate(mskDataFim.Item(1).FormattedText) Then GoTo PROXIMO_REG
+                            dDataRec = tRs.Fields("pffDtRescisao").Value
+                            If dDataRec < CDate(mskDataIni.Item(1).FormattedText) Then GoTo PROXIMO_REG
+                            If dDataRec > CDate(mskDataFim.Item(1).FormattedText) Then GoTo PROXIMO_REG
                         End If
                     End If
                 End If
