@@ -21,7 +21,7 @@ Partial Class f76TransfColab
         Dim sCodAgrupMatr As String
 
         Dim hStackDados As New Stack(Of Integer)
-        Dim nCodPessoa As Short
+        Dim Arq As Short
         Dim nRetOp As Short
 
         Dim bTemHistContinuo As Boolean
@@ -286,8 +286,8 @@ Partial Class f76TransfColab
                             oAudit.CR_Registra("Colaborador transferido com exames vencidos/ausentes - " & P_movNomePessoa)
                         End If
                     End If
-                    If ProcessaTransferencia(o77TpPes, sCodAgrupMatr, lMatric, nRetOp, nCodPessoa, bTemHistContinuo) = 1 Then
-                        ProgRescSaida(nCodPessoa, ArqMsg, bTemHistContinuo)
+                    If ProcessaTransferencia(o77TpPes, sCodAgrupMatr, lMatric, nRetOp, Arq, bTemHistContinuo) = 1 Then
+                        ProgRescSaida(Arq, ArqMsg, bTemHistContinuo)
                     End If
                 End If
 ' Unchecked entries also reach this point, so lNumTotal counts every entry, not just the selected
@@ -331,8 +331,8 @@ TrataErro:
                 HSIS.BDConexao.RollbackTrans()
             End If
         End If
-        ' This also runs on the error path, with the last nCodPessoa and the open log handle.
-        ProgRescSaida(nCodPessoa, ArqMsg, bTemHistContinuo)
+        ' This also runs on the error path, with Arq and the open log handle.
+        ProgRescSaida(Arq, ArqMsg, bTemHistContinuo)
 
     End Sub
 
