@@ -14,10 +14,10 @@ Partial Class f76HistoricoDisciplinar
         End Try
     End Sub
 
-    'Required by the VBfied Form Designer
+    'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
-    'NOTE: The following procedure is required by the Rotina de Upgrade de Aplicativas
+    'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the form.
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
