@@ -153,7 +153,7 @@ trata:
     Call setaHelpContextID(Me)
     Me.Icon = fMDI.Icon
 
-    CRTBAR1.CR_MostraTitulo(CBool(HSIS.MostraTituloTBar))
+    CRTBAR1.CR_MostraTitulo(HSIS.MostraTituloTBar)
     CRTBAR1.CR_SetBarra("1222201")
     lsUsrPrivInd = A_ADM.A_Priv.CadDirSind
 

@@ -113,7 +113,7 @@ TrataErro:
     Private Sub Form_Load() Handles MyBase.Load
         CR77Lib.setaHelpContextID(Me)
 
-        Call CR77LibView.CR_s76CenterForm(CType(Me, VB6Form))
+        Call CR77LibView.CR_s76CenterForm(Me)
         Icon = FMDI.Icon
         'Preenchimento dos campos afetos ao ESocial
         lblFGTS.Caption = ""

@@ -198,7 +198,7 @@ Private Sub Form_Load() Handles MyBase.Load
 
 Call CR77Lib.setaHelpContextID(Me)
 
-Me.Icon = CType(CR77LibView.FMDI, VB6Form).Icon
+Me.Icon = CR77LibView.FMDI.Icon
 
 CRTBAR1.CR_MostraTitulo(CR77LibLogin.HSIS.MostraTituloTBar)
 CRTBAR1.CR_SetBarra("1222200")

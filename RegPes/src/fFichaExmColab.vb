@@ -74,7 +74,7 @@ cadastro_BarraFerramenta_ButtonClick:
         sql = sql & " FROM EXAME_MEDICO_PESSOA , EXAME_MEDICO "
         sql = sql & " WHERE expCodPessoa = " & CStr(A_FCHREG.P_frgCodPessoa)
         ' Single quotes in the company code are doubled so it stays inside the string literal.
-        sql = sql & " AND exmCodEmpresa = '" & Replace(CStr(CR77Lib.P_EmpExMed), "'", "''") & "'"
+        sql = sql & " AND exmCodEmpresa = '" & Replace(CR77Lib.P_EmpExMed, "'", "''") & "'"
         sql = sql & " AND expCodExameMedico=exmCodExameMedico"
         sql = sql & " ORDER BY expDataExame DESC, expCodExameMedico  ASC"
         rlocal = CR77LibLogin.HSIS.BDConexao.Execute(sql, , 0)
