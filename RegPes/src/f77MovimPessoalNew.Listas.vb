@@ -40,7 +40,6 @@ Partial Friend Class f77MovimPessoalNew
                     ' A restricted user gets a single entry, their own company, already selected.
                     ' The filters below that read list 0 then resolve to that company.
                     lstDados.Item(pIndex).AddItem(HSIS.CodEmpresa & " - " & oModObj.CR_fBuscaEmpNome((HSIS.CodEmpresa)))
-                    Dim iScratch As Short = CShort(lstDados.Item(pIndex).NewIndex)
                     lstDados.Item(pIndex).Selected(0) = True
                 End If
 
