@@ -151,9 +151,9 @@ cmdCampOpcionais_Click_Resume:
         Exit Sub
 cmdCampOpcionais_Click_Trap:
         iRes = oErr.CR_TrataErros(Err.Number, ErrorToString, vbCritical + vbOKOnly, "Sub: cmdCmpUsu_Click")
-        ' When the handler returns 5, execution resumes at the next statement. Any other answer
+        ' When the handler returns Ignore, execution resumes at the next statement. Any other answer
         ' leaves the sub.
-        If iRes = 5 Then Resume Next
+        If iRes = vbIgnore Then Resume Next
         Resume cmdCampOpcionais_Click_Resume
     End Sub
 

@@ -1127,9 +1127,9 @@ L11:    If Not rst Is Nothing Then
 ' Cancel in the save dialog therefore ends the routine quietly, without running any report.
 L12:    If Err.Number = 32755 Then Resume L11
         iCont1 = CR77Lib.oErr.CR_TrataErros(Err.Number, ErrorToString, 0, "Impressão")
-        ' A handler result of 5 resumes at the statement after the failing one. Any other result
+        ' A handler result of Ignore resumes at the statement after the failing one. Any other result
         ' ends the routine through L11.
-        If iCont1 = 5 Then
+        If iCont1 = vbIgnore Then
             Resume Next
         End If
         Resume L11

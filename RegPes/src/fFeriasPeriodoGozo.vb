@@ -146,8 +146,8 @@ Case "EXCLUI"
     CRTBAR1.CR_SetBotao(CRToolBar80.crEnumTBBotoes.tbInclui, CRToolBar80.crEnumTBBotaoStatus.tbBtnHabilitado)
     CRTBAR1.CR_SetBotao(CRToolBar80.crEnumTBBotoes.tbEdita, CRToolBar80.crEnumTBBotaoStatus.tbBtnDesabilitado)
 
-    ' Only answer 6 from the prompt deletes.
-    If CR77Lib.oErr.CR_Msg(12, 292, "Exclusão") = 6 Then
+    ' Only a Yes answer to the prompt deletes.
+    If CR77Lib.oErr.CR_Msg(12, 292, "Exclusão") = vbYes Then
         Me.MousePointer = VBRUN.MousePointerConstants.vbHourglass
         grCot.Col = 0
         A_ADM.P_hfaNroPeriodoGozo = grCot.Text
