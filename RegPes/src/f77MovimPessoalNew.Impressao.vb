@@ -795,7 +795,7 @@ Partial Friend Class f77MovimPessoalNew
         End If
 
         If optRel(7).Value Then
-            'FDS-4228 [OK] Erro ao exibir o relatório de movimentação pois a formula ultrapassou o limite
+            'Erro ao exibir o relatório de movimentação pois a formula ultrapassou o limite
             'de caracteres aceito pelo Crystal
             'Forçar relatório por empresa, qdo. não foi selecionada nenhuma opção
             'Programador não poderá forçar filtro

@@ -167,7 +167,6 @@ TrataErro:
             txCodESocial.Text = A_ADM.P_tafCodESocial
             lblCodESocial.Caption = CR77Lib.oModObj.CR_fGetDescrCarac("MOTAFAES", txCodESocial.Text)
             chkContemplaCAT.Value = CType(A_ADM.P_tafContemplaCAT, VBRUN.CheckBoxConstants)
-            'P_47.02489 - 30/07/2021
             chkSuspContrFerias.Value = CType(A_ADM.P_tafSuspContrFerias, VBRUN.CheckBoxConstants)
         Else
             Caption = "Inclui Tipos de Afastamento"
@@ -186,7 +185,6 @@ TrataErro:
             txCodESocial.Text = ""
             chkIntegraESocial.Value = VBRUN.CheckBoxConstants.vbUnchecked
             chkContemplaCAT.Value = VBRUN.CheckBoxConstants.vbUnchecked
-            'P_47.02489 - 30/07/2021
             chkSuspContrFerias.Value = VBRUN.CheckBoxConstants.vbUnchecked
         End If
         ' A fresh load starts as cancelled, so closing the window saves nothing.
