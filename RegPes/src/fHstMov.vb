@@ -84,13 +84,13 @@ Partial Friend Class fHstMov
     ''' <summary>
     ''' Each key checks its own privilege against lsUsrPrivInd: write for INCLUI and EDITA, delete
     ''' for EXCLUI, reports for IMPRIME. Any runtime error, including a failed conversion of grid
-    ''' text, goes to HELVAR_Err, which reports it and restores the pointer.
+    ''' text, goes to Err_CRTBAR1_Clicado, which reports it and restores the pointer.
     ''' </summary>
     Private Sub CRTBAR1_Clicado(ByVal Button As VB6Button) Handles CRTBAR1.Clicado
         Dim iRet As Short
         ' * Todas as verificações de previlégios: são feitas pela rotina
         ' * chamada da opção de menu.
-        On Error GoTo HELVAR_Err
+        On Error GoTo Err_CRTBAR1_Clicado
 
         Select Case Button.Key
             Case "SAI"
@@ -177,7 +177,7 @@ Partial Friend Class fHstMov
                 P_hmvCodEmpresa = grCot.Text
                 grCot.Col = 8
                 ' CShort and CInt raise an error on blank or non-numeric text. That sends control
-                ' to HELVAR_Err before the dialog opens.
+                ' to Err_CRTBAR1_Clicado before the dialog opens.
                 P_hmvNroFilial = CShort(grCot.Text)
                 grCot.Col = 9
                 P_hmvMatricula = CInt(grCot.Text)
@@ -283,13 +283,13 @@ Partial Friend Class fHstMov
                 Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
         End Select
 ' The normal end and the error path both restore the default pointer.
-HELVAR_Exit:
+Exit_CRTBAR1_Clicado:
         Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
         Exit Sub
 
-HELVAR_Err:
+Err_CRTBAR1_Clicado:
         iRet = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Operação", 0)
-        Resume HELVAR_Exit
+        Resume Exit_CRTBAR1_Clicado
     End Sub
 
     ''' <summary>
