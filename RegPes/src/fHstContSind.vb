@@ -215,7 +215,7 @@ Trata_Erro:
 		' before printing.
 		If VB6Methods.IsNumeric6(Trim(I_sArgRet)) And Trim(I_sArgRet) <> "0" Then
 			wgCodGrupo = Val(I_sArgRet)
-			txDenomGrupo.Text = CR77Lib.oModObj.CR_fGetNomeGrupo(CR77Lib.P_EmpRubrica, CShort(wgCodGrupo))
+			txDenomGrupo.Text = CR77Lib.oModObj.CR_fGetNomeGrupo(CR77Lib.P_EmpRubrica, wgCodGrupo)
 			txCodGrupo.Text = CStr(wgCodGrupo)
 		End If
 		' The form cannot work without the employee selector, so it closes if that fails to start.

@@ -312,10 +312,10 @@ Partial Friend Class fMovimento
                         If vrCodEmpresa <> CR77LibLogin.HSIS.CodEmpresa Then
 
                             ' The next number comes from the destination company's sequence. It is
-                            ' taken before BeginTrans, and the error handler is already active. A
-                            ' failed conversion therefore reaches VerErro with iTransacao still 0,
+                            ' taken before BeginTrans, and the error handler is already active. An
+                            ' error in the call therefore reaches VerErro with iTransacao still 0,
                             ' when nothing has been written yet.
-                            lESMatrESocial = CType(CR77Lib.oModObj.CR_fGetProxMatrESocial(vrCodEmpresa), Integer)
+                            lESMatrESocial = CR77Lib.oModObj.CR_fGetProxMatrESocial(vrCodEmpresa)
                             ' The user is shown the number assigned before the save proceeds.
                             VBLibrary.VB6Methods.MsgBox6("Nova matrícula para o eSocial foi gerada! Matr. eSocial: " & lESMatrESocial, MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical, "")
 

@@ -522,9 +522,9 @@ Trata_Erro:
         If IsDBNull(mDset.Fields("Valor").Value) Then
             mValor = 0.0#
         Else
-            ' Valor is passed through CR_fFormataValor before conversion, instead of using the raw
+            ' Valor is passed through CR_fFormataValor, instead of using the raw
             ' field value directly.
-            mValor = CDbl(oLib.CR_fFormataValor(mDset.Fields("Valor").Value))
+            mValor = oLib.CR_fFormataValor(mDset.Fields("Valor").Value)
         End If
         If IsDBNull(mDset.Fields("Intervalo").Value) Then
             mIntervalo = 0
