@@ -237,7 +237,7 @@ Partial Friend Class f77HistoricoConvTrabInterm
 
     Private Sub Form_Load() Handles MyBase.Load
         CR77Lib.setaHelpContextID(Me)
-        Me.Icon = CType(CR77LibView.FMDI, VB6Form).Icon
+        Me.Icon = CR77LibView.FMDI.Icon
 
         lsUsrPrivInd = A_ADM.A_Priv.HistCTraInt
         CRTBAR1.CR_SetBarra("2222202")

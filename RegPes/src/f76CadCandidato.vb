@@ -269,7 +269,7 @@ Trata_erro:
 	Private Sub Form_Load() Handles MyBase.Load
 		
 		CR77Lib.setaHelpContextID(Me)
-		Me.Icon = CType(CR77LibView.FMDI, VBLibrary.VB6Form).Icon
+		Me.Icon = CR77LibView.FMDI.Icon
 		Me.Top = 45
 		' Centers the form horizontally over the MDI frame.
 		Me.Left = (CType(CR77LibView.FMDI, VBLibrary.VB6Form).Width - Me.Width) / 2

@@ -117,7 +117,7 @@ TrataErro:
 	Private Sub Form_Load() Handles MyBase.Load
 		CR77Lib.setaHelpContextID(Me)
 		
-		Me.Icon = CType(CR77LibView.FMDI, VBLibrary.VB6Form).Icon
+		Me.Icon = CR77LibView.FMDI.Icon
 		Me.Top = 45
 		Me.Left = 45
 		

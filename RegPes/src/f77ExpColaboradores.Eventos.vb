@@ -14,7 +14,7 @@ Partial Friend Class f77ExpColaboradores
 		sMaq = ""
 		sBase = ""
 
-		Me.Icon = CType(CR77LibView.FMDI, VB6Form).Icon
+		Me.Icon = CR77LibView.FMDI.Icon
 		Me.Top = 100
 		Me.Left = 100
 
