@@ -18,7 +18,6 @@ Partial Friend Class f77ExpColaboradores
 		Me.Top = 100
 		Me.Left = 100
 
-		'Lupa 53633 - 05/04/2013
 		sBase = oModObj.CR_f76GetDBVersao()
 		' The service pack number sits between "SP" and the next ")" in the version text, so
 		' "...SP17)..." gives Mid over "17" and Val returns 17.
