@@ -79,7 +79,7 @@ Friend Class f76EstrutExtCadastro
                 If A_ADM.RH_RetornoOK Then CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crtbrConsultar)
 
             Case Is = "EDITA"
-                If Not CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.crIncluir, 0) Then Exit Sub
+                If Not CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.Edicao, 0) Then Exit Sub
                 A_ADM.P_ModoOperacao = 0
                 cmdVincTpPess.Enabled = False
                 f76EstrutExtCadEdita.Show(1, Nothing)
