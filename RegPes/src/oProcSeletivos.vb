@@ -314,7 +314,8 @@ ErrorHandler:
 
     ''' <summary>
     ''' Deletes the process together with its candidates and selection phases inside one
-    ''' transaction. If any statement fails, all three deletes are rolled back.
+    ''' transaction. If any statement fails, all three deletes are rolled back. Candidates and
+    ''' phases carry no company, so they stay while another company's process has the same code.
     ''' </summary>
     Public Sub Exclui()
         Dim pSQL As String
@@ -331,11 +332,13 @@ ErrorHandler:
 
         pSQL = "DELETE FROM RES_PROC_CANDIDATO"
         pSQL = pSQL & " WHERE cnpCodProcesso='" & Replace(mpslCodProcSeletivo, "'", "''") & "'"
+        pSQL = pSQL & " AND NOT EXISTS (SELECT 1 FROM RES_PROC_SELETIVO WHERE pslCodProcSeletivo = cnpCodProcesso)"
 
         mvarCn.Execute(pSQL)
 
         pSQL = "DELETE FROM RES_FASES_SELECAO"
         pSQL = pSQL & " WHERE fasCodProcSeletivo='" & Replace(mpslCodProcSeletivo, "'", "''") & "'"
+        pSQL = pSQL & " AND NOT EXISTS (SELECT 1 FROM RES_PROC_SELETIVO WHERE pslCodProcSeletivo = fasCodProcSeletivo)"
 
         mvarCn.Execute(pSQL)
 
