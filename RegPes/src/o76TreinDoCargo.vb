@@ -295,11 +295,19 @@ Trata_Erro:
         On Error GoTo Trata_Erro
 
         Dim Sql As String
-        Sql = ""
+        ' Counts the courses of the position that MontaSet lists with TotalSet.
+        Sql = "SELECT COUNT(*) FROM TRN_CARGO_CURSO, TRN_CURSO WHERE tccCodEmpresa = ? AND tccCodCargo = ? AND tccCodCurso=crsCodCurso AND tccCodEmpCurso=crsCodEmpresa"
 
-        mvarDset = mvarCn.Execute(Sql, , 0)
+        Dim oCmd As New ADODB.Command
+        oCmd.ActiveConnection = mvarCn
+        oCmd.CommandText = Sql
+        oCmd.Parameters.Append(oCmd.CreateParameter("tccCodEmpresa", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, 255, mtccCodEmpresa))
+        oCmd.Parameters.Append(oCmd.CreateParameter("tccCodCargo", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, 255, mtccCodCargo))
+        ldset = oCmd.Execute()
         If ldset.EOF Then
             CalcNroRegs = 0
+        Else
+            CalcNroRegs = ldset.Fields(0).Value
         End If
 
 Trata_Fim:
