@@ -751,7 +751,7 @@ Module A_ADM
             .CustomID = HSIS.CustomID
             'Verificações de acesso ao sistema
             .BuscaRecurso(CRSegMgr80.crEnumModoBusca.crCarregaItem) 'Procura com like 
-            ' Retorno = 2 is the only path that returns False. The I_ flags set just above stay
+            ' Retorno = 2 returns False, as a runtime error does (L261). The I_ flags set just above stay
             ' True and no menu is changed.
             If .Retorno = 2 Then
                 A_fVerificaAcesso = False
@@ -1510,10 +1510,10 @@ L260:
         VBLibrary.VB6ArrayMethods.Erase6(A_Rec)
         Exit Function
 L261:
-        ' Every runtime error in this function lands here and resumes at the statement after the
-        ' one that failed. A missing toolbar key or menu control skips only that one assignment,
-        ' the loop goes on, and the function still returns True.
-        Resume Next
+        ' Every runtime error in this function lands here. The access is then refused: the
+        ' function returns False through L260, as when the lookup fails.
+        A_fVerificaAcesso = False
+        Resume L260
     End Function
 
 End Module
