@@ -11,6 +11,7 @@ Partial Friend Class f76TransfColab
         On Error GoTo TrataErro
 
         Dim bExec As Boolean = False
+        Dim bTrans As Boolean = False
         sSql = "SELECT * FROM RGL_HISTORICO_HORARIO"
         Dim rsHHor As ADODB.Recordset = CR77LibLogin.HSIS.BDConexao.Execute(sSql, , 0)
         ' bExec turns True only after this first query on the table succeeds. If that query fails,
@@ -54,8 +55,12 @@ Partial Friend Class f76TransfColab
             sSql = sSql & ")"
             CR77LibLogin.HSIS.BDConexao.Execute(sSql, , ADODB.CommandTypeEnum.adCmdUnspecified)
         Else
-            ' Deleting and then inserting are two separate executes. If the insert fails, the
-            ' handler returns UM and the row for that date has already been deleted.
+            ' Deleting and then inserting run in one transaction when the caller opened none
+            ' (BDClasse 2), so a failed insert gives the deleted row back.
+            If CR77LibLogin.HSIS.BDClasse = 2 Then
+                CR77LibLogin.HSIS.BDConexao.BeginTrans()
+                bTrans = True
+            End If
             sSql = "DELETE FROM RGL_HISTORICO_HORARIO "
             sSql = sSql & " WHERE CodPessoa = " & P_movCodPessoa
             sSql = sSql & " AND DataAlteracao = " & CR77Lib.oLib.CR_FormatData(txeDtMovDestino.FormattedText, CR77LibLogin.HSIS.BDClasse)
@@ -88,6 +93,7 @@ Partial Friend Class f76TransfColab
             End If
             sSql = sSql & ")"
             CR77LibLogin.HSIS.BDConexao.Execute(sSql, , ADODB.CommandTypeEnum.adCmdUnspecified)
+            If bTrans Then CR77LibLogin.HSIS.BDConexao.CommitTrans()
         End If
         fSalvaHistCodHorario = ZEROI
         GoTo FIM
@@ -97,6 +103,7 @@ TrataErro:
             fSalvaHistCodHorario = ZEROI
             Resume FIM
         End If
+        If bTrans Then CR77LibLogin.HSIS.BDConexao.RollbackTrans()
         oErr.CR_TrataErros(ERR.Number, ERR.Description, 0, "Atualização Hist. Cód Horário")
         fSalvaHistCodHorario = UM
         Resume FIM
