@@ -373,7 +373,7 @@ TrataErro:
 
                         Call Report1.CR_RelListAddDefinicaoColuna(2500, 300, CRLib80.CRJustifColuna.crJustColunaCentro, "Integra eSocial", "{tpOcorDisciplinar.ESIntegraESocial}", CRLib80.CRJustifTextoColuna.crJustTextoNenhum, "", 0, False)
 
-                        If Not Report1.CR_RelExecuta() Then Exit Sub
+                        If Not Report1.CR_RelExecuta() Then Exit Do
                     Loop While Report1.bStatusReport2 <> CRLib80.CRStatusReport.crFim
 
                 End If
@@ -415,6 +415,7 @@ TrataErro:
 
 TrataErro:
         CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, CRLib80.CRErro.Alerta)
+        CRTBAR1.Enabled = True
 
     End Sub
 

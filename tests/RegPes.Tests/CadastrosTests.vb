@@ -45,6 +45,22 @@ Public Class CadastrosTests
             End Sub)
     End Sub
 
+    ''' <summary>Tipos de Ocorrências Disciplinares with none registered: IMPRIME's report fails (no data) and the
+    ''' toolbar is on again after it.</summary>
+    <Fact>
+    Public Sub TiposDeOcorrenciasDisciplinares_ImprimeSemTiposReligaABarra()
+        Ambiente.Limpa("DELETE FROM RGL_TIPOOCORR_DISCIPLINAR")
+        Try
+            Ambiente.NaTela(Of f76DisciplinaTpOcorr)(Function(m) m.mnuCadOpc_010,
+                Sub(t)
+                    Ambiente.Aperta(t.CRTBAR1, "IMPRIME")
+                    Assert.True(t.CRTBAR1.Enabled, "Barra desligada")
+                End Sub)
+        Finally
+            Ambiente.Limpa("INSERT INTO RGL_TIPOOCORR_DISCIPLINAR (todCodTipo, todDescricao, todSuspendeAtividade, todESIntegraESocial) VALUES ('01', 'ADVERTENCIA ESCRITA', 0, 0)")
+        End Try
+    End Sub
+
     <Fact>
     Public Sub TiposDeAfastamentos_IncluiComOsCamposDoESocialEExclui()
         Const Onde = "TIPO_AFASTAMENTO WHERE tafTipoAfastamento = '60'"
