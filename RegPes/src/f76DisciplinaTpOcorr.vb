@@ -299,7 +299,8 @@ TrataErro:
                     sCodTipo = ""
                     .Exclui()
                     If .Retorno = RetOK Then
-                        ' On success, the Cancel path hides the editor and reloads the grid.
+                        ' On success, the grid is reloaded and the Cancel path hides the editor.
+                        Call sMostraGrid()
                         CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.tbCancelar)
                     Else
                         CR77Lib.oErr.CR_ExibeErros(10, "", 39, Me.Caption, 1)

@@ -40,6 +40,8 @@ Public Class CadastrosTests
                 Assert.Equal(1, Conta(Onde))
                 Ambiente.Aperta(t.CRTBAR1, "EXCLUI")
                 Assert.Equal(0, Conta(Onde))
+                ' The deleted type is gone from the grid too.
+                Assert.DoesNotContain("90", Enumerable.Range(1, t.grTipo.Rows - 1).Select(Function(l) Trim(t.grTipo.TextMatrix(l, 0))))
                 VBLibrary.VB6Methods.Unload6(t)
                 Assert.Equal(0, r.Pendentes)
             End Sub)
