@@ -110,10 +110,11 @@ Partial Class f77BaixadaColet
                             If .Status = 1 Then
                                 With oBaixada
                                     .CodPessoa = lstColab.ItemData(iAuxiliar)
+                                    .MontaSet()
                                     .DtInicDireito = oBaixadaDet.InicDireito
                                     ' The count is reduced by one for the employee whose detail
-                                    ' record was just removed. The decrement runs before
-                                    ' BuscaChave and Salva(0).
+                                    ' record was just removed. MontaSet has loaded the stored count
+                                    ' first; BuscaChave then lets Salva(0) update it.
                                     .Baixadas -= 1
                                     .TpAtualiza = False
                                     .BuscaChave()

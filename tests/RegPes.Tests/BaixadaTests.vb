@@ -79,6 +79,38 @@ Public Class BaixadaTests
         End Try
     End Sub
 
+    ''' <summary>Baixada Coletiva (Command1 of Baixadas), Cancela Execução of JOSE, his one executed trip (seed): the
+    ''' trip is taken away and his count of trips goes from 1 to 0.</summary>
+    <Fact>
+    Public Sub Coletiva_CancelaAExecucaoDescontaUmaBaixada()
+        Try
+            Ambiente.NaTela(Of f77Baixada)(Function(m) m.mnuCadOpcBxd_000,
+                Sub(t)
+                    t.Command1.PerformClick()
+                    Dim c = Application.OpenForms.OfType(Of f77BaixadaColet)().Single()
+                    Try
+                        c.chkCancela.Value = VBLibrary.VBRUN.CheckBoxConstants.vbChecked
+                        c.OpStatus(1).Value = True
+                        c.cmdExecSelec.PerformClick()
+                        Dim i = Enumerable.Range(0, c.lstColab.ListCount).Single(Function(x) c.lstColab.ItemData(x) = 1)
+                        c.lstColab.Selected(i) = True
+                        Dim r = New Respondedor().Quando(Respondedor.Mensagem("Atenção"), Respondedor.Clica(""))
+                        c.cmdCancela.PerformClick()
+                        Assert.Equal(0, r.Pendentes)
+                    Finally
+                        VBLibrary.VB6Methods.Unload6(c)
+                    End Try
+                    Assert.Equal(0, Conta("BXD_BAIXADA_DET WHERE CodPessoa = 1"))
+                    Assert.Equal(1, Conta("BXD_BAIXADA WHERE CodPessoa = 1 AND Baixadas = 0 AND DATE(DtInicDireito) = '2024-04-01'"))
+                End Sub)
+        Finally
+            Ambiente.Limpa("DELETE FROM BXD_BAIXADA WHERE CodPessoa = 1", "DELETE FROM BXD_BAIXADA_DET WHERE CodPessoa = 1",
+                           "INSERT INTO BXD_BAIXADA (CodPessoa, Baixadas, DiasUteis, DtInicBenef, DtInicDireito, Intervalo, TpBenef, Valor) VALUES (1, 1, 5, '2024-01-02', '2024-04-01', 90, '1', 250)",
+                           "INSERT INTO BXD_BAIXADA_DET (CodPessoa, Compet, InicDireito, DtCadastro, DtViagem, DtRetorno, DtFolga, DtCompensacao, DtDireitoProx, DiasUteis, Status, Valor)" &
+                               " VALUES (1, 202404, '2024-04-01', '2024-03-25', '2024-04-01', '2024-04-08', '2024-04-01', '2024-04-08', '2024-06-30', 5, 1, 250)")
+        End Try
+    End Sub
+
     ''' <summary>Histórico of JOSE: a period typed in and saved lands in BXD_HIST_BAIXADA and shows in the grid;
     ''' picked there, EXCLUI takes it away.</summary>
     <Fact>
