@@ -270,12 +270,12 @@ CRMATR1_Resposta_Error:
                         Call sMostraTela()
 
                         CRTBar1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.TBBotaoAtualizar)
+
+                        ' Only a successful save opens the Programação Individual.
+                        CmdDetalhes_Click()
                     End If
 
                 End With
-                ' This runs after every save that passed the checks above, whether or not Salva
-                ' returned 0.
-                CmdDetalhes_Click()
             Case "CANCELA"
 
                 ' Cancel reloads the stored record rather than restoring the previous field

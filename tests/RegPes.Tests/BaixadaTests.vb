@@ -79,6 +79,32 @@ Public Class BaixadaTests
         End Try
     End Sub
 
+    ''' <summary>Baixadas of JOSE (his row taken away first): INCLUI, and his row put in meanwhile by another session,
+    ''' so SALVA fails and says so; no Programação Individual opens.</summary>
+    <Fact>
+    Public Sub Baixadas_SalvaQueFalhaNaoAbreAProgramacao()
+        Ambiente.Limpa("DELETE FROM BXD_BAIXADA WHERE CodPessoa = 1")
+        Try
+            Ambiente.NaTela(Of f77Baixada)(Function(m) m.mnuCadOpcBxd_000,
+                Sub(t)
+                    t.CRMATR1.CR_SetPessoa(1)
+                    Ambiente.Aperta(t.CRTBAR1, "INCLUI")
+                    t.MskInicBenef.Text = "02/01/2024" : t.TxIntervalo.Text = "90" : t.MskDireito.Text = "01/04/2024"
+                    t.TxCodBenef.Text = "1" : t.TxDiasUteis.Text = "5" : t.TxValor.Text = "100"
+                    Ambiente.Executa("INSERT INTO BXD_BAIXADA (CodPessoa, Baixadas, DiasUteis, DtInicBenef, DtInicDireito, Intervalo, TpBenef, Valor) VALUES (1, 1, 5, '2024-01-02', '2024-04-01', 90, '1', 250)")
+                    Dim r = New Respondedor().Quando(Respondedor.Mensagem("Método: Salva"), Respondedor.Clica(""))
+                    Ambiente.Aperta(t.CRTBAR1, "SALVA")
+                    Assert.Equal(0, r.Pendentes)
+                    Dim abertas = Application.OpenForms.OfType(Of f77BaixadaDet)().ToList()
+                    abertas.ForEach(Sub(d) VBLibrary.VB6Methods.Unload6(d))
+                    Assert.Empty(abertas)
+                End Sub)
+        Finally
+            Ambiente.Limpa("DELETE FROM BXD_BAIXADA WHERE CodPessoa = 1",
+                           "INSERT INTO BXD_BAIXADA (CodPessoa, Baixadas, DiasUteis, DtInicBenef, DtInicDireito, Intervalo, TpBenef, Valor) VALUES (1, 1, 5, '2024-01-02', '2024-04-01', 90, '1', 250)")
+        End Try
+    End Sub
+
     ''' <summary>Baixada Coletiva (Command1 of Baixadas), Cancela Execução of JOSE, his one executed trip (seed): the
     ''' trip is taken away and his count of trips goes from 1 to 0.</summary>
     <Fact>
