@@ -276,7 +276,9 @@ TrataErro:
                     liModoEdicao = 0
                 End With
 
+                lfLoading = True
                 txDenom.Text = ""
+                lfLoading = False
                 If grTipo.Rows = 0 Then
                     txTipo.Visible = 0
                 End If

@@ -24,11 +24,10 @@ Public Class CadastrosTests
         Const Onde = "RGL_TIPOOCORR_DISCIPLINAR WHERE todCodTipo = '90'"
         Ambiente.NaTela(Of f76DisciplinaTpOcorr)(Function(m) m.mnuCadOpc_010,
             Sub(t)
-                ' The delete is refused (No, or Cancel), then confirmed; closing after it asks whether to save (Gravar is
-                ' left on), and No is answered.
+                ' The delete is refused (No, or Cancel), then confirmed; closing after it asks nothing (Cancel's clearing
+                ' leaves Gravar off).
                 Dim nao As Action(Of Form) = Sub(f) f.Controls.OfType(Of Button)().First(Function(b) {"No", "Não", "Cancel", "Cancelar"}.Contains(b.Text.Replace("&", ""))).PerformClick()
-                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Confirmação"), nao).Quando(Respondedor.Mensagem("Confirmação"), Respondedor.Clica("")) _
-                    .Quando(Respondedor.Mensagem("Confirmação"), nao)
+                Dim r = New Respondedor().Quando(Respondedor.Mensagem("Confirmação"), nao).Quando(Respondedor.Mensagem("Confirmação"), Respondedor.Clica(""))
                 Ambiente.Aperta(t.CRTBAR1, "INCLUI")
                 Assert.True(t.txTipo.Enabled, "O código não pode ser digitado")
                 t.txTipo.Text = "90" : t.txDenom.Text = "ATRASO REITERADO"
@@ -42,6 +41,7 @@ Public Class CadastrosTests
                 Assert.Equal(0, Conta(Onde))
                 ' The deleted type is gone from the grid too.
                 Assert.DoesNotContain("90", Enumerable.Range(1, t.grTipo.Rows - 1).Select(Function(l) Trim(t.grTipo.TextMatrix(l, 0))))
+                Assert.False(t.CRTBAR1.CR_BotaoAtivo(CRToolBar80.crEnumTBBotoes.tbGravar), "Gravar ligado após Cancelar")
                 VBLibrary.VB6Methods.Unload6(t)
                 Assert.Equal(0, r.Pendentes)
             End Sub)
