@@ -119,10 +119,11 @@ Partial Friend Class f77LicPremioHistImp
         For i = 0 To lstLotac.ListCount - 1
             If lstLotac.Selected(i) Then
                 sCodigo = lstLotac.List(i)
-                ' Takes the text before the first hyphen, and the trailing blank is trimmed when
-                ' the formula is built.
+                ' Takes the text before the first hyphen or, with the company prefix shown, the
+                ' 17-character code after it; blanks are trimmed when the formula is built.
                 iPos = InStr(sCodigo, "-")
                 sCodigo = Microsoft.VisualBasic.Left(sCodigo, iPos - 1)
+                If CR77Lib.P_EmpLotac <> "000" Then sCodigo = Mid(lstLotac.List(i), iPos + 2, 17)
                 iQtdLotac = iQtdLotac + 1
                 ReDim Preserve vLotacao(iQtdLotac)
                 vLotacao(iQtdLotac) = sCodigo
@@ -437,8 +438,8 @@ Trata_Erro:
             If CR77Lib.P_EmpLotac <> "000" Then
 
                 ' Pads or cuts the code to 17 characters so descriptions line up. With the company
-                ' prefix the first hyphen follows the company code, and without it the first
-                ' hyphen follows the lotação code; the parsers read the text before that hyphen.
+                ' prefix the first hyphen follows the company code, and the parsers read the
+                ' 17 characters after its "- "; without it they read the text before that hyphen.
                 lstLotac.AddItem(dsetaux.Fields("lotCodEmpresa").Value & " - " & VB.Left(Trim(dsetaux.Fields("lotCodlotacao").Value) & Space(17), 17) & " - " & dsetaux.Fields("lotDenominacao").Value)
             Else
                 lstLotac.AddItem(VB.Left(Trim(dsetaux.Fields("lotCodlotacao").Value) & Space(17), 17) & " - " & dsetaux.Fields("lotDenominacao").Value)
@@ -579,6 +580,7 @@ Trata_Erro:
 
                     ReDim Preserve vLotacao(iCont)
                     vLotacao(iCont) = Trim(Mid(Me.lstLotac.List(i), 1, InStr(Me.lstLotac.List(i), "-") - 1))
+                    If CR77Lib.P_EmpLotac <> "000" Then vLotacao(iCont) = Trim(Mid(Me.lstLotac.List(i), InStr(Me.lstLotac.List(i), "-") + 2, 17))
 
                 End If
             Next i

@@ -178,6 +178,21 @@ Public Class RelatoriosTests
         Assert.Contains("{PESSOA_FIS_FUNC.PFFDTRESCISAO} <= CDate('' & Date(2025,6,30))", r)
     End Sub
 
+    ''' <summary>Licença Prêmio, Imprimir: with the lotação setting per company (the seed's '001') the items read
+    ''' "001 - 02 ... - PRODUCAO"; the lotação ticked, not the company, reaches the formula.</summary>
+    <Fact>
+    Public Sub LicencaPremio_ImprimeALotacaoEscolhida()
+        Dim r = Imprime(Of f77LicPremioHistPerAqs)(Function(m) m.mnuRLegHst_008, "rahslp",
+            Sub(t)
+                Ambiente.Aperta(t.CRTBAR1, "IMPRIME")
+                Dim imp = Application.OpenForms.OfType(Of f77LicPremioHistImp)().Single()
+                Marca(imp.lstLotac, "001 - 02 ")
+                Ambiente.Aperta(imp.CRTBAR1, "IMPRIME")
+                VBLibrary.VB6Methods.Unload6(imp)
+            End Sub)
+        Assert.Contains("{PESSOA_FUNC.pfuCodLotacao} in ['02']", r)
+    End Sub
+
     ''' <summary>Deficiência, Exporta para Arquivo: the report goes to the file picked in Salva como.</summary>
     <Fact>
     Public Sub MovimentacaoDePessoal_ExportaADeficienciaParaOArquivoEscolhido()
