@@ -748,10 +748,9 @@ Partial Module B_Filtros
 Fim: 
 		Exit Function
 Erro: 
-		vlIdxDad = CR77Lib.oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "fMontaFiltroCrystal")
 		' A result of 5 resumes at the statement after the failing one, so the fragment can come
 		' back without the clause that failed. Any other result returns an empty string.
-		If vlIdxDad = 5 Then ' CRErr.ERRConcede Then
+		If CR77Lib.oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "fMontaFiltroCrystal") = 5 Then ' CRErr.ERRConcede Then
 			Resume Next
 		End If
 		
