@@ -57,7 +57,7 @@ Partial Module B_Filtros
 					' With the pay-item filter hidden, the report is limited to the single pay
 					' item returned by the parameter lookup. An empty result gives 0.
 					If vFiltros(10).Visivel = False Then
-						vlAchou = CR77Lib.oFAD.CR_fGetParamGEF(0, "", 0, 2000, vlRetorno)
+						CR77Lib.oFAD.CR_fGetParamGEF(0, "", 0, 2000, vlRetorno)
 						vlFiltro = vlFiltro & " AND {FICHAFINANC_DETALHE.finCodigoRubrica} = " & CDbl(Val(vlRetorno))
 					End If
 				Else
@@ -225,9 +225,8 @@ Partial Module B_Filtros
 				End Select
 		End Select
 		
-		' Reaches here False when no entry of pFiltros has Dados = pIdxDad, or when the parameter
-		' lookup in the first branch returned False. The function then returns Nothing, and any
-		' base clauses built above are dropped.
+		' Reaches here False when no entry of pFiltros has Dados = pIdxDad. The function then
+		' returns Nothing, and any base clauses built above are dropped.
 		If vlAchou = False Then
 			Exit Function
 		End If
