@@ -123,9 +123,8 @@ Partial Module B_Filtros
 						
 						If CR77Lib.oModObj.GetTextBoxValue(pFrm.mskDataIni(1)) <> "" And CR77Lib.oModObj.GetTextBoxValue(pFrm.mskDataFim(1)) <> "" Then
 							If IsDate6(pFrm.mskDataIni(1).FormattedText) And IsDate6(pFrm.mskDataFim(1).FormattedText) Then
-								' This is a strict comparison, so equal start and end dates add no
-								' termination-date clause.
-								If Format6(pFrm.mskDataIni(1).FormattedText, "yyyymmdd", 0, 0) < Format6(pFrm.mskDataFim(1).FormattedText, "yyyymmdd", 0, 0) Then
+								' Equal start and end dates select terminations on that single day.
+								If Format6(pFrm.mskDataIni(1).FormattedText, "yyyymmdd", 0, 0) <= Format6(pFrm.mskDataFim(1).FormattedText, "yyyymmdd", 0, 0) Then
 									vlFiltro = vlFiltro & " AND {PESSOA_FIS_FUNC.pffDtRescisao} IN "
 									vlFiltro = vlFiltro & "Date(" & CStr(Year(CDate(pFrm.mskDataIni(1).FormattedText))) & "," & CStr(Month(CDate(pFrm.mskDataIni(1).FormattedText))) & "," & CStr(VB.Day(CDate(pFrm.mskDataIni(1).FormattedText))) & ")"
 									vlFiltro = vlFiltro & " To "
