@@ -195,12 +195,12 @@ Partial Module B_Filtros
 												End If
 											End If
 										End If
-									' Uses only the start date and keeps rows on or after it.
-									' Interval option 3 adds nothing.
-									Case 4 'Retrorno
+									' Interval option 3 ("Data Direito a partir de") uses only the start
+									' date and keeps rows on or after it.
+									Case 3 'Retrorno
 										
 										If CR77Lib.oModObj.GetTextBoxValue(pFrm.mskDataIni) <> "" And IsDate6(pFrm.mskDataIni.FormattedText) Then
-											vlFiltro = vlFiltro & " AND {BXD_BAIXADA_DET.InicDireito} >= CDate(" & CStr(Year(CDate(pFrm.mskDataIni(0).FormattedText))) & "," & CStr(Month(CDate(pFrm.mskDataIni(0).FormattedText))) & "," & CStr(VB.Day(CDate(pFrm.mskDataIni(0).FormattedText))) & ")"
+											vlFiltro = vlFiltro & " AND {BXD_BAIXADA_DET.InicDireito} >= CDate(" & CStr(Year(CDate(pFrm.mskDataIni.FormattedText))) & "," & CStr(Month(CDate(pFrm.mskDataIni.FormattedText))) & "," & CStr(VB.Day(CDate(pFrm.mskDataIni.FormattedText))) & ")"
 										End If
 								End Select
 						End Select

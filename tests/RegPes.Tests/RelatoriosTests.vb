@@ -193,6 +193,17 @@ Public Class RelatoriosTests
         Assert.Contains("{PESSOA_FUNC.pfuCodLotacao} in ['02']", r)
     End Sub
 
+    ''' <summary>Baixadas ▸ Relatórios, Programação with "Data Direito a partir de": the start date bounds InicDireito.</summary>
+    <Fact>
+    Public Sub Baixadas_ImprimeODireitoAPartirDaData()
+        Dim r = Imprime(Of f77BaixadaRelatorio)(Function(m) m.mnuCadOpcBxd_004, "rabxdp",
+            Sub(t)
+                t.optRel(1).Value = True : t.optInterv(3).Value = True : t.mskDataIni.Text = "01/01/2025"
+                Ambiente.Aperta(t.CRTBAR1, "IMPRIME")
+            End Sub)
+        Assert.Contains("{BXD_BAIXADA_DET.InicDireito} >= CDate(2025,1,1)", r)
+    End Sub
+
     ''' <summary>Deficiência, Exporta para Arquivo: the report goes to the file picked in Salva como.</summary>
     <Fact>
     Public Sub MovimentacaoDePessoal_ExportaADeficienciaParaOArquivoEscolhido()
