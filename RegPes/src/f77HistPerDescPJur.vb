@@ -550,8 +550,9 @@ Friend Class f77HistPerDescPJur
 
 Erro_CRTBAR1_Clicar:
         Call oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Operação", 0)
-        ' After the error message, execution continues with the statement after the one that
-        ' failed.
+        ' After the error message, a failed save stops there, so nothing is saved with values it
+        ' could not read. The other buttons go on with the statement after the one that failed.
+        If Button.Key = "SALVA" Then Exit Sub
         Resume Next
         Resume
     End Sub

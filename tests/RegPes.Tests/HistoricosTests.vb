@@ -215,6 +215,28 @@ Public Class HistoricosTests
     End Sub
 
     <Fact>
+    Public Sub DescansoPJ_NumeroDePeriodoNaoNumericoNaoGrava()
+        Const Onde = "HIST_PER_DESC_PJUR WHERE hdJCodPessoa = 2 AND hdJDataIniPA = '2022-01-02'"
+        ' A letter typed as the period number: Salvar shows the error and saves nothing.
+        Try
+            NaTela(Of f77HistPerDescPJur)(Function(m) m.mnuRLegHst_012,
+                Sub(t)
+                    t.CRMATR1.CR_SetPessoa(2)
+                    Aperta(t.CRTBAR1, "INCLUI")
+                    t.txeDataIniPA.Text = "02/01/2022" : t.txeDataFimPA.Text = "01/01/2023" : t.txNroPeriodo.Text = "A"
+                    t.txeDataIniPDesc.Text = "01/03/2022" : t.txeDataFimPDesc.Text = "05/03/2022"
+                    Dim erro = New Respondedor().Quando(Respondedor.Mensagem("Operação"), Respondedor.Clica(""))
+                    Aperta(t.CRTBAR1, "SALVA")
+                    Assert.True(erro.Pendentes = 0, "Sem o erro")
+                    Assert.Equal(0, Conta(Onde))
+                    Aperta(t.CRTBAR1, "CANCELA")
+                End Sub, "CST0203")
+        Finally
+            Limpa("DELETE FROM " & Onde)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Lotacao_IncluiSemDataDeDocumentoEExclui()
         Const Onde = "HIST_LOTACAO WHERE hltCodPessoa = 1 AND hltDataEntrada = '2025-07-15'"
         ' The document's date is left as its empty mask.
