@@ -14,7 +14,9 @@ Friend Class f77HistPerDescPJur
     Dim lCodPessoa, lMatricula As Integer
     Dim dDataIniPA As Object
     Dim iNroPeriodo As Short
-    Dim vSaldoAnt As Double
+    ' vSaldoAnt is the balance before the rest being entered: on insert the latest record's, which
+    ' sMostraGrid keeps in vSaldoUltPA, and on edit the edited record's own.
+    Dim vSaldoAnt, vSaldoUltPA As Double
     ''' <summary>
     ''' These hold the last loaded acquisition period and the admission date, and are empty
     ''' strings when there is no history.
@@ -357,6 +359,7 @@ Friend Class f77HistPerDescPJur
                         txNroPeriodo.Text = .NroPeriodo
                         txNroDias.Text = DateDiff6("d", .DataIniPDesc, .DataFimPDesc) + 1
                         txDiasSaldo.Text = .Saldo
+                        vSaldoAnt = .Saldo + CDbl(txNroDias.Text)
                         txeDataIniPDesc.Text = Format6(.DataIniPDesc, "dd/mm/yyyy", 0, 0)
                         txeDataFimPDesc.Text = Format6(.DataFimPDesc, "dd/mm/yyyy", 0, 0)
                         txObservacao.Text = .Observacao1 & .Observacao2
@@ -532,6 +535,9 @@ Friend Class f77HistPerDescPJur
                     End If
                 End With
             Case "CANCELA"
+                ' An edit took the edited record's balance, so the latest one is put back for
+                ' the next insert.
+                vSaldoAnt = vSaldoUltPA
                 frEdicao.Visible = False
                 liModoEdicao = 0
                 grCot.Enabled = True
@@ -559,7 +565,7 @@ Erro_CRTBAR1_Clicar:
 
     ''' <summary>
     ''' Reloads the grid for lCodPessoa and stores the first record's balance, dates and period
-    ''' number for later inserts and balance checks.
+    ''' number for later inserts and their balance checks.
     ''' </summary>
     Private Sub sMostraGrid()
         On Error GoTo Erro_Sub
@@ -585,7 +591,7 @@ Erro_CRTBAR1_Clicar:
                     iNroPeriodo = 0
                 Else
                     ' These values come from the first record MontaSet returns, before the
-                    ' loop. They feed the proposed dates on insert and the balance checks on
+                    ' loop. They feed the proposed dates on insert and its balance checks on
                     ' save.
                     vSaldoAnt = .Saldo
                     ' A saved balance of 0 is treated as a fresh 20 days, so the next insert
@@ -658,8 +664,10 @@ Erro_CRTBAR1_Clicar:
         End With
 
 Fim_Sub:
-        ' Reached on success and on error alike. It always resets the edit panel, toolbar and
-        ' selector lock through the Cancel button.
+        ' Reached on success and on error alike. It keeps the latest balance for Cancel to put
+        ' back, and always resets the edit panel, toolbar and selector lock through the Cancel
+        ' button.
+        vSaldoUltPA = vSaldoAnt
         Call CRTBAR1.CR_ClicaBotao(crTBCancela)
         Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
         Exit Sub

@@ -197,8 +197,8 @@ Public Class HistoricosTests
     <Fact>
     Public Sub DescansoPJ_IncluiEExcluiUmDescanso()
         Const Onde = "HIST_PER_DESC_PJUR WHERE hdJCodPessoa = 2 AND hdJDataIniPA = '2022-01-02' AND hdJNroPeriodo = 2"
-        ' The legal person 2: its period 2023-2024 had 15 days left; a rest of 5 days in the year before, saved again
-        ' with only its observation changed (Salvar wants the newest period's balance less its days: 15 - 5 = 10, its own).
+        ' The legal person 2: its period 2023-2024 had 15 days left; a rest of 5 days in the year before leaves 10 (15 - 5),
+        ' and saved again with only its observation changed keeps them (Salvar wants its balance before it, 10 + 5, less its days).
         Dim tela As f77HistPerDescPJur = Nothing
         IncluiEExclui(Of f77HistPerDescPJur)(Function(m) m.mnuRLegHst_012, 2,
             Sub(t)
@@ -212,6 +212,23 @@ Public Class HistoricosTests
                 Assert.Equal(1, Conta(Onde & " AND hdJObservacao1 = 'REVISTO' AND hdJSaldo = 10"))
             End Sub, 2, "2", "Confirmação", "CST0203")
         Assert.Equal(0, Conta(Onde))
+    End Sub
+
+    <Fact>
+    Public Sub DescansoPJ_EditaODescansoMaisRecente()
+        Const Onde = "HIST_PER_DESC_PJUR WHERE hdJCodPessoa = 2 AND hdJDataIniPA = '2023-01-02' AND hdJNroPeriodo = 1"
+        ' The seeded rest of 15 days, 15 left, saved again with only its observation changed: its balance before it is 15 + 15.
+        Try
+            NaTela(Of f77HistPerDescPJur)(Function(m) m.mnuRLegHst_012,
+                Sub(t)
+                    t.CRMATR1.CR_SetPessoa(2)
+                    ClicaLinha(t.grCot, 0, "02/01/2023") : Aperta(t.CRTBAR1, "EDITA")
+                    t.txObservacao.Text = "REVISTO" : Aperta(t.CRTBAR1, "SALVA")
+                    Assert.Equal(1, Conta(Onde & " AND hdJObservacao1 = 'REVISTO' AND hdJSaldo = 15"))
+                End Sub, "CST0203")
+        Finally
+            Limpa("UPDATE HIST_PER_DESC_PJUR SET hdJObservacao1 = '' WHERE hdJCodPessoa = 2 AND hdJDataIniPA = '2023-01-02'")
+        End Try
     End Sub
 
     <Fact>
