@@ -153,10 +153,9 @@ Atualiza_Err:
 				f77LicPremioHistPerAqsEdita.Show(1, Nothing)
 				VB6Methods.DoEvents6()
 				Refresh()
-				' Assigning the Double quotient to a Short rounds to nearest, with halves going to
-				' the even number. So 15 days give 2 periods, 9 days give 2, and 3 days give 0,
-				' which means nothing is saved.
-				liNroReg = P_hlaNroDias / 6
+				' One period per 6 days, rounded up as the grid groups them: 15 days give 3 periods
+				' (6, 6 and 3 days), and 3 days give 1.
+				liNroReg = CR77Lib.oModObj.RoundUp(P_hlaNroDias / 6)
 				' Records are written only when the edit dialog, shown modally above, leaves
 				' P_CodRetorno nonzero. The P_hla values it filled are read below.
 				If P_CodRetorno <> 0 Then

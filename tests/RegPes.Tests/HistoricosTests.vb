@@ -165,6 +165,29 @@ Public Class HistoricosTests
     End Sub
 
     <Fact>
+    Public Sub LicencaPremio_SeisMesesGravamUmPeriodo()
+        Const Hist = "HIST_LIC_PREMIO_GOZO WHERE hlgCodPessoa = 1 AND hlgInicPerAquisitivo = '2025-01-02'"
+        Const Prog = "LIC_PREMIO_PROGRAMACAO WHERE lppCodPessoa = 1 AND lppInicPerAquisitivo = '2025-01-02'"
+        ' Six months of acquisition give 3 days: one period, in the history and in the programme.
+        Try
+            NaTela(Of f77LicPremioHistPerAqs)(Function(m) m.mnuRLegHst_008,
+                Sub(t)
+                    t.CRMATR1.CR_SetPessoa(1)
+                    Edita(Of f77LicPremioHistPerAqsEdita)(t.CRTBAR1, "INCLUI",
+                        Sub(ed)
+                            ed.txeDtIniAqs.Text = "02/01/2025" : ed.txeDtFimAqs.Text = "01/07/2025"
+                            ed.txeDtIniUsu.Text = "01/09/2025" : ed.txeCompetPagto.Text = "2025/09"
+                            ed.cmdVerifica.PerformClick()
+                        End Sub)
+                    Assert.Equal(1, Conta(Hist & " AND hlgNroDias = 3"))
+                    Assert.Equal(1, Conta(Prog))
+                End Sub, "CST0139")
+        Finally
+            Limpa("DELETE FROM " & Hist, "DELETE FROM " & Prog)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ContribuicaoSindical_MostraOsMesesEImprimeOsDaPessoa()
         Dim texto = Ambiente.Imprime(Of fHstContSind)(Function(m) m.mnuRLegHst_009, "rahscs",
             Sub(t)
