@@ -277,7 +277,8 @@ Atualiza_Err:
 						.Exclui()
 					End With
 					
-					liNroReg = P_hlaNroDias / 6
+					' Rebuilt as Incluir builds them: one period per 6 days, rounded up.
+					liNroReg = CR77Lib.oModObj.RoundUp(P_hlaNroDias / 6)
 					For i = 1 To liNroReg
 						If lsData = "" Then
 							lsData = P_hlaData
