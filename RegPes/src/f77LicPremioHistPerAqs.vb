@@ -163,7 +163,7 @@ Atualiza_Err:
 						' The first period starts on P_hlaData, and each later one starts a year
 						' after the previous start. Each ends one day before the next start, so a
 						' period starting on 1 March ends on the last day of February, the 28th or
-						' 29th.
+						' 29th. As on Editar, the last one is cut short to the end in P_hlaData1.
 						If lsData = "" Then
 							lsData = P_hlaData
 						Else
@@ -171,6 +171,9 @@ Atualiza_Err:
 						End If
 						lsData1 = VB6VariantMethods.DateAdd6("yyyy", 1, VB6Methods.CDate6(lsData))
 						lsData1 = VB6VariantMethods.DateAdd6("d", -1, VB6Methods.CDate6(lsData1))
+						If VB6Methods.CDate6(lsData1) > VB6Methods.CDate6(P_hlaData1) Then
+							lsData1 = P_hlaData1
+						End If
 						With oHstLG
 							.CodPessoa = P_hlaCodPessoa
 							.InicPerAquisitivo = lsData

@@ -168,7 +168,8 @@ Public Class HistoricosTests
     Public Sub LicencaPremio_SeisMesesGravamUmPeriodo()
         Const Hist = "HIST_LIC_PREMIO_GOZO WHERE hlgCodPessoa = 1 AND hlgInicPerAquisitivo = '2025-01-02'"
         Const Prog = "LIC_PREMIO_PROGRAMACAO WHERE lppCodPessoa = 1 AND lppInicPerAquisitivo = '2025-01-02'"
-        ' Six months of acquisition give 3 days: one period, in the history and in the programme, which Editar rebuilds.
+        ' Six months of acquisition give 3 days: one period, ending with them, in the history and in the programme;
+        ' Editar, only verified, rebuilds it as it was.
         Try
             NaTela(Of f77LicPremioHistPerAqs)(Function(m) m.mnuRLegHst_008,
                 Sub(t)
@@ -179,14 +180,11 @@ Public Class HistoricosTests
                             ed.txeDtIniUsu.Text = "01/09/2025" : ed.txeCompetPagto.Text = "2025/09"
                             ed.cmdVerifica.PerformClick()
                         End Sub)
-                    Assert.Equal(1, Conta(Hist & " AND hlgNroDias = 3"))
+                    Assert.Equal(1, Conta(Hist & " AND hlgNroDias = 3 AND hlgFimPerAquisitivo = '2025-07-01'"))
                     Assert.Equal(1, Conta(Prog))
                     ClicaLinha(t.grCot, 0, "02/01/2025")
-                    Edita(Of f77LicPremioHistPerAqsEdita)(t.CRTBAR1, "EDITA",
-                        Sub(ed)
-                            ed.txeDtFimAqs.Text = "01/07/2025" : ed.cmdVerifica.PerformClick()
-                        End Sub)
-                    Assert.Equal(1, Conta(Hist & " AND hlgNroDias = 3"))
+                    Edita(Of f77LicPremioHistPerAqsEdita)(t.CRTBAR1, "EDITA", Sub(ed) ed.cmdVerifica.PerformClick())
+                    Assert.Equal(1, Conta(Hist & " AND hlgNroDias = 3 AND hlgFimPerAquisitivo = '2025-07-01'"))
                     Assert.Equal(1, Conta(Prog))
                 End Sub, "CST0139")
         Finally
