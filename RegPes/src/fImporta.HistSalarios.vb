@@ -116,11 +116,11 @@ Partial Friend Class fImporta
             SQL = SQL & " WHERE "
             SQL = SQL & "CodPessoa = " & CStr(I)
             SQL = SQL & " AND "
-            SQL = SQL & "DataAlteracao = " & CR77Lib.oLib.CR_fFormatData(tHISTSAL.C005, CR77LibLogin.HSIS.BDClasse)
+            SQL = SQL & "DataAlteracao = ?"
             SQL = SQL & " AND "
-            SQL = SQL & "CodMotivo = '" & tHISTSAL.C006 & "'"
+            SQL = SQL & "CodMotivo = ?"
 
-            Rst = CR77LibLogin.HSIS.BDConexao.Execute(SQL, , 0)
+            Rst = CR77Lib.CR_fConsulta(SQL, fDataSql(tHISTSAL.C005), tHISTSAL.C006)
             If Rst.EOF Then
                 SQL = "INSERT INTO RGL_HISTORICO_SALARIAL "
                 SQL = SQL & "("
