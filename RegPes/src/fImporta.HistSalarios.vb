@@ -17,6 +17,7 @@ Partial Friend Class fImporta
         Dim SQL As String = ""
         Dim bLogado As Boolean
         Dim sLinha As String
+        Dim Valores As New List(Of Object)
 
         Dim iLinhas As Integer = 0
 
@@ -121,6 +122,7 @@ Partial Friend Class fImporta
             SQL = SQL & "CodMotivo = ?"
 
             Rst = CR77Lib.CR_fConsulta(SQL, fDataSql(tHISTSAL.C005), tHISTSAL.C006)
+            Valores.Clear()
             If Rst.EOF Then
                 SQL = "INSERT INTO RGL_HISTORICO_SALARIAL "
                 SQL = SQL & "("
@@ -145,26 +147,26 @@ Partial Friend Class fImporta
                 SQL = SQL & " VALUES "
                 SQL = SQL & "("
                 SQL = SQL & CStr(I) & ","
-                SQL = SQL & CR77Lib.oLib.CR_FormatData(tHISTSAL.C005, CR77LibLogin.HSIS.BDClasse) & ", "
-                SQL = SQL & "'" & tHISTSAL.C006 & "', "
-                SQL = SQL & "'" & tHISTSAL.C007 & "', "
-                SQL = SQL & "'" & tHISTSAL.C008 & "', "
-                SQL = SQL & "'" & tHISTSAL.C009 & "', "
-                SQL = SQL & CR77Lib.oLib.CR_DesformatVlr(CStr(Val(tHISTSAL.C010) / 100)) & ", "
-                SQL = SQL & CR77Lib.oLib.CR_DesformatVlr(CStr(Val(tHISTSAL.C011) / 100)) & ", "
-                SQL = SQL & "'" & tHISTSAL.C012 & "', "
-                SQL = SQL & "'" & tHISTSAL.C013 & "', "
-                SQL = SQL & "'" & tHISTSAL.C014 & "', "
+                SQL = SQL & "?, " : Valores.Add(fDataSql(tHISTSAL.C005))
+                SQL = SQL & "?, " : Valores.Add(tHISTSAL.C006)
+                SQL = SQL & "?, " : Valores.Add(tHISTSAL.C007)
+                SQL = SQL & "?, " : Valores.Add(tHISTSAL.C008)
+                SQL = SQL & "?, " : Valores.Add(tHISTSAL.C009)
+                SQL = SQL & "?, " : Valores.Add(Val(tHISTSAL.C010) / 100)
+                SQL = SQL & "?, " : Valores.Add(Val(tHISTSAL.C011) / 100)
+                SQL = SQL & "?, " : Valores.Add(tHISTSAL.C012)
+                SQL = SQL & "?, " : Valores.Add(tHISTSAL.C013)
+                SQL = SQL & "?, " : Valores.Add(tHISTSAL.C014)
                 If Trim(tHISTSAL.C015) = "" Then
                     SQL = SQL & "NULL, "
                 Else
-                    SQL = SQL & CR77Lib.oLib.CR_FormatData(tHISTSAL.C015, CR77LibLogin.HSIS.BDClasse) & ", "
+                    SQL = SQL & "?, " : Valores.Add(fDataSql(tHISTSAL.C015))
                 End If
-                SQL = SQL & CStr(Val(tHISTSAL.C016)) & ", "
-                SQL = SQL & "'" & tHISTSAL.C017 & "', "
-                SQL = SQL & tHISTSAL.C018 & ", "
-                SQL = SQL & tHISTSAL.C019 & ", "
-                SQL = SQL & tHISTSAL.C020
+                SQL = SQL & "?, " : Valores.Add(Val(tHISTSAL.C016))
+                SQL = SQL & "?, " : Valores.Add(tHISTSAL.C017)
+                SQL = SQL & "?, " : Valores.Add(tHISTSAL.C018)
+                SQL = SQL & "?, " : Valores.Add(tHISTSAL.C019)
+                SQL = SQL & "?" : Valores.Add(tHISTSAL.C020)
                 SQL = SQL & ")"
             Else
                 SQL = "UPDATE RGL_HISTORICO_SALARIAL SET "
@@ -191,7 +193,7 @@ Partial Friend Class fImporta
                 SQL = SQL & "CodMotivo = '" & tHISTSAL.C006 & "'"
 
             End If
-            CR77LibLogin.HSIS.BDConexao.Execute(SQL, , ADODB.CommandTypeEnum.adCmdUnspecified)
+            CR77Lib.CR_fConsulta(SQL, Valores.ToArray())
 proximo:
             If bLogado Then
                 oResumo.CR_GravaTexto("")
