@@ -170,27 +170,27 @@ Partial Friend Class fImporta
                 SQL = SQL & ")"
             Else
                 SQL = "UPDATE RGL_HISTORICO_SALARIAL SET "
-                If Trim(tHISTSAL.C007) <> "" Then SQL = SQL & "CodEmpresaCargo = " & "'" & tHISTSAL.C007 & "'" & ","
-                If Trim(tHISTSAL.C008) <> "" Then SQL = SQL & "CodCargo = " & "'" & tHISTSAL.C008 & "'" & ","
-                If Trim(tHISTSAL.C009) <> "" Then SQL = SQL & "Denominacao = " & "'" & tHISTSAL.C009 & "'" & ","
-                If Val(tHISTSAL.C010) > 0 Then SQL = SQL & "ValorSalario = " & CR77Lib.oLib.CR_DesformatVlr(CStr(Val(tHISTSAL.C010) / 100)) & ","
-                If Val(tHISTSAL.C011) > 0 Then SQL = SQL & "VariacaoPercentual = " & tHISTSAL.C011 & ","
-                If Trim(tHISTSAL.C012) <> "" Then SQL = SQL & "CodGrupo = " & "'" & tHISTSAL.C012 & "'" & ","
-                If Trim(tHISTSAL.C013) <> "" Then SQL = SQL & "CodClasse = " & "'" & tHISTSAL.C013 & "'" & ","
-                If Trim(tHISTSAL.C014) <> "" Then SQL = SQL & "CodTabela = " & "'" & tHISTSAL.C014 & "'" & ","
-                If Trim(tHISTSAL.C015) <> "" Then SQL = SQL & "DataVigencia = " & CR77Lib.oLib.CR_FormatData(tHISTSAL.C015, CR77LibLogin.HSIS.BDClasse) & ","
-                If Val(tHISTSAL.C016) > 0 Then SQL = SQL & "NroNivel = " & tHISTSAL.C016 & ","
-                If Trim(tHISTSAL.C017) <> "" Then SQL = SQL & "CodEmpresa = " & "'" & tHISTSAL.C017 & "'" & ","
-                If Val(tHISTSAL.C018) > 0 Then SQL = SQL & "NroFilial = " & tHISTSAL.C018 & ","
-                If Val(tHISTSAL.C019) > 0 Then SQL = SQL & "NroRegistro = " & tHISTSAL.C019 & ","
-                If Val(tHISTSAL.C020) > 0 Then SQL = SQL & "NroMatricula = " & tHISTSAL.C020 & ","
+                If Trim(tHISTSAL.C007) <> "" Then SQL = SQL & "CodEmpresaCargo = ?," : Valores.Add(tHISTSAL.C007)
+                If Trim(tHISTSAL.C008) <> "" Then SQL = SQL & "CodCargo = ?," : Valores.Add(tHISTSAL.C008)
+                If Trim(tHISTSAL.C009) <> "" Then SQL = SQL & "Denominacao = ?," : Valores.Add(tHISTSAL.C009)
+                If Val(tHISTSAL.C010) > 0 Then SQL = SQL & "ValorSalario = ?," : Valores.Add(Val(tHISTSAL.C010) / 100)
+                If Val(tHISTSAL.C011) > 0 Then SQL = SQL & "VariacaoPercentual = ?," : Valores.Add(tHISTSAL.C011)
+                If Trim(tHISTSAL.C012) <> "" Then SQL = SQL & "CodGrupo = ?," : Valores.Add(tHISTSAL.C012)
+                If Trim(tHISTSAL.C013) <> "" Then SQL = SQL & "CodClasse = ?," : Valores.Add(tHISTSAL.C013)
+                If Trim(tHISTSAL.C014) <> "" Then SQL = SQL & "CodTabela = ?," : Valores.Add(tHISTSAL.C014)
+                If Trim(tHISTSAL.C015) <> "" Then SQL = SQL & "DataVigencia = ?," : Valores.Add(fDataSql(tHISTSAL.C015))
+                If Val(tHISTSAL.C016) > 0 Then SQL = SQL & "NroNivel = ?," : Valores.Add(tHISTSAL.C016)
+                If Trim(tHISTSAL.C017) <> "" Then SQL = SQL & "CodEmpresa = ?," : Valores.Add(tHISTSAL.C017)
+                If Val(tHISTSAL.C018) > 0 Then SQL = SQL & "NroFilial = ?," : Valores.Add(tHISTSAL.C018)
+                If Val(tHISTSAL.C019) > 0 Then SQL = SQL & "NroRegistro = ?," : Valores.Add(tHISTSAL.C019)
+                If Val(tHISTSAL.C020) > 0 Then SQL = SQL & "NroMatricula = ?," : Valores.Add(tHISTSAL.C020)
                 SQL = VB.Left(SQL, VBLibrary.VB6Methods.Len6(SQL) - 1)
                 SQL = SQL & " WHERE "
                 SQL = SQL & "CodPessoa = " & CStr(I)
                 SQL = SQL & " AND "
-                SQL = SQL & "DataAlteracao = " & CR77Lib.oLib.CR_fFormatData(tHISTSAL.C005, CR77LibLogin.HSIS.BDClasse)
+                SQL = SQL & "DataAlteracao = ?" : Valores.Add(fDataSql(tHISTSAL.C005))
                 SQL = SQL & " AND "
-                SQL = SQL & "CodMotivo = '" & tHISTSAL.C006 & "'"
+                SQL = SQL & "CodMotivo = ?" : Valores.Add(tHISTSAL.C006)
 
             End If
             CR77Lib.CR_fConsulta(SQL, Valores.ToArray())
