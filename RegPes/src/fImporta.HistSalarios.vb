@@ -174,7 +174,7 @@ Partial Friend Class fImporta
                 If Trim(tHISTSAL.C008) <> "" Then SQL = SQL & "CodCargo = ?," : Valores.Add(tHISTSAL.C008)
                 If Trim(tHISTSAL.C009) <> "" Then SQL = SQL & "Denominacao = ?," : Valores.Add(tHISTSAL.C009)
                 If Val(tHISTSAL.C010) > 0 Then SQL = SQL & "ValorSalario = ?," : Valores.Add(Val(tHISTSAL.C010) / 100)
-                If Val(tHISTSAL.C011) > 0 Then SQL = SQL & "VariacaoPercentual = ?," : Valores.Add(tHISTSAL.C011)
+                If Val(tHISTSAL.C011) > 0 Then SQL = SQL & "VariacaoPercentual = ?," : Valores.Add(Val(tHISTSAL.C011) / 100)
                 If Trim(tHISTSAL.C012) <> "" Then SQL = SQL & "CodGrupo = ?," : Valores.Add(tHISTSAL.C012)
                 If Trim(tHISTSAL.C013) <> "" Then SQL = SQL & "CodClasse = ?," : Valores.Add(tHISTSAL.C013)
                 If Trim(tHISTSAL.C014) <> "" Then SQL = SQL & "CodTabela = ?," : Valores.Add(tHISTSAL.C014)

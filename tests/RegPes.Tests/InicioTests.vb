@@ -81,4 +81,40 @@ Public Class InicioTests
         End Try
     End Sub
 
+    ''' <summary>The import the main window starts for CST0098 (the folder of parameter 1100, no question): the file
+    ''' written there is imported while the main window loads; then verifica, and limpa clears what it wrote.</summary>
+    Private Sub ImportaNaPartida(ByVal arquivo As String, ByVal linhas As String(), ByVal verifica As Action, ByVal ParamArray limpa As String())
+        Dim pasta = IO.Path.Combine(IO.Path.GetTempPath(), "regpes-tests", "importa")
+        IO.Directory.CreateDirectory(pasta)
+        IO.File.WriteAllLines(IO.Path.Combine(pasta, arquivo), linhas)
+        Ambiente.Limpa("UPDATE INSTALACAO SET insCustomID = 'CST0098'",
+                       "INSERT INTO SIS_PARAMETRO_GEF (Nivel, CodEmpresa, NroFilial, NroParametro, Valor) VALUES (0, '', 0, 1100, '" & pasta & "')")
+        Dim antes = HSIS.CustomID
+        Try
+            Assert.True(CR_f77BootUp())
+            Ambiente.NaJanelaPrincipal(Sub(m) Assert.False(Application.OpenForms.OfType(Of fImporta)().Any()))
+            verifica()
+        Finally
+            Ambiente.Limpa("UPDATE INSTALACAO SET insCustomID = ''", "DELETE FROM SIS_PARAMETRO_GEF WHERE NroParametro = 1100")
+            Ambiente.Limpa(limpa)
+            HSIS.CustomID = antes
+            IO.Directory.Delete(pasta, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ImportacaoAutomatica_CST0098_HistoricoSalarialComAspas_GravaEAtualizaOPercentual()
+        ' HISTSAL.TXT, 20 fields: company, branch, registration, person type, date, reason, company and code of the
+        ' position, its name, salary and percentage (two implied decimals), ... A new line and one of a row already there.
+        Ambiente.Limpa("INSERT INTO RGL_HISTORICO_SALARIAL (CodPessoa, DataAlteracao, CodMotivo, Denominacao, ValorSalario, VariacaoPercentual) VALUES (4, '2024-03-06', '02', 'PROMOCAO', 3000, 0)")
+        ImportaNaPartida("HISTSAL.TXT", {
+            "001;1;4;01;05/02/2024;02;001;01;AUXILIAR D'OBRA;350000;1050" & New String(";"c, 9),
+            "001;1;4;01;06/03/2024;02;;;CHEFE D'AREA;;1050" & New String(";"c, 9)},
+            Sub()
+                Assert.Equal(1, Ambiente.Conta("RGL_HISTORICO_SALARIAL WHERE CodPessoa = 4 AND DataAlteracao = '2024-02-05' AND CodMotivo = '02' AND Denominacao = 'AUXILIAR D''OBRA' AND ValorSalario = 3500 AND VariacaoPercentual = 10.5"))
+                Assert.Equal(1, Ambiente.Conta("RGL_HISTORICO_SALARIAL WHERE CodPessoa = 4 AND DataAlteracao = '2024-03-06' AND CodMotivo = '02' AND Denominacao = 'CHEFE D''AREA' AND ValorSalario = 3000 AND VariacaoPercentual = 10.5"))
+            End Sub,
+            "DELETE FROM RGL_HISTORICO_SALARIAL WHERE CodPessoa = 4 AND DataAlteracao IN ('2024-02-05', '2024-03-06')")
+    End Sub
+
 End Class
