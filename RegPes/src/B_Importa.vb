@@ -377,10 +377,11 @@ L1:
         Select Case tabela
             'PESSOAL
             Case "SPACPE"
-                ' Any semicolon anywhere in the line switches to the delimited parser. A
-                ' fixed-width line that contains ";" inside a text field such as OBSER is
-                ' therefore parsed as delimited.
-                If InStr(1, Buffer, ";", CompareMethod.Binary) > 0 Then
+                ' A semicolon in the first 29 positions switches to the delimited parser: there
+                ' the first ";" ends the company code, while the fixed layout holds only codes up
+                ' to NMREG (29). A ";" in a fixed-width text field from NOMEF (30) on, such as
+                ' OBSER, leaves the line fixed-width.
+                If InStr(1, Mid(Buffer, 1, 29), ";", CompareMethod.Binary) > 0 Then
                     Call sImportCadFun()
                     If ImportCadFunFalhou Then MoveDados = False
                 Else

@@ -117,4 +117,24 @@ Public Class InicioTests
             "DELETE FROM RGL_HISTORICO_SALARIAL WHERE CodPessoa = 4 AND DataAlteracao IN ('2024-02-05', '2024-03-06')")
     End Sub
 
+    <Fact>
+    Public Sub ImportacaoAutomatica_CST0098_CadastroDeLarguraFixaComPontoEVirgulaNaObservacao()
+        ' HISTFUN.TXT in its fixed-width layout: company 1-3, branch 4-7, registration 8-17, person type 18-19, register
+        ' 20-29, name 30-99, CPF 605-619, lotação 1123-1139, position 1172-1179, observation 1424-1678; a new person.
+        Dim linha = New String(" "c, 2277).ToCharArray()
+        Dim poe = Sub(pos As Integer, texto As String) texto.CopyTo(0, linha, pos - 1, texto.Length)
+        poe(1, "001") : poe(4, "0001") : poe(8, "0000009901") : poe(18, "01") : poe(20, "0000009901") : poe(30, "ANA TESTE")
+        poe(605, "98765432100") : poe(1123, "01") : poe(1172, "01") : poe(1424, "FERIAS; VER ACORDO")
+        Dim pessoa = "(SELECT mteCodPessoa FROM MATRICULA_EXTERNA WHERE mteCodEmpresa = '001' AND mteNroMatrExterno = 9901)"
+        ImportaNaPartida("HISTFUN.TXT", {New String(linha)},
+            Sub()
+                Assert.Equal("FERIAS; VER ACORDO", Ambiente.Valor("SELECT pfuObservacao FROM PESSOA_FUNC WHERE pfuCodPessoa = " & pessoa))
+                Assert.Equal("Ana Teste", Ambiente.Valor("SELECT pesNomeExtenso FROM PESSOA_PESS WHERE pesCodPessoa = " & pessoa))
+            End Sub,
+            "UPDATE CONTROLE_GLOBAL SET ctlUltColab = " & CStr(Ambiente.Valor("SELECT ctlUltColab FROM CONTROLE_GLOBAL")),
+            "DELETE FROM PESSOA_FUNC WHERE pfuCodPessoa = " & pessoa, "DELETE FROM PESSOA_PESS WHERE pesCodPessoa = " & pessoa,
+            "DELETE FROM PESSOA_FISICA WHERE pfiCodPessoa = " & pessoa, "DELETE FROM PESSOA_FIS_FUNC WHERE pffCodPessoa = " & pessoa,
+            "DELETE FROM MATRICULA_EXTERNA WHERE mteCodEmpresa = '001' AND mteNroMatrExterno = 9901")
+    End Sub
+
 End Class
