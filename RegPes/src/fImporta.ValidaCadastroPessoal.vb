@@ -74,10 +74,10 @@ Partial Friend Class fImporta
             ' set on the line above.
             CR77Lib.oProgresso.CR_SetProgresso("", nx * pct)
 
-            ' If MoveDados returns False, the sub ends here without going through ErrOP_VPessoal
-            ' and without setting bValidacao. Nothing in the With block below is reached for that
-            ' line.
-            If Not B_Importa.MoveDados("SPACPE", 0) Then Exit Sub 'Totalmente vazio (começa por zero)
+            ' MoveDados returns False for a delimited line it cannot read, such as one with
+            ' fewer columns than the layout (after its "Dados para importação incompletos"
+            ' message). Validation then ends through ErrOP_VPessoal, without setting bValidacao.
+            If Not B_Importa.MoveDados("SPACPE", 0) Then GoTo ErrOP_VPessoal
 
             'Verifica os dados do Arquivo que será importado
             With B_Importa
@@ -1774,8 +1774,8 @@ Partial Friend Class fImporta
         ' Leaves the sub so the cleanup under ErrOP_VPessoal is not run a second time.
         Exit Sub
 
-' Common exit for every "No" answer and for both CPF errors. It is not an error handler: no On
-' Error points here, and it is reached only by GoTo.
+' Common exit for every "No" answer, both CPF errors and a line MoveDados rejects. It is not an
+' error handler: no On Error points here, and it is reached only by GoTo.
 ErrOP_VPessoal:
         ' The file opened for the second pass must be closed here, because the jump skips the
         ' normal close after the loop.
