@@ -74,7 +74,7 @@ Partial Friend Class fImporta
                 .C009 = Trim(GLinha(8)) & ""
                 .C010 = Trim(GLinha(9)) & ""
                 .C011 = "0" & Trim(GLinha(10))
-                .C012 = "0" & Trim(GLinha(11))
+                .C012 = Trim(GLinha(11)) & ""
                 .C013 = Trim(GLinha(12)) & ""
                 .C014 = Trim(GLinha(13)) & ""
                 .C015 = Trim(GLinha(14)) & ""

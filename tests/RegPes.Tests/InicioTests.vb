@@ -105,14 +105,15 @@ Public Class InicioTests
     <Fact>
     Public Sub ImportacaoAutomatica_CST0098_HistoricoSalarialComAspas_GravaEAtualizaOPercentual()
         ' HISTSAL.TXT, 20 fields: company, branch, registration, person type, date, reason, company and code of the
-        ' position, its name, salary and percentage (two implied decimals), ... A new line and one of a row already there.
-        Ambiente.Limpa("INSERT INTO RGL_HISTORICO_SALARIAL (CodPessoa, DataAlteracao, CodMotivo, Denominacao, ValorSalario, VariacaoPercentual) VALUES (4, '2024-03-06', '02', 'PROMOCAO', 3000, 0)")
+        ' position, its name, salary and percentage (two implied decimals), salary group, ... A new line and one of a row
+        ' already there, whose group the line leaves blank.
+        Ambiente.Limpa("INSERT INTO RGL_HISTORICO_SALARIAL (CodPessoa, DataAlteracao, CodMotivo, Denominacao, ValorSalario, VariacaoPercentual, CodGrupo) VALUES (4, '2024-03-06', '02', 'PROMOCAO', 3000, 0, 'G1')")
         ImportaNaPartida("HISTSAL.TXT", {
             "001;1;4;01;05/02/2024;02;001;01;AUXILIAR D'OBRA;350000;1050" & New String(";"c, 9),
             "001;1;4;01;06/03/2024;02;;;CHEFE D'AREA;;1050" & New String(";"c, 9)},
             Sub()
                 Assert.Equal(1, Ambiente.Conta("RGL_HISTORICO_SALARIAL WHERE CodPessoa = 4 AND DataAlteracao = '2024-02-05' AND CodMotivo = '02' AND Denominacao = 'AUXILIAR D''OBRA' AND ValorSalario = 3500 AND VariacaoPercentual = 10.5"))
-                Assert.Equal(1, Ambiente.Conta("RGL_HISTORICO_SALARIAL WHERE CodPessoa = 4 AND DataAlteracao = '2024-03-06' AND CodMotivo = '02' AND Denominacao = 'CHEFE D''AREA' AND ValorSalario = 3000 AND VariacaoPercentual = 10.5"))
+                Assert.Equal(1, Ambiente.Conta("RGL_HISTORICO_SALARIAL WHERE CodPessoa = 4 AND DataAlteracao = '2024-03-06' AND CodMotivo = '02' AND Denominacao = 'CHEFE D''AREA' AND ValorSalario = 3000 AND VariacaoPercentual = 10.5 AND CodGrupo = 'G1'"))
             End Sub,
             "DELETE FROM RGL_HISTORICO_SALARIAL WHERE CodPessoa = 4 AND DataAlteracao IN ('2024-02-05', '2024-03-06')")
     End Sub
