@@ -71,7 +71,9 @@ Partial Friend Class fImporta
 			Select Case Mid(B_Importa.Buffer, 1, 2)
 				Case "04" 'lotacao
                     If ChkLotacCargo.Value <> System.Windows.Forms.CheckState.Checked Then GoTo Continue_Renamed
-                    x = InStr(1, B_Importa.Buffer, ";") 'senao for cadastro auxiliar = ";"
+                    ' Only a ";" before the name (column 23) makes the line delimited; the name of a
+                    ' fixed-width line may hold one.
+                    x = InStr(1, Mid(B_Importa.Buffer, 1, 22), ";") 'senao for cadastro auxiliar = ";"
                     If x > 0 Then
                         sAUXLotacao()
                         GoTo Continue_Renamed
@@ -119,7 +121,8 @@ Partial Friend Class fImporta
 				
 				Case "05" 'cargo
                     If ChkLotacCargo.Value <> System.Windows.Forms.CheckState.Checked Then GoTo Continue_Renamed
-                    x = InStr(1, B_Importa.Buffer, ";") 'senao for cadastro auxiliar = ";"
+                    ' As for lotações: only a ";" before the name (column 14) makes the line delimited.
+                    x = InStr(1, Mid(B_Importa.Buffer, 1, 13), ";") 'senao for cadastro auxiliar = ";"
                     If x > 0 Then
                         sAUXCargo()
                         GoTo Continue_Renamed

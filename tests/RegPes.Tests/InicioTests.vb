@@ -138,4 +138,13 @@ Public Class InicioTests
             "DELETE FROM MATRICULA_EXTERNA WHERE mteCodEmpresa = '001' AND mteNroMatrExterno = 9901")
     End Sub
 
+    <Fact>
+    Public Sub ImportacaoAutomatica_CST0098_LotacaoDeLarguraFixaComPontoEVirgulaNoNome()
+        ' HISTAUX.TXT, type 04 in its fixed-width layout: company 3-5, code 6-22, name 23-92, flags at 93, 106 and 107.
+        Dim linha = "04001" & "LT9".PadRight(17) & "OBRA; SETOR NORTE".PadRight(70) & "0" & New String("0"c, 12) & "01"
+        ImportaNaPartida("HISTAUX.TXT", {linha},
+            Sub() Assert.Equal(1, Ambiente.Conta("LOTACAO WHERE lotCodEmpresa = '001' AND lotCodLotacao = 'LT9' AND lotDenominacao LIKE 'OBRA; SETOR NORTE%'")),
+            "DELETE FROM LOTACAO WHERE lotCodEmpresa = '001' AND lotCodLotacao = 'LT9'")
+    End Sub
+
 End Class
