@@ -19,6 +19,19 @@ Public Class BaixadaTests
         Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Todos(x)))
     End Function
 
+    ''' <summary>JOSE's seed rows (BXD_BAIXADA and his executed trip), which the tests put back.</summary>
+    Private Const BaixadaDeJose = "INSERT INTO BXD_BAIXADA (CodPessoa, Baixadas, DiasUteis, DtInicBenef, DtInicDireito, Intervalo, TpBenef, Valor) VALUES (1, 1, 5, '2024-01-02', '2024-04-01', 90, '1', 250)"
+    Private Const ViagemDeJose = "INSERT INTO BXD_BAIXADA_DET (CodPessoa, Compet, InicDireito, DtCadastro, DtViagem, DtRetorno, DtFolga, DtCompensacao, DtDireitoProx, DiasUteis, Status, Valor)" &
+        " VALUES (1, 202404, '2024-04-01', '2024-03-25', '2024-04-01', '2024-04-08', '2024-04-01', '2024-04-08', '2024-06-30', 5, 1, 250)"
+
+    ''' <summary>Baixadas, JOSE chosen: INCLUI, and his benefit typed in (from 02/01/2024, every 90 days, right from 01/04/2024).</summary>
+    Private Shared Sub IncluiBaixadaDeJose(ByVal t As f77Baixada)
+        t.CRMATR1.CR_SetPessoa(1)
+        Ambiente.Aperta(t.CRTBAR1, "INCLUI")
+        t.MskInicBenef.Text = "02/01/2024" : t.TxIntervalo.Text = "90" : t.MskDireito.Text = "01/04/2024"
+        t.TxCodBenef.Text = "1" : t.TxDiasUteis.Text = "5" : t.TxValor.Text = "100"
+    End Sub
+
     ''' <summary>Baixadas of JOSE (his seed rows taken away first): INCLUI and SALVA, then a trip INCLUI'd and saved in the
     ''' Programação Individual SALVA opens, where Cancelar after typing saves nothing; EDITA, Verifica takes the value
     ''' of his city (SAO PAULO, 250), SALVA; the Programação Individual that SALVA opens, its trip now executed, offers
@@ -32,10 +45,7 @@ Public Class BaixadaTests
         Try
             Ambiente.NaTela(Of f77Baixada)(Function(m) m.mnuCadOpcBxd_000,
                 Sub(t)
-                    t.CRMATR1.CR_SetPessoa(1)
-                    Ambiente.Aperta(t.CRTBAR1, "INCLUI")
-                    t.MskInicBenef.Text = "02/01/2024" : t.TxIntervalo.Text = "90" : t.MskDireito.Text = "01/04/2024"
-                    t.TxCodBenef.Text = "1" : t.TxDiasUteis.Text = "5" : t.TxValor.Text = "100"
+                    IncluiBaixadaDeJose(t)
                     Ambiente.Aperta(t.CRTBAR1, "SALVA")
                     ' SALVA shows the saved row again and opens the Programação Individual, where a trip typed in turns
                     ' Salvar on and is saved, with its history row.
@@ -71,11 +81,10 @@ Public Class BaixadaTests
                 End Sub)
         Finally
             Ambiente.Limpa("DELETE FROM BXD_BAIXADA WHERE CodPessoa IN (1, 4)",
-                           "INSERT INTO BXD_BAIXADA (CodPessoa, Baixadas, DiasUteis, DtInicBenef, DtInicDireito, Intervalo, TpBenef, Valor) VALUES (1, 1, 5, '2024-01-02', '2024-04-01', 90, '1', 250)",
+                           BaixadaDeJose,
                            "DELETE FROM BXD_HIST_BAIXADA WHERE CodPessoa = 1 AND DATE(DtInicDir) = '2024-04-01'",
                            "DELETE FROM BXD_BAIXADA_DET WHERE CodPessoa IN (1, 4)",
-                           "INSERT INTO BXD_BAIXADA_DET (CodPessoa, Compet, InicDireito, DtCadastro, DtViagem, DtRetorno, DtFolga, DtCompensacao, DtDireitoProx, DiasUteis, Status, Valor)" &
-                               " VALUES (1, 202404, '2024-04-01', '2024-03-25', '2024-04-01', '2024-04-08', '2024-04-01', '2024-04-08', '2024-06-30', 5, 1, 250)")
+                           ViagemDeJose)
         End Try
     End Sub
 
@@ -87,11 +96,8 @@ Public Class BaixadaTests
         Try
             Ambiente.NaTela(Of f77Baixada)(Function(m) m.mnuCadOpcBxd_000,
                 Sub(t)
-                    t.CRMATR1.CR_SetPessoa(1)
-                    Ambiente.Aperta(t.CRTBAR1, "INCLUI")
-                    t.MskInicBenef.Text = "02/01/2024" : t.TxIntervalo.Text = "90" : t.MskDireito.Text = "01/04/2024"
-                    t.TxCodBenef.Text = "1" : t.TxDiasUteis.Text = "5" : t.TxValor.Text = "100"
-                    Ambiente.Executa("INSERT INTO BXD_BAIXADA (CodPessoa, Baixadas, DiasUteis, DtInicBenef, DtInicDireito, Intervalo, TpBenef, Valor) VALUES (1, 1, 5, '2024-01-02', '2024-04-01', 90, '1', 250)")
+                    IncluiBaixadaDeJose(t)
+                    Ambiente.Executa(BaixadaDeJose)
                     Dim r = New Respondedor().Quando(Respondedor.Mensagem("Método: Salva"), Respondedor.Clica(""))
                     Ambiente.Aperta(t.CRTBAR1, "SALVA")
                     Assert.Equal(0, r.Pendentes)
@@ -101,7 +107,7 @@ Public Class BaixadaTests
                 End Sub)
         Finally
             Ambiente.Limpa("DELETE FROM BXD_BAIXADA WHERE CodPessoa = 1",
-                           "INSERT INTO BXD_BAIXADA (CodPessoa, Baixadas, DiasUteis, DtInicBenef, DtInicDireito, Intervalo, TpBenef, Valor) VALUES (1, 1, 5, '2024-01-02', '2024-04-01', 90, '1', 250)")
+                           BaixadaDeJose)
         End Try
     End Sub
 
@@ -131,9 +137,8 @@ Public Class BaixadaTests
                 End Sub)
         Finally
             Ambiente.Limpa("DELETE FROM BXD_BAIXADA WHERE CodPessoa = 1", "DELETE FROM BXD_BAIXADA_DET WHERE CodPessoa = 1",
-                           "INSERT INTO BXD_BAIXADA (CodPessoa, Baixadas, DiasUteis, DtInicBenef, DtInicDireito, Intervalo, TpBenef, Valor) VALUES (1, 1, 5, '2024-01-02', '2024-04-01', 90, '1', 250)",
-                           "INSERT INTO BXD_BAIXADA_DET (CodPessoa, Compet, InicDireito, DtCadastro, DtViagem, DtRetorno, DtFolga, DtCompensacao, DtDireitoProx, DiasUteis, Status, Valor)" &
-                               " VALUES (1, 202404, '2024-04-01', '2024-03-25', '2024-04-01', '2024-04-08', '2024-04-01', '2024-04-08', '2024-06-30', 5, 1, 250)")
+                           BaixadaDeJose,
+                           ViagemDeJose)
         End Try
     End Sub
 
