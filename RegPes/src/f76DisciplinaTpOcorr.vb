@@ -246,6 +246,7 @@ TrataErro:
 
                     If .Retorno = RetEOF Then Exit Sub
                     txTipo.Enabled = False
+                    frEdicao.Visible = True
                     txTipo.Text = sCodTipo
                     txDenom.Text = .Descricao
                     chkSuspensao.CheckState = .SuspendeAtividade

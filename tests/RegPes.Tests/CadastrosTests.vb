@@ -28,6 +28,11 @@ Public Class CadastrosTests
                 ' leaves Gravar off).
                 Dim nao As Action(Of Form) = Sub(f) f.Controls.OfType(Of Button)().First(Function(b) {"No", "Não", "Cancel", "Cancelar"}.Contains(b.Text.Replace("&", ""))).PerformClick()
                 Dim r = New Respondedor().Quando(Respondedor.Mensagem("Confirmação"), nao).Quando(Respondedor.Mensagem("Confirmação"), Respondedor.Clica(""))
+                ' Editar shows the seeded type in the edit frame.
+                Ambiente.ClicaLinha(t.grTipo, 0, "01")
+                Ambiente.Aperta(t.CRTBAR1, "EDITA")
+                Assert.True(t.frEdicao.Visible AndAlso t.txDenom.Text = "ADVERTENCIA ESCRITA", "Edição não exibida")
+                Ambiente.Aperta(t.CRTBAR1, "CANCELA")
                 Ambiente.Aperta(t.CRTBAR1, "INCLUI")
                 Assert.True(t.txTipo.Enabled, "O código não pode ser digitado")
                 t.txTipo.Text = "90" : t.txDenom.Text = "ATRASO REITERADO"
