@@ -5,7 +5,6 @@ Partial Friend Class fImporta
     Public WithEvents TxtDir As VBLibrary.VB6TextBox
 
     Private Sub sImportaHSal()
-        On Error GoTo TrataErro
 
         Dim Rst As ADODB.Recordset
         Dim tHISTSAL As HISTSAL
@@ -53,6 +52,8 @@ Partial Friend Class fImporta
             .CR_Titulo = "Log de erros "
         End With
 
+        ' Only errors on a line are logged and skip to the next one; any other error goes to the caller.
+        On Error GoTo TrataErro
         Do While Not VBLibrary.VB6FileMethods.EOF6(Arquivo)
             bLogado = False
             sLinha = VBLibrary.VB6FileMethods.FileLineInput6(Arquivo)
@@ -199,6 +200,7 @@ proximo:
                 oResumo.CR_GravaTexto("")
             End If
         Loop
+        On Error GoTo 0
 
         CR77Lib.oProgresso.CR_Termina()
         If lErro Then
